@@ -1,0 +1,6 @@
+Namespace App
+Partial Class MainForm
+    Inherits MouldingForm
+
+End Class
+End Namespace

@@ -1,0 +1,496 @@
+Imports System.Drawing.Drawing2D
+Imports System.IO
+
+Namespace App
+Partial Public Class MainForm
+    Inherits MouldingForm
+
+    Friend Shadows WithEvents ContentControl As System.Windows.Forms.ContextMenuStrip
+    Friend Shadows WithEvents ReadOnlyLabel1 As System.Windows.Forms.ComboBox
+    Friend Shadows WithEvents TitleLabel As ButtonControls.ShapedHoverButton
+
+#Region "フォームCLOSE"
+    Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Runs before the two saves below, so those saves happen after this window is closed. When
+        ' IsLocked is True, the form closes but the application keeps running.
+        Config.MainHost.Workspace.e.Close()
+
+        PageFiles.SaveWindowSettings()
+        PageFiles.SaveIndexFile()
+        If AppSettings.IsLocked = False Then
+            Application.Exit()
+        End If
+    End Sub
+#End Region
+
+#Region "フォームの設定"
+    Public Sub LoadSettings()
+        _editorReady = True
+        ' Also stops the blinking started by a selection, as IndexButton_Click does.
+        AppSettings.ActiveIndex = -1                                          'メモのデータセットを示す
+        DescriptionLabel.ContextMenuStrip = Me.ReadOnlyLabel4     'ボタンの無いRTB
+        Me.PageList.ContextMenuStrip = MouldingPanel          'ツリーボタン
+        Me.CellGrid.ContextMenuStrip = ContentControl           '分類タブボタン
+
+        ' The settings file sits in the SearchText folder.
+        Dim ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
+        Dim helpMode As Integer, w As Integer, screenIndex As Integer, h As Integer
+        Me.Top = ini.GetInt("MAIN", "TOP", 25)
+        Me.Left = ini.GetInt("MAIN", "LEFT", 25)
+        Me.Height = ini.GetInt("MAIN", "HEIGHT", 350)
+        Me.Width = ini.GetInt("MAIN", "WIDTH", 270)
+        AppSettings.IsDirty = ini.GetInt("MAIN", "SIZE_MOVE_GUARD", 0)
+        AppSettings.ZoomPercent = ini.GetInt("MAIN", "OPACITY", 100)                          'ウィンドウタイトルの透明値
+        ' OPACITY is stored as a percentage, so 80 becomes 0.8.
+        Me.Opacity = CDbl(AppSettings.ZoomPercent * CDbl(0.01))
+        AppSettings.PrintOffset = ini.GetInt("FIND", "FIND_SORT", 0)                         '検索の並べ方
+        AppSettings.ThemeId = ini.GetInt("MAIN", "DESIGN_TYPE", 4)                       '最後に保存した型紙タイプ
+        AppSettings.ShowGrid = ini.GetInt("MAIN", "TOPMOST", 0)                                 '常に前面に表示
+        Me.TopMost = AppSettings.ShowGrid
+        AppSettings.UseDefaultColors = ini.GetInt("MAIN", "BUNRUI_DISP", 0)                       '最後に保存した分類表示状態
+        Me.ReadOnlyLabel1.Visible = AppSettings.UseDefaultColors
+        AppSettings.MinPageNumber = ini.GetInt("MAIN", "PAGE", 1)                                       '最後に保存したページ
+        ' The default colour is given as a number in a string and passed to ParseColor.
+        Me.ZoomOutButton.BackColor = AppSettings.ParseColor(ini("MAIN", "MARKER_COLOR", CStr(-5374161)))    'マーキングの色
+        AppSettings.SpareCounterOne = ini.GetInt("FIND", "TOP", 25)                              '検索画面の設定
+        AppSettings.SpareCounterTwo = ini.GetInt("FIND", "LEFT", 25)
+        AppSettings.SpareCounterThree = ini.GetInt("FIND", "HEIGHT", 381)
+        AppSettings.SpareCounterFour = ini.GetInt("FIND", "WIDTH", 785)
+        AppSettings.ConfirmDelete = ini.GetInt("FIND", "OPTION", 0)                           '検索オプションの保存
+
+        'ヘルプモード
+        screenIndex = 0
+        helpMode = 0
+        AppSettings.LastOpenedPath = ini("MAIN", "READ_MODE_TITLE", "READ ONLY")
+
+        ' A missing LOCK key reads as -1.
+        AppSettings.SnapToGrid = ini.GetInt("MOKUJI", "LOCK", -1)                                   '目次欄の幅を保存
+        AppSettings.ItemsPerPage = ini.GetInt("INDEX", "HEIGHT", 50)                                   '目次欄の高さを保存
+
+        '定型文
+        AppSettings.DateFormatCode = ini("TEIKEI", "DATE_MODE", "000000000")
+        ' These defaults apply when a template name key is absent.
+        AppSettings.RecentFiles(0) = ini("TEIKEI", "TEIKEI_NAME_00", "定型文１") '定型文名
+        AppSettings.RecentFiles(1) = ini("TEIKEI", "TEIKEI_NAME_01", "定型文２")
+        AppSettings.RecentFiles(2) = ini("TEIKEI", "TEIKEI_NAME_02", "定型文３")
+        AppSettings.RecentFiles(3) = ini("TEIKEI", "TEIKEI_NAME_03", "定型文４")
+        AppSettings.RecentFiles(4) = ini("TEIKEI", "TEIKEI_NAME_04", "定型文５")
+        ' Menu item labels are the template names 0 to 4 followed by 挿入. File checks at 218 pair
+        ' with them in the same order, using 01 to 05.
+        Me.RedoMenuItem.Text = AppSettings.RecentFiles(0) & "挿入"
+        Me.CopyMenuItem.Text = AppSettings.RecentFiles(1) & "挿入"
+        Me.PasteMenuItem.Text = AppSettings.RecentFiles(2) & "挿入"
+        Me.DeleteMenuItem2.Text = AppSettings.RecentFiles(3) & "挿入"
+        Me.BookmarkMenuItem.Text = AppSettings.RecentFiles(4) & "挿入"
+
+        ' The INI object is not used after the reads above.
+        ini = Nothing
+
+        Dim cornerSize As Integer, screenCount As Integer, path As GraphicsPath, pieSize As Integer, right As Integer
+
+        ' LastPageNumber and SelectedPage hold the largest bottom and right edges over all
+        ' screens. Seeding them from screen 0 means the loops can only raise them. For two
+        ' 1920x1080 screens side by side, the result is 1080 and 3840.
+        AppSettings.LastPageNumber = Screen.AllScreens(0).Bounds.Bottom '0番目のスクリーン
+        AppSettings.SelectedPage = Screen.AllScreens(0).Bounds.Right '0番目のスクリーン
+        screenCount = Screen.AllScreens.Length 'スクリーンの数を調べる
+
+        For screenIndex = 0 To screenCount - 1
+            h = Screen.AllScreens(screenIndex).Bounds.Bottom
+            If AppSettings.LastPageNumber < h Then
+                AppSettings.LastPageNumber = h
+            End If
+        Next
+        For screenIndex = 0 To screenCount - 1
+            right = Screen.AllScreens(screenIndex).Bounds.Right
+            If AppSettings.SelectedPage < right Then
+                AppSettings.SelectedPage = right
+            End If
+        Next
+
+        '画面範囲の設定---------------------------------------------------------------------------START
+
+        If Me.Height < 180 Then     '最低画面サイズ
+            Me.Height = 180
+        End If
+        If Me.Width < 270 Then
+            Me.Width = 270
+        End If
+
+        ' At least 25 pixels must stay on screen. For example, Top -400 with Height 350 gives -75,
+        ' and the window moves to 25,25. Any failing test resets both Top and Left.
+        If (Me.Top + Me.Height) - 25 < 0 Then
+            Me.Top = 25
+            Me.Left = 25
+        End If
+
+        If (Me.Left + Me.Width) - 25 < 0 Then
+            Me.Top = 25
+            Me.Left = 25
+        End If
+
+        ' The limit is the bounding box of all screens, so a position in a gap between screens of
+        ' different sizes still passes.
+        If Me.Top + 25 > AppSettings.LastPageNumber Then
+            Me.Top = 25
+            Me.Left = 25
+        End If
+
+        If Me.Left + 25 > AppSettings.SelectedPage Then
+            Me.Top = 25
+            Me.Left = 25
+        End If
+
+        'find画面の中
+        If AppSettings.SpareCounterThree < 260 Then
+            AppSettings.SpareCounterThree = 260
+        End If
+        If AppSettings.SpareCounterFour < 600 Then
+            AppSettings.SpareCounterFour = 600
+        End If
+
+        ' This uses the current Height and Width of Config.MainHost.Workspace.e, not the stored
+        ' sizes checked just above.
+        If (AppSettings.SpareCounterOne + Config.MainHost.Workspace.e.Height) - 25 < 0 Then
+            AppSettings.SpareCounterOne = 25
+            AppSettings.SpareCounterTwo = 25
+        End If
+
+        If (AppSettings.SpareCounterTwo + Config.MainHost.Workspace.e.Width) - 25 < 0 Then
+            AppSettings.SpareCounterOne = 25
+            AppSettings.SpareCounterTwo = 25
+        End If
+
+        If AppSettings.SpareCounterOne + 25 > AppSettings.LastPageNumber Then
+            AppSettings.SpareCounterOne = 25
+            AppSettings.SpareCounterTwo = 25
+        End If
+
+        If AppSettings.SpareCounterTwo + 25 > AppSettings.SelectedPage Then
+            AppSettings.SpareCounterOne = 25
+            AppSettings.SpareCounterTwo = 25
+        End If
+        '画面範囲の設定-----------------------------------------------------------------------------END
+
+        DescriptionLabel.AcceptsTab = True '前項インデント用---------タブキーを取得できるようにする
+
+
+        ' Each corner gets three figures: a 10x10 square, a quarter pie of radius 10, and the full
+        ' rectangle added last. With the path's default alternate fill, points inside the quarter
+        ' circle are covered three times and stay. Points in the square outside the arc are
+        ' covered twice and drop out. The result is corners rounded to a 10-pixel radius. Removing
+        ' any one of the three figures changes which parts remain.
+        path = New GraphicsPath()
+        w = Me.Width
+        h = Me.Height
+        cornerSize = 10
+        pieSize = 20
+        path.AddRectangle(New Rectangle((w - cornerSize), (h - cornerSize), cornerSize, cornerSize))
+
+        '右下---
+        path.AddPie((w - pieSize), (h - pieSize), pieSize, pieSize, 0, 90)
+        '左下---
+        path.AddPie(0, (h - pieSize), pieSize, pieSize, 90, 90)
+        path.AddRectangle(New Rectangle(0, (h - cornerSize), cornerSize, cornerSize))
+        path.AddRectangle(New Rectangle(0, 0, cornerSize, cornerSize))
+
+
+        '左上---
+        path.AddPie(0, 0, pieSize, pieSize, 180, 90)
+        '右上---
+        path.AddPie((w - pieSize), 0, pieSize, pieSize, 270, 90)
+        path.AddRectangle(New Rectangle((w - cornerSize), 0, cornerSize, cornerSize))
+        path.AddRectangle(New Rectangle(0, 0, w, h))
+
+        ' The region uses the width and height read at 185 and 186. It keeps those dimensions
+        ' until this code builds it again.
+        Me.Region = New Region(path)
+
+        'ツールチップの設定
+        HintToolTip = New ToolTip(Me.components)
+        ' Tooltips show after 500 ms, reshow after 100 ms and hide after 1.5 s. ShowAlways makes
+        ' them appear even when the form is inactive.
+        HintToolTip.IsBalloon = True
+        HintToolTip.InitialDelay = 500
+        HintToolTip.ReshowDelay = 100
+        HintToolTip.AutoPopDelay = 1500
+        HintToolTip.ShowAlways = True
+
+        AppSettings.ApplyColorScheme()
+
+        ' A template menu item shows only when its numbered rtf file exists under TemplateText.
+        If File.Exists(AppSettings.TemplateText & "01.rtf") = True Then
+            RedoMenuItem.Visible = True
+        Else
+            RedoMenuItem.Visible = False
+        End If
+        If File.Exists(AppSettings.TemplateText & "02.rtf") = True Then
+            CopyMenuItem.Visible = True
+        Else
+            CopyMenuItem.Visible = False
+        End If
+        If File.Exists(AppSettings.TemplateText & "03.rtf") = True Then
+            PasteMenuItem.Visible = True
+        Else
+            PasteMenuItem.Visible = False
+        End If
+        If File.Exists(AppSettings.TemplateText & "04.rtf") = True Then
+            DeleteMenuItem2.Visible = True
+        Else
+            DeleteMenuItem2.Visible = False
+        End If
+        If File.Exists(AppSettings.TemplateText & "05.rtf") = True Then
+            BookmarkMenuItem.Visible = True
+        Else
+            BookmarkMenuItem.Visible = False
+        End If
+
+    End Sub
+
+    Private Sub SetupCategoryBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.ReadOnlyLabel1.DrawMode = DrawMode.OwnerDrawFixed
+        ' Every item is drawn at 12 pixels high by DrawCategoryItem.
+        Me.ReadOnlyLabel1.ItemHeight = 12
+        AddHandler Me.ReadOnlyLabel1.DrawItem, AddressOf DrawCategoryItem
+    End Sub
+
+    Private Sub DrawCategoryItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
+        e.DrawBackground()
+
+        Dim combo As ComboBox = CType(sender, ComboBox)
+        Dim text As String, brush As Brush, offset As Single
+
+        ' Index is -1 when no list item is being drawn, so the combo's own text is used.
+        If e.Index > -1 Then
+            text = combo.Items(e.Index).ToString()
+        Else
+            text = combo.Text
+        End If
+        brush = New SolidBrush(e.ForeColor)
+        'テキストの描画位置の調整
+        offset = (e.Bounds.Height - (e.Graphics.MeasureString(text, combo.Font).Height)) / 2
+        '文字列を描く
+        e.Graphics.DrawString(text, combo.Font, brush, e.Bounds.X, e.Bounds.Y + offset)
+        brush.Dispose()
+
+        '選択されている時は四角で囲む
+        e.DrawFocusRectangle()
+    End Sub
+
+#End Region
+
+#Region "目次のボタン"
+    ''---目次ボタンの描画
+    Public Sub BuildIndexButtons()
+        Dim i As Integer
+
+        'コントロールの裏での描画をする
+        Me.SetStyle(ControlStyles.ResizeRedraw, True)            'ダブルバッファリングを有効にする
+        Me.SetStyle(ControlStyles.DoubleBuffer, True)           'ダブルバッファリングを有効にする
+        Me.SetStyle(ControlStyles.UserPaint, True)              'ユーザーペイントを有効にする
+        '子コントロールの描画もする
+        Me.SetStyle(ControlStyles.AllPaintingInWmPaint, True)   'Windowsの背景消去を行わない
+
+        ' Allocates 20 tabs, indexes 0 to 19. The loop at 303 also stops at 19, so
+        ' PageCache.Records needs at least 20 entries.
+        ReDim PageBoxes(19)                          '初期設定を行う ボタンの個数
+
+        Me.SuspendLayout()
+        For i = 0 To PageBoxes.Length - 1
+            PageBoxes(i) = New ButtonControls.TabShapedButton
+            'ボタンの設定
+            PageBoxes(i).Name = "IndexButton_" & i.ToString
+            PageBoxes(i).Text = i.ToString
+            PageBoxes(i).Size = New Size(14, 51)
+            ' The Y value of 10 is replaced by Records(i).c at 304.
+            PageBoxes(i).Location = New Point(i * 30, 10)
+
+            AddHandler Me.PageBoxes(i).Click, AddressOf IndexButton_Click
+            AddHandler Me.PageBoxes(i).MouseDown, AddressOf IndexButton_MouseDown
+            AddHandler Me.PageBoxes(i).MouseMove, AddressOf IndexButton_MouseMove
+        Next
+        ' Tabs are positioned before AddRange, inside the suspended layout.
+        For i = 0 To 19
+            Me.PageBoxes(i).Top = PageCache.Records(i).c
+        Next
+        'ボタンを一括してFormのコントロールとして登録
+        Me.Controls.AddRange(PageBoxes)
+        ' Passing False resumes layout without forcing an immediate layout pass.
+        Me.ResumeLayout(False)
+
+        'ボタンバーのツールチップを表示
+        '＊配置しなおしたら必ずも一度設定する
+        Tips.ShowAlways = True
+        Tips.InitialDelay = 1000
+        Tips.SetToolTip(Me.ToolbarOpenItem, "フォントの設定")
+        Tips.SetToolTip(Me.ToolbarSaveItem, "左揃え")
+        Tips.SetToolTip(Me.ToolbarPrintItem, "中央揃え")
+        Tips.SetToolTip(Me.ToolbarPreviewItem, "右揃え")
+        Tips.SetToolTip(Me.ToolbarHelpItem, "メモの削除")
+        Tips.SetToolTip(Me.ZoomOutButton, "マーカーを塗る")
+        Tips.SetToolTip(Me.FitPageButton, "マーカー色の選択")
+        Tips.SetToolTip(Me.ZoomInButton, "マーカーのクリアー")
+        Tips.SetToolTip(Me.ReadOnlyLabel1, "分類の設定")
+        Tips.SetToolTip(Me.TitleLabel, "分類表示/非表示")
+        Tips.SetToolTip(Me.PageSetupButton, "しおりを付ける又は剥がす")
+        Tips.SetToolTip(Me.HelpButton, "検索")
+        If AppSettings.ShowToolbar = True Then
+            Tips.SetToolTip(Me.MoveUpButton, "バージョン")
+        Else
+            Tips.SetToolTip(Me.MoveUpButton, "設定")
+        End If
+        Tips.SetToolTip(Me.RemoveItemButton, "ヘルプ")
+        Tips.SetToolTip(Me.AddItemButton, "閉じる")
+        Tips.SetToolTip(Me.ToolbarExitItem, "添付フォルダを開く")
+        Tips.SetToolTip(Me.ApplyButton, "目次へ")
+        Tips.SetToolTip(Me.PrimaryButton, "前項へ")
+        Tips.SetToolTip(Me.SecondaryButton, "次項へ")
+        Tips.SetToolTip(Me.MoveDownButton, "最終項へ")
+
+        If AppSettings.ShowToolbar = True Then
+            DragTargetPanel.Visible = False
+            MyBase.ReadOnlyLabel1.Visible = True
+            MyBase.ReadOnlyLabel2.Visible = True
+            MyBase.ReadOnlyLabel3.Visible = True
+            MyBase.ReadOnlyLabel4.Visible = True
+
+            Me.ReadOnlyLabel3.Visible = False
+            ' When ShowToolbar is on, these menu items are hidden and DescriptionLabel shortcuts
+            ' are suppressed.
+            ExportSeparator.Visible = False
+            ZoomMenuItem.Visible = False
+            FlipMenuItem.Visible = False
+            ReloadMenuItem.Visible = False
+            SortMenuItem.Visible = False
+            RedoMenuItem.Visible = False
+            CopyMenuItem.Visible = False
+            PasteMenuItem.Visible = False
+            DeleteMenuItem2.Visible = False
+            BookmarkMenuItem.Visible = False
+            HelpSeparator.Visible = False
+            DisplayMenuItem.Visible = False
+            DescriptionLabel.SuppressShortcuts = True
+            PrintMenuItem.Visible = False
+        End If
+
+        ' Reads the same settings file as LoadSettings does, for the font keys only.
+        Dim fontIni As IniFile = New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)              '保存フォルダSETTING.INIファイル
+        PageCache.CurrentFont.d = fontIni("MAIN", "FONT_NAME", "MS UI Gothic")
+        PageCache.CurrentFont.f = fontIni.GetInt("MAIN", "FONT_SIZE", 9)
+        PageCache.CurrentFont.a = fontIni.GetInt("MAIN", "FONT_BOLD", 0)
+        PageCache.CurrentFont.c = fontIni.GetInt("MAIN", "FONT_ITALIC", 0)
+        PageCache.CurrentFont.g = fontIni.GetInt("MAIN", "FONT_STRIKEOUT", 0)
+        PageCache.CurrentFont.h = fontIni.GetInt("MAIN", "FONT_UNDERLINE", 0)
+        PageCache.CurrentFont.i = fontIni.GetInt("MAIN", "FONT_UNITS", 3)
+        PageCache.CurrentFont.b = fontIni.GetInt("MAIN", "FONT_GDICHARSET", 128)
+        fontIni = Nothing
+
+        '設定したフォントを反映させる
+        PageCache.RebuildFont()
+        Me.DescriptionLabel.Font = PageCache.CurrentFont.e
+        Me.DescriptionLabel.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
+
+        ' LoadSettings runs after the ShowToolbar block above. Its file checks set Visible again
+        ' on the five template items, so the hiding at 352 to 356 holds only for templates whose
+        ' files are missing.
+        LoadSettings()
+
+        ' MinPageNumber is read inside LoadSettings, so this call must follow it.
+        ShowPage(AppSettings.MinPageNumber)
+    End Sub
+
+
+    Private Sub IndexButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        '---選択している時の点滅を止める
+        AppSettings.ActiveIndex = -1
+
+        Dim tagStr As String = CType(sender, ButtonControls.TabShapedButton).Name
+        Dim str As String = tagStr.Replace("IndexButton_", "")
+
+        Dim index As Integer = CInt(str)
+
+        ' Only a value above -1 navigates. A tab holding -1 does nothing on click.
+        If PageCache.Records(index).b > -1 Then
+            GoToPage(PageCache.Records(index).b)
+            UpdateColorButtons()
+        End If
+    End Sub
+
+
+    Private Sub IndexButton_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' The cursor is reset on every move, whether or not a drag is in progress.
+        Me.Cursor = Cursors.Default
+
+        Dim topLimit As Integer = 56
+        Dim bottomLimit As Integer
+        '余白を下げる
+        bottomLimit = Me.Height - AppSettings.ItemsPerPage - 44
+
+        'マウスの左ボタンが押されているか調べる
+        If (e.Button And System.Windows.Forms.MouseButtons.Left) = _
+                System.Windows.Forms.MouseButtons.Left Then
+
+            'マウスがクライアント領域のどこにあるか調べる
+            Dim newTop As Integer
+            newTop = CType(sender, ButtonControls.TabShapedButton).Top
+            newTop = e.Y - index_location.Y
+            ' The position is the tab's Top plus the mouse movement since index_location.
+            newTop = CType(sender, ButtonControls.TabShapedButton).Top + e.Y - index_location.Y
+
+            ' A move past either limit is dropped, not clamped, so a fast drag can stop short of
+            ' the limit.
+            If newTop < topLimit Then Exit Sub
+            If newTop > bottomLimit Then Exit Sub
+
+            'Button.Topに反映させる
+            CType(sender, ButtonControls.TabShapedButton).Top += (e.Y - index_location.Y)
+        End If
+    End Sub
+
+#End Region
+
+#Region "画面表示"
+    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles DescriptionLabel.LinkClicked
+        '----これを組み込んで置かないと、リンク先でエラーと出る
+        Try
+            ' Any failure to open the link is swallowed, so a bad link does nothing.
+            System.Diagnostics.Process.Start(e.LinkText)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub OnFormHiding(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionLabel.LostFocus
+        ' Only a modified page is saved on losing focus. DeleteEmptyPage runs in either case.
+        If DescriptionLabel.Modified = True Then
+            SavePage(True)              '文字の修正を示す<REPLACE属性なし>
+        End If
+        DeleteEmptyPage(AppSettings.MinPageNumber)
+    End Sub
+
+    Private Sub OnDeactivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionLabel.TextChanged
+        ' When EnableSearch is on, every text change saves the page.
+        If AppSettings.EnableSearch Then
+            SavePage(False)             'link有り REPLACE属性無し
+        End If
+    End Sub
+
+    Public Sub SaveCurrentPage()
+        Dim pageIndex As Integer = FindBlankPage()
+        Dim firstLine As String = ""
+        ' Lines is empty for empty text, so index 0 cannot be read there.
+        If DescriptionLabel.Lines.Length = 0 Then
+            firstLine = ""
+        Else
+            firstLine = DescriptionLabel.Lines(0).ToString
+        End If
+        ' FindBlankPage returns -1 when there is nothing to act on.
+        If pageIndex > -1 Then
+            PageCache.OpenPages(pageIndex).x()
+        End If
+    End Sub
+
+
+#End Region
+
+End Class
+End Namespace

@@ -1,0 +1,87 @@
+Namespace App
+Partial Class OptionsForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RadioOne As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioTwo As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxOne As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputOne As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelOne As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxTwo As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputTwo As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelTwo As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxThree As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioThree As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioFour As System.Windows.Forms.RadioButton
+    Friend WithEvents ButtonOne As System.Windows.Forms.Button
+    Friend WithEvents PictureOne As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBoxFour As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputThree As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelThree As System.Windows.Forms.Label
+    Friend WithEvents LabelFour As System.Windows.Forms.Label
+    Friend WithEvents TabPageOne As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxFive As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputFour As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelFive As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxSix As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxOne As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxTwo As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxThree As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxSeven As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputFive As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelSix As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxEight As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxFour As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFive As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxNine As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxOne As System.Windows.Forms.TextBox
+    Friend WithEvents RadioFive As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioSix As System.Windows.Forms.RadioButton
+    Friend WithEvents ButtonTwo As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxTen As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelSeven As System.Windows.Forms.Label
+    Friend WithEvents LabelEight As System.Windows.Forms.Label
+    Friend WithEvents LabelNine As System.Windows.Forms.Label
+    Friend WithEvents CheckBoxSix As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxSeven As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxEight As System.Windows.Forms.CheckBox
+    Friend WithEvents NumberInputSix As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TextBoxTwo As System.Windows.Forms.TextBox
+    Friend WithEvents LabelTen As System.Windows.Forms.Label
+    Friend WithEvents RadioSeven As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioEight As System.Windows.Forms.RadioButton
+    Friend WithEvents ButtonThree As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxEleven As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBoxThree As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonFour As System.Windows.Forms.Button
+    Friend WithEvents TextBoxFour As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxTwelve As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxNine As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxTen As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxEleven As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBoxThirteen As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioNine As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioTen As System.Windows.Forms.RadioButton
+    Friend WithEvents ButtonFive As System.Windows.Forms.Button
+    Friend WithEvents TextBoxFive As System.Windows.Forms.TextBox
+    Friend WithEvents TabPageTwo As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBoxFourteen As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioEleven As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioTwelve As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxFifteen As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputSeven As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelEleven As System.Windows.Forms.Label
+    Friend WithEvents RadioThirteen As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioFourteen As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBoxSixteen As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberInputEight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LabelTwelve As System.Windows.Forms.Label
+    Friend WithEvents GroupBoxSeventeen As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioFifteen As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioSixteen As System.Windows.Forms.RadioButton
+    Friend WithEvents ButtonSix As System.Windows.Forms.Button
+    Friend WithEvents PictureTwo As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBoxEighteen As System.Windows.Forms.GroupBox
+
+End Class
+End Namespace

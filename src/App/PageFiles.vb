@@ -1,0 +1,552 @@
+Imports System.IO
+Imports System.Text
+
+Namespace App
+Module PageFiles
+
+    ''' <summary>
+    ''' Deletes a file and returns False if any step throws. A missing file counts as success. When
+    ''' ShowToolbar is True, nothing is touched and True is returned.
+    ''' </summary>
+    Public Function DeleteFile(ByVal filePath As String) As Boolean
+
+        If ShowToolbar = True Then Return True
+        Dim result As Boolean = True
+        Try
+            If System.IO.File.Exists(filePath) = True Then
+                ' File.Delete throws on a read-only file, so the bit is cleared first. Xor runs
+                ' only when the bit is set, so it only clears ReadOnly and keeps the other
+                ' attributes.
+                If (System.IO.File.GetAttributes(filePath) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
+                    System.IO.File.SetAttributes(filePath, System.IO.File.GetAttributes(filePath) Xor FileAttributes.ReadOnly)
+                End If
+                System.IO.File.Delete(filePath)
+            End If
+        Catch ex As Exception
+            result = False
+        End Try
+        Return result
+
+    End Function
+
+    'テキスト書き込み
+    Public Sub ExportCsv(ByVal grid As AutoWidthGrid, ByVal lastRow As Integer)
+
+        Dim enc As Text.Encoding
+        Dim row As Integer
+
+        If SnapToGrid = True Then Exit Sub
+        Dim filePath As String = LastError
+        enc = System.Text.Encoding.GetEncoding("Shift_JIS")
+        Dim buffer As String = ""
+
+        For row = 0 To lastRow
+            buffer = buffer & QuoteCsvField(grid(0, row).Value)
+            buffer = buffer & ","
+            buffer = buffer & QuoteCsvField(grid(1, row).Value)
+            buffer = buffer & ControlChars.CrLf
+        Next
+
+        ' The whole text is built before the file is opened, so an error while reading the grid
+        ' leaves the old file in place.
+        Using writer As New StreamWriter(filePath, False, enc)
+            writer.Write(buffer)
+        End Using
+
+    End Sub
+
+    ''' <summary>
+    ''' 設定保存
+    ''' </summary>
+    Public Sub SaveWindowSettings()
+
+        Dim ini As IniFile
+        ini = New IniFile(SearchText & "\" & SettingsFileName)
+
+        ini.WriteInt("MAIN", "TOP", My.Forms.ColorSettings.Top)
+        ini.WriteInt("MAIN", "LEFT", My.Forms.ColorSettings.Left)
+        ini.WriteInt("MAIN", "HEIGHT", My.Forms.ColorSettings.Height)
+        ini.WriteInt("MAIN", "WIDTH", My.Forms.ColorSettings.Width)
+        ini.WriteInt("MAIN", "PAGE", MinPageNumber)
+        ini.WriteInt("MAIN", "MARKER_COLOR", ColorToArgb(My.Forms.ColorSettings.MarkerColorButton.BackColor))
+        ini.WriteInt("MAIN", "BUNRUI_DISP", CInt(UseDefaultColors))
+        ini.WriteInt("FIND", "TOP", SpareCounterOne)
+        ini.WriteInt("FIND", "LEFT", SpareCounterTwo)
+        ini.WriteInt("FIND", "HEIGHT", SpareCounterThree)
+        ini.WriteInt("FIND", "WIDTH", SpareCounterFour)
+        ini.WriteInt("FIND", "OPTION", CInt(ConfirmDelete))
+        Dim index As Integer
+        ' One CUSTOM_COLOR_nn key is written per PageCounts entry. For example, three entries give
+        ' CUSTOM_COLOR_00 to CUSTOM_COLOR_02.
+        For index = 0 To PageCache.PageCounts.Length - 1
+            ini.WriteInt("MAIN", "CUSTOM_COLOR_" & index.ToString("00"), PageCache.PageCounts(index))
+        Next
+        ini.WriteString("MAIN", "READ_MODE_TITLE", LastOpenedPath)
+        ini.WriteInt("MOKUJI", "LOCK", CInt(SnapToGrid))
+        ini = Nothing
+
+
+    End Sub
+    Public Sub SaveAppSettings()
+        Dim ini As IniFile
+        ini = New IniFile(SearchText & "\" & SettingsFileName)
+
+        ini.WriteInt("MAIN", "DESIGN_TYPE", ThemeId) 'デザインタイプ
+        ini.WriteInt("MAIN", "TOPMOST", CInt(ShowGrid)) ' 最前面
+        ini.WriteInt("MAIN", "LIVES", CInt(IsLocked))
+        ini.WriteInt("MAIN", "LIVES_FAST_OPEN", CInt(AllowResize))
+        ini.WriteInt("MAIN", "FIND_LIST_ALL_SAVE", CInt(ShowDateStamp))
+        ini.WriteInt("MAIN", "SIZE_MOVE_GUARD", CInt(IsDirty))
+        ini.WriteInt("MAIN", "OPACITY", ZoomPercent)
+
+        ini.WriteInt("MAIN", "KEY_INPUT_SAVE", CInt(EnableSearch))
+
+        'メイン
+        ini.WriteString("MAIN", "FONT_NAME", PageCache.CurrentFont.Name)
+        ini.WriteInt("MAIN", "FONT_SIZE", PageCache.CurrentFont.Size)
+        ini.WriteInt("MAIN", "FONT_BOLD", PageCache.CurrentFont.Bold)
+        ini.WriteInt("MAIN", "FONT_ITALIC", PageCache.CurrentFont.Italic)
+        ini.WriteInt("MAIN", "FONT_STRIKEOUT", PageCache.CurrentFont.Strikeout)
+        ini.WriteInt("MAIN", "FONT_UNDERLINE", PageCache.CurrentFont.Underline)
+        ini.WriteInt("MAIN", "FONT_UNITS", PageCache.CurrentFont.Unit)
+        ini.WriteInt("MAIN", "FONT_GDICHARSET", PageCache.CurrentFont.GdiCharSet)
+        ini.WriteInt("MAIN", "RTB_LO", TitleStyle)
+        Dim index As Integer
+        ' The loop bound comes from ColorNames, so ColorValues needs at least as many entries.
+        For index = 0 To ColorNames.Length - 1
+            ini.WriteInt("MAIN", "HOT_MODE_" & index.ToString("00"), ColorValues(index))
+            ini.WriteString("MAIN", "HOT_KEY_" & index.ToString("00"), ColorNames(index))
+        Next
+
+        '目次
+        ini.WriteInt("MOKUJI", "SORT_MODE", PendingChanges)
+        ini.WriteInt("MOKUJI", "TITLE_MODE", RetryCount)
+        ini.WriteInt("MOKUJI", "SORT_COUNT", PageSpacing)
+        ini.WriteInt("MOKUJI", "START_RANGE", FontIndex)
+        ini.WriteInt("FIND", "FIND_SORT", PrintOffset)
+        ini.WriteInt("INDEX", "HEIGHT", ItemsPerPage)
+
+        ' 定型
+        ini.WriteString("TEIKEI", "DATE_MODE", DateFormatCode)
+        ' RecentFiles needs at least five entries, because indexes 0 to 4 are written.
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_00", RecentFiles(0))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_01", RecentFiles(1))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_02", RecentFiles(2))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_03", RecentFiles(3))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_04", RecentFiles(4))
+
+        ini.WriteInt("FUSEN", "OPACITY", PageCache.WindowState.Opacity)
+        ini.WriteInt("FUSEN", "HEIGHT", PageCache.WindowState.Height)
+        ini.WriteInt("FUSEN", "WIDTH", PageCache.WindowState.Width)
+        ini.WriteInt("FUSEN", "COLUMN_SPACE", PageCache.WindowState.ColumnSpace)
+        ini.WriteString("FUSEN", "COLOR", CStr(PageCache.WindowState.Color))
+        ini.WriteInt("FUSEN", "COLOR_MODE", PageCache.WindowState.ColorMode)
+        ini.WriteInt("FUSEN", "SORT_MODE", PageCache.WindowState.SortMode)
+        ini.WriteInt("FUSEN", "TITLE_VALUE_LINE", PageCache.WindowState.TitleLines)
+        ini.WriteInt("FUSEN", "CORNER_DESIGN", PageCache.WindowState.CornerDesign)
+        ini.WriteInt("FUSEN", "TOPMOST", PageCache.WindowState.TopMost)
+        ini.WriteInt("FUSEN", "AUTO_SCROLL_BAR", CInt(PageCache.WindowState.AutoScrollBar))
+
+        ini = Nothing
+
+    End Sub
+
+
+
+    ''' <summary>
+    ''' Writes each record whose PageNumber is not -1 as "page,kind,top,title" to the path held in
+    ''' StatusMessage. Errors inside the Try are swallowed.
+    ''' </summary>
+    Public Sub SaveIndexFile()
+
+        If ShowToolbar = True Then Exit Sub
+
+        Dim index As Integer
+        ' Records and IndexItems need at least 20 entries. This copy runs outside the Try, so an
+        ' error here is not swallowed.
+        For index = 0 To 19
+            PageCache.Records(index).Top = My.Forms.ColorSettings.IndexItems(index).Top
+        Next
+        Dim buffer As String = ""
+        Try
+            For index = 0 To UBound(PageCache.Records)
+                If PageCache.Records(index).PageNumber <> -1 Then
+                    buffer = buffer & PageCache.Records(index).PageNumber & ","
+                    buffer = buffer & PageCache.Records(index).Kind & ","
+                    buffer = buffer & PageCache.Records(index).Top & ","
+                    buffer = buffer & QuoteCsvField(PageCache.Records(index).Title)
+                    buffer = buffer & ControlChars.CrLf
+                End If
+            Next
+            Dim enc As Text.Encoding = Text.Encoding.GetEncoding("Shift_JIS")
+            Using writer As New StreamWriter(StatusMessage, False, enc)
+                writer.Write(buffer)
+            End Using
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' Removes the page's .rtf and .txt and its attachment folder. Each prefix folder is deleted
+    ''' once CountEntries reports it empty. The page list is refreshed even when nothing existed.
+    ''' </summary>
+    Public Sub DeletePageFiles(ByVal pageNo As Integer)
+
+        If ShowToolbar = True Then Exit Sub
+        Dim pageText As String
+        pageText = pageNo.ToString("00000")
+
+
+        If System.IO.Directory.Exists(DataRootFolder & PageCache.FolderPrefix(pageNo)) = True Then
+
+            ' The path is DataRootFolder, FolderPrefix(pageNo) and the file name joined, with no
+            ' separator added here.
+            If System.IO.File.Exists(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".rtf") = True Then
+                DeleteFile(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".rtf")
+            End If
+            If System.IO.File.Exists(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".txt") = True Then
+                DeleteFile(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".txt")
+            End If
+            If PageCache.CountEntries(DataRootFolder & PageCache.FolderPrefix(pageNo)) <= 0 Then
+                System.IO.Directory.Delete(DataRootFolder & PageCache.FolderPrefix(pageNo), True)
+            End If
+
+        End If
+
+        If System.IO.Directory.Exists(ArchiveRoot & PageCache.FolderPrefix(pageNo)) = True Then
+            If System.IO.Directory.Exists(ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText) = True Then
+                PageCache.DeleteFolder(ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText)
+            End If
+
+            If PageCache.CountEntries(ArchiveRoot & PageCache.FolderPrefix(pageNo)) <= 0 Then
+                System.IO.Directory.Delete(ArchiveRoot & PageCache.FolderPrefix(pageNo), True)
+            End If
+        End If
+        My.Forms.ColorSettings.RefreshPageList()
+
+
+    End Sub
+    ''' <summary>
+    ''' Saves the editor contents as a .rtf and .txt pair in folder\FolderPrefix(pageNo). For
+    ''' example, page 42 gives "00042.rtf" and "00042.txt". This runs only when the editor has focus
+    ''' or force is True, and Modified is cleared before the write.
+    ''' </summary>
+    Public Sub SavePageRichText(ByRef pageNo As Integer, ByRef folder As String, ByVal box As PrintableRichTextBox, ByVal force As Boolean)
+
+        If ShowToolbar = True Then Exit Sub
+        Dim pageText As String = Format(pageNo, "00000")
+        If My.Forms.ColorSettings.EditorBox.Focused = True Or force = True Then
+
+            My.Forms.ColorSettings.EditorBox.Modified = False
+            My.Forms.ColorSettings.SavingLabel.Visible = True
+            My.Forms.ColorSettings.SavingLabel.Refresh()
+            Try
+
+                If System.IO.Directory.Exists(folder & "\" & PageCache.FolderPrefix(pageNo)) = False Then
+                    System.IO.Directory.CreateDirectory(folder & "\" & PageCache.FolderPrefix(pageNo))
+                End If
+
+                ' Records which files of the pair existed before saving: 0 both, 1 only the rtf, 2
+                ' only the txt, 3 neither. It has to be read before SaveFile runs, because
+                ' SaveFile creates any missing file.
+                Dim state As Integer = 0
+                Dim rtfExists As Boolean = False
+                Dim txtExists As Boolean = False
+                rtfExists = System.IO.File.Exists(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf")
+                txtExists = System.IO.File.Exists(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt")
+
+                If rtfExists = True And txtExists = True Then
+                    state = 0
+                ElseIf rtfExists = True And txtExists = False Then
+                    state = 1
+                ElseIf rtfExists = False And txtExists = True Then
+                    state = 2
+                ElseIf rtfExists = False And txtExists = False Then
+                    state = 3
+                End If
+
+
+                box.SaveFile(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", System.Windows.Forms.RichTextBoxStreamType.RichText)
+                box.SaveFile(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt", System.Windows.Forms.RichTextBoxStreamType.PlainText)
+
+                Select Case state
+                    Case 0
+
+                    ' When only one file existed, the newly created partner is given the older
+                    ' file's creation time, so both files keep the page's original creation time.
+                    Case 1
+                        Dim rtfCreated As Date
+                        rtfCreated = System.IO.File.GetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf")
+                        System.IO.File.SetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt", rtfCreated)
+                    Case 2
+                        Dim txtCreated As Date
+                        txtCreated = System.IO.File.GetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt")
+                        System.IO.File.SetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", txtCreated)
+                    Case 4
+                        Dim current As Date = Now
+                        System.IO.File.SetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", current)
+                        System.IO.File.SetLastWriteTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", current)
+                        System.IO.File.SetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt", current)
+                        System.IO.File.SetLastWriteTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt", current)
+                End Select
+            Catch ex As Exception
+                ' The Finally block still hides the saving label when the exception is passed on.
+                Throw ex
+            Finally
+                My.Forms.ColorSettings.SavingLabel.Visible = False
+                My.Forms.ColorSettings.SavingLabel.Refresh()
+            End Try
+            ' When PendingChanges is 2 and RetryCount is 1, the open note is not refreshed. The
+            ' same check follows attachment import and delete.
+            If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
+            Dim noteIndex As Integer = My.Forms.ColorSettings.FindOpenNoteIndex()
+            Dim firstLine As String = ""
+            If My.Forms.ColorSettings.EditorBox.Lines.Length = 0 Then
+                firstLine = ""
+            Else
+                firstLine = My.Forms.ColorSettings.EditorBox.Lines(0).ToString
+            End If
+
+            ' FindOpenNoteIndex gives -1 when there is no open note. The note is refreshed only
+            ' when it does not already contain pageNo.
+            If noteIndex > -1 Then
+                If PageCache.OpenPages(noteIndex).ContainsPage(pageNo) = False Then
+                    PageCache.OpenPages(noteIndex).RefreshContents()
+                End If
+            End If
+
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Copies a file or a whole folder into ArchiveRoot, FolderPrefix(pageNo) and the padded page
+    ''' number, e.g. "00042". CreateDirectory does nothing if that folder exists. AllDialogs shows
+    ''' the progress and overwrite dialogs, and DoNothing makes a user cancel return without an
+    ''' exception.
+    ''' </summary>
+    Public Sub ImportAttachment(ByVal pageNo As Integer, ByVal sourcePath As String)
+
+        If ShowToolbar = True Then Exit Sub
+        Dim pageText As String = pageNo.ToString("00000")
+        IO.Directory.CreateDirectory(ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText)
+        Dim source As String = sourcePath
+        Dim folderPath As String
+        Dim fileName As String
+        Dim noteIndex As Integer
+        Dim firstLine As Object
+        ' GetAttr throws when sourcePath does not exist, after the target folder has already been
+        ' created.
+        If (GetAttr(sourcePath) And vbDirectory) = vbDirectory Then
+            folderPath = sourcePath
+            ' A copied folder keeps its own name, taken from GetFolderName, inside the attachment
+            ' folder.
+            My.Computer.FileSystem.CopyDirectory(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & PageCache.GetFolderName(folderPath), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+        Else
+            fileName = System.IO.Path.GetFileName(sourcePath)
+            My.Computer.FileSystem.CopyFile(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & fileName, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+        End If
+
+        If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
+        noteIndex = My.Forms.ColorSettings.FindOpenNoteIndex()
+        firstLine = ""
+        If My.Forms.ColorSettings.EditorBox.Lines.Length = 0 Then
+            firstLine = ""
+        Else
+            firstLine = My.Forms.ColorSettings.EditorBox.Lines(0).ToString
+        End If
+
+        If noteIndex > -1 Then
+            If PageCache.OpenPages(noteIndex).ContainsPage(pageNo) = False Then
+                PageCache.OpenPages(noteIndex).RefreshContents()
+            End If
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Returns False only when a delete fails. An empty name, or a name that does not exist,
+    ''' returns True. The attachment list is refreshed in every case.
+    ''' </summary>
+    Public Function DeleteAttachment(ByVal name As String, ByVal pageNo As Integer) As Boolean
+
+        Dim pageText As String = pageNo.ToString("00000")
+
+        DeleteAttachment = True
+        Select Case name
+            Case ""
+            Case Else
+                Dim targetPath As String = ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & name
+                If IO.Directory.Exists(targetPath) = True Then
+                    If PageCache.DeleteFolder(targetPath) = False Then
+                        DeleteAttachment = False
+                    End If
+                ElseIf IO.File.Exists(targetPath) = True Then
+                    If DeleteFile(targetPath) = False Then
+                        DeleteAttachment = False
+                    End If
+                End If
+        End Select
+
+        My.Forms.ColorSettings.RefreshAttachmentList()
+
+        If PendingChanges = 2 And RetryCount = 1 Then Exit Function
+
+        Dim noteIndex As Integer = My.Forms.ColorSettings.FindOpenNoteIndex()
+        Dim firstLine As String = ""
+        If My.Forms.ColorSettings.EditorBox.Lines.Length = 0 Then
+            firstLine = ""
+        Else
+            firstLine = My.Forms.ColorSettings.EditorBox.Lines(0).ToString
+        End If
+
+        If noteIndex > -1 Then
+            If PageCache.OpenPages(noteIndex).ContainsPage(pageNo) = False Then
+                PageCache.OpenPages(noteIndex).RefreshContents()
+            End If
+        End If
+
+    End Function
+    ''' <summary>
+    ''' Writes one CSV line per open note to LayoutFilePath in Shift_JIS. With no open notes, an
+    ''' empty file is written.
+    ''' </summary>
+    Public Sub SaveFusenList()
+
+        If ShowToolbar = True Then Exit Sub
+        Dim index As Integer
+        Dim pageIndex As Object
+        Dim items As PageCache.LayoutRecord()
+        ' ReDim to -1 gives an empty array, so UBound returns -1 and the write loop runs zero
+        ' times.
+        ReDim items(-1)
+
+        PageCache.RemoveClosedPages() '二度手間だが
+        If IsNothing(PageCache.OpenPages) = False Then
+
+            For pageIndex = 0 To UBound(PageCache.OpenPages)
+                If UBound(items) = -1 Then
+                    ReDim items(0)
+                Else
+                    ' The array grows by one entry on each pass, and Preserve copies the existing
+                    ' entries.
+                    ReDim Preserve items(UBound(items) + 1)
+                End If
+                index = UBound(items)
+                items(index).Top = PageCache.OpenPages(pageIndex).Layout.Top
+                items(index).Height = PageCache.OpenPages(pageIndex).Top
+                items(index).Left = PageCache.OpenPages(pageIndex).Left
+                items(index).Width = PageCache.OpenPages(pageIndex).Width
+                items(index).Index = PageCache.OpenPages(pageIndex).Height
+                items(index).Id = ColorToArgb(PageCache.OpenPages(pageIndex).BodyPanel.BackColor)
+                items(index).Title = PageCache.OpenPages(pageIndex).Layout.Title
+                If PageCache.OpenPages(pageIndex).TitleLabel.Visible = True Then
+                    items(index).IsVisible = True
+                Else
+                    items(index).IsVisible = False
+                End If
+                If PageCache.OpenPages(pageIndex).DefaultMark.Visible = True Then
+                    items(index).IsDefault = True
+                Else
+                    items(index).IsDefault = False
+                End If
+            Next
+        End If
+
+
+        Dim buffer As String = ""
+        Try
+            For index = 0 To UBound(items)
+                buffer = buffer & items(index).Top & ","
+                buffer = buffer & items(index).Height & ","
+                buffer = buffer & items(index).Left & ","
+                buffer = buffer & items(index).Width & ","
+                buffer = buffer & items(index).Index & ","
+                buffer = buffer & items(index).Id & ","
+                ' Boolean values are written as the text "True" or "False".
+                buffer = buffer & items(index).IsVisible & ","
+                buffer = buffer & items(index).IsDefault & ","
+                buffer = buffer & QuoteCsvField(items(index).Title)
+                buffer = buffer & ControlChars.CrLf
+            Next
+            Dim enc As Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
+            Using writer As New StreamWriter(LayoutFilePath, False, enc)
+                writer.Write(buffer)
+            End Using
+        Catch ex As Exception
+        End Try
+
+
+    End Sub
+    ''' <summary>
+    ''' Writes content to BackupFolder\FolderPrefix(pageNo)\00042.dat, replacing any earlier file.
+    ''' Characters that Shift_JIS cannot encode are replaced by the encoding's fallback character.
+    ''' Errors are ignored.
+    ''' </summary>
+    Public Sub SavePageData(ByRef pageNo As Integer, ByVal content As String)
+
+        If ShowToolbar = True Then Exit Sub
+
+        Dim folder As String = BackupFolder & "\" & PageCache.FolderPrefix(pageNo)
+        Dim pageText As String = pageNo.ToString("00000")
+        Try
+
+            If System.IO.Directory.Exists(folder) = False Then
+                System.IO.Directory.CreateDirectory(folder)
+            End If
+
+            Dim enc As Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
+            Dim filePath As String = folder & "\" & pageText & ".dat"
+            Using writer As New StreamWriter(filePath, False, enc)
+                writer.Write(content)
+
+            End Using
+
+        Catch ex As Exception
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' Removes the page's .dat file, then deletes the prefix folder once CountEntries reports it
+    ''' empty.
+    ''' </summary>
+    Public Sub DeletePageData(ByVal pageNo As Integer)
+
+        Dim pageText As String
+        Dim folder As Object
+
+        If ShowToolbar = True Then Exit Sub
+        pageText = pageNo.ToString("00000")
+        ' CInt turns the padded text back into the same page number, e.g. "00042" becomes 42.
+        folder = BackupFolder & "\" & PageCache.FolderPrefix(CInt(pageText))
+
+        If System.IO.Directory.Exists(folder) = True Then
+
+            If System.IO.File.Exists(folder & pageText & ".dat") = True Then
+                DeleteFile(folder & pageText & ".dat")
+            End If
+            If PageCache.CountEntries(folder) <= 0 Then
+                System.IO.Directory.Delete(folder, True)
+            End If
+
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' Replaces folder\BUNRUI.MST with content in Shift_JIS, and write errors are ignored.
+    ''' </summary>
+    Public Sub SaveBunruiMaster(ByVal folder As String, ByVal content As String)
+
+        Dim filePath As String
+        Dim enc As Text.Encoding
+        If ShowToolbar = True Then Exit Sub
+        filePath = folder & "\BUNRUI.MST"
+        enc = System.Text.Encoding.GetEncoding("Shift_JIS")
+        Try
+            System.IO.File.WriteAllText(filePath, content, enc)
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+End Module
+End Namespace

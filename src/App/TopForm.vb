@@ -1,0 +1,1382 @@
+Imports System.IO, System.Runtime.InteropServices, System.Threading
+
+Namespace App
+Partial Public Class TopForm
+
+#Region "フィールド"
+    ''' <summary>
+    ''' RegisterHotKey and UnregisterHotKey come from user32. A nonzero return means success. The
+    ''' handle passed must be this form's Handle, because WM_HOTKEY messages are sent to that window
+    ''' and read in WndProc.
+    ''' </summary>
+    <DllImport("user32")> _
+    Private Shared Function RegisterHotKey(ByVal hWnd As IntPtr, _
+       ByVal id As Int32, _
+       ByVal modifiers As Int32, _
+       ByVal vk As Int32) As Int32
+    End Function
+
+    <DllImport("user32")> _
+    Private Shared Function UnregisterHotKey(ByVal hWnd As IntPtr, _
+       ByVal id As Int32) As Int32
+    End Function
+#End Region
+
+#Region "定数"
+    ''' <summary>
+    ''' These values are the Win32 MOD_ flags, so they can be OR-ed together. For example, Control
+    ''' Or Shift = 6 and Alt Or Control = 3.
+    ''' </summary>
+    <Flags()> _
+    Private Enum HotKeyModifiers As Int32
+        None = 0
+        Alt = 1
+        Control = 2
+        Shift = 4
+    End Enum
+
+    Private Const MOD_ALT As Byte = 1
+    Private Const MOD_CONTROL As Byte = 2
+    Private Const MOD_SHIFT As Byte = 4
+#End Region
+
+#Region "変数"
+    ''' <summary>
+    ''' Each array has nine slots, indexes 0 to 8, one per hotkey. WndProc gives each slot index its
+    ''' own action, so the order must match the HOT_KEY_nn entries.
+    ''' </summary>
+    Private HotKeyIds(8) As Int32
+    Private HotKeyLParams(8) As IntPtr
+
+    ''' <summary>
+    ''' These hold the previous and latest slot-8 hotkey times for fn_DoubleClickCheck. Nothing is
+    ''' Date.MinValue, so the first press always counts as valid.
+    ''' </summary>
+    Private _lastHotKeyTime As Date = Nothing
+    Private _prevHotKeyTime As Date = Nothing
+    Private _busy As Boolean = False
+#End Region
+
+#Region "初期処理"
+    Public Sub New()
+        ' この呼び出しは Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+        ' InitializeComponent() 呼び出しの後で初期化を追加します。
+    End Sub
+
+    ''' <summary>
+    ''' Every early exit at startup sets AutoSaveEnabled to True before calling Application.Exit.
+    ''' That makes this handler skip SaveFusenList, so a failed or duplicate start never writes the
+    ''' note list.
+    ''' </summary>
+    Private Sub TopForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        '付箋作成画面を閉じる
+        FrmFusen.Close()
+
+        '処理中でない場合、付箋リストを保存する
+        If AppSettings.AutoSaveEnabled = False Then
+            PageFiles.SaveFusenList()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' This reloads all settings and notes, then shows or hides the tray icon. If LoadSettings
+    ''' returns False, the process exits without saving.
+    ''' </summary>
+    Public Sub ApplyTrayState()
+        'フォームのプロパティ設定
+        MyBase.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+
+        Me.Size = New System.Drawing.Size(50, 50)
+        Dim ic As Icon
+
+        ' LoadSettings returns False only when the user declines to continue after a note or
+        ' bookmark file fails to load.
+        If LoadSettings() = True Then
+            '成功の場合、常駐アイコンを表示する
+            ic = Properties.ImageResources.MemoNavi
+            TrayIcon2.Icon = ic
+
+            '常駐するか否か？
+            If AppSettings.IsLocked = True Then
+                ' The tray icon is shown only in resident mode. RegisterHotKeys likewise registers
+                ' nothing unless IsLocked is True.
+                TrayIcon2.Visible = True
+            Else
+                TrayIcon2.Visible = False
+            End If
+        Else
+            AppSettings.AutoSaveEnabled = True
+            Application.Exit()
+        End If
+    End Sub
+#End Region
+
+#Region "終了処理"
+    ''' <summary>
+    ''' All nine ids are unregistered here, whether or not each one was registered. Hotkeys are tied
+    ''' to this window's handle, so this has to run before the handle is destroyed.
+    ''' </summary>
+    Private Sub TopForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        '設定されているホットキーを削除する
+        For ac As Integer = 0 To HotKeyIds.Length - 1
+            UnregisterHotKey(Me.Handle, HotKeyIds(ac))
+        Next ac
+    End Sub
+#End Region
+
+#Region "ホットキー設定"
+    ''' <summary>
+    ''' Existing hotkeys are always removed first. Calling this again after a settings change
+    ''' therefore never leaves stale keys registered.
+    ''' </summary>
+    Public Sub RegisterHotKeys()
+        '現在のホットキーを削除する
+        For ac As Integer = 0 To HotKeyIds.Length - 1
+            UnregisterHotKey(Me.Handle, HotKeyIds(ac))
+        Next ac
+
+        If AppSettings.IsLocked = False Then
+            Exit Sub
+        End If
+
+        If AppSettings.IsLocked = True Then
+            Dim ao As String = ""
+            Dim an As Boolean
+
+            ' ColorNames, ColorValues, HotKeyIds and HotKeyLParams are parallel arrays indexed by
+            ' the same slot. ColorNames must have no more than nine entries.
+            For ac As Integer = 0 To AppSettings.ColorNames.Length - 1
+                ' A blank or unrecognised key name gives -99999, and that slot is skipped without
+                ' any error.
+                Dim am As Integer = GetKeyNum(AppSettings.ColorNames(ac))
+
+
+                If am <> -99999 Then
+                    ' HOT_MODE_nn = 0 selects Ctrl+Shift. Any other value selects Ctrl+Alt.
+                    If AppSettings.ColorValues(ac) = 0 Then
+                        'Ctrl + Shift
+
+                        an = RegisterHotKey(Me.Handle, am, _
+                                            HotKeyModifiers.Control Or HotKeyModifiers.Shift, HotKeyIds(ac), HotKeyLParams(ac))
+                        ' Failures are collected so the user sees one message listing every key
+                        ' that could not be registered, instead of one dialog per key.
+                        If an = False Then
+                            ao &= "[Ctrl+Shift+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
+                        End If
+                    Else
+                        'Ctrl + Alt
+
+                        an = RegisterHotKey(Me.Handle, am, _
+                                            HotKeyModifiers.Alt Or HotKeyModifiers.Control, HotKeyIds(ac), HotKeyLParams(ac))
+                        If an = False Then
+                            ao &= "[Ctrl+Alt+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
+                        End If
+                    End If
+                End If
+            Next
+
+            If ao <> "" Then
+                ao &= vbCrLf & "ホットキーが重複しています。（他のアプリケーションを含めて）"
+                ao &= vbCrLf & "設定画面（常駐タブ）のホットキー設定を見直して下さい。"
+                PageCache.ShowMessage(1, ao)
+            End If
+        End If
+    End Sub
+#End Region
+
+#Region "データ設定"
+    Private Sub TopForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        ' GetUpperBound(0) > 0 means at least two processes share this name, so an instance is
+        ' already running.
+        If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).GetUpperBound(0) > 0 Then
+            '既に起動されている場合
+            AppSettings.AutoSaveEnabled = True
+            Application.Exit()
+            Exit Sub
+        End If
+
+        ' This is the same base-folder choice LoadSettings makes. It is repeated here only so
+        ' RTB_LO can be read before ApplyTrayState runs.
+        Dim prog As String = System.Reflection.Assembly.GetExecutingAssembly.Location
+        Dim s_BaseLoc As String = Path.GetDirectoryName(prog)
+
+        '基準フォルダを設定する
+        '（ＩＮＩファイルがある＝持ち運びモード）
+        '（ＩＮＩファイルがない＝普通にインストール）
+        If File.Exists(s_BaseLoc & "\" & AppSettings.SettingsFileName) = True Then
+            ' If the INI file sits next to the executable, the program uses portable mode and
+            ' keeps its data in the executable's folder. Otherwise it uses "MemoNavi" under the
+            ' user's Application Data folder.
+            AppSettings.SearchText = s_BaseLoc
+        Else
+            'Application Data
+            AppSettings.SearchText = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MemoNavi"
+        End If
+
+        'ＩＮＩファイル
+        Dim Ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
+
+        ' RTB_LO defaults to 2 when the key is absent. TitleStyle always starts with the same
+        ' value.
+        AppSettings.ColorScheme = Ini.GetInt("MAIN", "RTB_LO", 2)
+        AppSettings.TitleStyle = AppSettings.ColorScheme
+
+        Ini = Nothing
+
+        '起動時の設定
+        ApplyTrayState()
+
+        'ホットキーの設定を行う
+        RegisterHotKeys()
+
+        'フォルダの設定を行う
+        If AppSettings.ShowToolbar = True Then
+            ' ShowToolbar is True only when the INI file is read-only. In that mode nothing is
+            ' created, so any missing data folder stops startup.
+            Dim d_Check As Boolean = True
+
+            'フォルダが存在するか確認する
+            If Not Directory.Exists(AppSettings.SearchText) Then
+                d_Check = False
+            End If
+            If Not Directory.Exists(AppSettings.ArchiveRoot) Then
+                d_Check = False
+            End If
+            If Not Directory.Exists(AppSettings.DataRootFolder) Then
+                d_Check = False
+            End If
+            If Not Directory.Exists(AppSettings.TemplateText) Then
+                d_Check = False
+            End If
+            If Not Directory.Exists(AppSettings.ExportFolder) Then
+                d_Check = False
+            End If
+
+            '存在しない場合は警告メッセージを表示して終了
+            If d_Check = False Then
+                Dim str As String = ""
+                str &= "MemoNaviのデータフォルダの構成が正しくありません。"
+                str &= vbCrLf & "起動に失敗しました。"
+                PageCache.ShowMessage(1, str)
+                Application.Exit()     'フォームだけ終了すると、タスクトレイに残るので、プロセスを終了
+            End If
+        Else
+            'データ系のフォルダが存在しない場合作成する
+
+            If Not Directory.Exists(AppSettings.SearchText) Then
+                ' In normal mode each missing folder is created on its own, so a partly deleted
+                ' tree is rebuilt rather than rejected.
+                Call Directory.CreateDirectory(AppSettings.SearchText)
+            End If
+            If Not Directory.Exists(AppSettings.ArchiveRoot) Then
+                Call Directory.CreateDirectory(AppSettings.ArchiveRoot)
+            End If
+            If Not Directory.Exists(AppSettings.DataRootFolder) Then
+                Call Directory.CreateDirectory(AppSettings.DataRootFolder)
+            End If
+            If Not Directory.Exists(AppSettings.TemplateText) Then
+                Call Directory.CreateDirectory(AppSettings.TemplateText)
+            End If
+            If Not Directory.Exists(AppSettings.ExportFolder) Then
+                Call Directory.CreateDirectory(AppSettings.ExportFolder)
+            End If
+
+            '分類データのフォルダが存在しない場合
+            If Not Directory.Exists(AppSettings.BackupFolder) Then
+                ' The category master file is written only when the BUNRUI folder did not exist.
+                ' If the folder exists but the file is missing, no defaults are written.
+                Call Directory.CreateDirectory(AppSettings.BackupFolder)
+                ' There are six default categories, separated by CRLF, with no newline after the
+                ' last one.
+                Dim strWk As String = ""
+                strWk &= "仕事" & vbCrLf
+                strWk &= "学習" & vbCrLf
+                strWk &= "趣味" & vbCrLf
+                strWk &= "日記" & vbCrLf
+                strWk &= "重要" & vbCrLf
+                strWk &= "アイデア"
+
+                Call PageFiles.SaveBunruiMaster(AppSettings.BackupFolder, strWk)
+            End If
+        End If
+
+        '分類をリストに読込
+        PageCache.LoadCategories(AppSettings.BackupFolder)
+    End Sub
+#End Region
+
+#Region "データ設定（初期&再設定）"
+    ''' <summary>
+    ''' This sets every data path from the base folder, reads the INI file, rebuilds all note
+    ''' windows and loads bookmarks. It returns False only if the user refuses to continue after a
+    ''' load failure.
+    ''' </summary>
+    Public Function LoadSettings() As Boolean
+        Dim prog As String = System.Reflection.Assembly.GetExecutingAssembly.Location
+        Dim s_BaseLoc As String = Path.GetDirectoryName(prog)
+
+        '基準フォルダを設定する
+        '（ＩＮＩファイルがある＝持ち運びモード）
+        '（ＩＮＩファイルがない＝普通にインストール）
+        If File.Exists(s_BaseLoc & "\" & AppSettings.SettingsFileName) = True Then
+            AppSettings.SearchText = s_BaseLoc
+        Else
+            'Application Data
+            AppSettings.SearchText = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MemoNavi"
+        End If
+
+        'データフォルダを設定する
+        AppSettings.DataRootFolder = AppSettings.SearchText & "\DATA\MEMO\"
+        ' Every folder path ends with a backslash, so callers append names directly, for example
+        ' ArchiveRoot & prefix & "00042".
+        AppSettings.ArchiveRoot = AppSettings.SearchText & "\DATA\TENPU\"
+        AppSettings.TemplateText = AppSettings.SearchText & "\DATA\TEIKEI\"
+        AppSettings.ExportFolder = AppSettings.SearchText & "\DATA\WORK\"
+        AppSettings.BackupFolder = AppSettings.SearchText & "\DATA\BUNRUI\"
+
+        '付箋データ
+        AppSettings.LayoutFilePath = AppSettings.SearchText & "\DATA\FUSEN.DAT"
+        'しおりデータ
+        AppSettings.StatusMessage = AppSettings.SearchText & "\DATA\SHIORI.DAT"
+        'Indexデータ
+        AppSettings.LastError = AppSettings.SearchText & "\DATA\MOKUJI.DAT"
+
+        '----- Ｉniファイルの読込-----
+        '読み込み専用データファイル設定
+        AppSettings.ShowToolbar = False
+        ' Read-only mode is detected purely from the INI file's ReadOnly attribute.
+        If File.Exists(AppSettings.SearchText & "\" & AppSettings.SettingsFileName) Then
+            If (File.GetAttributes(AppSettings.SearchText & "\" & AppSettings.SettingsFileName) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
+                AppSettings.ShowToolbar = True
+            End If
+        End If
+
+        Dim Ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
+
+        '常駐設定
+        AppSettings.IsLocked = (Ini.GetInt("MAIN", "LIVES", -1) <> 0)
+        ' A missing LIVES or LIVES_FAST_OPEN key reads as -1, which counts as enabled.
+        AppSettings.AllowResize = (Ini.GetInt("MAIN", "LIVES_FAST_OPEN", -1) <> 0)
+
+        '検索リストの検索結果を保存する
+        AppSettings.ShowDateStamp = (Ini.GetInt("MAIN", "FIND_LIST_ALL_SAVE", 0) <> 0)
+
+        '付箋の背景色
+        Dim ae_Total As Integer = 0
+        ' A missing CUSTOM_COLOR_nn key reads as -1.
+        For ac As Integer = 0 To PageCache.PageCounts.Length - 1
+            PageCache.PageCounts(ac) = Ini.GetInt("MAIN", "CUSTOM_COLOR_" & ac.ToString("00"), -1)
+            ae_Total += PageCache.PageCounts(ac)
+        Next
+
+        ' The total is 16 × -1 = -16 only when all sixteen keys are missing. In that case all
+        ' sixteen default colours are filled in. If only some keys are missing, those entries stay
+        ' at -1.
+        If ae_Total = ((-1) * 16) Then
+            PageCache.PageCounts(0) = &H6987FC
+            PageCache.PageCounts(1) = &HE7DD30
+            PageCache.PageCounts(2) = &HF5C889
+            PageCache.PageCounts(3) = &H1C077C
+            PageCache.PageCounts(4) = &H395A86
+            PageCache.PageCounts(5) = &HBFBFBF
+            PageCache.PageCounts(6) = &H72D6BF
+            PageCache.PageCounts(7) = &H7100E1
+            PageCache.PageCounts(8) = &H69FCB6
+            PageCache.PageCounts(9) = &H3AF5E
+            PageCache.PageCounts(10) = &H230A9C
+            PageCache.PageCounts(11) = &H4E4836
+            PageCache.PageCounts(12) = &H2F5541
+            PageCache.PageCounts(13) = &H6FC1D9
+            PageCache.PageCounts(14) = &HE4C863
+            PageCache.PageCounts(15) = &HB30000
+        End If
+
+        '入力が途中であれば保存する
+        AppSettings.EnableSearch = (Ini.GetInt("MAIN", "KEY_INPUT_SAVE", -1) <> 0)
+
+        'ホットキーの設定
+        For ac As Integer = 0 To AppSettings.ColorNames.Length - 1
+            ' For example, HOT_MODE_03 and HOT_KEY_03 configure slot 3, which is the action
+            ' handled under HotKeyLParams(3) in WndProc.
+            AppSettings.ColorValues(ac) = Ini.GetInt("MAIN", "HOT_MODE_" & ac.ToString("00"), 0)
+            AppSettings.ColorNames(ac) = Ini("MAIN", "HOT_KEY_" & ac.ToString("00"), "")
+        Next
+
+        'チケット関連
+        PageCache.WindowState.Opacity = Ini.GetInt("FUSEN", "OPACITY", 100)    '透過率
+        PageCache.WindowState.Height = Ini.GetInt("FUSEN", "HEIGHT", 90)        '高さ
+        PageCache.WindowState.Width = Ini.GetInt("FUSEN", "WIDTH", 215)         '幅
+        PageCache.WindowState.Space = Ini.GetInt("FUSEN", "COLUMN_SPACE", 2)    '付箋の間隔
+        PageCache.WindowState.Color = Ini("FUSEN", "COLOR", -256)               '付箋の色
+        PageCache.WindowState.ColorMode = Ini.GetInt("FUSEN", "COLOR_MODE", 1)  '付箋の色の付け方
+        PageCache.WindowState.SortMode = Ini.GetInt("FUSEN", "SORT_MODE", 0)    '付箋の並び方
+        PageCache.WindowState.TitleLineView = Ini.GetInt("FUSEN", "TITLE_VALUE_LINE", 1)    'タイトル＋値表示行
+        PageCache.WindowState.CornerDesign = Ini.GetInt("FUSEN", "CORNER_DESIGN", 1)        'コーナーデザイン
+        PageCache.WindowState.TopMostMode = Ini.GetInt("FUSEN", "TOPMOST", 0)               '付箋を常に手前に表示する
+        PageCache.WindowState.AutoScrollBar = (Ini.GetInt("FUSEN", "AUTO_SCROLL_BAR", -1) <> 0)     '自動スクロールバー
+
+        'Index設定を読込む
+        AppSettings.PendingChanges = Ini.GetInt("MOKUJI", "SORT_MODE", 0)
+        AppSettings.RetryCount = Ini.GetInt("MOKUJI", "TITLE_MODE", 0)
+        AppSettings.PageSpacing = Ini.GetInt("MOKUJI", "SORT_COUNT", 50)
+        AppSettings.FontIndex = Ini.GetInt("MOKUJI", "START_RANGE", 0)
+
+        Ini = Nothing
+
+        '既存の付箋を破棄する
+        If Directory.Exists(AppSettings.SearchText) Then
+            ' Note windows already open are closed before reloading, so calling this again does
+            ' not leave duplicate windows behind.
+            If IsNothing(PageCache.OpenPages) = False Then
+                For ac As Integer = 0 To UBound(PageCache.OpenPages)
+                    If IsNothing(PageCache.OpenPages(ac)) = False Then
+                        PageCache.OpenPages(ac).Close()
+                    End If
+                Next
+            End If
+
+            ' OpenPages is cleared so the rebuild loop below starts at index 0. That keeps
+            ' OpenPages(ac) aligned with LayoutRecords(ac).
+            PageCache.OpenPages = Nothing
+
+            'データ設定
+            Dim b_Taihi As Boolean = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
+
+            ' A single retry runs after 5 seconds. Thread.Sleep blocks the UI thread for that
+            ' time.
+            If b_Taihi = False Then
+                '失敗の場合、5秒間待ってから再実行
+                Thread.Sleep(5000)
+                b_Taihi = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
+            End If
+
+            If b_Taihi = False Then
+                '失敗の場合、ユーザに確認する
+
+                Dim df_Cnt As Integer
+
+                Dim str As String = ""
+                str &= "" & vbCrLf
+                str &= "付箋データの読込に失敗しました。" & vbCrLf
+                str &= AppSettings.LayoutFilePath & "は壊れている可能性があります。" & vbCrLf
+                If AppSettings.ShowToolbar = True Then
+                    '読み込み専用モード
+                    str &= "付箋データを無視して処理を続行しますか？" & vbCrLf
+                Else
+                    '通常モード
+                    str &= "付箋データを破棄して処理を続行しますか？" & vbCrLf
+                    str &= "※続行した場合、表示されていた付箋は表示されません。" & vbCrLf
+                End If
+
+                df_Cnt = PageCache.ShowMessage(20, str)
+
+                ' Yes empties LayoutRecords. UBound is then -1, so no note windows are created.
+                ' Any other answer returns False, and the caller exits without saving over the
+                ' file.
+                If df_Cnt = Windows.Forms.DialogResult.Yes Then
+                    '再構築を行わない場合、データをクリア
+                    ReDim PageCache.LayoutRecords(-1)
+                Else
+                    '再構築しない場合、処理を中断
+                    Return False
+                End If
+            End If
+
+            ' Each iteration appends exactly one window, so the window index always equals the
+            ' record index.
+            For ac As Integer = 0 To UBound(PageCache.LayoutRecords)
+                If IsNothing(PageCache.OpenPages) Then
+                    ReDim PageCache.OpenPages(0)
+                    PageCache.OpenPages(0) = New StickyNoteForm
+                    PageCache.OpenPages(0).Visible = False
+                    ' Opacity is stored as a percentage. For example, 100 becomes 1.0 and 80
+                    ' becomes 0.8.
+                    PageCache.OpenPages(0).Opacity = PageCache.WindowState.Opacity * 0.01
+                Else
+                    ReDim Preserve PageCache.OpenPages(UBound(PageCache.OpenPages) + 1)
+                    PageCache.OpenPages(UBound(PageCache.OpenPages)) = New StickyNoteForm
+                    PageCache.OpenPages(UBound(PageCache.OpenPages)).Visible = False
+                    PageCache.OpenPages(UBound(PageCache.OpenPages)).Opacity = PageCache.WindowState.Opacity * 0.01
+                End If
+
+                Dim str_Waku As String
+                ' The attachment folder name is FolderPrefix(Top) followed by Top padded to five
+                ' digits. For example, Top = 42 gives "00042".
+                str_Waku = PageCache.LayoutRecords(ac).Top.ToString("00000")
+
+                If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(PageCache.LayoutRecords(ac).Top) & str_Waku) Then
+                    PageCache.OpenPages(ac)._hasAttachments = True
+                Else
+                    PageCache.OpenPages(ac)._hasAttachments = False
+                End If
+
+                If PageCache.WindowState.TitleLineView = 1 Then
+                    PageCache.OpenPages(ac).LineBox.Visible = True
+                Else
+                    PageCache.OpenPages(ac).LineBox.Visible = False
+                End If
+
+                PageCache.OpenPages(ac).ShowNote(PageCache.LayoutRecords(ac), 1, False)
+
+            Next
+
+            '上記を実施してから見せる（ＩＭＥＦＵＬ対応）
+            For ac As Integer = 0 To UBound(PageCache.LayoutRecords)
+                ' Windows stay hidden until every note has been filled in, and only then are shown
+                ' one by one. DoEvents lets each window paint before the next is shown.
+                PageCache.OpenPages(ac).Show()
+                My.Application.DoEvents()
+            Next
+        End If
+
+        'しおり読込
+        Dim b_Taihi2 As Boolean = LoadBookmarks()
+
+        ' This uses the same 5-second retry and user prompt as the note data above.
+        If b_Taihi2 = False Then
+            '失敗の場合、5秒間待ってから再実行
+            Thread.Sleep(5000)
+            b_Taihi2 = LoadBookmarks()
+        End If
+
+        If b_Taihi2 = False Then
+            '失敗の場合、ユーザに確認する
+
+            Dim sh_Cnt As Integer
+
+            Dim str As String = ""
+            str &= "" & vbCrLf
+            str &= "しおりデータの読込に失敗しました。" & vbCrLf
+            str &= AppSettings.StatusMessage & "は壊れている可能性があります。" & vbCrLf
+            If AppSettings.ShowToolbar = True Then
+                '読み込み専用モード
+                str &= "しおりデータを無視して処理を続行しますか？" & vbCrLf
+            Else
+                '通常モード
+                str &= "しおりデータを破棄して処理を続行しますか？" & vbCrLf
+                str &= "※続行した場合、表示されていたしおりは表示されません。" & vbCrLf
+            End If
+
+            sh_Cnt = PageCache.ShowMessage(20, str)
+
+            If sh_Cnt = Windows.Forms.DialogResult.Yes Then
+                '再構築を行わない場合、データをクリア
+                For ac As Integer = 0 To 19
+                    ' All twenty bookmark slots are reset. Number -1 marks a slot as empty.
+                    PageCache.Records(ac).Number = -1
+                    PageCache.Records(ac).Label = ""
+                    PageCache.Records(ac).Kind = 0
+                    PageCache.Records(ac).Sequence = 56
+                Next
+            Else
+                '再構築しない場合、処理を中断
+                Return False
+            End If
+        End If
+
+        Return True
+    End Function
+#End Region
+
+#Region "アイコンコントロール処理"
+    '---------------------------------------------------------------------------
+    'アイコンコントロール処理
+    '[引　数]
+    '　sender    : 起動引数
+    '　e         : メニューイベント
+    '[戻り値]
+    '　なし
+    '[機能説明]
+    'タスクトレイのアイコンがクリックされた時の処理
+    '---------------------------------------------------------------------------
+    Private Sub TrayIcon2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon2.MouseClick
+        ' Only the left button toggles the memo window. The right button opens the tray menu
+        ' through ContextMenuStrip.
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            If FrmFusen.Visible = False Then
+                FrmFusen.Visible = True
+
+                If AppSettings.AutoSaveEnabled = False Then
+                    FrmFusen.Activate()
+                End If
+
+            Else
+                FrmFusen.Visible = False
+            End If
+        End If
+    End Sub
+
+    Private Sub TopForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        FrmFusen.SetCaret()
+        ' The memo window is shown at startup unless the app is resident and LIVES_FAST_OPEN is
+        ' off.
+        If (AppSettings.IsLocked = True) And (AppSettings.AllowResize = False) Then
+        Else
+            FrmFusen.Visible = True
+            FrmFusen.Activate()
+        End If
+    End Sub
+#End Region
+
+#Region "付箋をまとめて移動する"
+    ''' <summary>
+    ''' This shifts every visible note by the same offset, except the note whose CurrentNote.Top
+    ''' equals fu_index. That note is left where it is.
+    ''' </summary>
+    Public Sub MoveNotes(ByVal fu_AddLeft As Integer, ByVal fu_AddTop As Integer, ByVal fu_index As Integer)
+        '閉じた付箋を整理する
+        PageCache.RemoveClosedPages()
+
+        ' The result is an empty array, never Nothing, so with no visible notes the loop does not
+        ' run.
+        Dim vec As StickyNoteForm() = GetVisibleNotes()
+
+        '基点以外の付箋を移動する
+        For ac As Integer = 0 To UBound(vec)
+            If IsNothing(vec(ac)) = False Then
+                If fu_index <> vec(ac).CurrentNote.Top Then
+                    vec(ac).Top += fu_AddTop
+                    vec(ac).Left += fu_AddLeft
+                End If
+            End If
+        Next ac
+
+        vec = Nothing
+    End Sub
+#End Region
+
+#Region "ソート表示する"
+    ''' <summary>
+    ''' n identifies the base note by CurrentNote.Top. If no visible note matches, note 0 is used.
+    ''' At least one visible note must exist, or vec(f_No) fails.
+    ''' </summary>
+    Public Sub ArrangeNotes(ByVal n As Integer)
+        'ソート
+        Dim c_View As Integer
+        Dim g_BasePage(-1) As Integer
+        Dim Tmp_String(-1) As String
+        Dim vec() As StickyNoteForm
+        Dim ht_MaxHeight As Integer
+        Dim ra_Fusen(-1) As Integer
+        Dim left_Basye As Object
+        Dim g_BasePageIndex(-1) As Integer
+        Dim g_EmptyPageIndex(-1) As Integer
+
+        'まず、閉じた付箋を整理して表示中の付箋を集める
+        PageCache.RemoveClosedPages()
+        vec = GetVisibleNotes()
+
+        '基点付箋index検索
+        Dim top_Basye As Object
+        Dim i_FusenHeight As Integer
+        Dim i_NowTop As Integer
+        Dim Tmp_Text As String
+        Dim f_No As Integer = 0
+        Dim tmpVal As Integer
+
+        '基点付箋を見つける
+        For ac As Integer = 0 To UBound(vec)
+            If vec(ac).CurrentNote.Top = n Then
+                f_No = ac
+                Exit For
+            End If
+        Next
+
+        '基点付箋の座標を取得
+        top_Basye = vec(f_No).Top
+        ' The base note supplies only the starting top and the shared left. The note that comes
+        ' first in sorted order is the one placed at that top.
+        left_Basye = vec(f_No).Left
+
+        '範囲を算出する
+        ht_MaxHeight = Screen.GetWorkingArea(Me).Height
+        tmpVal = Screen.GetWorkingArea(Me).Width
+
+        '表示されている付箋の内、空じゃない付箋を取り出す
+        If PageCache.WindowState.SortMode = 1 Or PageCache.WindowState.SortMode = 11 Then
+            ' In SortMode 1 and 11, notes with a non-blank title are sorted by title, and blank
+            ' notes follow in Top order. In all other modes every note is sorted by Top.
+            ReDim g_BasePage(-1)
+
+            For ac As Integer = 0 To UBound(vec)
+                If (Trim(vec(ac).TitleLabel.Text) <> String.Empty) Then
+
+                    'まず、ページ順に表示する場合
+                    'ページ順に並ぶように追加する必要有
+                    If UBound(g_BasePage) = -1 Then
+                        ReDim g_BasePage(0)
+                        ReDim g_BasePageIndex(0)
+                    Else
+                        ReDim Preserve g_BasePage(UBound(g_BasePage) + 1)
+                        ReDim Preserve g_BasePageIndex(UBound(g_BasePageIndex) + 1)
+                    End If
+
+                    g_BasePage(UBound(g_BasePage)) = vec(ac).Top
+                    g_BasePageIndex(UBound(g_BasePageIndex)) = ac
+                End If
+            Next
+
+            ' This first sort puts the titled notes in Top order. The appended index below then
+            ' refers to that order.
+            Array.Sort(g_BasePage, g_BasePageIndex)
+
+            ReDim Tmp_String(UBound(g_BasePage))
+            For ac As Integer = 0 To UBound(g_BasePageIndex)
+                Tmp_Text = vec(g_BasePageIndex(ac)).TitleLabel.Text
+
+                ' The title is padded to 120 Shift-JIS bytes so the index starts at the same
+                ' column in every key. For example, a 10-byte title gets 110 spaces.
+                Tmp_String(ac) = Tmp_Text & Space(120 - AppSettings.GetShiftJisByteCount(Tmp_Text)) & ac.ToString()
+            Next
+
+            'ただの文字列で置き換える
+            Array.Sort(Tmp_String, g_BasePageIndex)
+        End If
+
+        If PageCache.WindowState.SortMode = 1 Or PageCache.WindowState.SortMode = 11 Then
+            '空の付箋を取り出す
+            ReDim g_BasePage(-1)
+
+            For ac As Integer = 0 To UBound(vec)
+                If (Trim(vec(ac).TitleLabel.Text) = String.Empty) Then
+                    If UBound(g_BasePage) = -1 Then
+                        ReDim g_BasePage(0)
+                        ReDim g_EmptyPageIndex(0)
+                    Else
+                        ReDim Preserve g_BasePage(UBound(g_BasePage) + 1)
+                        ReDim Preserve g_EmptyPageIndex(UBound(g_EmptyPageIndex) + 1)
+                    End If
+
+                    g_BasePage(UBound(g_BasePage)) = vec(ac).Top
+                    g_EmptyPageIndex(UBound(g_EmptyPageIndex)) = ac
+                End If
+            Next
+        Else
+            'すべての付箋を取り出す
+            ReDim g_BasePage(-1)
+
+            For ac As Integer = 0 To UBound(vec)
+                If UBound(g_BasePage) = -1 Then
+                    ReDim g_BasePage(0)
+                    ReDim g_EmptyPageIndex(0)
+                Else
+                    ReDim Preserve g_BasePage(UBound(g_BasePage) + 1)
+                    ReDim Preserve g_EmptyPageIndex(UBound(g_EmptyPageIndex) + 1)
+                End If
+
+                g_BasePage(UBound(g_BasePage)) = vec(ac).Top
+                g_EmptyPageIndex(UBound(g_EmptyPageIndex)) = ac
+            Next
+        End If
+
+        ' In modes other than 1 and 11, g_BasePageIndex stays empty. This Top-ordered list is then
+        ' the whole arrangement.
+        Array.Sort(g_BasePage, g_EmptyPageIndex)
+
+        'インデックスを取得する
+        For ac As Integer = 0 To UBound(g_BasePageIndex)
+            If UBound(ra_Fusen) = -1 Then
+                ReDim ra_Fusen(0)
+            Else
+                ReDim Preserve ra_Fusen(UBound(ra_Fusen) + 1)
+            End If
+
+            ra_Fusen(UBound(ra_Fusen)) = g_BasePageIndex(ac)
+        Next
+
+        For ac As Integer = 0 To UBound(g_EmptyPageIndex)
+            If UBound(ra_Fusen) = -1 Then
+                ReDim ra_Fusen(0)
+            Else
+                ReDim Preserve ra_Fusen(UBound(ra_Fusen) + 1)
+            End If
+
+            ra_Fusen(UBound(ra_Fusen)) = g_EmptyPageIndex(ac)
+        Next
+
+        '-------------------------------------------
+        'その後、表示する
+        'レイアウト計算
+        c_View = 0
+        i_FusenHeight = ht_MaxHeight / PageCache.WindowState.Height
+
+        ' Titled notes come first, then the rest, so ra_Fusen is the final top-to-bottom order.
+        For ac As Integer = 0 To UBound(ra_Fusen)
+            If vec(ra_Fusen(ac)).Visible Then
+                c_View = c_View + 1
+            End If
+
+            vec(ra_Fusen(ac)).Activate()
+            If c_View = 1 Then
+                ' Modes 0 and 1 keep each note's own size. Other modes force every note to the
+                ' configured WIDTH and HEIGHT.
+                If PageCache.WindowState.SortMode = 0 Or PageCache.WindowState.SortMode = 1 Then
+                    '高さ調整なし
+                    vec(ra_Fusen(ac)).Top = top_Basye
+                Else
+                    vec(ra_Fusen(ac)).Width = PageCache.WindowState.Width
+                    vec(ra_Fusen(ac)).Height = PageCache.WindowState.Height
+                    vec(ra_Fusen(ac)).Top = top_Basye
+                End If
+            Else
+                If PageCache.WindowState.SortMode = 0 Or PageCache.WindowState.SortMode = 1 Then
+                    If (i_NowTop + vec(ra_Fusen(ac)).Height + PageCache.WindowState.Space) < ht_MaxHeight Then
+                        ' Each note goes below the previous one, leaving a Space-pixel gap. For
+                        ' example, with top 100, height 90 and Space 2, the tops are 100, 192 and
+                        ' 284. Once the next position would reach the working-area height,
+                        ' i_NowTop stops advancing and later notes stack at the last top.
+                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.Space
+                    End If
+                Else
+                    vec(ra_Fusen(ac)).Width = PageCache.WindowState.Width
+                    vec(ra_Fusen(ac)).Height = PageCache.WindowState.Height
+
+                    If (i_NowTop + vec(ra_Fusen(ac)).Height) < ht_MaxHeight Then
+                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.Space
+                    End If
+                End If
+                vec(ra_Fusen(ac)).Top = i_NowTop
+            End If
+
+
+            ' Every arranged note shares the base note's left edge, forming a single column.
+            vec(ra_Fusen(ac)).Left = left_Basye
+        Next
+
+        vec = Nothing
+    End Sub
+#End Region
+
+#Region "新規作成用の座標を取得"
+    ''' <summary>
+    ''' The new note goes directly below the open note with the greatest Top, at the same left. If
+    ''' it would not fit above the working-area height, it goes at that note's own position instead.
+    ''' </summary>
+    Public Sub FindFreePosition(ByRef fu_BaseTop As Integer, ByRef fu_BaseLeft As Integer)
+        Dim f_No As Integer
+        f_No = -1
+
+        PageCache.RemoveClosedPages()
+
+        '最も基点(y)に近い値を取得
+        fu_BaseTop = Screen.GetWorkingArea(Me).Height
+        fu_BaseLeft = Screen.GetWorkingArea(Me).Width
+
+        ' OpenPages must be an array here, because UBound fails on Nothing. When several notes
+        ' share the greatest Top, the last one wins.
+        For ac As Integer = 0 To UBound(PageCache.OpenPages)
+            If f_No = -1 Then
+                f_No = ac
+            End If
+
+            If PageCache.OpenPages(f_No).Top <= PageCache.OpenPages(ac).Top Then
+                f_No = ac
+            End If
+        Next
+
+        ' f_No stays -1 only when OpenPages is an empty array, which gives the fixed (50, 50)
+        ' position.
+        If f_No = -1 Then
+            fu_BaseTop = 50
+            fu_BaseLeft = 50
+        ElseIf (PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.Space) <= fu_BaseTop Then
+            fu_BaseTop = PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.Space
+            fu_BaseLeft = PageCache.OpenPages(f_No).Left
+        Else
+            fu_BaseTop = PageCache.OpenPages(f_No).Top
+            fu_BaseLeft = PageCache.OpenPages(f_No).Left
+        End If
+    End Sub
+#End Region
+
+#Region "表示中の付箋を取得"
+    Public Function GetVisibleNotes() As StickyNoteForm()
+        Dim vec(-1) As StickyNoteForm
+
+        If IsNothing(PageCache.OpenPages) = False Then
+            For ac As Integer = 0 To UBound(PageCache.OpenPages)
+                ' A note counts as visible only when both the window and its MoveBox are visible.
+                If PageCache.OpenPages(ac).Visible = True AndAlso PageCache.OpenPages(ac).MoveBox.Visible = True Then
+                    If UBound(vec) = -1 Then
+                        ReDim vec(0)
+                    Else
+                        ReDim Preserve vec(UBound(vec) + 1)
+                    End If
+
+                    vec(UBound(vec)) = PageCache.OpenPages(ac)
+                End If
+            Next
+        End If
+        Return vec
+    End Function
+#End Region
+
+#Region "しおりデータを読込"
+    ''' <summary>
+    ''' This fills twenty bookmark slots from a Shift-JIS (code page 932) CSV file. Each line holds
+    ''' Number, Kind, Sequence and Label in that order. If the file is missing, the slots are reset
+    ''' and the result is True.
+    ''' </summary>
+    Public Function LoadBookmarks() As Boolean
+        Dim tb As New DataTable
+        Dim ac As Integer
+
+        Try
+            If System.IO.File.Exists(AppSettings.StatusMessage) Then
+                'ファイルがある場合
+                '----- しおりファイル -----
+                ReDim PageCache.Records(19)
+
+                ' The file's lines overwrite slots from index 0. Slots beyond the last line stay
+                ' empty.
+                For ac = 0 To 19
+                    PageCache.Records(ac).Number = -1
+                    PageCache.Records(ac).Label = ""
+                    PageCache.Records(ac).Kind = 0
+                Next
+
+                Dim r As Object
+                Dim filePath As String = AppSettings.StatusMessage
+
+                'テキストファイルを読み込む 
+                Using sr As New Microsoft.VisualBasic.FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding(932))
+
+                    tb.Columns.Add("Page", System.Type.GetType("System.String"))
+                    tb.Columns.Add("COLOR", System.Type.GetType("System.String"))
+                    tb.Columns.Add("TOP", System.Type.GetType("System.String"))
+                    tb.Columns.Add("Value", System.Type.GetType("System.String"))
+
+                    'Delimiter Character()をセットする
+                    sr.Delimiters = New String() {","}
+                    '"で囲われている場合に対応するか指定
+                    sr.HasFieldsEnclosedInQuotes = True
+                    '前後の空白を削除しない
+                    sr.TrimWhiteSpace = False
+
+                    'CSVファイルの値を1行ずつ（最後の行まで）読み込み
+                    ac = 0 'indexのカウント
+                    ' More than twenty lines, a non-numeric field or a parse error raises an
+                    ' exception, and the method returns False.
+                    While sr.EndOfData = False
+                        '1行読み込み
+                        r = tb.NewRow()
+                        r.ItemArray = sr.ReadFields
+
+                        PageCache.Records(ac).Number = r(0)
+                        PageCache.Records(ac).Kind = r(1)
+                        PageCache.Records(ac).Sequence = r(2)
+                        PageCache.Records(ac).Label = r(3)
+
+                        ac += 1
+                    End While
+                End Using
+            Else
+                'ファイルが存在しない場合（TAGの初期化）
+                For ac = 0 To 19
+                    PageCache.Records(ac).Number = -1
+                    PageCache.Records(ac).Label = ""
+                    PageCache.Records(ac).Kind = 0
+                Next
+            End If
+
+            ' A missing file counts as success. The else branch writes into the existing Records
+            ' array without resizing it, so it needs twenty slots to be present already.
+            Return True
+        Catch ex As Exception
+            Return False
+        Finally
+            tb.Dispose()
+        End Try
+    End Function
+#End Region
+
+#Region "ダブルクリック可否の判定"
+    ''' <summary>
+    ''' This returns True only when more than 100 ms have passed since the previous call. Every call
+    ''' updates the stored time, even one that returns False.
+    ''' </summary>
+    Private Function fn_DoubleClickCheck() As Boolean
+        '前回の呼び出し時刻を記録
+        _prevHotKeyTime = _lastHotKeyTime
+        _lastHotKeyTime = Now()
+
+        Dim chk_Time As Date = Nothing
+        chk_Time = _prevHotKeyTime
+
+        'ミリ秒を加算する
+        chk_Time = chk_Time.AddMilliseconds(100)
+
+        Dim sa_Time = _lastHotKeyTime.Subtract(_prevHotKeyTime)
+
+        ' For example, presses at 0 ms and 80 ms give False for the second press. A press at 250
+        ' ms then gives True.
+        If chk_Time < _lastHotKeyTime Then
+            '前回から100ミリ秒を超えていれば有効とする
+            Return True
+        Else
+            Return False
+        End If
+    End Function
+#End Region
+
+#Region "システムメッセージ内容をユーザー定義内容にする"
+    Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
+        ' &H312 is WM_HOTKEY. Each block matches the message's LParam against one slot. A handled
+        ' hotkey jumps to EndProc and is not passed to the base WndProc.
+        If m.Msg = &H312 Then
+            ' Slot 0 toggles the memo window. Slots 1 to 4, 6 and 7 do nothing while the memo
+            ' window is hidden.
+            If m.LParam.Equals(HotKeyLParams(0)) Then
+                If FrmFusen.Visible = False Then
+                    FrmFusen.Visible = True
+
+                    If AppSettings.AutoSaveEnabled = False Then
+                        FrmFusen.Activate()
+                    End If
+                Else
+                    FrmFusen.Visible = False
+                End If
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(1)) Then
+                If FrmFusen.Visible = False Then
+                    GoTo EndProc
+                End If
+
+                'しおりへ移動
+                FrmFusen.Cm_TagJumpBack.PerformClick()
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(2)) Then
+                If FrmFusen.Visible = False Then
+                    GoTo EndProc
+                End If
+
+                '検索
+                FrmFusen.Bt_SearchWithOption.PerformClick()
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(3)) Then
+                If FrmFusen.Visible = False Then
+                    GoTo EndProc
+                End If
+
+                '古いメモ
+                FrmFusen.Bt_BeforeMemo.PerformClick()
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(4)) Then
+                If FrmFusen.Visible = False Then
+                    GoTo EndProc
+                End If
+
+                '付箋削除
+                FrmFusen.Bt_DeleteFusen.PerformClick()
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(5)) Then
+
+                ' Slot 5 toggles the search window. When it reopens, its saved position, size and
+                ' mini-mode are restored.
+                If FrmFind.Visible = True Then
+                    FrmFind.Close()
+                    GoTo EndProc
+                End If
+
+                FrmFind.Top = AppSettings.SpareCounterOne
+                FrmFind.Left = AppSettings.SpareCounterTwo
+                FrmFind.Height = AppSettings.SpareCounterThree
+                FrmFind.Width = AppSettings.SpareCounterFour
+                FrmFind.CM_MiniMode.Checked = AppSettings.ConfirmDelete
+                ' Setting TopMost only while Show runs brings the window to the front without
+                ' leaving it always on top.
+                FrmFind.TopMost = True
+                FrmFind.Show()
+                FrmFind.TopMost = False
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(6)) Then
+
+                If FrmFusen.Visible = False Then
+                    GoTo EndProc
+                End If
+
+                FrmFusen.CM_FilePath.PerformClick()
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(7)) Then
+
+                If FrmFusen.Visible = False Then
+                    GoTo EndProc
+                End If
+
+                FrmFusen.CM_WorkMemo.PerformClick()
+                GoTo EndProc
+            End If
+        End If
+
+        If m.Msg = &H312 Then
+            If m.LParam.Equals(HotKeyLParams(8)) Then
+
+                ' Repeats of slot 8 within 100 ms go to the base handler and are ignored here.
+                If fn_DoubleClickCheck() = False Then
+                    MyBase.WndProc(m)
+                    Exit Sub
+                End If
+
+                'ソートモード逆転
+                PageCache.RemoveClosedPages()
+
+                If IsNothing(PageCache.OpenPages) = False Then
+                    If PageCache.OpenPages.Length > 0 Then
+                        ' SelectedColorIndex flips between 0 and -1, and the new value is applied
+                        ' to every open note.
+                        If AppSettings.SelectedColorIndex = 0 Then
+                            AppSettings.SelectedColorIndex = -1
+                        Else
+                            AppSettings.SelectedColorIndex = 0
+                        End If
+
+                        For ac As Integer = 0 To UBound(PageCache.OpenPages)
+                            PageCache.OpenPages(ac).SetPinnedToDesktop(AppSettings.SelectedColorIndex)
+                        Next
+                        GoTo EndProc
+                    Else
+                        MyBase.WndProc(m)
+                        Exit Sub
+                    End If
+                Else
+                    MyBase.WndProc(m)
+                    Exit Sub
+                End If
+            End If
+        End If
+        ' Messages that no block handled, including unmatched hotkeys, reach the base handler
+        ' here.
+        MyBase.WndProc(m)
+EndProc:
+    End Sub
+#End Region
+
+#Region "文字列をキーデータに変換"
+    ''' <summary>
+    ''' This maps a key name from the INI file to its Windows virtual-key code. Any name not listed,
+    ''' including "", returns -99999.
+    ''' </summary>
+    Private Function GetKeyNum(ByVal sC As String) As Int32
+        GetKeyNum = -99999
+
+        Select Case sC
+            Case "A"
+                GetKeyNum = &H41
+            Case "B"
+                GetKeyNum = &H42
+            Case "C"
+                GetKeyNum = &H43
+            Case "D"
+                GetKeyNum = &H44
+            Case "E"
+                GetKeyNum = &H45
+            Case "F"
+                GetKeyNum = &H46
+            Case "G"
+                GetKeyNum = &H47
+            Case "H"
+                GetKeyNum = &H48
+            Case "I"
+                GetKeyNum = &H49
+            Case "J"
+                GetKeyNum = &H4A
+            Case "K"
+                GetKeyNum = &H4B
+            Case "L"
+                GetKeyNum = &H4C
+            Case "M"
+                GetKeyNum = &H4D
+            Case "N"
+                GetKeyNum = &H4E
+            Case "O"
+                GetKeyNum = &H4F
+            Case "P"
+                GetKeyNum = &H50
+            Case "Q"
+                GetKeyNum = &H51
+            Case "R"
+                GetKeyNum = &H52
+            Case "S"
+                GetKeyNum = &H53
+            Case "T"
+                GetKeyNum = &H54
+            Case "U"
+                GetKeyNum = &H55
+            Case "V"
+                GetKeyNum = &H56
+            Case "W"
+                GetKeyNum = &H57
+            Case "X"
+                GetKeyNum = &H58
+            Case "Y"
+                GetKeyNum = &H59
+            Case "Z"
+                GetKeyNum = &H5A
+            Case "0"
+                GetKeyNum = &H30
+            Case "1"
+                GetKeyNum = &H31
+            Case "2"
+                GetKeyNum = &H32
+            Case "3"
+                GetKeyNum = &H33
+            Case "4"
+                GetKeyNum = &H34
+            Case "5"
+                GetKeyNum = &H35
+            Case "6"
+                GetKeyNum = &H36
+            Case "7"
+                GetKeyNum = &H37
+            Case "8"
+                GetKeyNum = &H38
+            Case "9"
+                GetKeyNum = &H39
+            Case "F1"
+                GetKeyNum = &H70
+            Case "F2"
+                GetKeyNum = &H71
+            Case "F3"
+                GetKeyNum = &H72
+            Case "F4"
+                GetKeyNum = &H73
+            Case "F5"
+                GetKeyNum = &H74
+            Case "F6"
+                GetKeyNum = &H75
+            Case "F7"
+                GetKeyNum = &H76
+            Case "F8"
+                GetKeyNum = &H77
+            Case "F9"
+                GetKeyNum = &H78
+            Case "F10"
+                GetKeyNum = &H79
+            Case "F11"
+                GetKeyNum = &H7A
+            Case "F12"
+                GetKeyNum = &H7B
+            Case "Up"
+                GetKeyNum = &H26
+            Case "Down"
+                GetKeyNum = &H28
+            Case "Left"
+                GetKeyNum = &H25
+            Case "Right"
+                GetKeyNum = &H27
+            Case "Space"
+                GetKeyNum = &H20
+            Case "Insert"
+                GetKeyNum = &H2D
+            Case "Delete"
+                GetKeyNum = &H2E
+            Case "Home"
+                GetKeyNum = &H24
+            Case "End"
+                GetKeyNum = &H23
+            Case "PageUp"
+                GetKeyNum = &H21
+            Case "PageDown"
+                GetKeyNum = &H22
+
+            ' Names starting with テンキー map to the numeric keypad codes, which are separate from
+            ' the top-row digit keys.
+            Case "テンキー0"
+                GetKeyNum = &H60
+            Case "テンキー1"
+                GetKeyNum = &H61
+            Case "テンキー2"
+                GetKeyNum = &H62
+            Case "テンキー3"
+                GetKeyNum = &H63
+            Case "テンキー4"
+                GetKeyNum = &H64
+            Case "テンキー5"
+                GetKeyNum = &H65
+            Case "テンキー6"
+                GetKeyNum = &H66
+            Case "テンキー7"
+                GetKeyNum = &H67
+            Case "テンキー8"
+                GetKeyNum = &H68
+            Case "テンキー9"
+                GetKeyNum = &H69
+        End Select
+    End Function
+#End Region
+
+#Region "検索画面表示"
+    Private Sub CMI_SearchView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchMenuItem2.Click
+        ' Saved bounds are applied only when the window is hidden, so an already open window keeps
+        ' its current position. It is activated either way.
+        If FrmFind.Visible = True Then
+        Else
+            FrmFind.Top = AppSettings.SpareCounterOne
+            FrmFind.Left = AppSettings.SpareCounterTwo
+            FrmFind.Height = AppSettings.SpareCounterThree
+            FrmFind.Width = AppSettings.SpareCounterFour
+            FrmFind.CM_MiniMode.Checked = AppSettings.ConfirmDelete
+            FrmFind.TopMost = True
+            FrmFind.Show()
+            FrmFind.TopMost = False
+        End If
+        FrmFind.Activate()
+    End Sub
+#End Region
+
+#Region "メモ一覧表示"
+    Private Sub CMI_Memo_View_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MI_開く.Click
+        FrmFusen.Show()
+        FrmFusen.Activate()
+    End Sub
+#End Region
+
+#Region "終了クリック"
+    ''' <summary>
+    ''' The index window is closed first. Closing this form then unregisters the hotkeys and saves
+    ''' the note list.
+    ''' </summary>
+    Private Sub CMI_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
+        'Index画面を閉じる
+        FrmIndex.Close()
+
+        If FrmFusen.Visible = True Then
+            FrmFusen.Close()
+        End If
+        Me.Close()
+    End Sub
+#End Region
+
+End Class
+End Namespace

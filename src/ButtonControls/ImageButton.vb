@@ -1,0 +1,183 @@
+Namespace ButtonControls
+''' <summary>
+''' Button that lightens its background image on hover and darkens it on press. It clips itself to
+''' an octagon inset from the edges.
+''' </summary>
+Public Class ImageButton
+    Inherits Windows.Forms.Button
+
+    Private Enum ImageButtonStateEnum As Integer
+        Normal = 0
+        Hover = 1
+        Pressed = 2
+    End Enum
+
+    ''' <summary>
+    ''' Code of the last tinted state built: 1 for hover, 2 for pressed. The hover and press copies
+    ''' are rebuilt only when this differs.
+    ''' </summary>
+    Private clk As Integer
+
+    Public OriginalImage As System.Drawing.Image
+    Public TintedImage As System.Drawing.Image
+    Public HoverImage As System.Drawing.Image
+    Public ResetRequested As Boolean = False
+    Private CurrentMouse As ImageButtonStateEnum
+
+    Sub New()
+        SetStyle(ControlStyles.Opaque, False)
+    End Sub
+
+    ''' <summary>
+    ''' Lets outside code run OnEnter, and with it a repaint, without moving focus.
+    ''' </summary>
+    Public Sub RaiseEnter(ByVal e As System.EventArgs)
+        OnEnter(e)
+    End Sub
+
+    Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
+        ' Tints always derive from this first captured background, so repeated states never
+        ' compound the shading.
+        If OriginalImage Is Nothing Then OriginalImage = MyBase.BackgroundImage
+
+        Dim lg As New System.Drawing.Drawing2D.LinearGradientBrush(Me.ClientRectangle, System.Drawing.Color.Blue, System.Drawing.Color.White, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
+
+        Dim path As New System.Drawing.Drawing2D.GraphicsPath()
+        drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
+        Me.Region = New Region(path)
+
+        If ResetRequested Then
+            CurrentMouse = ImageButtonStateEnum.Normal
+            ResetRequested = False
+        End If
+        Select Case CurrentMouse
+            Case ImageButtonStateEnum.Hover
+                If clk <> 1 Then
+                    If OriginalImage IsNot Nothing Then
+                        ' A white overlay at alpha 70 out of 255.
+                        sadd(OriginalImage, 70)
+                        MyBase.BackgroundImage = TintedImage
+
+                    End If
+                    clk = 1
+                End If
+
+
+            Case ImageButtonStateEnum.Pressed
+                If clk <> 2 Then
+                    If OriginalImage IsNot Nothing Then
+                        ' A black overlay at alpha 80.
+                        sadd(OriginalImage, -80)
+                        MyBase.BackgroundImage = TintedImage
+                    End If
+                    clk = 2
+                End If
+
+            Case Else
+                If OriginalImage IsNot Nothing Then
+                    sadd(OriginalImage, 0)
+                    MyBase.BackgroundImage = OriginalImage
+
+                End If
+
+                clk = 2
+        End Select
+
+    End Sub
+
+
+    ''' <summary>
+    ''' This is our drawing procedure
+    ''' </summary>
+    Private Sub drawround(ByVal Width As Integer, ByVal Height As Integer, ByRef form As System.Drawing.Drawing2D.GraphicsPath)
+        ' Insets the outline by a 2-pixel margin and cuts 2-pixel corners. At a height of 40, the
+        ' left edge runs from y 4 to 35.
+        Const curve As Integer = 2
+        Const margin As Integer = 2
+
+        Dim poligon(7) As System.Drawing.Point
+        poligon(0) = New System.Drawing.Point(0 + margin, 0 + margin + curve)
+        poligon(1) = New System.Drawing.Point(0 + margin + curve, 0 + margin)
+        poligon(2) = New System.Drawing.Point(Me.ClientRectangle.Width - margin - curve, 0 + margin)
+        poligon(3) = New System.Drawing.Point(Me.ClientRectangle.Width - margin, 0 + margin + curve)
+        poligon(4) = New System.Drawing.Point(Me.ClientRectangle.Width - margin, Me.ClientRectangle.Height - margin - curve - 1)
+        poligon(5) = New System.Drawing.Point(Me.ClientRectangle.Width - margin - curve - 1, Me.ClientRectangle.Height - margin)
+        poligon(6) = New System.Drawing.Point(0 + margin + curve + 1, Me.ClientRectangle.Height - margin)
+        poligon(7) = New System.Drawing.Point(0 + margin, Me.ClientRectangle.Height - margin - curve - 1)
+
+        form.AddPolygon(poligon)
+    End Sub
+
+
+    Protected Overrides Sub OnEnter(ByVal e As System.EventArgs)
+
+        MyBase.OnEnter(e)
+
+        Me.Invalidate()
+    End Sub
+
+
+    Protected Overrides Sub OnLeave(ByVal e As System.EventArgs)
+
+        MyBase.OnLeave(e)
+
+        Me.Invalidate()
+    End Sub
+
+    Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
+
+        MyBase.OnMouseEnter(e)
+        CurrentMouse = ImageButtonStateEnum.Hover
+        Me.Invalidate()
+    End Sub
+
+    Protected Overrides Sub OnMouseLeave(ByVal e As System.EventArgs)
+
+        MyBase.OnMouseLeave(e)
+        CurrentMouse = ImageButtonStateEnum.Normal
+        Me.Invalidate()
+    End Sub
+
+    Protected Overrides Sub OnMouseDown(ByVal e As System.Windows.Forms.MouseEventArgs)
+
+        MyBase.OnMouseDown(e)
+        CurrentMouse = ImageButtonStateEnum.Pressed
+        Me.Invalidate()
+    End Sub
+
+    Protected Overrides Sub OnMouseUp(ByVal e As System.Windows.Forms.MouseEventArgs)
+
+        MyBase.OnMouseUp(e)
+        If Me.ClientRectangle.Contains(e.Location) Then
+            CurrentMouse = ImageButtonStateEnum.Hover
+        Else
+            CurrentMouse = ImageButtonStateEnum.Normal
+        End If
+        Me.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Brightens (positive) or darkens (negative) a copy of the image.
+    ''' </summary>
+    Private Sub sadd(ByVal i As System.Drawing.Image, ByVal modifier As Integer)
+
+        Dim bm_dest As System.Drawing.Bitmap = New System.Drawing.Bitmap(i.Width, i.Height)
+        Dim gr_dest As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bm_dest)
+        ' Drawing at (-3,-3) shifts the copy three pixels up and left, cropping that strip off the
+        ' top and left edges.
+        gr_dest.DrawImage(i, New System.Drawing.Point(-3, -3))
+
+        If modifier > 0 Then
+            Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
+            gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+        Else
+            Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
+            gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+        End If
+        TintedImage = bm_dest
+
+
+    End Sub
+
+End Class
+End Namespace
