@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Text
 Imports System.Globalization
-Imports Config
 
 Namespace App
     ''' <summary>
@@ -635,10 +634,10 @@ Namespace App
             ' Only the background components reach the two controls here; accent and text values
             ' are only stored. RGB packs red + green×256 + blue×65536 as FromWin32 expects, so
             ' theme 2 gives 130 + 19200 + 1310720 = 1330050.
-            ColorSettings.txv_memotext.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
-            ColorSettings.txv_outline.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
-            ColorSettings.Refresh()
-            ColorSettings.Refresh()
+            My.Forms.MainForm.DescriptionLabel.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
+            My.Forms.MainForm.CellGrid.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
+            My.Forms.MainForm.Refresh()
+            My.Forms.MainForm.Refresh()
         End Sub
 
         ''' <summary>
@@ -937,7 +936,7 @@ Namespace App
             If Not IsNothing(PageCache.OpenPages) Then
                 For atari = 0 To UBound(PageCache.OpenPages)
                     '配列内をなめて
-                    If PageCache.OpenPages(atari).aen.Top = z.Top Then
+                    If PageCache.OpenPages(atari).CurrentNote.Top = z.Top Then
                         Return True     '探すものがあればtrueを返す
                     End If
                 Next

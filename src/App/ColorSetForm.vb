@@ -13,7 +13,7 @@ Public Class ColorSetForm
     ''' </summary>
     Public Sub SetTarget(ByRef target As ButtonControls.ShadedButton)
         targetButton = target
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = False
+        My.Forms.MainForm._applyColorAfterDialog = False
     End Sub
 
     ''' <summary>
@@ -31,44 +31,44 @@ Public Class ColorSetForm
     ''' </summary>
     Private Sub BlackButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BlackButton.Click
         targetButton.BackColor = Me.BlackButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub BrownButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BrownButton.Click
         targetButton.BackColor = Me.BrownButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub GreenButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GreenButton.Click
         targetButton.BackColor = Me.GreenButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub OliveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OliveButton.Click
         targetButton.BackColor = Me.OliveButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
 
     Private Sub DarkBlueButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DarkBlueButton.Click
         targetButton.BackColor = Me.DarkBlueButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub PurpleButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PurpleButton.Click
         targetButton.BackColor = Me.PurpleButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub TealButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TealButton.Click
         targetButton.BackColor = Me.TealButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
@@ -78,7 +78,7 @@ Public Class ColorSetForm
     ''' </summary>
     Private Sub GrayTextButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrayTextButton.Click
         targetButton.BackColor = Me.GrayTextButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
@@ -89,74 +89,74 @@ Public Class ColorSetForm
     ''' </summary>
     Private Sub InactiveBorderButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InactiveBorderButton.Click
         targetButton.BackColor = Me.InactiveBorderButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub RedButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RedButton.Click
         targetButton.BackColor = Me.RedButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub OrangeButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrangeButton.Click
         targetButton.BackColor = Me.OrangeButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub LimeButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LimeButton.Click
         targetButton.BackColor = Me.LimeButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub GreenYellowButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GreenYellowButton.Click
         targetButton.BackColor = Me.GreenYellowButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub YellowButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles YellowButton.Click
         targetButton.BackColor = Me.YellowButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
 
     Private Sub BlueButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BlueButton.Click
         targetButton.BackColor = Me.BlueButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub CornflowerBlueButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CornflowerBlueButton.Click
         targetButton.BackColor = Me.CornflowerBlueButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub SlateBlueButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SlateBlueButton.Click
         targetButton.BackColor = Me.SlateBlueButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub MagentaButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MagentaButton.Click
         targetButton.BackColor = Me.MagentaButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub PinkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PinkButton.Click
         targetButton.BackColor = Me.PinkButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 
     Private Sub WhiteButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WhiteButton.Click
         targetButton.BackColor = Me.WhiteButton.BackColor
-        Config.MainHost.Workspace.ColorSettings.ColorChanged = True
+        My.Forms.MainForm._applyColorAfterDialog = True
         Me.Close()
     End Sub
 

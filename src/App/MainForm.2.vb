@@ -34,7 +34,7 @@ Partial Public Class MainForm
 
                     'メモの書き込み
                     'ファイルパス、１行目第１段を保存
-                    If pageIndex > -1 Then PageCache.OpenPages(pageIndex).w(AppSettings.MinPageNumber, firstLine)
+                    If pageIndex > -1 Then PageCache.OpenPages(pageIndex).UpdateGridTitle(AppSettings.MinPageNumber, firstLine)
                 End If
             Catch ex As IO.IOException
                 PageCache.ShowMessage(1, AppSettings.MinPageNumber & "ページの更新は出来ませんでした。" & vbNewLine & "他のアプリケーションで開かれていないか確認して下さい。")
@@ -48,8 +48,8 @@ Partial Public Class MainForm
                 Dim records(-1) As PageCache.LayoutRecord
                 Dim i As Object
                 For i = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(i).Visible AndAlso PageCache.OpenPages(i).aen.c = AppSettings.MinPageNumber Then
-                        PageCache.OpenPages(i).y(DescriptionLabel)
+                    If PageCache.OpenPages(i).Visible AndAlso PageCache.OpenPages(i).CurrentNote.Top = AppSettings.MinPageNumber Then
+                        PageCache.OpenPages(i).ApplyRtf(DescriptionLabel)
                     End If
                 Next
             End If
@@ -64,8 +64,8 @@ Partial Public Class MainForm
 
     Private Sub ChooseHighlightColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles FitPageButton.Click
         DescriptionLabel.HideSelection = False
-        Config.MainHost.Workspace.b.SetTarget(ZoomOutButton)
-        Config.MainHost.Workspace.b.ShowDialog()
+        My.Forms.ColorSetForm.SetTarget(ZoomOutButton)
+        My.Forms.ColorSetForm.ShowDialog()
         If _applyColorAfterDialog = True Then
             DescriptionLabel.SelectionBackColor = ZoomOutButton.BackColor
             DescriptionLabel.Focus()
@@ -77,17 +77,17 @@ Partial Public Class MainForm
         DescriptionLabel.SelectedRtf = Regex.Replace(DescriptionLabel.SelectedRtf, "\\[h^\\]ighlight[0-9]* |\\[h^\\]ighlight[0-9]*", "")
         DescriptionLabel.Focus()
     End Sub
-    Private Sub AlignLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlignLeftButton.Click
+    Private Sub AlignLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarSaveItem.Click
         DescriptionLabel.SelectionAlignment = HorizontalAlignment.Left
         DescriptionLabel.Focus()
     End Sub
 
-    Private Sub AlignCenter(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlignCenterButton.Click
+    Private Sub AlignCenter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarPrintItem.Click
         DescriptionLabel.SelectionAlignment = HorizontalAlignment.Center
         DescriptionLabel.Focus()
     End Sub
 
-    Private Sub AlignRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlignRightButton.Click
+    Private Sub AlignRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarPreviewItem.Click
         DescriptionLabel.SelectionAlignment = HorizontalAlignment.Right
         DescriptionLabel.Focus()
     End Sub
@@ -109,7 +109,7 @@ Partial Public Class MainForm
             DescriptionLabel.SelectionFont = knj
             DescriptionLabel.SelectionColor = fd.Color
         End If
-        ToolbarOpenItem.f = True
+        ToolbarOpenItem.ResetRequested = True
 
 
     End Sub
@@ -391,7 +391,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Public Sub PreviousPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousPageButton.Click
+    Public Sub PreviousPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrimaryButton.Click
         If AppSettings.MinPageNumber > 0 Then
             AppSettings.MinPageNumber -= 1
             SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
@@ -541,7 +541,7 @@ Partial Public Class MainForm
     Private Sub AddNewPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarHelpItem.Click
         Dim answer As Integer = PageCache.ShowMessage(10, "")
         If answer = vbNo Then
-            ToolbarHelpItem.f = True
+            ToolbarHelpItem.ResetRequested = True
         Else
             PageFiles.DeletePageFiles(AppSettings.MinPageNumber)
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
@@ -554,9 +554,9 @@ Partial Public Class MainForm
                 Dim records(-1) As PageCache.LayoutRecord
                 Dim index As Object
                 For index = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(index).Visible AndAlso PageCache.OpenPages(index).aen.c = AppSettings.MinPageNumber Then
-                        PageCache.OpenPages(index).y(DescriptionLabel)
-                        PageCache.OpenPages(index).bk()
+                    If PageCache.OpenPages(index).Visible AndAlso PageCache.OpenPages(index).CurrentNote.Top = AppSettings.MinPageNumber Then
+                        PageCache.OpenPages(index).ApplyRtf(DescriptionLabel)
+                        PageCache.OpenPages(index).UpdateAttachmentVisibility()
                     End If
                 Next
             End If
@@ -564,58 +564,58 @@ Partial Public Class MainForm
 
             PageCache.LoadPageCategory(ReadOnlyLabel1, AppSettings.MinPageNumber)
 
-            ToolbarHelpItem.f = True
+            ToolbarHelpItem.ResetRequested = True
         End If
     End Sub
 
 
-    Private Sub ShowSideWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles SideWindowButton.Click
-        If Config.MainHost.Workspace.e.Visible = True Then
+    Private Sub ShowSideWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpButton.Click
+        If My.Forms.SearchForm.Visible = True Then
         Else
-            Config.MainHost.Workspace.e.Top = AppSettings.SpareCounterOne
-            Config.MainHost.Workspace.e.Left = AppSettings.SpareCounterTwo
-            Config.MainHost.Workspace.e.Height = AppSettings.SpareCounterThree
-            Config.MainHost.Workspace.e.Width = AppSettings.SpareCounterFour
-            Config.MainHost.Workspace.e.l.Checked = AppSettings.ConfirmDelete
+            My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
+            My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
+            My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
+            My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
+            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
         End If
-        Config.MainHost.Workspace.e.TopMost = True
-        Config.MainHost.Workspace.e.Show()
-        Config.MainHost.Workspace.e.TopMost = False
+        My.Forms.SearchForm.TopMost = True
+        My.Forms.SearchForm.Show()
+        My.Forms.SearchForm.TopMost = False
     End Sub
 
     Public Sub UpdateColorButtons()
         Dim i As Integer
         For i = 0 To PageBoxes.Length - 1
-            If PageCache.Records(i).b <> AppSettings.MinPageNumber Then
-                If PageCache.Records(i).b > -1 Then
-                    PageBoxes(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).a)
+            If PageCache.Records(i).Number <> AppSettings.MinPageNumber Then
+                If PageCache.Records(i).Number > -1 Then
+                    PageBoxes(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
                     PageBoxes(i).Left = 3
                     PageBoxes(i).Width = 17
                     PageBoxes(i).BringToFront()
                     PageBoxes(i).Visible = True
-                    PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).d))
+                    PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
                 Else
                     PageBoxes(i).Visible = False
-                    PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).d))
+                    PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
                 End If
             End If
 
         Next
         For i = 0 To PageBoxes.Length - 1
-            If PageCache.Records(i).b = AppSettings.MinPageNumber Then
-                PageBoxes(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).a)
+            If PageCache.Records(i).Number = AppSettings.MinPageNumber Then
+                PageBoxes(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
                 PageBoxes(i).Left = 2
                 PageBoxes(i).Width = 20
                 PageBoxes(i).BringToFront()
                 PageBoxes(i).Visible = True
-                PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).d))
+                PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
             End If
         Next
 
         Dim found As Boolean = False
         For i = 0 To PageBoxes.Length - 1
-            If PageCache.Records(i).b = AppSettings.MinPageNumber Then
-                SignaturePreview.BackColor = AppSettings.ParseColor(PageCache.Records(i).a)
+            If PageCache.Records(i).Number = AppSettings.MinPageNumber Then
+                SignaturePreview.BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
                 found = True
                 Exit For
             End If
@@ -635,8 +635,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ShowSettingsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveUpButton.Click
-        Config.MainHost.Workspace.f.ShowDialog()
-        MoveUpButton.f = True
+        My.Forms.OptionsForm.ShowDialog()
+        MoveUpButton.ResetRequested = True
     End Sub
 
     Private Sub EditButtonLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadOnlyLabel3.Click
@@ -651,20 +651,20 @@ Partial Public Class MainForm
 
         Dim editForm As New ValueEditForm
         editForm.Confirmed = False
-        editForm.SetInitialValue(PageCache.Records(buttonIndex).d, 10)
-        PageCache.Records(buttonIndex).d = editForm.EditedValue
+        editForm.SetInitialValue(PageCache.Records(buttonIndex).Label, 10)
+        PageCache.Records(buttonIndex).Label = editForm.EditedValue
         editForm.ShowDialog()
         If editForm.Confirmed = True Then
-            PageCache.Records(buttonIndex).d = editForm.EditedValue
+            PageCache.Records(buttonIndex).Label = editForm.EditedValue
             UpdateColorButtons()
         End If
         editForm.Dispose()
     End Sub
-    Private Sub ClearButtonAssignments(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearBookmarksMenuItem.Click
+    Private Sub ClearButtonAssignments(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintMenuItem2.Click
         Dim buttonIndex As Integer = 0
         Do
             If Not IsNothing(PageBoxes(buttonIndex).ContextMenuStrip) Then
-                PageCache.Records(buttonIndex).b = -1
+                PageCache.Records(buttonIndex).Number = -1
             End If
             buttonIndex += 1
         Loop Until buttonIndex > 19
@@ -672,7 +672,7 @@ Partial Public Class MainForm
         UpdateColorButtons()
     End Sub
 
-    Private Sub ArrangeButtons(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArrangeBookmarksMenuItem.Click
+    Private Sub ArrangeButtons(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintPreviewMenuItem.Click
         Dim tops(PageBoxes.Length - 1) As Integer
         Dim order(PageBoxes.Length - 1) As Integer
         Dim boxIndex As Integer
@@ -690,7 +690,7 @@ Partial Public Class MainForm
         maxTop = Screen.GetWorkingArea(Me).Height - 180
 
         For boxIndex = 0 To 19
-            If PageCache.Records(order(boxIndex)).b > -1 Then
+            If PageCache.Records(order(boxIndex)).Number > -1 Then
                 nextTop = 56 + slot * PageBoxes(0).Height
                 PageBoxes(order(boxIndex)).Top = nextTop
                 If maxTop >= nextTop + PageBoxes(0).Height Then

@@ -25,7 +25,7 @@ Namespace App
                 Dim i As Integer
                 For i = 0 To 19
                     If IsNothing(PageBoxes(i).ContextMenuStrip) = False Then
-                        PageCache.Records(i).a = AppSettings.ColorToArgb(cd.Color)
+                        PageCache.Records(i).Kind = AppSettings.ColorToArgb(cd.Color)
                     End If
                 Next i
 
@@ -47,20 +47,20 @@ Namespace App
             empty = -1
 
             For i = 0 To 19
-                If PageCache.Records(i).b = pageNumber Then
+                If PageCache.Records(i).Number = pageNumber Then
                     show = i
                     Exit For
                 End If
             Next i
 
             If show > -1 Then
-                PageCache.Records(show).b = -1
-                PageCache.Records(show).d = ""
+                PageCache.Records(show).Number = -1
+                PageCache.Records(show).Label = ""
                 ToggleSlot = 2
             Else
                 Dim btm As Integer = 0
                 For i = 0 To 19
-                    If PageCache.Records(i).b > -1 Then
+                    If PageCache.Records(i).Number > -1 Then
                         If btm < PageBoxes(i).Top Then
                             btm = PageBoxes(i).Top
                         End If
@@ -68,22 +68,22 @@ Namespace App
                 Next i
 
                 For i = 0 To 19
-                    If PageCache.Records(i).b = -1 Then
+                    If PageCache.Records(i).Number = -1 Then
                         empty = i
                         Exit For
                     End If
                 Next i
 
                 If empty > -1 Then
-                    PageCache.Records(empty).b = pageNumber
+                    PageCache.Records(empty).Number = pageNumber
                     Randomize()
                     Dim c(2) As Integer
                     c(0) = Int((255) * Rnd()) + 1
                     c(1) = Int((255) * Rnd()) + 1
                     c(2) = Int((255) * Rnd()) + 1
 
-                    PageCache.Records(empty).a = AppSettings.ColorToArgb(ColorTranslator.FromWin32(RGB(c(0), c(1), c(2))))
-                    PageCache.Records(empty).d = ""
+                    PageCache.Records(empty).Kind = AppSettings.ColorToArgb(ColorTranslator.FromWin32(RGB(c(0), c(1), c(2))))
+                    PageCache.Records(empty).Label = ""
                     If btm = 0 Then
                         PageBoxes(empty).Top = 56
                     Else
@@ -192,12 +192,12 @@ Namespace App
             Editor.Clear()
         End Sub
 
-        Private Sub OnPasteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteTextMenuItem.Click
+        Private Sub OnPasteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlipMenuItem.Click
             DescriptionLabel.Paste()
             DescriptionLabel.Focus()
         End Sub
 
-        Private Sub OnSelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllMenuItem.Click
+        Private Sub OnSelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UndoMenuItem.Click
             DescriptionLabel.SelectAll()
         End Sub
 
@@ -211,7 +211,7 @@ Namespace App
             End If
         End Sub
 
-        Private Sub OnLoadTemplate02Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template02MenuItem.Click
+        Private Sub OnLoadTemplate02Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyMenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "02.rtf") = True Then
                 DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "02.rtf")
             End If
@@ -223,13 +223,13 @@ Namespace App
             End If
         End Sub
 
-        Private Sub OnLoadTemplate04Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template04MenuItem.Click
+        Private Sub OnLoadTemplate04Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteMenuItem2.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "04.rtf") = True Then
                 DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "04.rtf")
             End If
         End Sub
 
-        Private Sub OnLoadTemplate05Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template05MenuItem.Click
+        Private Sub OnLoadTemplate05Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BookmarkMenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "05.rtf") = True Then
                 DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "05.rtf")
             End If
@@ -265,7 +265,7 @@ Namespace App
             End If
         End Sub
 
-        Private Sub OnZoomInClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomInMenuItem.Click
+        Private Sub OnZoomInClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllMenuItem.Click
             Dim i = CInt(DescriptionLabel.ZoomFactor + (DescriptionLabel.ZoomFactor / 5))
             If i < 63 Then
                 DescriptionLabel.ZoomFactor = DescriptionLabel.ZoomFactor + (DescriptionLabel.ZoomFactor / 5)
@@ -290,12 +290,12 @@ Namespace App
 #End Region
 
 #Region " Print "
-        Private Sub OnBeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles NotePrintDocument.BeginPrint
+        Private Sub OnBeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintJob.BeginPrint
             _printOffset = 0
         End Sub
 
-        Private Sub OnPrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles NotePrintDocument.PrintPage
-            _printOffset = DescriptionLabel.a(_printOffset, DescriptionLabel.TextLength, ev)
+        Private Sub OnPrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintJob.PrintPage
+            _printOffset = DescriptionLabel.FormatRange(_printOffset, DescriptionLabel.TextLength, ev)
 
             If _printOffset < DescriptionLabel.TextLength Then
                 ev.HasMorePages = True
@@ -352,9 +352,9 @@ Namespace App
             rec.Top = CInt(pageNumber)
             rec.Left = 20
             rec.Height = 20
-            rec.Width = PageCache.WindowState.k
-            rec.Index = PageCache.WindowState.f
-            rec.Id = PageCache.WindowState.b
+            rec.Width = PageCache.WindowState.Width
+            rec.Index = PageCache.WindowState.Height
+            rec.Id = PageCache.WindowState.Color
             rec.Title = ""
             rec.IsVisible = True
             rec.IsLocked = True
@@ -380,16 +380,16 @@ Namespace App
                 PageCache.OpenPages(UBound(PageCache.OpenPages)) = New StickyNoteForm()
             End If
 
-            If PageCache.WindowState.i = 1 Then
+            If PageCache.WindowState.TitleLineView = 1 Then
                 PageCache.OpenPages(UBound(PageCache.OpenPages)).LineBox.Visible = True
             Else
                 PageCache.OpenPages(UBound(PageCache.OpenPages)).LineBox.Visible = False
             End If
 
-            If PageCache.WindowState.c = 1 Then
+            If PageCache.WindowState.ColorMode = 1 Then
                 PageCache.OpenPages(UBound(PageCache.OpenPages)).ShowNote(rec, 0, True)
             Else
-                rec.Id = PageCache.WindowState.b
+                rec.Id = PageCache.WindowState.Color
                 PageCache.OpenPages(UBound(PageCache.OpenPages)).ShowNote(rec, 1, True)
             End If
 
@@ -529,7 +529,7 @@ Namespace App
             End If
         End Sub
 
-        Private Sub OnOpenItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenItemButton.Click
+        Private Sub OnOpenItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
             If IsNothing(Me.PageList.SelectedItem) = False Then
                 Dim fpath As Object
                 fpath = Me.PageList.SelectedItem

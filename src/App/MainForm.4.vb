@@ -31,15 +31,15 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub NavigateToPage(ByVal sender As Object, ByVal e As EventArgs) Handles GoToPageButton.Click
+    Private Sub NavigateToPage(ByVal sender As Object, ByVal e As EventArgs) Handles HelpMenuItem.Click
         Dim alPage As String = AppSettings.MinPageNumber.ToString("00000")
         If Me.TryCreatePage(alPage) = True Then
             Exit Sub
         End If
         Dim f As Integer
         For f = 0 To UBound(PageCache.OpenPages)
-            If PageCache.OpenPages(f).Info.PageNumber = alPage Then
-                If PageCache.OpenPages(f).NoteWindow.Visible = False Then
+            If PageCache.OpenPages(f).CurrentNote.Top = alPage Then
+                If PageCache.OpenPages(f).CloseBox.Visible = False Then
                     '非表示なら表示
                     If PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
                         Exit Sub
@@ -49,8 +49,8 @@ Partial Public Class MainForm
             End If
         Next
         For f = 0 To UBound(PageCache.OpenPages)
-            If PageCache.OpenPages(f).Info.PageNumber = alPage Then
-                PageCache.OpenPages(f).ShowNote()
+            If PageCache.OpenPages(f).CurrentNote.Top = alPage Then
+                PageCache.OpenPages(f).CloseNote()
             End If
         Next
     End Sub
@@ -76,7 +76,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoadRowPageText(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReloadRowButton.Click
+    Private Sub LoadRowPageText(ByVal sender As Object, ByVal e As System.EventArgs) Handles ItalicMenuItem.Click
         If AppSettings.SnapToGrid Then Exit Sub
         Dim alPage As String = Me.CellGrid(1, Me.CellGrid.CurrentCell.RowIndex).Value
         If IsNumeric(alPage) Then
@@ -90,7 +90,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshAllButton.Click
+    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnderlineMenuItem.Click
         If AppSettings.SnapToGrid Then Exit Sub
         Dim alLastRow As Integer = MyClass.LastFilledRow
         If PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
@@ -149,18 +149,18 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ShowToolWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolWindowButton.Click
-        If My.Forms.ToolForm.Visible = True Then
+    Private Sub ShowToolWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorMenuItem.Click
+        If My.Forms.SearchForm.Visible = True Then
         Else
-            My.Forms.ToolForm.Top = AppSettings.SpareCounterOne
-            My.Forms.ToolForm.Left = AppSettings.SpareCounterTwo
-            My.Forms.ToolForm.Height = AppSettings.SpareCounterThree
-            My.Forms.ToolForm.Width = AppSettings.SpareCounterFour
-            My.Forms.ToolForm.ConfirmDeleteCheckBox.Checked = AppSettings.ConfirmDelete
+            My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
+            My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
+            My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
+            My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
+            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
         End If
-        My.Forms.ToolForm.TopMost = True
-        My.Forms.ToolForm.Show()
-        My.Forms.ToolForm.TopMost = False
+        My.Forms.SearchForm.TopMost = True
+        My.Forms.SearchForm.Show()
+        My.Forms.SearchForm.TopMost = False
     End Sub
 
     Private Sub ToggleTocVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLabel.Click

@@ -13,7 +13,7 @@ Partial Public Class MainForm
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Runs before the two saves below, so those saves happen after this window is closed. When
         ' IsLocked is True, the form closes but the application keeps running.
-        Config.MainHost.Workspace.e.Close()
+        My.Forms.SearchForm.Close()
 
         PageFiles.SaveWindowSettings()
         PageFiles.SaveIndexFile()
@@ -149,14 +149,14 @@ Partial Public Class MainForm
             AppSettings.SpareCounterFour = 600
         End If
 
-        ' This uses the current Height and Width of Config.MainHost.Workspace.e, not the stored
+        ' This uses the current Height and Width of My.Forms.SearchForm, not the stored
         ' sizes checked just above.
-        If (AppSettings.SpareCounterOne + Config.MainHost.Workspace.e.Height) - 25 < 0 Then
+        If (AppSettings.SpareCounterOne + My.Forms.SearchForm.Height) - 25 < 0 Then
             AppSettings.SpareCounterOne = 25
             AppSettings.SpareCounterTwo = 25
         End If
 
-        If (AppSettings.SpareCounterTwo + Config.MainHost.Workspace.e.Width) - 25 < 0 Then
+        If (AppSettings.SpareCounterTwo + My.Forms.SearchForm.Width) - 25 < 0 Then
             AppSettings.SpareCounterOne = 25
             AppSettings.SpareCounterTwo = 25
         End If
@@ -302,7 +302,7 @@ Partial Public Class MainForm
             PageBoxes(i).Name = "IndexButton_" & i.ToString
             PageBoxes(i).Text = i.ToString
             PageBoxes(i).Size = New Size(14, 51)
-            ' The Y value of 10 is replaced by Records(i).c at 304.
+            ' The Y value of 10 is replaced by Records(i).Sequence at 304.
             PageBoxes(i).Location = New Point(i * 30, 10)
 
             AddHandler Me.PageBoxes(i).Click, AddressOf IndexButton_Click
@@ -311,7 +311,7 @@ Partial Public Class MainForm
         Next
         ' Tabs are positioned before AddRange, inside the suspended layout.
         For i = 0 To 19
-            Me.PageBoxes(i).Top = PageCache.Records(i).c
+            Me.PageBoxes(i).Top = PageCache.Records(i).Sequence
         Next
         'ボタンを一括してFormのコントロールとして登録
         Me.Controls.AddRange(PageBoxes)
@@ -375,19 +375,19 @@ Partial Public Class MainForm
 
         ' Reads the same settings file as LoadSettings does, for the font keys only.
         Dim fontIni As IniFile = New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)              '保存フォルダSETTING.INIファイル
-        PageCache.CurrentFont.d = fontIni("MAIN", "FONT_NAME", "MS UI Gothic")
-        PageCache.CurrentFont.f = fontIni.GetInt("MAIN", "FONT_SIZE", 9)
-        PageCache.CurrentFont.a = fontIni.GetInt("MAIN", "FONT_BOLD", 0)
-        PageCache.CurrentFont.c = fontIni.GetInt("MAIN", "FONT_ITALIC", 0)
-        PageCache.CurrentFont.g = fontIni.GetInt("MAIN", "FONT_STRIKEOUT", 0)
-        PageCache.CurrentFont.h = fontIni.GetInt("MAIN", "FONT_UNDERLINE", 0)
-        PageCache.CurrentFont.i = fontIni.GetInt("MAIN", "FONT_UNITS", 3)
-        PageCache.CurrentFont.b = fontIni.GetInt("MAIN", "FONT_GDICHARSET", 128)
+        PageCache.CurrentFont.FontFamily = fontIni("MAIN", "FONT_NAME", "MS UI Gothic")
+        PageCache.CurrentFont.FontSize = fontIni.GetInt("MAIN", "FONT_SIZE", 9)
+        PageCache.CurrentFont.IsBold = fontIni.GetInt("MAIN", "FONT_BOLD", 0)
+        PageCache.CurrentFont.IsItalic = fontIni.GetInt("MAIN", "FONT_ITALIC", 0)
+        PageCache.CurrentFont.IsStrikeout = fontIni.GetInt("MAIN", "FONT_STRIKEOUT", 0)
+        PageCache.CurrentFont.IsUnderline = fontIni.GetInt("MAIN", "FONT_UNDERLINE", 0)
+        PageCache.CurrentFont.GraphicsUnit = fontIni.GetInt("MAIN", "FONT_UNITS", 3)
+        PageCache.CurrentFont.Charset = fontIni.GetInt("MAIN", "FONT_GDICHARSET", 128)
         fontIni = Nothing
 
         '設定したフォントを反映させる
         PageCache.RebuildFont()
-        Me.DescriptionLabel.Font = PageCache.CurrentFont.e
+        Me.DescriptionLabel.Font = PageCache.CurrentFont.CurrentFontObject
         Me.DescriptionLabel.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
 
         ' LoadSettings runs after the ShowToolbar block above. Its file checks set Visible again
@@ -410,12 +410,28 @@ Partial Public Class MainForm
         Dim index As Integer = CInt(str)
 
         ' Only a value above -1 navigates. A tab holding -1 does nothing on click.
-        If PageCache.Records(index).b > -1 Then
-            GoToPage(PageCache.Records(index).b)
+        If PageCache.Records(index).Number > -1 Then
+            GoToPage(PageCache.Records(index).Number)
             UpdateColorButtons()
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' The left button keeps the point that IndexButton_MouseMove drags from. The right button
+    ''' gives the tab menu to the clicked tab alone, so the menu's handlers find that tab as the one
+    ''' whose ContextMenuStrip is set.
+    ''' </summary>
+    Private Sub IndexButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+            _lastMousePoint = e.Location
+        ElseIf (e.Button And MouseButtons.Right) = MouseButtons.Right Then
+            For Each box As ButtonControls.TabShapedButton In PageBoxes
+                box.ContextMenuStrip = Nothing
+            Next
+            CType(sender, ButtonControls.TabShapedButton).ContextMenuStrip = Me.ReadOnlyLabel2
+        End If
+    End Sub
 
     Private Sub IndexButton_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' The cursor is reset on every move, whether or not a drag is in progress.
@@ -433,9 +449,9 @@ Partial Public Class MainForm
             'マウスがクライアント領域のどこにあるか調べる
             Dim newTop As Integer
             newTop = CType(sender, ButtonControls.TabShapedButton).Top
-            newTop = e.Y - index_location.Y
-            ' The position is the tab's Top plus the mouse movement since index_location.
-            newTop = CType(sender, ButtonControls.TabShapedButton).Top + e.Y - index_location.Y
+            newTop = e.Y - _lastMousePoint.Y
+            ' The position is the tab's Top plus the mouse movement since _lastMousePoint.
+            newTop = CType(sender, ButtonControls.TabShapedButton).Top + e.Y - _lastMousePoint.Y
 
             ' A move past either limit is dropped, not clamped, so a fast drag can stop short of
             ' the limit.
@@ -443,10 +459,20 @@ Partial Public Class MainForm
             If newTop > bottomLimit Then Exit Sub
 
             'Button.Topに反映させる
-            CType(sender, ButtonControls.TabShapedButton).Top += (e.Y - index_location.Y)
+            CType(sender, ButtonControls.TabShapedButton).Top += (e.Y - _lastMousePoint.Y)
         End If
     End Sub
 
+#End Region
+
+#Region "透明度"
+    ''' <summary>
+    ''' Applies the window opacity chosen in the options window. ZoomPercent holds [MAIN] OPACITY as
+    ''' a percentage, as LoadSettings reads it.
+    ''' </summary>
+    Public Sub ApplyTitleWidth()
+        Me.Opacity = CDbl(AppSettings.ZoomPercent * CDbl(0.01))
+    End Sub
 #End Region
 
 #Region "画面表示"
@@ -485,7 +511,7 @@ Partial Public Class MainForm
         End If
         ' FindBlankPage returns -1 when there is nothing to act on.
         If pageIndex > -1 Then
-            PageCache.OpenPages(pageIndex).x()
+            PageCache.OpenPages(pageIndex).RefreshGridRows()
         End If
     End Sub
 

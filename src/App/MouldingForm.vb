@@ -85,6 +85,28 @@ Public Class MouldingForm
 
 #Region "ウィンドウの移動、リサイズ処理"
 
+    ''' <summary>
+    ''' Keeps the point that ContentControl_MouseMove moves the window from.
+    ''' </summary>
+    Private Sub ContentControl_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If AppSettings.IsDirty = True Then Exit Sub  'FULL VIWMODE
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+            moveOrigin = New Point(e.X, e.Y)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Holds the edge that MouldingPanel_MouseMove last found under the pointer for the whole drag,
+    ''' and the point the resize is measured from.
+    ''' </summary>
+    Private Sub MouldingPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If AppSettings.IsDirty = True Then Exit Sub  'FULL VIWMODE
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+            resizeMode = hoverMode
+            resizeOrigin = New Point(e.X, e.Y)
+        End If
+    End Sub
+
     Private Sub ContentControl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ContentControl.MouseMove
 
         ' While AppSettings.IsDirty is True, no cursor change or window move happens.

@@ -51,47 +51,73 @@ Partial Public Class OptionsForm
     Friend WithEvents ZoomLabel As System.Windows.Forms.Label
     Friend WithEvents ScaleLabel As System.Windows.Forms.Label
     Friend WithEvents RotationLabel As System.Windows.Forms.Label
+    Friend WithEvents Slot0ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot0ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot0OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot1ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot1OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot2ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot2ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot2OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot3ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot3ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot3OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot4ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot4ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot4OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot5ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot5ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot5OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot6ComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents Slot6ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot6OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents LockOptionsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents OffsetZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents OffsetMinusRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents OffsetPlusRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FlagOnRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FlagOffRadio As System.Windows.Forms.RadioButton
 
     ''' <summary>
     ''' Each swatch stores its theme number, 1 to 8, and applies the scheme at once. A click comes
     ''' only from the user, so these handlers need no _initialized guard.
     ''' </summary>
-    Private Sub SetModeOne(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch1.Click
+    Private Sub SetModeOne(ByVal sender As Object, ByVal e As EventArgs) Handles ScreenshotBox.Click
         AppSettings.ThemeId = 1
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeTwo(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch2.Click
+    Private Sub SetModeTwo(ByVal sender As Object, ByVal e As EventArgs) Handles HeaderBox.Click
         AppSettings.ThemeId = 2
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeThree(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch3.Click
+    Private Sub SetModeThree(ByVal sender As Object, ByVal e As EventArgs) Handles FooterBox.Click
         AppSettings.ThemeId = 3
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeFour(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch4.Click
+    Private Sub SetModeFour(ByVal sender As Object, ByVal e As EventArgs) Handles BannerBox.Click
         AppSettings.ThemeId = 4
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeFive(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch5.Click
+    Private Sub SetModeFive(ByVal sender As Object, ByVal e As EventArgs) Handles ThumbnailBox.Click
         AppSettings.ThemeId = 5
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeSix(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch6.Click
+    Private Sub SetModeSix(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewBox.Click
         AppSettings.ThemeId = 6
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeSeven(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch7.Click
+    Private Sub SetModeSeven(ByVal sender As Object, ByVal e As EventArgs) Handles IconBox.Click
         AppSettings.ThemeId = 7
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeEight(ByVal sender As Object, ByVal e As EventArgs) Handles ThemeSwatch8.Click
+    Private Sub SetModeEight(ByVal sender As Object, ByVal e As EventArgs) Handles LogoBox.Click
         AppSettings.ThemeId = 8
         AppSettings.ApplyColorScheme()
     End Sub
@@ -199,23 +225,23 @@ Partial Public Class OptionsForm
         ' The same refresh follows every EncodeDisplayOptions call in the handlers below.
         Me.WidthLabel.Text = AppSettings.FormatCurrentDate()
         Me.EnableCheckBox.Checked = AppSettings.IsDirty
-        Me.ThresholdUpDown.Value = PageCache.WindowState.Threshold
-        Me.NumberInputThree.Value = PageCache.WindowState.NumberThree
-        Me.NumberInputOne.Value = PageCache.WindowState.NumberOne
-        Me.NumberInputTwo.Value = PageCache.WindowState.NumberTwo
+        Me.ThresholdUpDown.Value = PageCache.WindowState.Height
+        Me.NumberInputThree.Value = PageCache.WindowState.Width
+        Me.NumberInputOne.Value = PageCache.WindowState.Opacity
+        Me.NumberInputTwo.Value = PageCache.WindowState.ColumnSpace
         Me.IntervalNumeric.Value = AppSettings.ZoomPercent
-        Me.EmptyStateLabel.Font = PageCache.CurrentFont.Font
+        Me.EmptyStateLabel.Font = PageCache.CurrentFont.CurrentFontObject
         Me.UpdateFontLabel()
-        Me.PictureOne.BackColor = AppSettings.ParseColor(PageCache.WindowState.ColorCode)
+        Me.PictureOne.BackColor = AppSettings.ParseColor(PageCache.WindowState.Color)
         ' In these Select blocks, a stored value that matches no Case leaves every radio in the
         ' group at its designer state.
-        Select Case PageCache.WindowState.SortOrder
+        Select Case PageCache.WindowState.ColorMode
             Case 1
                 Me.RadioFour.Checked = True
             Case 2
                 Me.RadioThree.Checked = True
         End Select
-        Select Case PageCache.WindowState.Offset
+        Select Case PageCache.WindowState.TopMostMode
             Case 0
                 Me.OffsetZeroRadio.Checked = True
             Case -1
@@ -223,7 +249,7 @@ Partial Public Class OptionsForm
             Case 1
                 Me.OffsetPlusRadio.Checked = True
         End Select
-        If True = PageCache.WindowState.Flag Then
+        If True = PageCache.WindowState.AutoScrollBar Then
             Me.FlagOnRadio.Checked = True
         Else
             Me.FlagOffRadio.Checked = True
@@ -231,7 +257,7 @@ Partial Public Class OptionsForm
         ' The two check boxes are packed as decimal digits: the ones digit is ShowHiddenCheckBox
         ' and the tens digit is AutoSaveCheckBox. For example, 10 means hidden off and auto-save
         ' on. Any value other than 0, 1, 10 or 11 leaves both boxes at their designer state.
-        Select Case PageCache.WindowState.ToolbarFlags
+        Select Case PageCache.WindowState.SortMode
             Case 0
                 Me.ShowHiddenCheckBox.Checked = False
                 Me.AutoSaveCheckBox.Checked = False
@@ -245,13 +271,13 @@ Partial Public Class OptionsForm
                 Me.ShowHiddenCheckBox.Checked = True
                 Me.AutoSaveCheckBox.Checked = True
         End Select
-        Select Case PageCache.WindowState.ViewMode
+        Select Case PageCache.WindowState.TitleLineView
             Case 1
                 Me.RadioOne.Checked = True
             Case 2
                 Me.RadioTwo.Checked = True
         End Select
-        Select Case PageCache.WindowState.StyleIndex
+        Select Case PageCache.WindowState.CornerDesign
             Case 0
                 Me.ThirteenthOptionRadio.Checked = True
             Case 1
@@ -393,16 +419,16 @@ Partial Public Class OptionsForm
         If True <> Me._initialized Then Return
         AppSettings.IsLocked = Me.ShowHiddenCheck.Checked
         If True = AppSettings.IsLocked Then
-            My.Forms.MouldingForm.ReadOnlyLabel4.Visible = True
+            DirectCast(My.Forms.MainForm, MouldingForm).ReadOnlyLabel4.Visible = True
             Me.AutoCheckBox.Enabled = True
             Me.LockOptionsGroup.Enabled = True
         Else
-            My.Forms.MouldingForm.ReadOnlyLabel4.Visible = False
+            DirectCast(My.Forms.MainForm, MouldingForm).ReadOnlyLabel4.Visible = False
             Me.AutoCheckBox.Enabled = False
             Me.LockOptionsGroup.Enabled = False
         End If
         PageFiles.SaveAppSettings()
-        My.Forms.MouldingForm.RefreshView()
+        My.Forms.MainForm.Refresh()
     End Sub
 
     Private Sub ApplyEditMode(ByVal sender As Object, ByVal e As EventArgs) Handles LargeRadio.CheckedChanged

@@ -422,7 +422,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericFChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThresholdUpDown.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.HeadLineCount = Convert.ToInt32(ThresholdUpDown.Value)
+            PageCache.WindowState.Height = Convert.ToInt32(ThresholdUpDown.Value)
         End If
 
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericKChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputThree.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.FirstPosition = Convert.ToInt32(NumberInputThree.Value)
+            PageCache.WindowState.Width = Convert.ToInt32(NumberInputThree.Value)
         End If
 
     End Sub
@@ -448,9 +448,9 @@ Partial Public Class OptionsForm
     Private Sub OnNumericGChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputOne.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.LineSpacing = Convert.ToInt32(NumberInputOne.Value)
+            PageCache.WindowState.Opacity = Convert.ToInt32(NumberInputOne.Value)
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
         End If
 
     End Sub
@@ -463,7 +463,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioFour.Checked = True Then
-                PageCache.WindowState.BackColorMode = 1
+                PageCache.WindowState.ColorMode = 1
             End If
         End If
 
@@ -473,8 +473,8 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioThree.Checked = True Then
-                PageCache.WindowState.BackColorMode = 2
-                PageCache.WindowState.BackColorValue = AppSettings.ColorToArgb(PictureOne.BackColor)
+                PageCache.WindowState.ColorMode = 2
+                PageCache.WindowState.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
             End If
         End If
 
@@ -509,7 +509,7 @@ Partial Public Class OptionsForm
 
         If colorDlg.ShowDialog() = DialogResult.OK Then
             PictureOne.BackColor = colorDlg.Color
-            PageCache.WindowState.BackColorValue = AppSettings.ColorToArgb(PictureOne.BackColor)
+            PageCache.WindowState.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
 
             For i2 As Integer = 0 To PageCache.PageCounts.Length - 1
 
@@ -530,7 +530,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericDChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputTwo.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.SecondPosition = Convert.ToInt32(NumberInputTwo.Value)
+            PageCache.WindowState.ColumnSpace = Convert.ToInt32(NumberInputTwo.Value)
         End If
 
     End Sub
@@ -543,9 +543,9 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioOne.Checked = True Then
-                PageCache.WindowState.HeadingUnit = 1
+                PageCache.WindowState.TitleLineView = 1
                 PageFiles.SaveAppSettings()
-                My.Forms.BookForm.ApplyStyle()
+                My.Forms.TopForm.ApplyStyle()
             End If
         End If
 
@@ -555,9 +555,9 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioTwo.Checked = True Then
-                PageCache.WindowState.HeadingUnit = 2
+                PageCache.WindowState.TitleLineView = 2
                 PageFiles.SaveAppSettings()
-                My.Forms.BookForm.ApplyStyle()
+                My.Forms.TopForm.ApplyStyle()
             End If
         End If
 
@@ -573,13 +573,13 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ItemsPerPage = Convert.ToInt32(ScaleInput.Value)
 
-            For i As Integer = 0 To My.Forms.ColorSettings.ItemBoxes.Length - 1
+            For i As Integer = 0 To My.Forms.MainForm.PageBoxes.Length - 1
 
-                My.Forms.ColorSettings.ItemBoxes(i).Height = AppSettings.ItemsPerPage
+                My.Forms.MainForm.PageBoxes(i).Height = AppSettings.ItemsPerPage
 
             Next
 
-            My.Forms.ColorSettings.ArrangeItems()
+            My.Forms.MainForm.LayoutControls()
 
 
         End If
@@ -608,7 +608,7 @@ Partial Public Class OptionsForm
                 total = total + 0
             End If
 
-            PageCache.WindowState.OutputFlags = total
+            PageCache.WindowState.SortMode = total
 
         End If
     End Sub
@@ -630,7 +630,7 @@ Partial Public Class OptionsForm
                 total = total + 0
             End If
 
-            PageCache.WindowState.OutputFlags = total
+            PageCache.WindowState.SortMode = total
 
         End If
     End Sub
@@ -733,7 +733,7 @@ Partial Public Class OptionsForm
             AppSettings.ZoomPercent = Convert.ToInt32(IntervalNumeric.Value)
 
             PageFiles.SaveAppSettings()
-            My.Forms.ColorSettings.ApplyTitleWidth()
+            My.Forms.MainForm.ApplyTitleWidth()
 
         End If
     End Sub
@@ -747,7 +747,7 @@ Partial Public Class OptionsForm
             If FirstOptionRadio.Checked = True Then
                 AppSettings.PrintOffset = 0
                 PageFiles.SaveAppSettings()
-                My.Forms.ColorSettings.ApplyTitleWidth()
+                My.Forms.MainForm.ApplyTitleWidth()
 
             End If
         End If
@@ -761,7 +761,7 @@ Partial Public Class OptionsForm
             If SecondOptionRadio.Checked = True Then
                 AppSettings.PrintOffset = 1
                 PageFiles.SaveAppSettings()
-                My.Forms.ColorSettings.ApplyTitleWidth()
+                My.Forms.MainForm.ApplyTitleWidth()
 
             End If
         End If
@@ -877,9 +877,9 @@ Partial Public Class OptionsForm
             End If
 
             PageFiles.SaveAppSettings()
-            My.Forms.ColorSettings.RefreshLayout()
+            My.Forms.MainForm.SaveCurrentPage()
             If AppSettings.MinPageNumber = 0 Then
-                My.Forms.ColorSettings.ShowPage(0)
+                My.Forms.MainForm.ShowPage(0)
             End If
 
         End If
@@ -939,17 +939,17 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If ThirteenthOptionRadio.Checked = True Then
-                PageCache.WindowState.Priority = 0
+                PageCache.WindowState.CornerDesign = 0
             ElseIf TwelfthOptionRadio.Checked = True Then
-                PageCache.WindowState.Priority = 1
+                PageCache.WindowState.CornerDesign = 1
             ElseIf EleventhOptionRadio.Checked = True Then
-                PageCache.WindowState.Priority = 2
+                PageCache.WindowState.CornerDesign = 2
             ElseIf TenthOptionRadio.Checked = True Then
-                PageCache.WindowState.Priority = 3
+                PageCache.WindowState.CornerDesign = 3
             End If
 
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
         End If
 
     End Sub
@@ -1029,17 +1029,17 @@ Partial Public Class OptionsForm
             Dim newFont As New System.Drawing.Font(fontDlg.Font.FontFamily, CSng(fontDlg.Font.Size), fontDlg.Font.Style)
 
             'フォント情報をセット
-            PageCache.CurrentFont.FontName = newFont.Name
+            PageCache.CurrentFont.FontFamily = newFont.Name
             PageCache.CurrentFont.FontSize = newFont.Size
-            PageCache.CurrentFont.BoldFlag = newFont.Bold
-            PageCache.CurrentFont.ItalicFlag = newFont.Italic
-            PageCache.CurrentFont.StrikeoutFlag = newFont.Strikeout
-            PageCache.CurrentFont.UnderlineFlag = newFont.Underline
-            PageCache.CurrentFont.FontUnit = newFont.Unit
-            PageCache.CurrentFont.GdiCharSet = newFont.GdiCharSet
+            PageCache.CurrentFont.IsBold = newFont.Bold
+            PageCache.CurrentFont.IsItalic = newFont.Italic
+            PageCache.CurrentFont.IsStrikeout = newFont.Strikeout
+            PageCache.CurrentFont.IsUnderline = newFont.Underline
+            PageCache.CurrentFont.GraphicsUnit = newFont.Unit
+            PageCache.CurrentFont.Charset = newFont.GdiCharSet
 
             PageCache.RebuildFont()
-            EmptyStateLabel.Font = PageCache.CurrentFont.FontObject
+            EmptyStateLabel.Font = PageCache.CurrentFont.CurrentFontObject
             UpdateFontLabel()
 
         End If
@@ -1092,12 +1092,12 @@ Partial Public Class OptionsForm
     Private Sub OnAlignCenter(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If _initialized = True Then
-            If AlignCenterRadio.Checked = False Then
+            If OffsetZeroRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.Alignment = 0
+            PageCache.WindowState.TopMostMode = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
         End If
 
     End Sub
@@ -1107,12 +1107,12 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
 
-            If AlignLeftRadio.Checked = False Then
+            If OffsetMinusRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.Alignment = -1
+            PageCache.WindowState.TopMostMode = -1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
 
         End If
 
@@ -1121,12 +1121,12 @@ Partial Public Class OptionsForm
     Private Sub OnAlignRight(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If _initialized = True Then
-            If AlignRightRadio.Checked = False Then
+            If OffsetPlusRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.Alignment = 1
+            PageCache.WindowState.TopMostMode = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
         End If
 
     End Sub
@@ -1136,12 +1136,12 @@ Partial Public Class OptionsForm
 
 
         If _initialized = True Then
-            If EnableOnRadio.Checked = False Then
+            If FlagOnRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.EnableFlag = True
+            PageCache.WindowState.AutoScrollBar = True
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
         End If
 
     End Sub
@@ -1149,12 +1149,12 @@ Partial Public Class OptionsForm
     Private Sub OnEnableAFalse(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If _initialized = True Then
-            If EnableOffRadio.Checked = False Then
+            If FlagOffRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.EnableFlag = False
+            PageCache.WindowState.AutoScrollBar = False
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyStyle()
+            My.Forms.TopForm.ApplyStyle()
         End If
 
     End Sub
@@ -1168,7 +1168,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(0) = Slot0ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1182,7 +1182,7 @@ Partial Public Class OptionsForm
             If Slot0ZeroRadio.Checked = True Then
                 AppSettings.ColorValues(0) = 0
                 PageFiles.SaveAppSettings()
-                My.Forms.BookForm.ApplyCaptions()
+                My.Forms.TopForm.RegisterHotKeys()
             End If
 
         End If
@@ -1196,7 +1196,7 @@ Partial Public Class OptionsForm
                 AppSettings.ColorValues(0) = 1
 
                 PageFiles.SaveAppSettings()
-                My.Forms.BookForm.ApplyCaptions()
+                My.Forms.TopForm.RegisterHotKeys()
             End If
 
         End If
@@ -1215,7 +1215,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(1) = Slot1ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1227,7 +1227,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(2) = Slot2ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1237,7 +1237,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(3) = Slot3ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1248,7 +1248,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(4) = Slot4ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1258,7 +1258,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(5) = Slot5ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1269,7 +1269,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(6) = Slot6ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1284,7 +1284,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(1) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1299,7 +1299,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(2) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1314,7 +1314,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(3) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1329,7 +1329,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(4) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1344,7 +1344,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(5) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1359,7 +1359,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(6) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1373,7 +1373,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(1) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1387,7 +1387,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(2) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1402,7 +1402,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(3) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1417,7 +1417,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(4) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1432,7 +1432,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(5) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1447,7 +1447,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(6) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
 
@@ -1463,7 +1463,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(7) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1477,7 +1477,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(8) = 0
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1490,7 +1490,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(7) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1503,7 +1503,7 @@ Partial Public Class OptionsForm
             End If
             AppSettings.ColorValues(8) = 1
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1520,7 +1520,7 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ColorNames(7) = Slot7ComboBox.Text
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1536,13 +1536,13 @@ Partial Public Class OptionsForm
 
 #Region "      【２−２−７】ソース"
 
-    Private Sub OnCaption8Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyRepeatMode.SelectedValueChanged
+    Private Sub OnCaption8Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8ComboBox.SelectedValueChanged
 
 
         If _initialized = True Then
-            AppSettings.ColorNames(8) = ApplyRepeatMode.Text    'ソース
+            AppSettings.ColorNames(8) = Slot8ComboBox.Text    'ソース
             PageFiles.SaveAppSettings()
-            My.Forms.BookForm.ApplyCaptions()
+            My.Forms.TopForm.RegisterHotKeys()
         End If
 
     End Sub
@@ -1566,7 +1566,7 @@ Partial Public Class OptionsForm
             End If
 
             PageFiles.SaveAppSettings()
-            My.Forms.ColorSettings.MemoListView.Update()
+            My.Forms.MainForm.DescriptionLabel.Update()
         End If
     End Sub
 
@@ -1581,9 +1581,9 @@ Partial Public Class OptionsForm
 #Region "  リンクラベル"
 
 #Region "    link1LinkClicked"
-    Private Sub OnHomepageLinkOneClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HomepageLink.LinkClicked
+    Private Sub OnHomepageLinkOneClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles AboutLink.LinkClicked
 
-        HomepageLink.LinkVisited = True
+        AboutLink.LinkVisited = True
         System.Diagnostics.Process.Start("http://www.vendor-site.example/")
 
     End Sub

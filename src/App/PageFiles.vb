@@ -63,12 +63,12 @@ Module PageFiles
         Dim ini As IniFile
         ini = New IniFile(SearchText & "\" & SettingsFileName)
 
-        ini.WriteInt("MAIN", "TOP", My.Forms.ColorSettings.Top)
-        ini.WriteInt("MAIN", "LEFT", My.Forms.ColorSettings.Left)
-        ini.WriteInt("MAIN", "HEIGHT", My.Forms.ColorSettings.Height)
-        ini.WriteInt("MAIN", "WIDTH", My.Forms.ColorSettings.Width)
+        ini.WriteInt("MAIN", "TOP", My.Forms.MainForm.Top)
+        ini.WriteInt("MAIN", "LEFT", My.Forms.MainForm.Left)
+        ini.WriteInt("MAIN", "HEIGHT", My.Forms.MainForm.Height)
+        ini.WriteInt("MAIN", "WIDTH", My.Forms.MainForm.Width)
         ini.WriteInt("MAIN", "PAGE", MinPageNumber)
-        ini.WriteInt("MAIN", "MARKER_COLOR", ColorToArgb(My.Forms.ColorSettings.MarkerColorButton.BackColor))
+        ini.WriteInt("MAIN", "MARKER_COLOR", ColorToArgb(My.Forms.MainForm.ZoomOutButton.BackColor))
         ini.WriteInt("MAIN", "BUNRUI_DISP", CInt(UseDefaultColors))
         ini.WriteInt("FIND", "TOP", SpareCounterOne)
         ini.WriteInt("FIND", "LEFT", SpareCounterTwo)
@@ -102,14 +102,14 @@ Module PageFiles
         ini.WriteInt("MAIN", "KEY_INPUT_SAVE", CInt(EnableSearch))
 
         'メイン
-        ini.WriteString("MAIN", "FONT_NAME", PageCache.CurrentFont.Name)
-        ini.WriteInt("MAIN", "FONT_SIZE", PageCache.CurrentFont.Size)
-        ini.WriteInt("MAIN", "FONT_BOLD", PageCache.CurrentFont.Bold)
-        ini.WriteInt("MAIN", "FONT_ITALIC", PageCache.CurrentFont.Italic)
-        ini.WriteInt("MAIN", "FONT_STRIKEOUT", PageCache.CurrentFont.Strikeout)
-        ini.WriteInt("MAIN", "FONT_UNDERLINE", PageCache.CurrentFont.Underline)
-        ini.WriteInt("MAIN", "FONT_UNITS", PageCache.CurrentFont.Unit)
-        ini.WriteInt("MAIN", "FONT_GDICHARSET", PageCache.CurrentFont.GdiCharSet)
+        ini.WriteString("MAIN", "FONT_NAME", PageCache.CurrentFont.FontFamily)
+        ini.WriteInt("MAIN", "FONT_SIZE", PageCache.CurrentFont.FontSize)
+        ini.WriteInt("MAIN", "FONT_BOLD", PageCache.CurrentFont.IsBold)
+        ini.WriteInt("MAIN", "FONT_ITALIC", PageCache.CurrentFont.IsItalic)
+        ini.WriteInt("MAIN", "FONT_STRIKEOUT", PageCache.CurrentFont.IsStrikeout)
+        ini.WriteInt("MAIN", "FONT_UNDERLINE", PageCache.CurrentFont.IsUnderline)
+        ini.WriteInt("MAIN", "FONT_UNITS", PageCache.CurrentFont.GraphicsUnit)
+        ini.WriteInt("MAIN", "FONT_GDICHARSET", PageCache.CurrentFont.Charset)
         ini.WriteInt("MAIN", "RTB_LO", TitleStyle)
         Dim index As Integer
         ' The loop bound comes from ColorNames, so ColorValues needs at least as many entries.
@@ -142,9 +142,9 @@ Module PageFiles
         ini.WriteString("FUSEN", "COLOR", CStr(PageCache.WindowState.Color))
         ini.WriteInt("FUSEN", "COLOR_MODE", PageCache.WindowState.ColorMode)
         ini.WriteInt("FUSEN", "SORT_MODE", PageCache.WindowState.SortMode)
-        ini.WriteInt("FUSEN", "TITLE_VALUE_LINE", PageCache.WindowState.TitleLines)
+        ini.WriteInt("FUSEN", "TITLE_VALUE_LINE", PageCache.WindowState.TitleLineView)
         ini.WriteInt("FUSEN", "CORNER_DESIGN", PageCache.WindowState.CornerDesign)
-        ini.WriteInt("FUSEN", "TOPMOST", PageCache.WindowState.TopMost)
+        ini.WriteInt("FUSEN", "TOPMOST", PageCache.WindowState.TopMostMode)
         ini.WriteInt("FUSEN", "AUTO_SCROLL_BAR", CInt(PageCache.WindowState.AutoScrollBar))
 
         ini = Nothing
@@ -165,16 +165,16 @@ Module PageFiles
         ' Records and IndexItems need at least 20 entries. This copy runs outside the Try, so an
         ' error here is not swallowed.
         For index = 0 To 19
-            PageCache.Records(index).Top = My.Forms.ColorSettings.IndexItems(index).Top
+            PageCache.Records(index).Sequence = My.Forms.MainForm.PageBoxes(index).Top
         Next
         Dim buffer As String = ""
         Try
             For index = 0 To UBound(PageCache.Records)
-                If PageCache.Records(index).PageNumber <> -1 Then
-                    buffer = buffer & PageCache.Records(index).PageNumber & ","
+                If PageCache.Records(index).Number <> -1 Then
+                    buffer = buffer & PageCache.Records(index).Number & ","
                     buffer = buffer & PageCache.Records(index).Kind & ","
-                    buffer = buffer & PageCache.Records(index).Top & ","
-                    buffer = buffer & QuoteCsvField(PageCache.Records(index).Title)
+                    buffer = buffer & PageCache.Records(index).Sequence & ","
+                    buffer = buffer & QuoteCsvField(PageCache.Records(index).Label)
                     buffer = buffer & ControlChars.CrLf
                 End If
             Next
@@ -223,7 +223,7 @@ Module PageFiles
                 System.IO.Directory.Delete(ArchiveRoot & PageCache.FolderPrefix(pageNo), True)
             End If
         End If
-        My.Forms.ColorSettings.RefreshPageList()
+        My.Forms.MainForm.SaveCurrentPage()
 
 
     End Sub
@@ -236,11 +236,11 @@ Module PageFiles
 
         If ShowToolbar = True Then Exit Sub
         Dim pageText As String = Format(pageNo, "00000")
-        If My.Forms.ColorSettings.EditorBox.Focused = True Or force = True Then
+        If My.Forms.MainForm.DescriptionLabel.Focused = True Or force = True Then
 
-            My.Forms.ColorSettings.EditorBox.Modified = False
-            My.Forms.ColorSettings.SavingLabel.Visible = True
-            My.Forms.ColorSettings.SavingLabel.Refresh()
+            My.Forms.MainForm.DescriptionLabel.Modified = False
+            My.Forms.MainForm.TitleLabel3.Visible = True
+            My.Forms.MainForm.TitleLabel3.Refresh()
             Try
 
                 If System.IO.Directory.Exists(folder & "\" & PageCache.FolderPrefix(pageNo)) = False Then
@@ -294,25 +294,25 @@ Module PageFiles
                 ' The Finally block still hides the saving label when the exception is passed on.
                 Throw ex
             Finally
-                My.Forms.ColorSettings.SavingLabel.Visible = False
-                My.Forms.ColorSettings.SavingLabel.Refresh()
+                My.Forms.MainForm.TitleLabel3.Visible = False
+                My.Forms.MainForm.TitleLabel3.Refresh()
             End Try
             ' When PendingChanges is 2 and RetryCount is 1, the open note is not refreshed. The
             ' same check follows attachment import and delete.
             If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
-            Dim noteIndex As Integer = My.Forms.ColorSettings.FindOpenNoteIndex()
+            Dim noteIndex As Integer = My.Forms.MainForm.FindBlankPage()
             Dim firstLine As String = ""
-            If My.Forms.ColorSettings.EditorBox.Lines.Length = 0 Then
+            If My.Forms.MainForm.DescriptionLabel.Lines.Length = 0 Then
                 firstLine = ""
             Else
-                firstLine = My.Forms.ColorSettings.EditorBox.Lines(0).ToString
+                firstLine = My.Forms.MainForm.DescriptionLabel.Lines(0).ToString
             End If
 
             ' FindOpenNoteIndex gives -1 when there is no open note. The note is refreshed only
             ' when it does not already contain pageNo.
             If noteIndex > -1 Then
-                If PageCache.OpenPages(noteIndex).ContainsPage(pageNo) = False Then
-                    PageCache.OpenPages(noteIndex).RefreshContents()
+                If PageCache.OpenPages(noteIndex).HasGridEntry(pageNo) = False Then
+                    PageCache.OpenPages(noteIndex).RefreshGridRows()
                 End If
             End If
 
@@ -348,17 +348,17 @@ Module PageFiles
         End If
 
         If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
-        noteIndex = My.Forms.ColorSettings.FindOpenNoteIndex()
+        noteIndex = My.Forms.MainForm.FindBlankPage()
         firstLine = ""
-        If My.Forms.ColorSettings.EditorBox.Lines.Length = 0 Then
+        If My.Forms.MainForm.DescriptionLabel.Lines.Length = 0 Then
             firstLine = ""
         Else
-            firstLine = My.Forms.ColorSettings.EditorBox.Lines(0).ToString
+            firstLine = My.Forms.MainForm.DescriptionLabel.Lines(0).ToString
         End If
 
         If noteIndex > -1 Then
-            If PageCache.OpenPages(noteIndex).ContainsPage(pageNo) = False Then
-                PageCache.OpenPages(noteIndex).RefreshContents()
+            If PageCache.OpenPages(noteIndex).HasGridEntry(pageNo) = False Then
+                PageCache.OpenPages(noteIndex).RefreshGridRows()
             End If
         End If
 
@@ -387,21 +387,21 @@ Module PageFiles
                 End If
         End Select
 
-        My.Forms.ColorSettings.RefreshAttachmentList()
+        My.Forms.MainForm.CloseCurrentPages()
 
         If PendingChanges = 2 And RetryCount = 1 Then Exit Function
 
-        Dim noteIndex As Integer = My.Forms.ColorSettings.FindOpenNoteIndex()
+        Dim noteIndex As Integer = My.Forms.MainForm.FindBlankPage()
         Dim firstLine As String = ""
-        If My.Forms.ColorSettings.EditorBox.Lines.Length = 0 Then
+        If My.Forms.MainForm.DescriptionLabel.Lines.Length = 0 Then
             firstLine = ""
         Else
-            firstLine = My.Forms.ColorSettings.EditorBox.Lines(0).ToString
+            firstLine = My.Forms.MainForm.DescriptionLabel.Lines(0).ToString
         End If
 
         If noteIndex > -1 Then
-            If PageCache.OpenPages(noteIndex).ContainsPage(pageNo) = False Then
-                PageCache.OpenPages(noteIndex).RefreshContents()
+            If PageCache.OpenPages(noteIndex).HasGridEntry(pageNo) = False Then
+                PageCache.OpenPages(noteIndex).RefreshGridRows()
             End If
         End If
 
@@ -432,19 +432,19 @@ Module PageFiles
                     ReDim Preserve items(UBound(items) + 1)
                 End If
                 index = UBound(items)
-                items(index).Top = PageCache.OpenPages(pageIndex).Layout.Top
+                items(index).Top = PageCache.OpenPages(pageIndex).CurrentNote.Top
                 items(index).Height = PageCache.OpenPages(pageIndex).Top
                 items(index).Left = PageCache.OpenPages(pageIndex).Left
                 items(index).Width = PageCache.OpenPages(pageIndex).Width
                 items(index).Index = PageCache.OpenPages(pageIndex).Height
-                items(index).Id = ColorToArgb(PageCache.OpenPages(pageIndex).BodyPanel.BackColor)
-                items(index).Title = PageCache.OpenPages(pageIndex).Layout.Title
-                If PageCache.OpenPages(pageIndex).TitleLabel.Visible = True Then
+                items(index).Id = ColorToArgb(PageCache.OpenPages(pageIndex).FusenLayout.BackColor)
+                items(index).Title = PageCache.OpenPages(pageIndex).CurrentNote.Title
+                If PageCache.OpenPages(pageIndex).CloseBox.Visible = True Then
                     items(index).IsVisible = True
                 Else
                     items(index).IsVisible = False
                 End If
-                If PageCache.OpenPages(pageIndex).DefaultMark.Visible = True Then
+                If PageCache.OpenPages(pageIndex).MoveBox.Visible = True Then
                     items(index).IsDefault = True
                 Else
                     items(index).IsDefault = False

@@ -80,7 +80,7 @@ Public Class SearchForm
                 If PageCache.OpenPages.Length > 0 Then
                     For wjj As Integer = 0 To UBound(PageCache.OpenPages)
                         If PageCache.OpenPages(wjj).Visible = True Then
-                            fusenData.Add(PageCache.OpenPages(wjj).NoteData.m_intItemNo.ToString)
+                            fusenData.Add(PageCache.OpenPages(wjj).CurrentNote.Top.ToString)
                         End If
 
                     Next
@@ -89,8 +89,8 @@ Public Class SearchForm
 
             'しおりデータ指定があれば追加する
             For wjj As Integer = 0 To 19
-                If PageCache.Records(wjj).nData <> -1 Then
-                    shioriData.Add(PageCache.Records(wjj).nData.ToString)
+                If PageCache.Records(wjj).Number <> -1 Then
+                    shioriData.Add(PageCache.Records(wjj).Number.ToString)
                 End If
             Next
 
@@ -544,7 +544,7 @@ Public Class SearchForm
                 If PageCache.OpenPages.Length > 0 Then
                     For wjj As Integer = 0 To UBound(PageCache.OpenPages)
                         If PageCache.OpenPages(wjj).Visible = True Then
-                            fusenData.Add(PageCache.OpenPages(wjj).NoteData.m_intItemNo.ToString)
+                            fusenData.Add(PageCache.OpenPages(wjj).CurrentNote.Top.ToString)
                         End If
 
                     Next
@@ -553,8 +553,8 @@ Public Class SearchForm
 
             'しおりデータ指定があれば追加する
             For wjj As Integer = 0 To 19
-                If PageCache.Records(wjj).nData <> -1 Then
-                    shioriData.Add(PageCache.Records(wjj).nData.ToString)
+                If PageCache.Records(wjj).Number <> -1 Then
+                    shioriData.Add(PageCache.Records(wjj).Number.ToString)
                 End If
             Next
 
@@ -921,11 +921,11 @@ Public Class SearchForm
         If AppSettings.MinPageNumber = CInt(putNum) Then
             Exit Sub
         End If
-        My.Forms.ColorSettings.StaffLoad(CInt(putNum))
+        My.Forms.MainForm.GoToPage(CInt(putNum))
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub
         DownButton.PerformClick()
-        My.Forms.ColorSettings.EditorBox.HideSelection = False
+        My.Forms.MainForm.DescriptionLabel.HideSelection = False
         ResultGrid.Focus()
 
     End Sub
@@ -935,11 +935,11 @@ Public Class SearchForm
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub '入力内容なしなら終了
         Dim selectStart As Integer
-        selectStart = My.Forms.ColorSettings.EditorBox.SelectionStart
+        selectStart = My.Forms.MainForm.DescriptionLabel.SelectionStart
         Dim nSelectStart As Integer = CInt(selectStart.ToString)
 
         '２回り目の対応　範囲選択の後はなぜか１足りない
-        If My.Forms.ColorSettings.EditorBox.SelectedText <> "" And nSelectStart = 0 Then
+        If My.Forms.MainForm.DescriptionLabel.SelectedText <> "" And nSelectStart = 0 Then
             nSelectStart = 1
         End If
 
@@ -957,7 +957,7 @@ Public Class SearchForm
         'エディタ→選択位置文字列
         If nSelectStart < 1 Then
             nSelectStart = 0
-        ElseIf My.Forms.ColorSettings.EditorBox.Text.Length > nSelectStart Then
+        ElseIf My.Forms.MainForm.DescriptionLabel.Text.Length > nSelectStart Then
             nSelectStart = nSelectStart + 1
         End If
 
@@ -966,7 +966,7 @@ Public Class SearchForm
         reg = New System.Text.RegularExpressions.Regex(searchSql)
 
         Dim editerData As String
-        editerData = AppSettings.NormalizeKanaMarks(My.Forms.ColorSettings.EditorBox.Text)
+        editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.DescriptionLabel.Text)
         editerData = StrConv(editerData, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
 
         mcs = reg.Matches(editerData, nSelectStart)
@@ -976,8 +976,8 @@ Public Class SearchForm
 
             nSelectStart = mcs(0).Index
             If nSelectStart > -1 Then
-                My.Forms.ColorSettings.EditorBox.Select(nSelectStart, mcs(0).ToString.Length)
-                My.Forms.ColorSettings.EditorBox.Focus()
+                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs(0).ToString.Length)
+                My.Forms.MainForm.DescriptionLabel.Focus()
             End If
 
         Else
@@ -989,8 +989,8 @@ Public Class SearchForm
             If mcs2.Count > 0 Then
                 nSelectStart = mcs2(mcs2.Count - 1).Index
 
-                My.Forms.ColorSettings.EditorBox.Select(nSelectStart, mcs2(mcs2.Count - 1).ToString.Length)
-                My.Forms.ColorSettings.EditorBox.Focus()
+                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs2(mcs2.Count - 1).ToString.Length)
+                My.Forms.MainForm.DescriptionLabel.Focus()
 
 
             End If
@@ -1007,7 +1007,7 @@ Public Class SearchForm
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub '入力内容なしなら終了
 
         Dim selectStart As Integer
-        selectStart = My.Forms.ColorSettings.EditorBox.SelectionStart
+        selectStart = My.Forms.MainForm.DescriptionLabel.SelectionStart
         Dim nSelectStart As Integer = CInt(selectStart.ToString)
         Dim searchWord As String = AppSettings.NormalizeKanaMarks(KeywordBox.Text)
         searchWord = StrConv(searchWord, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
@@ -1023,7 +1023,7 @@ Public Class SearchForm
         'エディタ→選択位置文字列
         If nSelectStart < 1 Then
             nSelectStart = 0
-        ElseIf My.Forms.ColorSettings.EditorBox.Text.Length > nSelectStart Then
+        ElseIf My.Forms.MainForm.DescriptionLabel.Text.Length > nSelectStart Then
             nSelectStart = nSelectStart - 1
         End If
 
@@ -1031,15 +1031,15 @@ Public Class SearchForm
         Dim mcs As System.Text.RegularExpressions.MatchCollection
         reg = New System.Text.RegularExpressions.Regex(searchSql)
         Dim editerData As String
-        editerData = AppSettings.NormalizeKanaMarks(My.Forms.ColorSettings.EditorBox.Text)
+        editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.DescriptionLabel.Text)
         editerData = StrConv(editerData, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
         mcs = reg.Matches(editerData.Substring(0, nSelectStart), 0)
         If mcs.Count > 0 Then
 
             nSelectStart = mcs(mcs.Count - 1).Index
             If nSelectStart > -1 Then
-                My.Forms.ColorSettings.EditorBox.Select(nSelectStart, mcs(mcs.Count - 1).ToString.Length)
-                My.Forms.ColorSettings.EditorBox.Focus()
+                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs(mcs.Count - 1).ToString.Length)
+                My.Forms.MainForm.DescriptionLabel.Focus()
             End If
 
         Else
@@ -1050,15 +1050,15 @@ Public Class SearchForm
             mcs2 = reg2.Matches(editerData, 0)
             If mcs2.Count > 0 Then
                 nSelectStart = mcs2(0).Index
-                My.Forms.ColorSettings.EditorBox.Select(nSelectStart, mcs2(0).ToString.Length)
-                My.Forms.ColorSettings.EditorBox.Focus()
+                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs2(0).ToString.Length)
+                My.Forms.MainForm.DescriptionLabel.Focus()
 
 
             End If
 
         End If
 
-        My.Forms.ColorSettings.EditorBox.HideSelection = False
+        My.Forms.MainForm.DescriptionLabel.HideSelection = False
         ResultGrid.Focus()
 
     End Sub
@@ -1086,18 +1086,18 @@ Public Class SearchForm
         putNum = ResultGrid.Rows(selindex).Cells(0).Value.ToString
 
         If AppSettings.MinPageNumber = CInt(putNum) Then
-            My.Forms.ColorSettings.EditorBox.SelectionStart = 0
+            My.Forms.MainForm.DescriptionLabel.SelectionStart = 0
             DownButton.PerformClick()
-            My.Forms.ColorSettings.EditorBox.HideSelection = False
+            My.Forms.MainForm.DescriptionLabel.HideSelection = False
             ResultGrid.Focus()
 
             Exit Sub
         End If
-        My.Forms.ColorSettings.StaffLoad(CInt(putNum))
+        My.Forms.MainForm.GoToPage(CInt(putNum))
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub
         DownButton.PerformClick()
-        My.Forms.ColorSettings.EditorBox.HideSelection = False
+        My.Forms.MainForm.DescriptionLabel.HideSelection = False
         ResultGrid.Focus()
 
     End Sub
@@ -1112,8 +1112,8 @@ Public Class SearchForm
         If ResultGrid.CurrentCell.ColumnIndex = 3 Then
             If ResultGrid.Rows(idxSelect).Cells(3).Value = "●" Then
                 For qq As Integer = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(qq).NoteData.m_intItemNo = CDbl(putNum) Then
-                        If PageCache.OpenPages(qq).NotePanel.Visible = True Then
+                    If PageCache.OpenPages(qq).CurrentNote.Top = CDbl(putNum) Then
+                        If PageCache.OpenPages(qq).CloseBox.Visible = True Then
                             Exit For
                         ElseIf PageCache.ShowMessage(10, "") = 7 Then
                             Exit Sub
@@ -1124,15 +1124,15 @@ Public Class SearchForm
 
                 ResultGrid.Rows(idxSelect).Cells(3).Value = ""
                 For ii As Integer = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(ii).NoteData.m_intItemNo = CDbl(putNum) Then
-                        PageCache.OpenPages(ii).ItemDelete()
+                    If PageCache.OpenPages(ii).CurrentNote.Top = CDbl(putNum) Then
+                        PageCache.OpenPages(ii).CloseNote()
 
                     End If
 
                 Next
             Else
 
-                If My.Forms.ColorSettings.SecondMethod(putNum) Then
+                If My.Forms.MainForm.TryCreatePage(putNum) Then
                     ResultGrid.Rows(idxSelect).Cells(3).Value = "●"
                     ResultGrid.Focus()
                 End If
@@ -1142,7 +1142,7 @@ Public Class SearchForm
 
         If ResultGrid.CurrentCell.ColumnIndex = 4 Then
             Dim iSelect As Integer
-            iSelect = My.Forms.ColorSettings.TO_Shiori(CInt(putNum))
+            iSelect = My.Forms.MainForm.ToggleSlot(CInt(putNum))
             Select Case iSelect
                 Case 0
                     Exit Sub

@@ -64,8 +64,14 @@ Public Class StickyNoteForm
 #Region "ローカルイベント"
   Private Sub TitleLabel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles TitleLabel.DoubleClick
-    My.Forms.ColorSettings.ShowPage(CurrentNote.Top)
-    My.Forms.ColorSettings.Activate()
+    My.Forms.MainForm.ShowPage(CurrentNote.Top)
+    My.Forms.MainForm.Activate()
+  End Sub
+  ''' <summary>タイトルでの移動開始</summary>
+  Private Sub TitleLabel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+      _dragOrigin = e.Location
+    End If
   End Sub
   Private Sub TitleLabel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
      Handles TitleLabel.MouseMove
@@ -164,7 +170,7 @@ Public Class StickyNoteForm
 
     ' ZOrder 1 reparents the note under the "Program Manager" window so it stays on the desktop
     ' layer. SetParent returns the previous parent, which SetPinnedToDesktop later restores.
-    Select Case PageCache.WindowState.ZOrder
+    Select Case PageCache.WindowState.TopMostMode
       Case 0 : TopMost = False : '' 最前面に表示しない
       Case -1 : TopMost = True : '' 常に最前面に表示
       Case 1
@@ -176,7 +182,7 @@ Public Class StickyNoteForm
     End Select
 
     '' スクロールバー
-    If PageCache.WindowState.ShowScrollBars = True Then
+    If PageCache.WindowState.AutoScrollBar = True Then
       TocGrid.ScrollBars = ScrollBars.Both
       ContentBox.ScrollBars = RichTextBoxScrollBars.Both
     Else
@@ -185,7 +191,7 @@ Public Class StickyNoteForm
     End If
 
     ' The stored value is a percentage, for example 80 becomes 0.8.
-    Opacity = PageCache.WindowState.OpacityPercent * 0.01
+    Opacity = PageCache.WindowState.Opacity * 0.01
     '// 各種設定セット
     Top = note.Height
     Left = note.Left
@@ -218,7 +224,7 @@ Public Class StickyNoteForm
       End If
       TopMost = True
     Else
-      Select Case PageCache.WindowState.ZOrder
+      Select Case PageCache.WindowState.TopMostMode
         Case 0 : TopMost = False : '' 最前面に表示しない
         Case -1 : TopMost = True : '' 常に最前面に表示
         Case 1
@@ -329,6 +335,12 @@ Public Class StickyNoteForm
     ' shown.
     If pf.Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CurrentNote.Top) & CurrentNote.Top.ToString("00000")) Then
       Process.Start(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CurrentNote.Top) & CurrentNote.Top.ToString("00000"))
+    End If
+  End Sub
+  ''' <summary>ブロック移動の開始</summary>
+  Private Sub MoveBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+      _dragOrigin = e.Location
     End If
   End Sub
   Private Sub MoveBox_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
@@ -536,6 +548,17 @@ Public Class StickyNoteForm
     End If
 
   End Sub
+  ''' <summary>
+  ''' Holds the edge that StickyNoteForm_MouseMove last found under the pointer for the whole drag,
+  ''' and the point the resize is measured from. A note fixed in size and position does not resize.
+  ''' </summary>
+  Private Sub StickyNoteForm_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    If MoveBox.Visible = False Then Exit Sub
+    If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+      _resizeMode = _hoverMode
+      _resizeOrigin = e.Location
+    End If
+  End Sub
   ''' <summary>サイズ変更用の操作を修了</summary>
   Private Sub StickyNoteForm_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
     Handles Me.MouseUp
@@ -702,9 +725,9 @@ Public Class StickyNoteForm
     If TocGrid.Rows(rowIndex).Cells(1).Value = "" Then Exit Sub
     ''  メモ本文へジャンプ
     Dim pageText As String = TocGrid.Rows(rowIndex).Cells(1).Value.ToString
-    My.Forms.ColorSettings.ShowPage(CInt(pageText))
-    My.Forms.ColorSettings.Activate()
-    My.Forms.ColorSettings.PageTextBox.HideSelection = False
+    My.Forms.MainForm.ShowPage(CInt(pageText))
+    My.Forms.MainForm.Activate()
+    My.Forms.MainForm.DescriptionLabel.HideSelection = False
     Me.TocGrid.Focus()
   End Sub
   Private Sub TocGrid_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
@@ -753,9 +776,9 @@ Public Class StickyNoteForm
     If TocGrid.Rows(rowIndex).Cells(1).Value = "" Then Exit Sub
     ''  メモ本文へジャンプ
     Dim pageText As String = TocGrid.Rows(rowIndex).Cells(1).Value.ToString
-    My.Forms.ColorSettings.ShowPage(CInt(pageText))
-    My.Forms.ColorSettings.Activate()
-    My.Forms.ColorSettings.PageTextBox.HideSelection = False
+    My.Forms.MainForm.ShowPage(CInt(pageText))
+    My.Forms.MainForm.Activate()
+    My.Forms.MainForm.DescriptionLabel.HideSelection = False
     Me.TocGrid.Focus()
   End Sub
   Private Sub TocGrid_RowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) _
@@ -802,7 +825,7 @@ Public Class StickyNoteForm
     Dim diameter As Integer
     ' Style 0, or any unknown value, leaves the current Region as it is. Side is the corner radius
     ' and diameter is twice that; style 3 gives 8 px corners.
-    Select Case PageCache.WindowState.CornerStyle
+    Select Case PageCache.WindowState.CornerDesign
       Case 0 : Return
       Case 1 : side = 1 : diameter = 1
       Case 2 : side = 4 : diameter = 8

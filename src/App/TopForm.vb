@@ -72,7 +72,7 @@ Partial Public Class TopForm
     ''' </summary>
     Private Sub TopForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         '付箋作成画面を閉じる
-        FrmFusen.Close()
+        My.Forms.MainForm.Close()
 
         '処理中でない場合、付箋リストを保存する
         If AppSettings.AutoSaveEnabled = False Then
@@ -124,6 +124,19 @@ Partial Public Class TopForm
             UnregisterHotKey(Me.Handle, HotKeyIds(ac))
         Next ac
     End Sub
+#End Region
+
+#Region "ホットキー登録"
+    ''' <summary>
+    ''' Registers vk with the modifiers under an id made from both, and returns in id and lParam what
+    ''' UnregisterHotKey and WndProc need. The WM_HOTKEY lParam carries the modifiers in its low word
+    ''' and the virtual-key code in its high word.
+    ''' </summary>
+    Private Function RegisterHotKey(ByVal hWnd As IntPtr, ByVal vk As Int32, ByVal modifiers As Int32, ByRef id As Int32, ByRef lParam As IntPtr) As Boolean
+        id = modifiers * &H100 + vk
+        lParam = New IntPtr(vk * &H10000 + modifiers)
+        Return RegisterHotKey(hWnd, id, modifiers, vk) <> 0
+    End Function
 #End Region
 
 #Region "ホットキー設定"
@@ -409,7 +422,7 @@ Partial Public Class TopForm
         PageCache.WindowState.Opacity = Ini.GetInt("FUSEN", "OPACITY", 100)    '透過率
         PageCache.WindowState.Height = Ini.GetInt("FUSEN", "HEIGHT", 90)        '高さ
         PageCache.WindowState.Width = Ini.GetInt("FUSEN", "WIDTH", 215)         '幅
-        PageCache.WindowState.Space = Ini.GetInt("FUSEN", "COLUMN_SPACE", 2)    '付箋の間隔
+        PageCache.WindowState.ColumnSpace = Ini.GetInt("FUSEN", "COLUMN_SPACE", 2)    '付箋の間隔
         PageCache.WindowState.Color = Ini("FUSEN", "COLOR", -256)               '付箋の色
         PageCache.WindowState.ColorMode = Ini.GetInt("FUSEN", "COLOR_MODE", 1)  '付箋の色の付け方
         PageCache.WindowState.SortMode = Ini.GetInt("FUSEN", "SORT_MODE", 0)    '付箋の並び方
@@ -596,27 +609,27 @@ Partial Public Class TopForm
         ' Only the left button toggles the memo window. The right button opens the tray menu
         ' through ContextMenuStrip.
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            If FrmFusen.Visible = False Then
-                FrmFusen.Visible = True
+            If My.Forms.MainForm.Visible = False Then
+                My.Forms.MainForm.Visible = True
 
                 If AppSettings.AutoSaveEnabled = False Then
-                    FrmFusen.Activate()
+                    My.Forms.MainForm.Activate()
                 End If
 
             Else
-                FrmFusen.Visible = False
+                My.Forms.MainForm.Visible = False
             End If
         End If
     End Sub
 
     Private Sub TopForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
-        FrmFusen.SetCaret()
+        My.Forms.MainForm.BuildIndexButtons()
         ' The memo window is shown at startup unless the app is resident and LIVES_FAST_OPEN is
         ' off.
         If (AppSettings.IsLocked = True) And (AppSettings.AllowResize = False) Then
         Else
-            FrmFusen.Visible = True
-            FrmFusen.Activate()
+            My.Forms.MainForm.Visible = True
+            My.Forms.MainForm.Activate()
         End If
     End Sub
 #End Region
@@ -823,19 +836,19 @@ Partial Public Class TopForm
                 End If
             Else
                 If PageCache.WindowState.SortMode = 0 Or PageCache.WindowState.SortMode = 1 Then
-                    If (i_NowTop + vec(ra_Fusen(ac)).Height + PageCache.WindowState.Space) < ht_MaxHeight Then
+                    If (i_NowTop + vec(ra_Fusen(ac)).Height + PageCache.WindowState.ColumnSpace) < ht_MaxHeight Then
                         ' Each note goes below the previous one, leaving a Space-pixel gap. For
                         ' example, with top 100, height 90 and Space 2, the tops are 100, 192 and
                         ' 284. Once the next position would reach the working-area height,
                         ' i_NowTop stops advancing and later notes stack at the last top.
-                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.Space
+                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.ColumnSpace
                     End If
                 Else
                     vec(ra_Fusen(ac)).Width = PageCache.WindowState.Width
                     vec(ra_Fusen(ac)).Height = PageCache.WindowState.Height
 
                     If (i_NowTop + vec(ra_Fusen(ac)).Height) < ht_MaxHeight Then
-                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.Space
+                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.ColumnSpace
                     End If
                 End If
                 vec(ra_Fusen(ac)).Top = i_NowTop
@@ -882,13 +895,40 @@ Partial Public Class TopForm
         If f_No = -1 Then
             fu_BaseTop = 50
             fu_BaseLeft = 50
-        ElseIf (PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.Space) <= fu_BaseTop Then
-            fu_BaseTop = PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.Space
+        ElseIf (PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.ColumnSpace) <= fu_BaseTop Then
+            fu_BaseTop = PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.ColumnSpace
             fu_BaseLeft = PageCache.OpenPages(f_No).Left
         Else
             fu_BaseTop = PageCache.OpenPages(f_No).Top
             fu_BaseLeft = PageCache.OpenPages(f_No).Left
         End If
+    End Sub
+#End Region
+
+#Region "付箋の表示設定を反映"
+    ''' <summary>
+    ''' Re-applies the [FUSEN] display settings to every open note: opacity, title line, topmost
+    ''' mode (keeping the pin state of hotkey slot 8), scroll bars, and the corner design, which the
+    ''' note's SizeChanged handler draws, so the width is nudged to raise it.
+    ''' </summary>
+    Public Sub ApplyStyle()
+        PageCache.RemoveClosedPages()
+        If IsNothing(PageCache.OpenPages) Then Exit Sub
+
+        For Each note As StickyNoteForm In PageCache.OpenPages
+            note.Opacity = PageCache.WindowState.Opacity * 0.01
+            note.LineBox.Visible = (PageCache.WindowState.TitleLineView = 1)
+            note.SetPinnedToDesktop(AppSettings.SelectedColorIndex)
+            If PageCache.WindowState.AutoScrollBar = True Then
+                note.TocGrid.ScrollBars = ScrollBars.Both
+                note.ContentBox.ScrollBars = RichTextBoxScrollBars.Both
+            Else
+                note.TocGrid.ScrollBars = ScrollBars.None
+                note.ContentBox.ScrollBars = RichTextBoxScrollBars.None
+            End If
+            note.Width += 1
+            note.Width -= 1
+        Next
     End Sub
 #End Region
 
@@ -1030,14 +1070,14 @@ Partial Public Class TopForm
             ' Slot 0 toggles the memo window. Slots 1 to 4, 6 and 7 do nothing while the memo
             ' window is hidden.
             If m.LParam.Equals(HotKeyLParams(0)) Then
-                If FrmFusen.Visible = False Then
-                    FrmFusen.Visible = True
+                If My.Forms.MainForm.Visible = False Then
+                    My.Forms.MainForm.Visible = True
 
                     If AppSettings.AutoSaveEnabled = False Then
-                        FrmFusen.Activate()
+                        My.Forms.MainForm.Activate()
                     End If
                 Else
-                    FrmFusen.Visible = False
+                    My.Forms.MainForm.Visible = False
                 End If
                 GoTo EndProc
             End If
@@ -1045,48 +1085,48 @@ Partial Public Class TopForm
 
         If m.Msg = &H312 Then
             If m.LParam.Equals(HotKeyLParams(1)) Then
-                If FrmFusen.Visible = False Then
+                If My.Forms.MainForm.Visible = False Then
                     GoTo EndProc
                 End If
 
                 'しおりへ移動
-                FrmFusen.Cm_TagJumpBack.PerformClick()
+                My.Forms.MainForm.PageSetupButton.PerformClick()
                 GoTo EndProc
             End If
         End If
 
         If m.Msg = &H312 Then
             If m.LParam.Equals(HotKeyLParams(2)) Then
-                If FrmFusen.Visible = False Then
+                If My.Forms.MainForm.Visible = False Then
                     GoTo EndProc
                 End If
 
                 '検索
-                FrmFusen.Bt_SearchWithOption.PerformClick()
+                My.Forms.MainForm.HelpButton.PerformClick()
                 GoTo EndProc
             End If
         End If
 
         If m.Msg = &H312 Then
             If m.LParam.Equals(HotKeyLParams(3)) Then
-                If FrmFusen.Visible = False Then
+                If My.Forms.MainForm.Visible = False Then
                     GoTo EndProc
                 End If
 
                 '古いメモ
-                FrmFusen.Bt_BeforeMemo.PerformClick()
+                My.Forms.MainForm.PrimaryButton.PerformClick()
                 GoTo EndProc
             End If
         End If
 
         If m.Msg = &H312 Then
             If m.LParam.Equals(HotKeyLParams(4)) Then
-                If FrmFusen.Visible = False Then
+                If My.Forms.MainForm.Visible = False Then
                     GoTo EndProc
                 End If
 
                 '付箋削除
-                FrmFusen.Bt_DeleteFusen.PerformClick()
+                My.Forms.MainForm.ToolbarHelpItem.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1096,21 +1136,21 @@ Partial Public Class TopForm
 
                 ' Slot 5 toggles the search window. When it reopens, its saved position, size and
                 ' mini-mode are restored.
-                If FrmFind.Visible = True Then
-                    FrmFind.Close()
+                If My.Forms.SearchForm.Visible = True Then
+                    My.Forms.SearchForm.Close()
                     GoTo EndProc
                 End If
 
-                FrmFind.Top = AppSettings.SpareCounterOne
-                FrmFind.Left = AppSettings.SpareCounterTwo
-                FrmFind.Height = AppSettings.SpareCounterThree
-                FrmFind.Width = AppSettings.SpareCounterFour
-                FrmFind.CM_MiniMode.Checked = AppSettings.ConfirmDelete
+                My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
+                My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
+                My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
+                My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
+                My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
                 ' Setting TopMost only while Show runs brings the window to the front without
                 ' leaving it always on top.
-                FrmFind.TopMost = True
-                FrmFind.Show()
-                FrmFind.TopMost = False
+                My.Forms.SearchForm.TopMost = True
+                My.Forms.SearchForm.Show()
+                My.Forms.SearchForm.TopMost = False
                 GoTo EndProc
             End If
         End If
@@ -1118,11 +1158,11 @@ Partial Public Class TopForm
         If m.Msg = &H312 Then
             If m.LParam.Equals(HotKeyLParams(6)) Then
 
-                If FrmFusen.Visible = False Then
+                If My.Forms.MainForm.Visible = False Then
                     GoTo EndProc
                 End If
 
-                FrmFusen.CM_FilePath.PerformClick()
+                My.Forms.MainForm.OpenMenuItem.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1130,11 +1170,11 @@ Partial Public Class TopForm
         If m.Msg = &H312 Then
             If m.LParam.Equals(HotKeyLParams(7)) Then
 
-                If FrmFusen.Visible = False Then
+                If My.Forms.MainForm.Visible = False Then
                     GoTo EndProc
                 End If
 
-                FrmFusen.CM_WorkMemo.PerformClick()
+                My.Forms.MainForm.AboutMenuItem.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1340,25 +1380,25 @@ EndProc:
     Private Sub CMI_SearchView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchMenuItem2.Click
         ' Saved bounds are applied only when the window is hidden, so an already open window keeps
         ' its current position. It is activated either way.
-        If FrmFind.Visible = True Then
+        If My.Forms.SearchForm.Visible = True Then
         Else
-            FrmFind.Top = AppSettings.SpareCounterOne
-            FrmFind.Left = AppSettings.SpareCounterTwo
-            FrmFind.Height = AppSettings.SpareCounterThree
-            FrmFind.Width = AppSettings.SpareCounterFour
-            FrmFind.CM_MiniMode.Checked = AppSettings.ConfirmDelete
-            FrmFind.TopMost = True
-            FrmFind.Show()
-            FrmFind.TopMost = False
+            My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
+            My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
+            My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
+            My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
+            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
+            My.Forms.SearchForm.TopMost = True
+            My.Forms.SearchForm.Show()
+            My.Forms.SearchForm.TopMost = False
         End If
-        FrmFind.Activate()
+        My.Forms.SearchForm.Activate()
     End Sub
 #End Region
 
 #Region "メモ一覧表示"
     Private Sub CMI_Memo_View_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MI_開く.Click
-        FrmFusen.Show()
-        FrmFusen.Activate()
+        My.Forms.MainForm.Show()
+        My.Forms.MainForm.Activate()
     End Sub
 #End Region
 
@@ -1369,10 +1409,10 @@ EndProc:
     ''' </summary>
     Private Sub CMI_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
         'Index画面を閉じる
-        FrmIndex.Close()
+        My.Forms.SearchForm.Close()
 
-        If FrmFusen.Visible = True Then
-            FrmFusen.Close()
+        If My.Forms.MainForm.Visible = True Then
+            My.Forms.MainForm.Close()
         End If
         Me.Close()
     End Sub

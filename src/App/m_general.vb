@@ -41,17 +41,17 @@ Public Module PageCache
     End Structure '///
 
     Public Structure WindowPlacement
-        Dim PageLeft As Integer
-        Dim PageTop As Integer
-        Dim PageWidth As Integer
-        Dim PageHeight As Integer
-        Dim MarginLeft As Integer
-        Dim MarginTop As Integer
-        Dim MarginRight As Integer
-        Dim MarginBottom As Integer
-        Dim Columns As Integer
-        Dim Rows As Integer
-        Dim IsMaximized As Boolean
+        Dim Opacity As Integer
+        Dim Height As Integer
+        Dim Width As Integer
+        Dim ColumnSpace As Integer
+        Dim Color As Integer
+        Dim ColorMode As Integer
+        Dim SortMode As Integer
+        Dim TitleLineView As Integer
+        Dim CornerDesign As Integer
+        Dim TopMostMode As Integer
+        Dim AutoScrollBar As Boolean
     End Structure '///
 
     Public Structure RecordInfo
