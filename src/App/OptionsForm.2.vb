@@ -155,8 +155,8 @@ Partial Public Class OptionsForm
             Me.ContentPanel2.Visible = False
             Me.SettingsTabs.Visible = True
         End If
-        ' The same ColorScheme value is tested against 2 and 32 further down to set
-        ' AutoStartCheck.
+        ' AutoStartCheck further down shows TitleStyle, the RTB_LO value saved for the next start,
+        ' which may differ from the ColorScheme in use here.
         Me.NotesBox.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
         Me.NoteLabel3.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
         Me.TotalLabel.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
@@ -188,7 +188,7 @@ Partial Public Class OptionsForm
             End Select
         End With
         ' Values other than 2 and 32 leave AutoStartCheck at its designer state.
-        Select Case AppSettings.ColorScheme
+        Select Case AppSettings.TitleStyle
             Case 2
                 Me.AutoStartCheck.Checked = False
             Case 32

@@ -1089,7 +1089,7 @@ Partial Public Class OptionsForm
 
 #Region "      【２−２−６】ブック    "
 
-    Private Sub OnAlignCenter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAlignCenter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OffsetZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If OffsetZeroRadio.Checked = False Then
@@ -1103,7 +1103,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnAlignLeft(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAlignLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles OffsetMinusRadio.CheckedChanged
 
         If _initialized = True Then
 
@@ -1118,7 +1118,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnAlignRight(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAlignRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles OffsetPlusRadio.CheckedChanged
 
         If _initialized = True Then
             If OffsetPlusRadio.Checked = False Then
@@ -1132,7 +1132,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnEnableATrue(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnEnableATrue(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlagOnRadio.CheckedChanged
 
 
         If _initialized = True Then
@@ -1146,7 +1146,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnEnableAFalse(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnEnableAFalse(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlagOffRadio.CheckedChanged
 
         If _initialized = True Then
             If FlagOffRadio.Checked = False Then
@@ -1163,7 +1163,7 @@ Partial Public Class OptionsForm
 
 #Region "        ○プロジェクト名の変更"
 
-    Private Sub OnCaption0Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption0Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(0) = Slot0ComboBox.Text
@@ -1176,7 +1176,7 @@ Partial Public Class OptionsForm
 
 #Region "     配置位置"
 
-    Private Sub OnStyle0ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle0ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0ZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot0ZeroRadio.Checked = True Then
@@ -1189,7 +1189,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle0OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle0OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot0OneRadio.Checked = True Then
@@ -1210,7 +1210,7 @@ Partial Public Class OptionsForm
 
 
 #Region "        ○ブックタイトルの変更"
-    Private Sub OnCaption1Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption1Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(1) = Slot1ComboBox.Text
@@ -1222,7 +1222,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnCaption2Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption2Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(2) = Slot2ComboBox.Text
@@ -1232,7 +1232,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption3Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption3Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(3) = Slot3ComboBox.Text
@@ -1243,7 +1243,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption4Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption4Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(4) = Slot4ComboBox.Text
@@ -1253,7 +1253,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption5Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption5Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(5) = Slot5ComboBox.Text
@@ -1264,7 +1264,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption6Changed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCaption6Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.ColorNames(6) = Slot6ComboBox.Text
@@ -1291,7 +1291,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle2ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle2ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2ZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot2ZeroRadio.Checked = False Then
@@ -1306,7 +1306,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle3ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle3ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3ZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot3ZeroRadio.Checked = False Then
@@ -1321,7 +1321,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle4ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle4ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4ZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot4ZeroRadio.Checked = False Then
@@ -1336,7 +1336,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle5ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle5ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5ZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot5ZeroRadio.Checked = False Then
@@ -1351,7 +1351,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle6ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle6ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6ZeroRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot6ZeroRadio.Checked = False Then
@@ -1365,7 +1365,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle1OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle1OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot1OneRadio.Checked = False Then
@@ -1379,7 +1379,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle2OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle2OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot2OneRadio.Checked = False Then
@@ -1394,7 +1394,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle3OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle3OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot3OneRadio.Checked = False Then
@@ -1409,7 +1409,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle4OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle4OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot4OneRadio.Checked = False Then
@@ -1424,7 +1424,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle5OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle5OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot5OneRadio.Checked = False Then
@@ -1439,7 +1439,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle6OneChecked(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnStyle6OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6OneRadio.CheckedChanged
 
         If _initialized = True Then
             If Slot6OneRadio.Checked = False Then

@@ -49,7 +49,7 @@ Public Class StickyNoteForm
   ''' </summary>
   Private _isLoading As Boolean = True
   Private Declare Auto Function FindWindow Lib "USER32.DLL" ( _
-       ByVal lpClassName As String, ByVal lpWindowName As String) As System.IntPtr
+       <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpClassName As String, <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpWindowName As String) As System.IntPtr
   Private Declare Auto Function SetParent Lib "USER32.DLL" ( _
        ByVal hWndChild As System.IntPtr, ByVal hWndNewParent As System.IntPtr) As System.IntPtr
 #End Region

@@ -753,26 +753,26 @@ Public Class IniFile
     ' WinAPI GetPrivateProfileStringメソッドの宣言
     <System.Security.SuppressUnmanagedCodeSecurity()> _
     Private Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" _
-    (ByVal lpApplicationName As String, _
-     ByVal lpKeyName As String, _
-     ByVal lpDefault As String, _
+    (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpApplicationName As String, _
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpKeyName As String, _
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpDefault As String, _
      ByVal lpReturnedString As System.Text.StringBuilder, _
      ByVal nSize As Integer, _
-     ByVal lpFileName As String) As Integer
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpFileName As String) As Integer
     ' WinAPI GetPrivateProfileIntメソッドの宣言
     <System.Security.SuppressUnmanagedCodeSecurity()> _
     Private Declare Auto Function GetPrivateProfileInt Lib "KERNEL32.DLL" _
-    (ByVal lpApplicationName As String, _
-     ByVal lpKeyName As String, _
+    (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpApplicationName As String, _
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpKeyName As String, _
      ByVal nDefault As Integer, _
-     ByVal lpFileName As String) As Integer
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpFileName As String) As Integer
     ' WinAPI WritePrivateProfileStringメソッドの宣言
     <System.Security.SuppressUnmanagedCodeSecurity()> _
     Private Declare Auto Function WritePrivateProfileString Lib "KERNEL32.DLL" _
-    (ByVal lpApplicationName As String, _
-     ByVal lpKeyName As String, _
-     ByVal lpString As String, _
-     ByVal lpFileName As String) As Integer
+    (<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpApplicationName As String, _
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpKeyName As String, _
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpString As String, _
+     <System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.LPTStr)> ByVal lpFileName As String) As Integer
     ' コンストラクタ
     Public Sub New(ByVal fileName As String)
         _filePath = fileName
