@@ -18,8 +18,7 @@ Partial Class OptionsForm
     Friend WithEvents Slot6Panel As System.Windows.Forms.Panel
     Friend WithEvents Slot6Label As System.Windows.Forms.Label
 
-    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
-    '設定画面のコントロールを作成して配置します。
+    '設定画面のコントロールを作成して配置します。（生成されるコンストラクタから呼ばれます）
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         'ホットキーに使えるキーの名前（TopForm.GetKeyNum が知っている名前と空欄）
@@ -1557,7 +1556,6 @@ Partial Class OptionsForm
         '
         Me.NotesBox.Location = New System.Drawing.Point(12, 68)
         Me.NotesBox.Size = New System.Drawing.Size(516, 262)
-        Me.NotesBox.Text = ""
         Me.NotesBox.Name = "NotesBox"
         Me.NotesBox.TabIndex = 5
         '
