@@ -37,6 +37,27 @@ Friend Module Ui
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ' Answers the next modal window (a message box or a dialog of the program) once it is open.
+    Friend Sub OnNextDialog(ByVal answer As Action(Of Form))
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.Modal Then
+                                           timer.Dispose()
+                                           answer(open)
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ' Raises a control's event as its own On... method does, for input a test cannot type.
+    Friend Sub Raise(ByVal target As Control, ByVal onMethod As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public,
+                                   Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
     ' Lets queued window messages (Shown, paint, BeginInvoke) run.
     Friend Sub Pump()
         For i As Integer = 1 To 5

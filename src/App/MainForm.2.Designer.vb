@@ -675,14 +675,12 @@ Partial Class MainForm
         Me.TitleColumn.HeaderText = "内容"
         Me.TitleColumn.MaxInputLength = 256
         Me.TitleColumn.Name = "MoValue"
-        Me.TitleColumn.ReadOnly = True
         Me.TitleColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.TitleColumn.Width = 5
         'PageColumn
         Me.PageColumn.HeaderText = "ページ"
         Me.PageColumn.MaxInputLength = 5
         Me.PageColumn.Name = "MoPage"
-        Me.PageColumn.ReadOnly = True
         Me.PageColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.PageColumn.Width = 50
         'ContentControl

@@ -351,7 +351,7 @@ Partial Public Class MainForm
 
             Dim entry As String
             For Each entry In IO.Directory.GetFileSystemEntries(folderPath)
-                PageList.Items.Add(entry.Replace(folderPath & "\", ""))
+                PageList.Items.Add(Path.GetFileName(entry))
             Next
         End If
         UpdateListState()
@@ -528,7 +528,8 @@ Partial Public Class MainForm
         End If
         Dim tempBox As PrintableRichTextBox = New PrintableRichTextBox
         LoadPageFile(tempBox, pagePath)
-        If tempBox.Text = "" Then
+        ' Mono's RichTextBox reads an empty page's RTF back as one line feed.
+        If tempBox.Text = "" Or tempBox.Text = vbLf Then
         Else
             Exit Sub
         End If
@@ -652,7 +653,6 @@ Partial Public Class MainForm
         Dim editForm As New ValueEditForm
         editForm.Confirmed = False
         editForm.SetInitialValue(PageCache.Records(buttonIndex).Label, 10)
-        PageCache.Records(buttonIndex).Label = editForm.EditedValue
         editForm.ShowDialog()
         If editForm.Confirmed = True Then
             PageCache.Records(buttonIndex).Label = editForm.EditedValue

@@ -1,0 +1,220 @@
+Imports System.IO
+
+' The memo window's jobs, each run from its button, menu or key.
+Public Class MemoTests
+
+    Private Shared ReadOnly ShiftJis As Text.Encoding = Text.Encoding.GetEncoding(932)
+
+    ' Runs body in a started program, then leaves through the tray menu's 終了.
+    Private Shared Sub WithProgram(ByVal body As Action(Of MainForm, String))
+        Dim base As String = StartTests.NewAppData()
+        Ui.Run(Sub()
+                   Dim top As TopForm = StartTests.StartProgram()
+                   Try
+                       body(My.MyProject.Forms.MainForm, base)
+                   Finally
+                       top.ExitMenuItem2.PerformClick()
+                       Ui.Pump()
+                   End Try
+               End Sub)
+    End Sub
+
+    ' What the editor holds when it loses the focus is saved, as when the user leaves it.
+    Private Shared Sub Write(ByVal memo As MainForm, ByVal text As String)
+        memo.DescriptionLabel.Text = text
+        memo.DescriptionLabel.Modified = True
+        Ui.Raise(memo.DescriptionLabel, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    Private Shared Function PageFile(ByVal base As String, ByVal page As Integer, ByVal extension As String) As String
+        Return Path.Combine(base, "DATA", "MEMO", PageCache.FolderName(page), page.ToString("00000") & extension)
+    End Function
+
+    <Fact>
+    Public Sub WritingSavesThePageAndEmptyingItRemovesIt()
+        WithProgram(Sub(memo, base)
+                        Write(memo, "shopping list" & vbLf & "milk")
+                        Assert.Equal("shopping list" & vbLf & "milk", File.ReadAllText(PageFile(base, 1, ".txt")).TrimEnd())
+                        Assert.True(File.Exists(PageFile(base, 1, ".rtf")))
+                        Write(memo, "")
+                        Assert.False(File.Exists(PageFile(base, 1, ".txt")))
+                        Assert.False(File.Exists(PageFile(base, 1, ".rtf")))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PageButtonsAndThePageBoxMoveBetweenPages()
+        WithProgram(Sub(memo, base)
+                        TestData.WritePage(7, "seven", Now)
+                        memo.SecondaryButton.PerformClick()
+                        Assert.Equal(2, AppSettings.MinPageNumber)
+                        memo.PrimaryButton.PerformClick()
+                        Assert.Equal(1, AppSettings.MinPageNumber)
+                        memo.MoveDownButton.PerformClick()
+                        Assert.Equal(7, AppSettings.MinPageNumber)
+                        Assert.Equal("seven", memo.DescriptionLabel.Text)
+                        memo.ApplyButton.PerformClick()
+                        Assert.Equal(0, AppSettings.MinPageNumber)
+                        Assert.True(memo.CellGrid.Visible)
+                        memo.SearchTextBox.Text = "4"
+                        Ui.Raise(memo.SearchTextBox, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
+                        Assert.Equal(4, AppSettings.MinPageNumber)
+                        Assert.True(memo.DescriptionLabel.Visible)
+                    End Sub)
+    End Sub
+
+    ' Right-clicks a tab, which gives it the tab menu, and clicks an item of that menu.
+    Private Shared Sub TabMenu(ByVal memo As MainForm, ByVal tab As Integer, ByVal item As ToolStripMenuItem)
+        Ui.Raise(memo.PageBoxes(tab), "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        item.PerformClick()
+    End Sub
+
+    Private Shared Sub EditLabel(ByVal memo As MainForm, ByVal tab As Integer, ByVal label As String, ByVal confirm As Boolean)
+        Ui.OnNextDialog(Sub(dialog)
+                            Dim edit As ValueEditForm = CType(dialog, ValueEditForm)
+                            edit.ValueTextBox.Text = label
+                            If confirm Then edit.OkButton.PerformClick() Else edit.CancelButton.PerformClick()
+                        End Sub)
+        TabMenu(memo, tab, memo.ReadOnlyLabel3)
+    End Sub
+
+    <Fact>
+    Public Sub BookmarkTabsAreMadeEditedAndKeptInShioriDat()
+        WithProgram(Sub(memo, base)
+                        memo.PageSetupButton.PerformClick()
+                        memo.GoToPage(2)
+                        memo.PageSetupButton.PerformClick()
+                        Assert.Equal({1, 2}, PageCache.Records.Take(2).Select(Function(r) r.Number).ToArray())
+                        memo.PageBoxes(0).PerformClick()
+                        Assert.Equal(1, AppSettings.MinPageNumber)
+
+                        EditLabel(memo, 0, "仕事", True)
+                        EditLabel(memo, 0, "xx", False)
+                        Assert.Equal("仕事", PageCache.Records(0).Label)
+                        TabMenu(memo, 1, memo.PrintMenuItem2)
+                        Assert.Equal(-1, PageCache.Records(1).Number)
+                        memo.PageBoxes(0).Top = 200
+                        TabMenu(memo, 0, memo.PrintPreviewMenuItem)
+                        Assert.Equal(56, memo.PageBoxes(0).Top)
+
+                        memo.Close()
+                        Dim saved As String() = File.ReadAllLines(Path.Combine(base, "DATA", "SHIORI.DAT"), ShiftJis)
+                        Assert.Equal({"1," & PageCache.Records(0).Kind & ",56,""仕事"""}, saved)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheContentsListOpensPagesAndItsEditableModeKeepsMokujiDat()
+        WithProgram(Sub(memo, base)
+                        TestData.WritePage(2, "two", Now)
+                        TestData.WritePage(3, "three", Now)
+                        memo.ApplyButton.PerformClick()
+                        Assert.Equal({"3", "2"}, {memo.CellGrid(1, 0).Value.ToString(), memo.CellGrid(1, 1).Value.ToString()})
+                        memo.CellGrid.CurrentCell = memo.CellGrid(0, 1)
+                        Ui.Raise(memo.CellGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
+                        Assert.Equal(2, AppSettings.MinPageNumber)
+
+                        memo.ApplyButton.PerformClick()
+                        memo.PrintMenuItem.PerformClick()
+                        Assert.False(memo.CellGrid.ReadOnly)
+                        Assert.False(memo.CellGrid.Columns(1).ReadOnly)
+                        memo.CellGrid(1, 0).Value = "3"
+                        memo.CellGrid.CurrentCell = memo.CellGrid(1, 0)
+                        memo.ItalicMenuItem.PerformClick()
+                        Assert.Equal({"""three"",""3"""}, File.ReadAllLines(Path.Combine(base, "DATA", "MOKUJI.DAT"), ShiftJis))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TemplatesTheDateStampAndTheCategoryGoIntoThePage()
+        Dim base As String = StartTests.NewAppData()
+        Directory.CreateDirectory(Path.Combine(base, "DATA", "TEIKEI"))
+        File.WriteAllText(Path.Combine(base, "DATA", "TEIKEI", "01.rtf"), "{\rtf1\ansi greeting\par}")
+        Ui.Run(Sub()
+                   Dim top As TopForm = StartTests.StartProgram()
+                   Dim memo As MainForm = My.MyProject.Forms.MainForm
+                   Assert.True(memo.RedoMenuItem.Available)
+                   Assert.False(memo.CopyMenuItem.Available)
+                   memo.RedoMenuItem.PerformClick()
+                   Assert.Contains("greeting", memo.DescriptionLabel.Text)
+                   AppSettings.DateFormatCode = "011111111"
+                   memo.SortMenuItem.PerformClick()
+                   Assert.Contains(Now.ToString("yyyy-MM-dd"), memo.DescriptionLabel.Text)
+
+                   memo.TitleLabel.PerformClick()
+                   Assert.True(memo.ReadOnlyLabel1.Visible)
+                   memo.ReadOnlyLabel1.SelectedItem = "学習"
+                   Assert.Equal("学習", File.ReadAllText(Path.Combine(base, "DATA", "BUNRUI", "00000", "00001.dat"), ShiftJis))
+                   top.ExitMenuItem2.PerformClick()
+                   Ui.Pump()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedFilesBecomeAttachmentsAndTheDeleteKeyRemovesThem()
+        Dim dropped As String = Path.Combine(Path.GetTempPath(), "memo-drop-" & Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllText(dropped, "attached")
+        WithProgram(Sub(memo, base)
+                        Dim folder As String = Path.Combine(base, "DATA", "TENPU", "00000", "00001")
+                        Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped})
+                        Ui.Raise(memo.PageList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                        Assert.Equal("attached", File.ReadAllText(Path.Combine(folder, Path.GetFileName(dropped))))
+                        Assert.Equal({Path.GetFileName(dropped)}, memo.PageList.Items.Cast(Of String)().ToArray())
+
+                        memo.PageList.SelectedIndex = 0
+                        Ui.Raise(memo.PageList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                        Assert.Empty(memo.PageList.Items)
+                        Assert.False(Directory.Exists(folder))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAPageRemovesItsFilesCategoryAndAttachments()
+        WithProgram(Sub(memo, base)
+                        Write(memo, "to delete")
+                        memo.ReadOnlyLabel1.SelectedItem = "仕事"
+                        Directory.CreateDirectory(Path.Combine(base, "DATA", "TENPU", "00000", "00001"))
+                        File.WriteAllText(Path.Combine(base, "DATA", "TENPU", "00000", "00001", "a.txt"), "a")
+                        Ui.OnNextDialog(Sub(box) box.DialogResult = DialogResult.Yes)
+                        memo.ToolbarHelpItem.PerformClick()
+                        Assert.False(File.Exists(PageFile(base, 1, ".txt")))
+                        Assert.False(File.Exists(Path.Combine(base, "DATA", "BUNRUI", "00000", "00001.dat")))
+                        Assert.False(Directory.Exists(Path.Combine(base, "DATA", "TENPU", "00000", "00001")))
+                        Assert.Equal("", memo.DescriptionLabel.Text)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingEndsAfterThePagesOfTheText()
+        WithProgram(Sub(memo, base)
+                        memo.DescriptionLabel.Text = "line one" & vbLf & "line two"
+                        Dim preview As New Printing.PreviewPrintController()
+                        memo.PrintJob.PrintController = preview
+                        memo.PrintJob.Print()
+                        Assert.Single(preview.GetPreviewPageInfo())
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheFrameResizesTheWindowUnlessTheSizeGuardIsOn()
+        WithProgram(Sub(memo, base)
+                        Dim frame As Panel = CType(memo, MouldingForm).MouldingPanel
+                        Dim width As Integer = memo.Width
+                        Dim right As Integer = memo.Right
+                        Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 2, 150, 0))
+                        Ui.Raise(frame, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 150, 0))
+                        Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -18, 150, 0))
+                        Ui.Raise(frame, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, -18, 150, 0))
+                        Assert.Equal(width + 20, memo.Width)
+                        Assert.Equal(right, memo.Right)
+
+                        AppSettings.IsDirty = True
+                        Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 2, 150, 0))
+                        Ui.Raise(frame, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 150, 0))
+                        Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -18, 150, 0))
+                        Assert.Equal(width + 20, memo.Width)
+                        AppSettings.IsDirty = False
+                    End Sub)
+    End Sub
+
+End Class
