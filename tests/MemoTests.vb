@@ -196,7 +196,7 @@ Public Class MemoTests
     End Sub
 
     <Fact>
-    Public Sub TheFrameResizesTheWindowUnlessTheSizeGuardIsOn()
+    Public Sub TheFrameResizesTheWindowUnlessTheSizeGuardIsOnAndCloseHidesIt()
         WithProgram(Sub(memo, base)
                         Dim frame As Panel = CType(memo, MouldingForm).MouldingPanel
                         Dim width As Integer = memo.Width
@@ -214,6 +214,10 @@ Public Class MemoTests
                         Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -18, 150, 0))
                         Assert.Equal(width + 20, memo.Width)
                         AppSettings.IsDirty = False
+
+                        ' Resident with LIVES_FAST_OPEN (the defaults), the close button hides the window.
+                        memo.AddItemButton.PerformClick()
+                        Assert.False(memo.Visible)
                     End Sub)
     End Sub
 
