@@ -1382,7 +1382,7 @@ Public Class SearchForm
 
 
                 Dim strData As String
-                strData = "ページ,分類,内容,しおり,付箋,添付,更新日時"
+                strData = "ページ,分類,内容,付箋,しおり,添付,更新日時"
                 objSw.Write(strData)
                 objSw.Write(ControlChars.NewLine)
                 Dim tmpObjRichTexting As New PrintableRichTextBox
