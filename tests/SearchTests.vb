@@ -45,6 +45,18 @@ Public Class SearchTests
     End Sub
 
     <Fact>
+    Public Sub ACategoryAloneFindsThePagesFiledUnderIt()
+        WithSearch(Sub(search)
+                       PageFiles.SavePageData(3, "仕事")
+                       PageFiles.SavePageData(105, "仕事")
+                       PageFiles.SavePageData(2, "趣味")
+                       search.CategoryComboBox.Text = "仕事"
+                       search.SearchButton.PerformClick()
+                       Assert.Equal({3, 105}, Found(search))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheCsvExportNamesEachColumnOverItsOwnValues()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "memo-csv-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)

@@ -27,7 +27,7 @@ Friend Module TestData
         Dim folder As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(page)
         Directory.CreateDirectory(folder)
         Dim file As String = folder & page.ToString("00000") & ".txt"
-        IO.File.WriteAllText(file, text, System.Text.Encoding.Default)
+        IO.File.WriteAllText(file, text, System.Text.Encoding.GetEncoding(932))
         IO.File.SetLastWriteTime(file, written)
     End Sub
 

@@ -521,9 +521,10 @@ Namespace App
             Dim sr As StreamReader = Nothing
             Dim ddd As String = ""
             Try
-                ' Encoding.Default is the system ANSI code page, and with detection on a byte
-                ' order mark overrides it. The whole file is read before matching.
-                sr = New StreamReader(iptat, System.Text.Encoding.Default, True)
+                ' Shift_JIS (code page 932), the Japanese system code page that the pages and the
+                ' category files are written in; with detection on a byte order mark overrides it.
+                ' The whole file is read before matching.
+                sr = New StreamReader(iptat, System.Text.Encoding.GetEncoding(932), True)
                 ddd = sr.ReadToEnd
 
             Finally
