@@ -5,18 +5,10 @@ Public Class MemoTests
 
     Private Shared ReadOnly ShiftJis As Text.Encoding = Text.Encoding.GetEncoding(932)
 
-    ' Runs body in a started program, then leaves through the tray menu's 終了.
+    ' Runs body in a started program with a first-start data folder.
     Private Shared Sub WithProgram(ByVal body As Action(Of MainForm, String))
         Dim base As String = StartTests.NewAppData()
-        Ui.Run(Sub()
-                   Dim top As TopForm = StartTests.StartProgram()
-                   Try
-                       body(My.MyProject.Forms.MainForm, base)
-                   Finally
-                       top.ExitMenuItem2.PerformClick()
-                       Ui.Pump()
-                   End Try
-               End Sub)
+        StartTests.RunProgram(Sub() body(My.MyProject.Forms.MainForm, base))
     End Sub
 
     ' What the editor holds when it loses the focus is saved, as when the user leaves it.
@@ -108,7 +100,9 @@ Public Class MemoTests
         WithProgram(Sub(memo, base)
                         TestData.WritePage(2, "two", Now)
                         TestData.WritePage(3, "three", Now)
+                        Directory.CreateDirectory(Path.Combine(base, "DATA", "TENPU", "00000", "00003"))
                         memo.ApplyButton.PerformClick()
+                        Assert.Equal(2, memo.CellGrid.RowCount)
                         Assert.Equal({"3", "2"}, {memo.CellGrid(1, 0).Value.ToString(), memo.CellGrid(1, 1).Value.ToString()})
                         memo.CellGrid.CurrentCell = memo.CellGrid(0, 1)
                         Ui.Raise(memo.CellGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
@@ -130,8 +124,7 @@ Public Class MemoTests
         Dim base As String = StartTests.NewAppData()
         Directory.CreateDirectory(Path.Combine(base, "DATA", "TEIKEI"))
         File.WriteAllText(Path.Combine(base, "DATA", "TEIKEI", "01.rtf"), "{\rtf1\ansi greeting\par}")
-        Ui.Run(Sub()
-                   Dim top As TopForm = StartTests.StartProgram()
+        StartTests.RunProgram(Sub()
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
                    Assert.True(memo.RedoMenuItem.Available)
                    Assert.False(memo.CopyMenuItem.Available)
@@ -145,8 +138,6 @@ Public Class MemoTests
                    Assert.True(memo.ReadOnlyLabel1.Visible)
                    memo.ReadOnlyLabel1.SelectedItem = "学習"
                    Assert.Equal("学習", File.ReadAllText(Path.Combine(base, "DATA", "BUNRUI", "00000", "00001.dat"), ShiftJis))
-                   top.ExitMenuItem2.PerformClick()
-                   Ui.Pump()
                End Sub)
     End Sub
 

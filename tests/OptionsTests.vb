@@ -43,8 +43,7 @@ Public Class OptionsTests
         Dim base As String = StartTests.NewAppData()
         Dim target As String = Path.Combine(Path.GetTempPath(), "memo-backup-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(target)
-        Ui.Run(Sub()
-                   Dim top As TopForm = StartTests.StartProgram()
+        StartTests.RunProgram(Sub()
                    File.WriteAllText(Path.Combine(base, "DATA", "MEMO", "note.txt"), "x")
                    Dim result As String = ""
                    WithOptions(My.MyProject.Forms.MainForm,
@@ -58,8 +57,6 @@ Public Class OptionsTests
                                    options.CancelButton.PerformClick()
                                    result = options.ReadmeLabel.Text
                                End Sub)
-                   top.ExitMenuItem2.PerformClick()
-                   Ui.Pump()
                    Assert.Equal("バックアップが完了しました。", result)
                End Sub)
         Assert.True(File.Exists(Path.Combine(target, "MemoNavi", "DATA", "MEMO", "note.txt")))

@@ -8,20 +8,14 @@ Public Class SearchTests
     ' open, then leaves through the tray menu's 終了.
     Private Shared Sub WithSearch(ByVal body As Action(Of SearchForm))
         StartTests.NewAppData()
-        Ui.Run(Sub()
-                   Dim top As TopForm = StartTests.StartProgram()
-                   Try
-                       TestData.WritePage(1, "apple pie" & vbCrLf & "second apple", New Date(2026, 3, 1, 10, 0, 0))
-                       TestData.WritePage(2, "banana apple", New Date(2026, 3, 10, 10, 0, 0))
-                       TestData.WritePage(3, "cherry", New Date(2026, 3, 20, 10, 0, 0))
-                       TestData.WritePage(105, "apple tart", New Date(2026, 4, 2, 10, 0, 0))
-                       My.MyProject.Forms.MainForm.HelpButton.PerformClick()
-                       body(My.MyProject.Forms.SearchForm)
-                   Finally
-                       top.ExitMenuItem2.PerformClick()
-                       Ui.Pump()
-                   End Try
-               End Sub)
+        StartTests.RunProgram(Sub()
+                                  TestData.WritePage(1, "apple pie" & vbCrLf & "second apple", New Date(2026, 3, 1, 10, 0, 0))
+                                  TestData.WritePage(2, "banana apple", New Date(2026, 3, 10, 10, 0, 0))
+                                  TestData.WritePage(3, "cherry", New Date(2026, 3, 20, 10, 0, 0))
+                                  TestData.WritePage(105, "apple tart", New Date(2026, 4, 2, 10, 0, 0))
+                                  My.MyProject.Forms.MainForm.HelpButton.PerformClick()
+                                  body(My.MyProject.Forms.SearchForm)
+                              End Sub)
     End Sub
 
     Private Shared Function Found(ByVal search As SearchForm) As Integer()
@@ -96,8 +90,8 @@ Public Class SearchTests
         ' One key in two slots, told apart by HOT_MODE: 0 is Ctrl+Shift (6), 1 is Ctrl+Alt (3).
         File.WriteAllText(Path.Combine(base, AppSettings.SettingsFileName),
                           "[MAIN]" & vbLf & "HOT_KEY_00=A" & vbLf & "HOT_MODE_00=0" & vbLf & "HOT_KEY_05=A" & vbLf & "HOT_MODE_05=1" & vbLf)
-        Ui.Run(Sub()
-                   Dim top As TopForm = StartTests.StartProgram()
+        StartTests.RunProgram(Sub()
+                   Dim top As TopForm = My.MyProject.Forms.TopForm
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
                    PressHotKey(top, 3, Keys.A)
                    Assert.True(My.MyProject.Forms.SearchForm.Visible)
@@ -109,8 +103,6 @@ Public Class SearchTests
                    Assert.False(My.MyProject.Forms.SearchForm.Visible)
                    PressHotKey(top, 6, Keys.A)
                    Assert.True(memo.Visible)
-                   top.ExitMenuItem2.PerformClick()
-                   Ui.Pump()
                End Sub)
     End Sub
 

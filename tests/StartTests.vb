@@ -12,6 +12,19 @@ Public Class StartTests
         Return top
     End Function
 
+    ' Runs body in a started program, then leaves through the tray menu's 終了, even when body fails.
+    Friend Shared Sub RunProgram(ByVal body As Action)
+        Ui.Run(Sub()
+                   Dim top As TopForm = StartProgram()
+                   Try
+                       body()
+                   Finally
+                       top.ExitMenuItem2.PerformClick()
+                       Ui.Pump()
+                   End Try
+               End Sub)
+    End Sub
+
     ' A user's application-data folder of its own, so that the start is a first start.
     Friend Shared Function NewAppData() As String
         Dim appData As String = Path.Combine(Path.GetTempPath(), "memo-appdata-" & Guid.NewGuid().ToString("N"))

@@ -286,7 +286,7 @@ Public Class StickyNoteForm
     End If
 
     If CurrentNote.Top = 0 Then
-      If CInt(TocGrid.BackColor.GetBrightness * 100) <= 48 Then
+      If CInt(TocGrid.BackgroundColor.GetBrightness * 100) <= 48 Then
         TocGrid.ForeColor = Color.White
       Else
         TocGrid.ForeColor = Color.Black

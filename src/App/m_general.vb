@@ -226,9 +226,9 @@ Public Module PageCache
             For C_FILE = 0 To (wFlBu.Length - 1)
                 w_Flnm = AppSettings.DataRootFolder + FolderPrefix(wFlBu(C_FILE)) & wFlBu(C_FILE) & ".txt"
                 ' Filter matches substrings and ignores case, so any listed path containing this
-                ' one counts as present. A path is appended only for an archive folder with no
-                ' matching text file.
-                w_Flon = Filter(wFILE_WT, w_Flnm, True, CompareMethod.Text)
+                ' page's file name counts as present. A path is appended only for an archive folder
+                ' with no matching text file.
+                w_Flon = Filter(wFILE_WT, Path.GetFileName(w_Flnm), True, CompareMethod.Text)
                 If w_Flon.Length = 0 Then
                     ReDim Preserve wFILE_WT(wFILE_WT.Length)
                     wFILE_WT(wFILE_WT.Length - 1) = w_Flnm

@@ -1,0 +1,104 @@
+Imports System.IO
+
+' Sticky notes: made from the memo window's 付箋表示/非表示, kept in FUSEN.DAT, arranged by the
+' move box, coloured by the colour box and closed by the close box.
+Public Class NotesTests
+
+    ' A fresh start whose settings file holds these [FUSEN] lines.
+    Private Shared Function NewAppDataWith(ByVal fusen As String) As String
+        Dim base As String = StartTests.NewAppData()
+        Directory.CreateDirectory(base)
+        File.WriteAllText(Path.Combine(base, "MemoNavi.ini"), "[FUSEN]" & vbCrLf & fusen & vbCrLf)
+        Return base
+    End Function
+
+    ' Writes the page in the memo window and shows it as a note, as 付箋表示/非表示 does.
+    Private Shared Function NoteFor(ByVal page As Integer) As StickyNoteForm
+        Dim memo As MainForm = My.MyProject.Forms.MainForm
+        memo.GoToPage(page)
+        memo.DescriptionLabel.Text = "page " & page
+        memo.SavePage(True)
+        memo.AboutMenuItem.PerformClick()
+        Ui.Pump()
+        Return PageCache.OpenPages(UBound(PageCache.OpenPages))
+    End Function
+
+    <Fact>
+    Public Sub ANoteMadeForAPageIsInFusenDatAndComesBackWithItsValuesAtTheNextStart()
+        Dim base As String = NewAppDataWith("WIDTH=240" & vbCrLf & "HEIGHT=100" & vbCrLf & "COLOR_MODE=0" & vbCrLf & "COLOR=-16711936")
+        StartTests.RunProgram(Sub()
+                       Dim note As StickyNoteForm = NoteFor(3)
+                       Assert.Equal(New Size(240, 100), note.Size)
+                       Assert.Equal(Color.FromArgb(-16711936), note.FusenLayout.BackColor)
+                       Ui.OnNextDialog(Sub(edit)
+                                              CType(edit, ValueEditForm).ValueTextBox.Text = "予定"
+                                              CType(edit, ValueEditForm).OkButton.PerformClick()
+                                          End Sub)
+                       note.HeadingEditItem.PerformClick()
+                       note.LockItem.PerformClick()
+                       note.Location = New Point(300, 200)
+                   End Sub)
+        Assert.Equal({"3,200,300,240,100,-16711936,False,True,""予定"""},
+                     File.ReadAllLines(Path.Combine(base, "DATA", "FUSEN.DAT"), Text.Encoding.GetEncoding(932)))
+        StartTests.RunProgram(Sub()
+                       Dim note As StickyNoteForm = PageCache.OpenPages(0)
+                       Assert.Equal(New Rectangle(300, 200, 240, 100), note.Bounds)
+                       Assert.Equal(Color.FromArgb(-16711936), note.FusenLayout.BackColor)
+                       Assert.Equal("予定", note.TitleLabel.Text)
+                       Assert.Equal("page 3", note.ContentBox.Text.TrimEnd())
+                       Assert.False(note.CloseBox.Visible)
+                       Assert.True(note.MoveBox.Visible)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ArrangeStacksTheNotesUnderTheBaseNoteInPageOrderAtTheFusenSize()
+        NewAppDataWith("WIDTH=200" & vbCrLf & "HEIGHT=80" & vbCrLf & "COLUMN_SPACE=6" & vbCrLf & "SORT_MODE=10")
+        StartTests.RunProgram(Sub()
+                       Dim first As StickyNoteForm = NoteFor(5)
+                       Dim second As StickyNoteForm = NoteFor(3)
+                       Dim base As StickyNoteForm = NoteFor(4)
+                       first.Bounds = New Rectangle(400, 100, 300, 150)
+                       second.Location = New Point(500, 300)
+                       base.Location = New Point(600, 500)
+                       Ui.Raise(base.MoveBox, "OnDoubleClick", EventArgs.Empty)
+                       Assert.Equal(New Rectangle(600, 500, 200, 80), first.Bounds)
+                       Assert.Equal(New Rectangle(600, 586, 200, 80), second.Bounds)
+                       Assert.Equal(New Rectangle(600, 672, 200, 80), base.Bounds)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ANoteClosedByItsCloseBoxLeavesTheNoteList()
+        Dim base As String = NewAppDataWith("")
+        StartTests.RunProgram(Sub()
+                       Dim closed As StickyNoteForm = NoteFor(3)
+                       NoteFor(4)
+                       Ui.Raise(closed.CloseBox, "OnClick", EventArgs.Empty)
+                       Ui.Pump()
+                       Assert.False(closed.Visible)
+                   End Sub)
+        Assert.Equal({"4"}, File.ReadAllLines(Path.Combine(base, "DATA", "FUSEN.DAT")).Select(Function(line) line.Split(","c)(0)).ToArray())
+    End Sub
+
+    ' The colour box takes the colour dialog's choice (here the colour it opens with, black) and keeps the
+    ' custom colours; the contents note's list then reads in white, as on a note shown in black.
+    <Fact>
+    Public Sub TheColourBoxGivesTheContentsNoteALightTextOnADarkColour()
+        NewAppDataWith("")
+        StartTests.RunProgram(Sub()
+                       Dim memo As MainForm = My.MyProject.Forms.MainForm
+                       memo.ApplyButton.PerformClick()
+                       memo.HelpMenuItem.PerformClick()
+                       Ui.Pump()
+                       Dim contents As StickyNoteForm = PageCache.OpenPages(0)
+                       Dim custom As Integer() = CType(PageCache.PageCounts.Clone(), Integer())
+                       Ui.OnNextDialog(Sub(dialog) dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
+                       Ui.Raise(contents.ColorBox, "OnClick", EventArgs.Empty)
+                       Assert.Equal(Color.Black.ToArgb(), contents.FusenLayout.BackColor.ToArgb())
+                       Assert.Equal(Color.White, contents.TocGrid.ForeColor)
+                       Assert.Equal(custom, PageCache.PageCounts)
+                   End Sub)
+    End Sub
+
+End Class
