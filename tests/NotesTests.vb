@@ -69,11 +69,12 @@ Public Class NotesTests
     End Sub
 
     <Fact>
-    Public Sub ANoteClosedByItsCloseBoxLeavesTheNoteList()
-        Dim base As String = NewAppDataWith("")
+    Public Sub ANewNoteGoesBelowTheLowestAndAClosedNoteLeavesTheNoteList()
+        Dim base As String = NewAppDataWith("COLUMN_SPACE=6")
         StartTests.RunProgram(Sub()
                        Dim closed As StickyNoteForm = NoteFor(3)
-                       NoteFor(4)
+                       Dim other As StickyNoteForm = NoteFor(4)
+                       Assert.Equal(New Point(closed.Left, closed.Bottom + 6), other.Location)
                        Ui.Raise(closed.CloseBox, "OnClick", EventArgs.Empty)
                        Ui.Pump()
                        Assert.False(closed.Visible)

@@ -372,6 +372,11 @@ Namespace App
                 Return False
             End If
 
+            ' Once notes are open, a new one goes below the lowest of them (TopForm.FindFreePosition).
+            If IsNothing(PageCache.OpenPages) = False Then
+                My.Forms.TopForm.FindFreePosition(rec.Height, rec.Left)
+            End If
+
             If IsNothing(PageCache.OpenPages) Then
                 ReDim PageCache.OpenPages(0)
                 PageCache.OpenPages(0) = New StickyNoteForm()
