@@ -52,11 +52,6 @@ Public Class EditorTests
         End Using
     End Sub
 
-    Private Shared Sub PressEnter(ByVal form As ValueEditForm)
-        Dim onKeyPress = GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        onKeyPress.Invoke(form.ValueTextBox, {New KeyPressEventArgs(ControlChars.Cr)})
-    End Sub
-
     <Fact>
     Public Sub ValueEditorOkAndEnterConfirmTheTypedValue()
         Using form As New ValueEditForm
@@ -69,7 +64,7 @@ Public Class EditorTests
         End Using
         Using form As New ValueEditForm
             form.SetInitialValue("old", 10)
-            PressEnter(form)
+            Ui.Raise(form.ValueTextBox, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
             Assert.True(form.Confirmed)
             Assert.Equal("old", form.EditedValue)
         End Using
