@@ -32,6 +32,14 @@ Public Class StartTests
         Return Path.Combine(appData, "MemoNavi")
     End Function
 
+    ' A first start whose settings file holds these [MAIN] lines.
+    Private Shared Function NewAppDataWithMain(ByVal main As String) As String
+        Dim base As String = NewAppData()
+        Directory.CreateDirectory(base)
+        File.WriteAllText(Path.Combine(base, "MemoNavi.ini"), "[MAIN]" & vbCrLf & main & vbCrLf)
+        Return base
+    End Function
+
     <Fact>
     Public Sub FirstStartMakesTheDataFoldersAndTheNextStartReadsBackTheSettings()
         Dim base As String = NewAppData()
@@ -60,6 +68,53 @@ Public Class StartTests
                    Assert.Equal("- 3 -", memo.SearchTextBox.Text)
                    top.ExitMenuItem2.PerformClick()
                    Ui.Pump()
+               End Sub)
+    End Sub
+
+    ' Resident with 高速起動 off, the close button closes the memo window; the tray's 開く makes a new
+    ' one, which shows the current page and the tabs, and the exit saves from it.
+    <Fact>
+    Public Sub AMemoWindowClosedInResidentModeOpensAgainWhole()
+        Dim base As String = NewAppDataWithMain("LIVES=1" & vbCrLf & "LIVES_FAST_OPEN=0")
+        Ui.Run(Sub()
+                   Dim top As TopForm = StartProgram()
+                   Dim open As ToolStripItem = top.TrayMenu2.Items("MI_開く")
+                   open.PerformClick()
+                   Dim memo As MainForm = My.MyProject.Forms.MainForm
+                   memo.GoToPage(2)
+                   memo.PageSetupButton.PerformClick()
+                   memo.AddItemButton.PerformClick()
+                   Assert.True(memo.IsDisposed)
+
+                   open.PerformClick()
+                   memo = My.MyProject.Forms.MainForm
+                   Assert.Equal("- 2 -", memo.SearchTextBox.Text)
+                   Assert.True(memo.PageBoxes(0).Visible)
+                   memo.Location = New Point(140, 90)
+                   top.ExitMenuItem2.PerformClick()
+                   Ui.Pump()
+                   Assert.True(top.IsDisposed)
+                   Assert.Equal("2,", File.ReadAllText(Path.Combine(base, "DATA", "SHIORI.DAT")).Substring(0, 2))
+                   Assert.Contains("TOP= 90", File.ReadAllText(Path.Combine(base, "MemoNavi.ini")))
+               End Sub)
+    End Sub
+
+    ' Not resident (as the options window saves it, 高速起動 left on), the close button ends the
+    ' program, and the open notes are kept in FUSEN.DAT.
+    <Fact>
+    Public Sub TheCloseButtonEndsAProgramThatIsNotResidentAndKeepsTheNotes()
+        Dim base As String = NewAppDataWithMain("LIVES=0")
+        Ui.Run(Sub()
+                   Dim top As TopForm = StartProgram()
+                   Dim memo As MainForm = My.MyProject.Forms.MainForm
+                   memo.DescriptionLabel.Text = "note"
+                   memo.SavePage(True)
+                   memo.AboutMenuItem.PerformClick()
+                   memo.AddItemButton.PerformClick()
+                   Ui.Pump()
+                   Assert.True(memo.IsDisposed)
+                   Assert.True(top.IsDisposed)
+                   Assert.Equal("1,", File.ReadAllText(Path.Combine(base, "DATA", "FUSEN.DAT")).Substring(0, 2))
                End Sub)
     End Sub
 

@@ -416,7 +416,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub HideOrClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddItemButton.Click
-        If AppSettings.AllowResize = True Then
+        If (AppSettings.IsLocked = True) And (AppSettings.AllowResize = True) Then
             Me.Visible = False
         Else
             Me.Close()

@@ -18,6 +18,8 @@ Partial Public Class MainForm
         PageFiles.SaveWindowSettings()
         PageFiles.SaveIndexFile()
         If AppSettings.IsLocked = False Then
+            ' Under Mono, Application.Exit does not raise TopForm's FormClosed, which saves the notes.
+            If AppSettings.AutoSaveEnabled = False Then PageFiles.SaveFusenList()
             Application.Exit()
         End If
     End Sub
@@ -252,6 +254,9 @@ Partial Public Class MainForm
         ' Every item is drawn at 12 pixels high by DrawCategoryItem.
         Me.ReadOnlyLabel1.ItemHeight = 12
         AddHandler Me.ReadOnlyLabel1.DrawItem, AddressOf DrawCategoryItem
+        ' A memo window made anew after a close (resident, LIVES_FAST_OPEN off) gets the start-up
+        ' that TopForm_Shown gave the first one.
+        If PageBoxes Is Nothing Then BuildIndexButtons()
     End Sub
 
     Private Sub DrawCategoryItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)

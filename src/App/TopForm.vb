@@ -123,6 +123,8 @@ Partial Public Class TopForm
         For ac As Integer = 0 To HotKeyIds.Length - 1
             UnregisterHotKey(Me.Handle, HotKeyIds(ac))
         Next ac
+        ' A tray icon left shown fails in its finalizer under Mono when the program ends.
+        TrayIcon2.Visible = False
     End Sub
 #End Region
 
