@@ -141,19 +141,26 @@ Public Class MemoTests
                End Sub)
     End Sub
 
+    ' A dropped file and a dropped folder are each stored and listed under their own names.
     <Fact>
-    Public Sub DroppedFilesBecomeAttachmentsAndTheDeleteKeyRemovesThem()
-        Dim dropped As String = Path.Combine(Path.GetTempPath(), "memo-drop-" & Guid.NewGuid().ToString("N") & ".txt")
-        File.WriteAllText(dropped, "attached")
+    Public Sub DroppedFilesAndFoldersBecomeAttachmentsAndTheDeleteKeyRemovesThem()
+        Dim dropped As String = Path.Combine(Path.GetTempPath(), "memo-drop-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dropped)
+        File.WriteAllText(Path.Combine(dropped, "inside.txt"), "in the folder")
+        File.WriteAllText(dropped & ".txt", "attached")
+        Dim name As String = Path.GetFileName(dropped)
         WithProgram(Sub(memo, base)
                         Dim folder As String = Path.Combine(base, "DATA", "TENPU", "00000", "00001")
-                        Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped})
+                        Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped & ".txt", dropped})
                         Ui.Raise(memo.PageList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-                        Assert.Equal("attached", File.ReadAllText(Path.Combine(folder, Path.GetFileName(dropped))))
-                        Assert.Equal({Path.GetFileName(dropped)}, memo.PageList.Items.Cast(Of String)().ToArray())
+                        Assert.Equal("attached", File.ReadAllText(Path.Combine(folder, name & ".txt")))
+                        Assert.Equal("in the folder", File.ReadAllText(Path.Combine(folder, name, "inside.txt")))
+                        Assert.Equal({name, name & ".txt"}, memo.PageList.Items.Cast(Of String)().OrderBy(Function(item) item).ToArray())
 
-                        memo.PageList.SelectedIndex = 0
-                        Ui.Raise(memo.PageList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                        For Each attachment As String In memo.PageList.Items.Cast(Of String)().ToArray()
+                            memo.PageList.SelectedItem = attachment
+                            Ui.Raise(memo.PageList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                        Next
                         Assert.Empty(memo.PageList.Items)
                         Assert.False(Directory.Exists(folder))
                     End Sub)

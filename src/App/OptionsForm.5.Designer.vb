@@ -689,7 +689,7 @@ Partial Class OptionsForm
         '
         'Slot0ComboBox
         '
-        Me.Slot0ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot0ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot0ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot0ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot0ComboBox.MaxDropDownItems = 20
@@ -734,7 +734,7 @@ Partial Class OptionsForm
         '
         'Slot1ComboBox
         '
-        Me.Slot1ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot1ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot1ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot1ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot1ComboBox.MaxDropDownItems = 20
@@ -779,7 +779,7 @@ Partial Class OptionsForm
         '
         'Slot2ComboBox
         '
-        Me.Slot2ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot2ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot2ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot2ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot2ComboBox.MaxDropDownItems = 20
@@ -824,7 +824,7 @@ Partial Class OptionsForm
         '
         'Slot3ComboBox
         '
-        Me.Slot3ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot3ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot3ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot3ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot3ComboBox.MaxDropDownItems = 20
@@ -869,7 +869,7 @@ Partial Class OptionsForm
         '
         'Slot4ComboBox
         '
-        Me.Slot4ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot4ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot4ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot4ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot4ComboBox.MaxDropDownItems = 20
@@ -914,7 +914,7 @@ Partial Class OptionsForm
         '
         'Slot5ComboBox
         '
-        Me.Slot5ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot5ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot5ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot5ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot5ComboBox.MaxDropDownItems = 20
@@ -959,7 +959,7 @@ Partial Class OptionsForm
         '
         'Slot6ComboBox
         '
-        Me.Slot6ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot6ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot6ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot6ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot6ComboBox.MaxDropDownItems = 20
@@ -1004,7 +1004,7 @@ Partial Class OptionsForm
         '
         'Slot7ComboBox
         '
-        Me.Slot7ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot7ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot7ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot7ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot7ComboBox.MaxDropDownItems = 20
@@ -1049,7 +1049,7 @@ Partial Class OptionsForm
         '
         'Slot8ComboBox
         '
-        Me.Slot8ComboBox.Location = New System.Drawing.Point(404, 2)
+        Me.Slot8ComboBox.Location = New System.Drawing.Point(420, 2)
         Me.Slot8ComboBox.Size = New System.Drawing.Size(100, 20)
         Me.Slot8ComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.Slot8ComboBox.MaxDropDownItems = 20
@@ -2210,7 +2210,7 @@ Partial Class OptionsForm
         Me.MinimizeBox = False
         Me.Name = "OptionsForm"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "設定"
         CType(Me.LogoBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.IconBox, System.ComponentModel.ISupportInitialize).EndInit()

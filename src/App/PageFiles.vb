@@ -339,9 +339,9 @@ Module PageFiles
         ' created.
         If (GetAttr(sourcePath) And vbDirectory) = vbDirectory Then
             folderPath = sourcePath
-            ' A copied folder keeps its own name, taken from GetFolderName, inside the attachment
-            ' folder.
-            My.Computer.FileSystem.CopyDirectory(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & PageCache.GetFolderName(folderPath), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+            ' A copied folder keeps its own name, taken from its path as a file's is, inside the
+            ' attachment folder.
+            My.Computer.FileSystem.CopyDirectory(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & System.IO.Path.GetFileName(folderPath), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
         Else
             fileName = System.IO.Path.GetFileName(sourcePath)
             My.Computer.FileSystem.CopyFile(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & fileName, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
