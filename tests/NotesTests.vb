@@ -4,16 +4,8 @@ Imports System.IO
 ' move box, coloured by the colour box and closed by the close box.
 Public Class NotesTests
 
-    ' A fresh start whose settings file holds these [FUSEN] lines.
-    Private Shared Function NewAppDataWith(ByVal fusen As String) As String
-        Dim base As String = StartTests.NewAppData()
-        Directory.CreateDirectory(base)
-        File.WriteAllText(Path.Combine(base, "MemoNavi.ini"), "[FUSEN]" & vbCrLf & fusen & vbCrLf)
-        Return base
-    End Function
-
     ' Writes the page in the memo window and shows it as a note, as 付箋表示/非表示 does.
-    Private Shared Function NoteFor(ByVal page As Integer) As StickyNoteForm
+    Friend Shared Function NoteFor(ByVal page As Integer) As StickyNoteForm
         Dim memo As MainForm = My.MyProject.Forms.MainForm
         memo.GoToPage(page)
         memo.DescriptionLabel.Text = "page " & page
@@ -25,7 +17,7 @@ Public Class NotesTests
 
     <Fact>
     Public Sub ANoteMadeForAPageIsInFusenDatAndComesBackWithItsValuesAtTheNextStart()
-        Dim base As String = NewAppDataWith("WIDTH=240" & vbCrLf & "HEIGHT=100" & vbCrLf & "COLOR_MODE=0" & vbCrLf & "COLOR=-16711936")
+        Dim base As String = StartTests.NewAppDataWith("FUSEN", "WIDTH=240" & vbCrLf & "HEIGHT=100" & vbCrLf & "COLOR_MODE=0" & vbCrLf & "COLOR=-16711936")
         StartTests.RunProgram(Sub()
                        Dim note As StickyNoteForm = NoteFor(3)
                        Assert.Equal(New Size(240, 100), note.Size)
@@ -53,7 +45,7 @@ Public Class NotesTests
 
     <Fact>
     Public Sub ArrangeStacksTheNotesUnderTheBaseNoteInPageOrderAtTheFusenSize()
-        NewAppDataWith("WIDTH=200" & vbCrLf & "HEIGHT=80" & vbCrLf & "COLUMN_SPACE=6" & vbCrLf & "SORT_MODE=10")
+        StartTests.NewAppDataWith("FUSEN", "WIDTH=200" & vbCrLf & "HEIGHT=80" & vbCrLf & "COLUMN_SPACE=6" & vbCrLf & "SORT_MODE=10")
         StartTests.RunProgram(Sub()
                        Dim first As StickyNoteForm = NoteFor(5)
                        Dim second As StickyNoteForm = NoteFor(3)
@@ -70,7 +62,7 @@ Public Class NotesTests
 
     <Fact>
     Public Sub ANewNoteGoesBelowTheLowestAndAClosedNoteLeavesTheNoteList()
-        Dim base As String = NewAppDataWith("COLUMN_SPACE=6")
+        Dim base As String = StartTests.NewAppDataWith("FUSEN", "COLUMN_SPACE=6")
         StartTests.RunProgram(Sub()
                        Dim closed As StickyNoteForm = NoteFor(3)
                        Dim other As StickyNoteForm = NoteFor(4)
@@ -86,7 +78,7 @@ Public Class NotesTests
     ' custom colours; the contents note's list then reads in white, as on a note shown in black.
     <Fact>
     Public Sub TheColourBoxGivesTheContentsNoteALightTextOnADarkColour()
-        NewAppDataWith("")
+        StartTests.NewAppDataWith("FUSEN", "")
         StartTests.RunProgram(Sub()
                        Dim memo As MainForm = My.MyProject.Forms.MainForm
                        memo.ApplyButton.PerformClick()

@@ -32,11 +32,11 @@ Public Class StartTests
         Return Path.Combine(appData, "MemoNavi")
     End Function
 
-    ' A first start whose settings file holds these [MAIN] lines.
-    Private Shared Function NewAppDataWithMain(ByVal main As String) As String
+    ' A first start whose settings file holds these lines in this section.
+    Friend Shared Function NewAppDataWith(ByVal section As String, ByVal lines As String) As String
         Dim base As String = NewAppData()
         Directory.CreateDirectory(base)
-        File.WriteAllText(Path.Combine(base, "MemoNavi.ini"), "[MAIN]" & vbCrLf & main & vbCrLf)
+        File.WriteAllText(Path.Combine(base, "MemoNavi.ini"), "[" & section & "]" & vbCrLf & lines & vbCrLf)
         Return base
     End Function
 
@@ -75,7 +75,7 @@ Public Class StartTests
     ' one, which shows the current page and the tabs, and the exit saves from it.
     <Fact>
     Public Sub AMemoWindowClosedInResidentModeOpensAgainWhole()
-        Dim base As String = NewAppDataWithMain("LIVES=1" & vbCrLf & "LIVES_FAST_OPEN=0")
+        Dim base As String = NewAppDataWith("MAIN", "LIVES=1" & vbCrLf & "LIVES_FAST_OPEN=0")
         Ui.Run(Sub()
                    Dim top As TopForm = StartProgram()
                    Dim open As ToolStripItem = top.TrayMenu2.Items("MI_開く")
@@ -103,13 +103,11 @@ Public Class StartTests
     ' program, and the open notes are kept in FUSEN.DAT.
     <Fact>
     Public Sub TheCloseButtonEndsAProgramThatIsNotResidentAndKeepsTheNotes()
-        Dim base As String = NewAppDataWithMain("LIVES=0")
+        Dim base As String = NewAppDataWith("MAIN", "LIVES=0")
         Ui.Run(Sub()
                    Dim top As TopForm = StartProgram()
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
-                   memo.DescriptionLabel.Text = "note"
-                   memo.SavePage(True)
-                   memo.AboutMenuItem.PerformClick()
+                   NotesTests.NoteFor(1)
                    memo.AddItemButton.PerformClick()
                    Ui.Pump()
                    Assert.True(memo.IsDisposed)
