@@ -141,6 +141,68 @@ Public Class MemoTests
                End Sub)
     End Sub
 
+    ' In read-only mode (a read-only settings file) a memo window opened anew keeps the template items
+    ' hidden, though their files are there.
+    <Fact>
+    Public Sub ReadOnlyModeKeepsTheTemplateItemsHidden()
+        Dim base As String = StartTests.NewAppDataWith("MAIN", "LIVES=1" & vbCrLf & "LIVES_FAST_OPEN=0")
+        Directory.CreateDirectory(Path.Combine(base, "DATA", "TEIKEI"))
+        File.WriteAllText(Path.Combine(base, "DATA", "TEIKEI", "01.rtf"), "{\rtf1\ansi greeting\par}")
+        StartTests.RunProgram(Sub()
+                   Dim open As ToolStripItem = My.MyProject.Forms.TopForm.TrayMenu2.Items("MI_開く")
+                   open.PerformClick()
+                   My.MyProject.Forms.MainForm.AddItemButton.PerformClick()
+                   AppSettings.ShowToolbar = True
+                   open.PerformClick()
+                   Assert.False(My.MyProject.Forms.MainForm.RedoMenuItem.Available)
+               End Sub)
+    End Sub
+
+    ' Search words are plain text; past the last match the search goes on from the top, and the
+    ' first match is replaced.
+    <Fact>
+    Public Sub FindAndReplaceTakesTheWordsAsTheyAreAndWrapsToTheFirstMatch()
+        WithProgram(Sub(memo, base)
+                        memo.DescriptionLabel.Text = "a[1] ab a[1]"
+                        memo.DescriptionLabel.Select(1, 0)
+                        memo.FindAndReplace("a[1]", "x")
+                        Assert.Equal("a[1] ab x", memo.DescriptionLabel.Text)
+                        memo.FindAndReplace("a[1]", "y")
+                        Assert.Equal("y ab x", memo.DescriptionLabel.Text)
+                    End Sub)
+    End Sub
+
+    ' The colour of a pixel of the button as a repaint draws it.
+    Private Shared Function Drawn(ByVal button As Control, ByVal x As Integer, ByVal y As Integer) As Color
+        Using picture As Bitmap = Ui.Paint(button)
+            Return picture.GetPixel(x, y)
+        End Using
+    End Function
+
+    ' The shade of a pressed marker colour button and of a pressed tab stays on a second repaint; the
+    ' icon button's shaded copies are released as each new one takes their place.
+    <Fact>
+    Public Sub PressedButtonsKeepTheirShadeWhenRepaintedAndReleaseTheCopiesTheyReplace()
+        WithProgram(Sub(memo, base)
+                        For Each button As Control In {memo.FitPageButton, memo.PageBoxes(0)}
+                            Dim plain As Color = Drawn(button, 4, button.Height \ 2)
+                            Ui.Raise(button, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 4, 4, 0))
+                            Dim shaded As Color = Drawn(button, 4, button.Height \ 2)
+                            Assert.NotEqual(plain, shaded)
+                            Assert.Equal(shaded, Drawn(button, 4, button.Height \ 2))
+                        Next
+
+                        Dim icon As ButtonControls.ShapedHoverButton = memo.TitleLabel
+                        Ui.Raise(icon, "OnMouseEnter", EventArgs.Empty)
+                        Ui.Paint(icon).Dispose()
+                        Dim hovered As Image = icon.BackgroundImage
+                        Ui.Raise(icon, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                        Ui.Paint(icon).Dispose()
+                        Assert.NotSame(hovered, icon.BackgroundImage)
+                        Assert.Throws(Of ArgumentException)(Function() hovered.Width)
+                    End Sub)
+    End Sub
+
     ' A dropped file and a dropped folder are each stored and listed under their own names.
     <Fact>
     Public Sub DroppedFilesAndFoldersBecomeAttachmentsAndTheDeleteKeyRemovesThem()

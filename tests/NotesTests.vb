@@ -15,6 +15,14 @@ Public Class NotesTests
         Return PageCache.OpenPages(UBound(PageCache.OpenPages))
     End Function
 
+    ' Shows the contents list (page 0) as a note, as 付箋表示/非表示 does there.
+    Private Shared Function ContentsNote(ByVal memo As MainForm) As StickyNoteForm
+        memo.ApplyButton.PerformClick()
+        memo.HelpMenuItem.PerformClick()
+        Ui.Pump()
+        Return PageCache.OpenPages(0)
+    End Function
+
     <Fact>
     Public Sub ANoteMadeForAPageIsInFusenDatAndComesBackWithItsValuesAtTheNextStart()
         Dim base As String = StartTests.NewAppDataWith("FUSEN", "WIDTH=240" & vbCrLf & "HEIGHT=100" & vbCrLf & "COLOR_MODE=0" & vbCrLf & "COLOR=-16711936")
@@ -81,16 +89,43 @@ Public Class NotesTests
         StartTests.NewAppDataWith("FUSEN", "")
         StartTests.RunProgram(Sub()
                        Dim memo As MainForm = My.MyProject.Forms.MainForm
-                       memo.ApplyButton.PerformClick()
-                       memo.HelpMenuItem.PerformClick()
-                       Ui.Pump()
-                       Dim contents As StickyNoteForm = PageCache.OpenPages(0)
+                       Dim contents As StickyNoteForm = ContentsNote(memo)
                        Dim custom As Integer() = CType(PageCache.PageCounts.Clone(), Integer())
                        Ui.OnNextDialog(Sub(dialog) dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
                        Ui.Raise(contents.ColorBox, "OnClick", EventArgs.Empty)
                        Assert.Equal(Color.Black.ToArgb(), contents.FusenLayout.BackColor.ToArgb())
                        Assert.Equal(Color.White, contents.TocGrid.ForeColor)
                        Assert.Equal(custom, PageCache.PageCounts)
+
+                       ' Its right edge dragged in past the list's page column, the note still paints its list.
+                       Ui.Raise(contents, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, contents.Width - 2, 30, 0))
+                       Ui.Raise(contents, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, contents.Width - 2, 30, 0))
+                       Ui.Raise(contents, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 39, 30, 0))
+                       Ui.Paint(contents.TocGrid).Dispose()
+                       Assert.Equal(contents.TocGrid.Columns(0).MinimumWidth, contents.TocGrid.Columns(0).Width)
+                   End Sub)
+    End Sub
+
+    ' Listed from MOKUJI.DAT (SORT_MODE 2, TITLE_MODE 0), the contents note has heading rows with no
+    ' page; a page's own row is still found past them.
+    <Fact>
+    Public Sub TheContentsNoteListedFromMokujiDatPassesOverItsHeadingRows()
+        Dim base As String = StartTests.NewAppDataWith("MOKUJI", "SORT_MODE=2" & vbCrLf & "TITLE_MODE=0")
+        Directory.CreateDirectory(Path.Combine(base, "DATA"))
+        File.WriteAllText(Path.Combine(base, "DATA", "MOKUJI.DAT"), """仕事"",""""" & vbCrLf & """x"",""1""", Text.Encoding.GetEncoding(932))
+        Dim dropped As String = Path.Combine(Path.GetTempPath(), "memo-drop-" & Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllText(dropped, "attached")
+        StartTests.RunProgram(Sub()
+                       Dim memo As MainForm = My.MyProject.Forms.MainForm
+                       Dim contents As StickyNoteForm = ContentsNote(memo)
+                       memo.GoToPage(1)
+                       Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped})
+                       Ui.Raise(memo.PageList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                       Assert.Equal({"仕事", "1"}, {contents.TocGrid(0, 0).Value, contents.TocGrid(1, 1).Value})
+                       ' The heading's page cell as the plain list (TITLE_MODE 1) fills it.
+                       contents.TocGrid(1, 0).Value = ""
+                       contents.UpdateGridTitle(1, "renamed")
+                       Assert.Equal("renamed", contents.TocGrid(0, 1).Value)
                    End Sub)
     End Sub
 

@@ -57,6 +57,11 @@ Public Class RulesTests
         Assert.Equal(New String() {"00102"}, byDate)
     End Sub
 
+    <Fact>
+    Public Sub ReadingAMissingFileReportsThatFile()
+        Assert.Throws(Of FileNotFoundException)(Function() PageCache.ReadTextFile(Path.Combine(TestData.NewBase(), "none.txt")))
+    End Sub
+
     ' The stamp as the nine digits ask for it, built from the moment given.
     Private Shared Function Stamp(ByVal code As String, ByVal at As Date) As String
         Select Case code

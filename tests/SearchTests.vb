@@ -38,6 +38,24 @@ Public Class SearchTests
                    End Sub)
     End Sub
 
+    ' A double-click on the 付箋 column shows the row's page as a note, one on the しおり column gives
+    ' it a tab.
+    <Fact>
+    Public Sub DoubleClickingTheStickyAndBookmarkColumnsActsOnTheRowsPage()
+        WithSearch(Sub(search)
+                       search.KeywordBox.Text = "apple"
+                       search.SearchButton.PerformClick()
+                       search.ResultGrid.CurrentCell = search.ResultGrid(3, 2)
+                       Ui.Raise(search.ResultGrid, "OnDoubleClick", EventArgs.Empty)
+                       Assert.Equal("●", search.ResultGrid(3, 2).Value)
+                       Assert.Equal(105, PageCache.OpenPages(0).CurrentNote.Top)
+                       search.ResultGrid.CurrentCell = search.ResultGrid(4, 2)
+                       Ui.Raise(search.ResultGrid, "OnDoubleClick", EventArgs.Empty)
+                       Assert.Equal("●", search.ResultGrid(4, 2).Value)
+                       Assert.Equal(105, PageCache.Records(0).Number)
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub ACategoryAloneFindsThePagesFiledUnderIt()
         WithSearch(Sub(search)

@@ -58,6 +58,13 @@ Friend Module Ui
                                    Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
     End Sub
 
+    ' Paints a control as a repaint does (its background, then its OnPaint) into a picture of its size.
+    Friend Function Paint(ByVal target As Control) As Bitmap
+        Dim picture As New Bitmap(target.Width, target.Height)
+        target.DrawToBitmap(picture, New Rectangle(0, 0, target.Width, target.Height))
+        Return picture
+    End Function
+
     ' Lets queued window messages (Shown, paint, BeginInvoke) run.
     Friend Sub Pump()
         For i As Integer = 1 To 5

@@ -114,7 +114,7 @@ Namespace App
                 For Each spfi In spfis
                     If ChkSubserch(spfi.FullName, serStr) Then
                         If System.Text.RegularExpressions.Regex.IsMatch(spfi.Name, "^[0-9]{5}\.(TXT|txt)$") Then
-                            arr.Add(Replace(spfi.Name, ".txt", ""))
+                            arr.Add(Replace(spfi.Name, ".txt", "", , , CompareMethod.Text))
                         End If
                     End If
                 Next
@@ -386,7 +386,7 @@ Namespace App
                     ' five-digit .dat name test.
                     If ChkSubserch(spfi.FullName, serStr) Then
                         If System.Text.RegularExpressions.Regex.IsMatch(spfi.Name, "^[0-9]{5}\.(DAT|dat)$") Then
-                            arr.Add(Replace(spfi.Name, ".dat", ""))
+                            arr.Add(Replace(spfi.Name, ".dat", "", , , CompareMethod.Text))
                         End If
                     End If
                 Next
@@ -417,7 +417,7 @@ Namespace App
                 For Each spfi In spfis
                     ' Only the name is tested here; no file content is read.
                     If System.Text.RegularExpressions.Regex.IsMatch(spfi.Name, "^[0-9]{5}\.(DAT|dat)$") Then
-                        arr.Add(Replace(spfi.Name, ".dat", ""))
+                        arr.Add(Replace(spfi.Name, ".dat", "", , , CompareMethod.Text))
                     End If
                 Next
                 di = Nothing
@@ -528,7 +528,7 @@ Namespace App
                 ddd = sr.ReadToEnd
 
             Finally
-                sr.Close()
+                If sr IsNot Nothing Then sr.Close()
             End Try
 
             ' An empty serstr returns True whatever the file holds.
@@ -791,7 +791,7 @@ Namespace App
             Catch ex As Exception
                 Throw ex
             Finally
-                ts.Close()
+                If ts IsNot Nothing Then ts.Close()
             End Try
             '
             Return str

@@ -526,13 +526,14 @@ Partial Public Class MainForm
         Else
             Exit Sub
         End If
-        Dim tempBox As PrintableRichTextBox = New PrintableRichTextBox
-        LoadPageFile(tempBox, pagePath)
-        ' Mono's RichTextBox reads an empty page's RTF back as one line feed.
-        If tempBox.Text = "" Or tempBox.Text = vbLf Then
-        Else
-            Exit Sub
-        End If
+        Using tempBox As PrintableRichTextBox = New PrintableRichTextBox
+            LoadPageFile(tempBox, pagePath)
+            ' Mono's RichTextBox reads an empty page's RTF back as one line feed.
+            If tempBox.Text = "" Or tempBox.Text = vbLf Then
+            Else
+                Exit Sub
+            End If
+        End Using
         Dim attachmentFolder As String = AppSettings.ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageNumber
         If PageCache.CountEntries(attachmentFolder) > 0 Then Exit Sub
 

@@ -247,7 +247,7 @@ Namespace App
             End If
 
             If e.KeyChar = ControlChars.Cr Then
-                If IsNumeric(SearchTextBox.Text) = False Then
+                If Integer.TryParse(SearchTextBox.Text, Nothing) = False Then
                     SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
                     Return
                 End If
@@ -274,7 +274,7 @@ Namespace App
 
         Private Sub OnZoomOutClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenuItem.Click
             If DescriptionLabel.ZoomFactor > 0 Then
-                Dim i = CInt(DescriptionLabel.ZoomFactor - (DescriptionLabel.ZoomFactor / 5))
+                Dim i = DescriptionLabel.ZoomFactor - (DescriptionLabel.ZoomFactor / 5)
                 If i <= 0.2 Then
                     DescriptionLabel.ZoomFactor = 0.2
                 Else
@@ -421,9 +421,9 @@ Namespace App
 
             For i = 0 To UBound(rw)
                 If i = 0 Then
-                    searchword = searchword + rw(i)
+                    searchword = searchword + Regex.Escape(rw(i))
                 Else
-                    searchword = searchword + "|" + rw(i)
+                    searchword = searchword + "|" + Regex.Escape(rw(i))
                 End If
             Next
 
@@ -450,8 +450,9 @@ Namespace App
                 matchResult2 = r2.Matches(DescriptionLabel.Text, 0)
 
                 If matchResult2.Count > 0 Then
-                    pos = matchResult2.Item(matchResult2.Count - 1).Index
-                    DescriptionLabel.Select(pos, matchResult2.Item(matchResult2.Count - 1).ToString().Length)
+                    pos = matchResult2.Item(0).Index
+                    DescriptionLabel.Select(pos, matchResult2.Item(0).ToString().Length)
+                    DescriptionLabel.SelectedText = replacement
                     DescriptionLabel.Focus()
                 End If
             End If
@@ -660,7 +661,7 @@ Namespace App
                 PageFiles.ExportCsv(CellGrid, LastFilledRow())
             End If
 
-            If e.KeyCode = (Keys.Control Or Keys.C) Then
+            If e.Control AndAlso e.KeyCode = Keys.C AndAlso CStr(CellGrid.CurrentCell.Value) <> "" Then
                 Clipboard.SetText(CellGrid.CurrentCell.Value)
             End If
 

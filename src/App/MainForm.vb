@@ -220,28 +220,29 @@ Partial Public Class MainForm
 
         AppSettings.ApplyColorScheme()
 
-        ' A template menu item shows only when its numbered rtf file exists under TemplateText.
-        If File.Exists(AppSettings.TemplateText & "01.rtf") = True Then
+        ' A template menu item shows only when its numbered rtf file exists under TemplateText, and
+        ' never while ShowToolbar is on.
+        If File.Exists(AppSettings.TemplateText & "01.rtf") = True And AppSettings.ShowToolbar = False Then
             RedoMenuItem.Visible = True
         Else
             RedoMenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "02.rtf") = True Then
+        If File.Exists(AppSettings.TemplateText & "02.rtf") = True And AppSettings.ShowToolbar = False Then
             CopyMenuItem.Visible = True
         Else
             CopyMenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "03.rtf") = True Then
+        If File.Exists(AppSettings.TemplateText & "03.rtf") = True And AppSettings.ShowToolbar = False Then
             PasteMenuItem.Visible = True
         Else
             PasteMenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "04.rtf") = True Then
+        If File.Exists(AppSettings.TemplateText & "04.rtf") = True And AppSettings.ShowToolbar = False Then
             DeleteMenuItem2.Visible = True
         Else
             DeleteMenuItem2.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "05.rtf") = True Then
+        If File.Exists(AppSettings.TemplateText & "05.rtf") = True And AppSettings.ShowToolbar = False Then
             BookmarkMenuItem.Visible = True
         Else
             BookmarkMenuItem.Visible = False
@@ -395,9 +396,8 @@ Partial Public Class MainForm
         Me.DescriptionLabel.Font = PageCache.CurrentFont.CurrentFontObject
         Me.DescriptionLabel.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
 
-        ' LoadSettings runs after the ShowToolbar block above. Its file checks set Visible again
-        ' on the five template items, so the hiding at 352 to 356 holds only for templates whose
-        ' files are missing.
+        ' LoadSettings runs after the ShowToolbar block above. Its file checks keep the five
+        ' template items hidden while ShowToolbar is on.
         LoadSettings()
 
         ' MinPageNumber is read inside LoadSettings, so this call must follow it.

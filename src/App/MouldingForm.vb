@@ -68,7 +68,10 @@ Public Class MouldingForm
         path.AddPie(formWidth - pieSize, 0, pieSize, pieSize, 270, 90)                 '右上
         path.AddRectangle(New Rectangle(formWidth - cornerSize, 0, cornerSize, cornerSize))
         path.AddRectangle(New Rectangle(0, 0, formWidth, formHeight))
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
+        path.Dispose()
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
         ' The content sits at (5,5), so 5 px of the panel's accent colour shows on the left and
         ' bottom and 4 px on the right. At 249x346 the content becomes 240x336.
         ContentControl.Width = Me.Width - 7 - 2

@@ -1037,6 +1037,7 @@ Partial Public Class OptionsForm
             PageCache.CurrentFont.IsUnderline = newFont.Underline
             PageCache.CurrentFont.GraphicsUnit = newFont.Unit
             PageCache.CurrentFont.Charset = newFont.GdiCharSet
+            newFont.Dispose()
 
             PageCache.RebuildFont()
             EmptyStateLabel.Font = PageCache.CurrentFont.CurrentFontObject

@@ -283,7 +283,7 @@ Module PageFiles
                         Dim txtCreated As Date
                         txtCreated = System.IO.File.GetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".txt")
                         System.IO.File.SetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", txtCreated)
-                    Case 4
+                    Case 3
                         Dim current As Date = Now
                         System.IO.File.SetCreationTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", current)
                         System.IO.File.SetLastWriteTime(folder & "\" & PageCache.FolderPrefix(pageNo) & pageText & ".rtf", current)

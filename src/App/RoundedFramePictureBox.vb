@@ -83,7 +83,15 @@ Public Class RoundedFramePictureBox
         '   図形の内部を塗りつぶす
         e.Graphics.FillPath(Brushes.White, gp2ny)
 
-
+        sb.Dispose()
+        pen1.Dispose()
+        pen2.Dispose()
+        gp.Dispose()
+        gpn.Dispose()
+        gp2.Dispose()
+        gp2n.Dispose()
+        gp2nx.Dispose()
+        gp2ny.Dispose()
     End Sub
 
     '   角を落とした四角形をパスに追加する

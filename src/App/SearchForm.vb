@@ -1107,7 +1107,7 @@ Public Class SearchForm
         If ResultGrid.SelectedRows.Count = 0 Then Exit Sub
 
         Dim idxSelect As Integer = ResultGrid.CurrentCell.RowIndex
-        Dim putNum As String = Format("00000", ResultGrid.Rows(idxSelect).Cells(0).Value)
+        Dim putNum As String = Format(CInt(ResultGrid.Rows(idxSelect).Cells(0).Value), "00000")
 
         If ResultGrid.CurrentCell.ColumnIndex = 3 Then
             If ResultGrid.Rows(idxSelect).Cells(3).Value = "●" Then
@@ -1385,53 +1385,53 @@ Public Class SearchForm
                 strData = "ページ,分類,内容,付箋,しおり,添付,更新日時"
                 objSw.Write(strData)
                 objSw.Write(ControlChars.NewLine)
-                Dim tmpObjRichTexting As New PrintableRichTextBox
-                For n As Integer = 0 To ResultGrid.RowCount - 1
-                    If kakunin_flg = True Then
-                        intVacuumIndex = 2
-                        Exit For
-                    End If
+                Using tmpObjRichTexting As New PrintableRichTextBox
+                    For n As Integer = 0 To ResultGrid.RowCount - 1
+                        If kakunin_flg = True Then
+                            intVacuumIndex = 2
+                            Exit For
+                        End If
 
-                    strData = ""
+                        strData = ""
 
-                    Dim iPageNo As Integer
-                    iPageNo = Me.ResultGrid.Rows(n).Cells(0).Value
-                    strData = strData & iPageNo.ToString & "," '印刷データバッファにコピー
+                        Dim iPageNo As Integer
+                        iPageNo = Me.ResultGrid.Rows(n).Cells(0).Value
+                        strData = strData & iPageNo.ToString & "," '印刷データバッファにコピー
 
-                    strData = strData & Me.ResultGrid.Rows(n).Cells(1).Value.ToString + ","
-                    Dim ss As String
-                    '内容表示用処理
-                    ss = Me.ResultGrid.Rows(n).Cells(2).Value.ToString
-                    If ss.Length > 256 Then
-                        ss = ss.Substring(0, 256)
+                        strData = strData & Me.ResultGrid.Rows(n).Cells(1).Value.ToString + ","
+                        Dim ss As String
+                        '内容表示用処理
+                        ss = Me.ResultGrid.Rows(n).Cells(2).Value.ToString
+                        If ss.Length > 256 Then
+                            ss = ss.Substring(0, 256)
 
-                    End If
+                        End If
 
-                    If AppSettings.ShowDateStamp = True Then
-                        Dim inum As String = iPageNo.ToString("00000")
-                        Dim StaffNumber As String
-                        StaffNumber = AppSettings.DataRootFolder & PageCache.FolderPrefix(iPageNo) & inum
-                        LoadPageText(tmpObjRichTexting, StaffNumber)
-                        strData = strData + AppSettings.QuoteCsvField(Mid$(tmpObjRichTexting.Text, 1, 30000)) + ","
-                    Else
-                        strData = strData & AppSettings.QuoteCsvField(ss) & ","
-                    End If
+                        If AppSettings.ShowDateStamp = True Then
+                            Dim inum As String = iPageNo.ToString("00000")
+                            Dim StaffNumber As String
+                            StaffNumber = AppSettings.DataRootFolder & PageCache.FolderPrefix(iPageNo) & inum
+                            LoadPageText(tmpObjRichTexting, StaffNumber)
+                            strData = strData + AppSettings.QuoteCsvField(Mid$(tmpObjRichTexting.Text, 1, 30000)) + ","
+                        Else
+                            strData = strData & AppSettings.QuoteCsvField(ss) & ","
+                        End If
 
 
-                    strData = strData + Me.ResultGrid.Rows(n).Cells(3).Value.ToString + ","
-                    strData = strData + Me.ResultGrid.Rows(n).Cells(4).Value.ToString + ","
-                    strData = strData + Me.ResultGrid.Rows(n).Cells(5).Value.ToString + ","
+                        strData = strData + Me.ResultGrid.Rows(n).Cells(3).Value.ToString + ","
+                        strData = strData + Me.ResultGrid.Rows(n).Cells(4).Value.ToString + ","
+                        strData = strData + Me.ResultGrid.Rows(n).Cells(5).Value.ToString + ","
 
-                    strData = strData & Me.ResultGrid.Rows(n).Cells(7).Value.ToString
+                        strData = strData & Me.ResultGrid.Rows(n).Cells(7).Value.ToString
 
-                    objSw.Write(strData)
-                    objSw.Write(ControlChars.NewLine)
+                        objSw.Write(strData)
+                        objSw.Write(ControlChars.NewLine)
 
-                    ProgressBar.PerformStep()
-                    Application.DoEvents()
-                Next
+                        ProgressBar.PerformStep()
+                        Application.DoEvents()
+                    Next
 
-                tmpObjRichTexting.Dispose()
+                End Using
 
             End Using
         Catch ex As Exception

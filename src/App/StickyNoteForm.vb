@@ -789,9 +789,9 @@ Public Class StickyNoteForm
   ''' <summary>行更新</summary>
   Public Sub UpdateGridTitle(ByVal page As Integer, ByVal title As String)
     ' Rows are scanned from the bottom. The loop stops at the first row for this page whose title
-    ' differs, after updating it.
+    ' differs, after updating it. Rows with an empty page cell (headings) are skipped.
     For i As Integer = Me.TocGrid.RowCount - 1 To 0 Step -1
-      If page = Me.TocGrid.Item(1, i).Value Then
+      If CStr(Me.TocGrid.Item(1, i).Value) <> "" AndAlso page = CInt(Me.TocGrid.Item(1, i).Value) Then
         Dim current As Object = Me.TocGrid.Item(0, i).Value.ToString
         If title.Equals(current) = False Then
           Me.TocGrid.Item(0, i).Value = title
@@ -803,8 +803,8 @@ Public Class StickyNoteForm
   ''' <summary>行存在チェック</summary>
   Public Function HasGridEntry(ByVal page As Integer) As Boolean
     For i As Integer = 0 To Me.TocGrid.RowCount - 1
-      ' Empty page cells are skipped before CInt, which would fail on "".
-      If Not Me.TocGrid.Item(1, i).Value.ToString.Equals(String.Empty) Then
+      ' Empty page cells (Nothing or "") are skipped before CInt, which would fail on them.
+      If CStr(Me.TocGrid.Item(1, i).Value) <> "" Then
         If page = CInt(Me.TocGrid.Item(1, i).Value) Then
           Return True
         End If
@@ -866,7 +866,10 @@ Public Class StickyNoteForm
     path.AddRectangle(New Rectangle(0, 0, formWidth, formHeight))
 
     'フォームの領域を変更する
+    Dim oldRegion As Region = Region
     Region = New Region(path)
+    path.Dispose()
+    If oldRegion IsNot Nothing Then oldRegion.Dispose()
     ' Repaints at once so the new outline shows without waiting for the next paint.
     Refresh()
   End Sub

@@ -276,6 +276,7 @@ Partial Public Class TopForm
                 str &= "MemoNaviのデータフォルダの構成が正しくありません。"
                 str &= vbCrLf & "起動に失敗しました。"
                 PageCache.ShowMessage(1, str)
+                AppSettings.AutoSaveEnabled = True
                 Application.Exit()     'フォームだけ終了すると、タスクトレイに残るので、プロセスを終了
             End If
         Else

@@ -144,7 +144,7 @@ Public Module PageCache
         Catch oEX As Exception
             Throw oEX
         Finally
-            Call B_STREAM.Close()
+            If B_STREAM IsNot Nothing Then Call B_STREAM.Close()
         End Try
         Return RET_FILEDR
     End Function
@@ -597,7 +597,7 @@ Public Module PageCache
         Dim wOP_NO As String
         Dim wFILE As String
         wOP_NO = aOP_NO.ToString("00000")                   '表示用メモ番号
-        wFILE = AppSettings.BackupFolder & FolderPrefix(AppSettings.MinPageNumber) & wOP_NO & ".dat"
+        wFILE = AppSettings.BackupFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
 
         Dim wSAVE_VAR1 As String = ""
 

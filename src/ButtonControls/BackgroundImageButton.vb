@@ -13,8 +13,8 @@ Public Class BackgroundImageButton
     End Enum
 
     ''' <summary>
-    ''' Code of the last tinted state built: 1 for hover, 2 for pressed. The hover and press copies
-    ''' are rebuilt only when this differs.
+    ''' Code of the last tinted state built: 1 for hover, 2 for pressed, 0 after a normal paint. The
+    ''' hover and press copies are rebuilt only when this differs.
     ''' </summary>
     Private clk As Integer
 
@@ -37,7 +37,11 @@ Public Class BackgroundImageButton
 
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
         drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
+        lg.Dispose()
+        path.Dispose()
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
 
         If ResetRequested Then
             CurrentMouse = ImageButtonState.Normal
@@ -73,7 +77,7 @@ Public Class BackgroundImageButton
 
                 End If
 
-                clk = 2
+                clk = 0
         End Select
 
     End Sub
@@ -163,10 +167,15 @@ Public Class BackgroundImageButton
         If modifier > 0 Then
             Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
             gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            greencover.Dispose()
         Else
             Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
             gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            greencover.Dispose()
         End If
+        gr_dest.Dispose()
+        ' The copy made before is released; OnPaint puts the new one in its place.
+        If TintedImage IsNot Nothing Then TintedImage.Dispose()
         TintedImage = bm_dest
 
 

@@ -13,8 +13,8 @@ Public Class DimmableImageButton
     End Enum
 
     ''' <summary>
-    ''' Code of the last tinted state built: 1 for hover, 2 for pressed. Copies are rebuilt only
-    ''' when this differs.
+    ''' Code of the last tinted state built: 1 for hover, 2 for pressed, 0 after a normal paint.
+    ''' Copies are rebuilt only when this differs.
     ''' </summary>
     Private clk As Integer
 
@@ -39,7 +39,11 @@ Public Class DimmableImageButton
 
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
         drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
+        lg.Dispose()
+        path.Dispose()
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
 
         If ResetRequested Then
             CurrentMouse = DimmableButtonState.Normal
@@ -75,7 +79,7 @@ Public Class DimmableImageButton
 
                 End If
 
-                clk = 2
+                clk = 0
         End Select
 
     End Sub
@@ -156,10 +160,15 @@ Public Class DimmableImageButton
         If modifier > 0 Then
             Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
             gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            greencover.Dispose()
         Else
             Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
             gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            greencover.Dispose()
         End If
+        gr_dest.Dispose()
+        ' The copy made before is released; OnPaint puts the new one in its place.
+        If TintedImage IsNot Nothing Then TintedImage.Dispose()
         TintedImage = bm_dest
 
 

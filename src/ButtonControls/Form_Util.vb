@@ -48,7 +48,10 @@ Public Class ShapedHoverButton : Inherits Button
         Me.MakeShape(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
         ' The outline is rebuilt from the current client size on every paint. A resized button is
         ' reclipped the next time it is drawn.
+        Dim oldRegion As Region = MyBase.Region
         MyBase.Region = New Region(path)
+        ao.Dispose() : path.Dispose()
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
         ' A caller sets the public _resetPending flag to force the next paint back to Normal. The
         ' flag is cleared here, so it acts once.
         If Me._resetPending = True Then Me._hoverState = HoverState.Normal : Me._resetPending = False
@@ -70,7 +73,7 @@ Public Class ShapedHoverButton : Inherits Button
                 ' A strength of 0 adds nothing to the picture. The unshaded original is put back
                 ' as the background.
                 If Not (Me._originalBackground Is Nothing) Then : Me.ApplyOverlay(Me._originalBackground, 0) : MyBase.BackgroundImage = Me._originalBackground : End If
-                Me._paintedState = 2
+                Me._paintedState = 0
         End Select
 
     End Sub
@@ -185,8 +188,10 @@ Public Class ShapedHoverButton : Inherits Button
             bru = New SolidBrush(Color.FromArgb(-Al, 0, 0, 0))
             gr.FillRectangle(bru, Im.GetBounds(GraphicsUnit.Pixel))
         End If
+        gr.Dispose() : bru.Dispose()
         ' The result is handed back through _shadedImage and not returned. The caller reads that
-        ' field straight after the call.
+        ' field straight after the call, and puts it in the place of the copy released here.
+        If Me._shadedImage IsNot Nothing Then Me._shadedImage.Dispose()
         Me._shadedImage = im2
     End Sub
 
@@ -227,28 +232,29 @@ Public Class TabShapedButton : Inherits Button
         Dim Path As New Drawing2D.GraphicsPath
         Me.MakeShape(MyBase.ClientRectangle.Width, MyBase.ClientRectangle.Height, Path)
         ' Setting Region clips both painting and mouse hits to the tab outline.
+        Dim oldRegion As Region = MyBase.Region
         MyBase.Region = New Region(Path)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
+        ' The tint is drawn on every paint of the state, because each paint starts again from the
+        ' background.
         Select Case Me._tabState
             Case TabState.Hover
-                If Me._paintedState <> 1 Then
-                    ' White at alpha 50 is painted straight onto the paint surface inside the tab
-                    ' outline. The background image is left untouched.
-                    Using bru As New SolidBrush(Color.FromArgb(50, 255, 255, 255))
-                        e.Graphics.FillPath(bru, Path)
-                    End Using
-                    Me._paintedState = 1
-                End If
+                ' White at alpha 50 is painted straight onto the paint surface inside the tab
+                ' outline. The background image is left untouched.
+                Using bru As New SolidBrush(Color.FromArgb(50, 255, 255, 255))
+                    e.Graphics.FillPath(bru, Path)
+                End Using
+                Me._paintedState = 1
             Case TabState.Pressed
-                If Me._paintedState <> 2 Then
-                    ' Black at alpha 30 darkens the tab outline while the button is held down.
-                    Using bru As New SolidBrush(Color.FromArgb(30, 0, 0, 0))
-                        e.Graphics.FillPath(bru, Path)
-                    End Using
-                    Me._paintedState = 2
-                End If
-            Case Else
+                ' Black at alpha 30 darkens the tab outline while the button is held down.
+                Using bru As New SolidBrush(Color.FromArgb(30, 0, 0, 0))
+                    e.Graphics.FillPath(bru, Path)
+                End Using
                 Me._paintedState = 2
+            Case Else
+                Me._paintedState = 0
         End Select
+        Path.Dispose()
         ' The text is drawn after the overlay, so hover and press tint only the face and never the
         ' label. StringFormat centres it on both axes within the client rectangle.
         Using Sf As New StringFormat

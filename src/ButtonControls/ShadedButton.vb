@@ -19,8 +19,8 @@ Public Class ShadedButton
 
 
     ''' <summary>
-    ''' Holds the code of the last shade painted: 1 for hover, 2 for pressed. A shade is painted
-    ''' only when this differs from the state's code.
+    ''' Holds the code of the last shade painted: 1 for hover, 2 for pressed, 0 for none. The shade
+    ''' is painted on every paint of its state, because each paint starts again from the background.
     ''' </summary>
     Dim clk As Integer
     Public NormalImage As System.Drawing.Image
@@ -36,7 +36,9 @@ Public Class ShadedButton
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
         drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
         ' The region is rebuilt on every paint, so it follows the current size.
+        Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
+        If oldRegion IsNot Nothing Then oldRegion.Dispose()
 
         If ResetRequested Then
             CurrentMouse = ShadedButtonState.Normal
@@ -44,24 +46,21 @@ Public Class ShadedButton
         End If
         Select Case CurrentMouse
             Case ShadedButtonState.Hover
-                If clk <> 1 Then
-                    ' An alpha of 100 out of 255 keeps the face visible under the grey hover
-                    ' shade.
-                    Using bBackground As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 100, 100, 100))
-                        e.Graphics.FillPath(bBackground, path)
-                    End Using
-                    clk = 1
-                End If
+                ' An alpha of 100 out of 255 keeps the face visible under the grey hover
+                ' shade.
+                Using bBackground As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 100, 100, 100))
+                    e.Graphics.FillPath(bBackground, path)
+                End Using
+                clk = 1
             Case ShadedButtonState.Pressed
-                If clk <> 2 Then
-                    Using mouse_down As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(70, 0, 0, 0))
-                        e.Graphics.FillPath(mouse_down, path)
-                    End Using
-                    clk = 2
-                End If
-            Case Else
+                Using mouse_down As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(70, 0, 0, 0))
+                    e.Graphics.FillPath(mouse_down, path)
+                End Using
                 clk = 2
+            Case Else
+                clk = 0
         End Select
+        path.Dispose()
         Dim sf As New StringFormat()
         Using sf
             sf.Alignment = StringAlignment.Center
