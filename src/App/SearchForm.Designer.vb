@@ -34,7 +34,7 @@ Partial Class SearchForm
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(SearchForm))
         Me.KeywordBox = New System.Windows.Forms.TextBox()
         Me.SearchButton = New System.Windows.Forms.Button()
-        Me.CancelButton = New System.Windows.Forms.Button()
+        Me.CloseButton = New System.Windows.Forms.Button()
         Me.DownButton = New System.Windows.Forms.Button()
         Me.UpButton = New System.Windows.Forms.Button()
         Me.ProgressBar = New System.Windows.Forms.ProgressBar()
@@ -49,7 +49,7 @@ Partial Class SearchForm
         Me.CategoryComboBox = New System.Windows.Forms.ComboBox()
         Me.MainLayout = New System.Windows.Forms.TableLayoutPanel()
         Me.TopLayout = New System.Windows.Forms.TableLayoutPanel()
-        Me.OptionPanel = New System.Windows.Forms.Panel()
+        Me.SearchPanel = New System.Windows.Forms.Panel()
         Me.OptionGroup = New System.Windows.Forms.GroupBox()
         Me.AttachmentCheck = New System.Windows.Forms.CheckBox()
         Me.DateUpCheck = New System.Windows.Forms.CheckBox()
@@ -86,7 +86,7 @@ Partial Class SearchForm
         Me.ProgressPanel.SuspendLayout()
         Me.MainLayout.SuspendLayout()
         Me.TopLayout.SuspendLayout()
-        Me.OptionPanel.SuspendLayout()
+        Me.SearchPanel.SuspendLayout()
         Me.OptionGroup.SuspendLayout()
         Me.DateGroup.SuspendLayout()
         Me.BottomPanel.SuspendLayout()
@@ -114,16 +114,16 @@ Partial Class SearchForm
         Me.SearchButton.Text = "検索"
         Me.SearchButton.UseVisualStyleBackColor = True
         '
-        'CancelButton
+        'CloseButton
         '
-        Me.CancelButton.BackColor = System.Drawing.Color.White
-        Me.CancelButton.FlatStyle = System.Windows.Forms.FlatStyle.System
-        Me.CancelButton.Location = New System.Drawing.Point(105, 4)
-        Me.CancelButton.Name = "BtnCancel"
-        Me.CancelButton.Size = New System.Drawing.Size(82, 23)
-        Me.CancelButton.TabIndex = 25
-        Me.CancelButton.Text = "閉じる"
-        Me.CancelButton.UseVisualStyleBackColor = False
+        Me.CloseButton.BackColor = System.Drawing.Color.White
+        Me.CloseButton.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.CloseButton.Location = New System.Drawing.Point(105, 4)
+        Me.CloseButton.Name = "BtnCancel"
+        Me.CloseButton.Size = New System.Drawing.Size(82, 23)
+        Me.CloseButton.TabIndex = 25
+        Me.CloseButton.Text = "閉じる"
+        Me.CloseButton.UseVisualStyleBackColor = False
         '
         'DownButton
         '
@@ -259,7 +259,7 @@ Partial Class SearchForm
         Me.TopLayout.ColumnCount = 2
         Me.TopLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TopLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.TopLayout.Controls.Add(Me.OptionPanel, 0, 0)
+        Me.TopLayout.Controls.Add(Me.SearchPanel, 0, 0)
         Me.TopLayout.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TopLayout.Location = New System.Drawing.Point(0, 0)
         Me.TopLayout.Margin = New System.Windows.Forms.Padding(0)
@@ -269,20 +269,20 @@ Partial Class SearchForm
         Me.TopLayout.Size = New System.Drawing.Size(629, 115)
         Me.TopLayout.TabIndex = 0
         '
-        'OptionPanel
+        'SearchPanel
         '
-        Me.TopLayout.SetColumnSpan(Me.OptionPanel, 2)
-        Me.OptionPanel.Controls.Add(Me.OptionGroup)
-        Me.OptionPanel.Controls.Add(Me.FindOptionCheck)
-        Me.OptionPanel.Controls.Add(Me.SearchButton)
-        Me.OptionPanel.Controls.Add(Me.CategoryComboBox)
-        Me.OptionPanel.Controls.Add(Me.KeywordBox)
-        Me.OptionPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.OptionPanel.Location = New System.Drawing.Point(0, 0)
-        Me.OptionPanel.Margin = New System.Windows.Forms.Padding(0)
-        Me.OptionPanel.Name = "Panel1"
-        Me.OptionPanel.Size = New System.Drawing.Size(629, 115)
-        Me.OptionPanel.TabIndex = 0
+        Me.TopLayout.SetColumnSpan(Me.SearchPanel, 2)
+        Me.SearchPanel.Controls.Add(Me.OptionGroup)
+        Me.SearchPanel.Controls.Add(Me.FindOptionCheck)
+        Me.SearchPanel.Controls.Add(Me.SearchButton)
+        Me.SearchPanel.Controls.Add(Me.CategoryComboBox)
+        Me.SearchPanel.Controls.Add(Me.KeywordBox)
+        Me.SearchPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SearchPanel.Location = New System.Drawing.Point(0, 0)
+        Me.SearchPanel.Margin = New System.Windows.Forms.Padding(0)
+        Me.SearchPanel.Name = "Panel1"
+        Me.SearchPanel.Size = New System.Drawing.Size(629, 115)
+        Me.SearchPanel.TabIndex = 0
         '
         'OptionGroup
         '
@@ -541,7 +541,7 @@ Partial Class SearchForm
         '
         'FooterRightPanel
         '
-        Me.FooterRightPanel.Controls.Add(Me.CancelButton)
+        Me.FooterRightPanel.Controls.Add(Me.CloseButton)
         Me.FooterRightPanel.Controls.Add(Me.ListOutButton)
         Me.FooterRightPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.FooterRightPanel.Location = New System.Drawing.Point(439, 0)
@@ -710,8 +710,8 @@ Partial Class SearchForm
         Me.ProgressPanel.PerformLayout()
         Me.MainLayout.ResumeLayout(False)
         Me.TopLayout.ResumeLayout(False)
-        Me.OptionPanel.ResumeLayout(False)
-        Me.OptionPanel.PerformLayout()
+        Me.SearchPanel.ResumeLayout(False)
+        Me.SearchPanel.PerformLayout()
         Me.OptionGroup.ResumeLayout(False)
         Me.OptionGroup.PerformLayout()
         Me.DateGroup.ResumeLayout(False)
@@ -727,7 +727,7 @@ Partial Class SearchForm
     End Sub
     Friend WithEvents KeywordBox As System.Windows.Forms.TextBox
     Friend WithEvents SearchButton As System.Windows.Forms.Button
-    Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents CloseButton As System.Windows.Forms.Button
     Friend WithEvents DownButton As System.Windows.Forms.Button
     Friend WithEvents UpButton As System.Windows.Forms.Button
     Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
@@ -742,7 +742,7 @@ Partial Class SearchForm
     Friend WithEvents CategoryComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents MainLayout As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents TopLayout As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents OptionPanel As System.Windows.Forms.Panel
+    Friend WithEvents SearchPanel As System.Windows.Forms.Panel
     Friend WithEvents BottomPanel As System.Windows.Forms.Panel
     Friend WithEvents FooterLayout As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents FooterLeftPanel As System.Windows.Forms.Panel

@@ -8,8 +8,8 @@ Public Class SearchForm
 
 #Region "変数定義"
     '処理中断ON
-    Dim kakunin_flg As Boolean = False
-    Dim sort_cclumn As Object = 0
+    Dim _stopRequested As Boolean = False
+    Dim _pageColumnSorted As Object = 0
 #End Region
 
 #Region "初期設定"
@@ -22,16 +22,16 @@ Public Class SearchForm
 
 #Region "検索処理"
     '処理種別１ キーワード指定・ "*.txt"検索　項目あるなら
-    Private Sub ShisaCheck()
+    Private Sub RunSearch()
         Dim NameNum As String
-        Dim cmbNaiyou As String
+        Dim pageName As String
         Dim searchWord As String = Trim(KeywordBox.Text)
-        Dim llcount As Integer = 0
-        sort_cclumn = 0
-        cmbNaiyou = ""
+        Dim stopReason As Integer = 0
+        _pageColumnSorted = 0
+        pageName = ""
         CountLabel.Text = "･･･"
         Dim pDateDiv As Integer = 0
-        Dim pFusen2 As Boolean = False
+        Dim pAttachment As Boolean = False
         Dim pSaisyuDateFrom As String = ""
         Dim pSaisyuDateTo As String = ""
 
@@ -58,7 +58,7 @@ Public Class SearchForm
 
             'プログレスバー表示
             ProgressPanel.Visible = True
-            kakunin_flg = False
+            _stopRequested = False
             StopButton.Focus()
 
             Cursor = Cursors.WaitCursor
@@ -119,17 +119,17 @@ Public Class SearchForm
 
                     datBuf = AppSettings.FindDatNumbers(AppSettings.BackupFolder & PageCache.FolderPrefix(CInt(periodData(ii))), srcNaiyou, "*.dat")
                     '分類で絞り込む
-                    ItemFilter(datBuf, srcNaiyou)
+                    FilterByCategory(datBuf, srcNaiyou)
                     Dim ss As Integer = outData.Length
                     ReDim Preserve outData(ss + datBuf.Length - 1)
                     For jj As Integer = 0 To datBuf.Length - 1
                         outData(ss + jj) = datBuf(jj)
                     Next
                     If outData.Length >= 2000 Then
-                        llcount = 1
+                        stopReason = 1
                         Exit For
-                    ElseIf kakunin_flg = True Then
-                        llcount = 2
+                    ElseIf _stopRequested = True Then
+                        stopReason = 2
                         Exit For
                     End If
 
@@ -153,7 +153,7 @@ Public Class SearchForm
                     ReDim outData2(-1)
                     ReDim tmpDirList(-1)
 
-                    outData2 = AppSettings.FilterPageNames(PageCache.FolderPrefix(CInt(periodData(ii))), searchWord, pDateDiv, pSaisyuDateFrom, pSaisyuDateTo, "*.txt", pFusen2, srcNaiyou)
+                    outData2 = AppSettings.FilterPageNames(PageCache.FolderPrefix(CInt(periodData(ii))), searchWord, pDateDiv, pSaisyuDateFrom, pSaisyuDateTo, "*.txt", pAttachment, srcNaiyou)
 
                     'キーワード/分類指定がない
                     If searchWord = String.Empty And srcNaiyou = String.Empty And pDateDiv = 0 Then
@@ -165,7 +165,7 @@ Public Class SearchForm
                             datFilter = Filter(outData2, datBuf(k), True, CompareMethod.Text)
                             If datFilter.Length = 0 Then
                                 ReDim Preserve outData2(outData2.Length)
-                                outData2(outData2.Length - 1) = datBuf(k).ToString
+                                outData2(outData2.Length - 1) = datBuf(k)
                             End If
                         Next
 
@@ -177,7 +177,7 @@ Public Class SearchForm
                             datFilter = Filter(outData2, tmpDirList(k), True, CompareMethod.Text)
                             If datFilter.Length = 0 Then
                                 ReDim Preserve outData2(outData2.Length)
-                                outData2(outData2.Length - 1) = tmpDirList(k).ToString
+                                outData2(outData2.Length - 1) = tmpDirList(k)
                             End If
                         Next
 
@@ -185,7 +185,7 @@ Public Class SearchForm
 
 
                     '分類で絞り込む
-                    ItemFilter(outData2, srcNaiyou)
+                    FilterByCategory(outData2, srcNaiyou)
 
                     Dim s1 As Integer = outData.Length
                     ReDim Preserve outData(s1 + outData2.Length - 1)
@@ -198,10 +198,10 @@ Public Class SearchForm
                         inData(s + jj) = datBuf(jj)
                     Next
                     If outData.Length >= 2000 Then
-                        llcount = 1
+                        stopReason = 1
                         Exit For
-                    ElseIf kakunin_flg = True Then
-                        llcount = 2
+                    ElseIf _stopRequested = True Then
+                        stopReason = 2
                         Exit For
                     End If
 
@@ -266,8 +266,8 @@ Public Class SearchForm
             '各値セット
             For Each value As String In outData
 
-                cmbNaiyou = value
-                NameNum = Path.GetFileName(cmbNaiyou)
+                pageName = value
+                NameNum = Path.GetFileName(pageName)
                 NameNum = CInt(NameNum).ToString
                 ResultGrid.Item(0, idxSelect).Value = RSet(NameNum, 5)
                 If CategoryComboBox.Text = "" Then
@@ -278,18 +278,18 @@ Public Class SearchForm
 
                 '内容サンプル取得
                 Dim ss As String
-                ss = AppSettings.DataRootFolder & PageCache.FolderPrefix(CInt(cmbNaiyou)) & cmbNaiyou & ".txt"
+                ss = AppSettings.DataRootFolder & PageCache.FolderPrefix(CInt(pageName)) & pageName & ".txt"
                 ResultGrid.Item(2, idxSelect).Value = (Mid$(AppSettings.ReadFirstLines(ss, 1), 1, 256))
 
 
-                If fusenData.IndexOf(NameNum.ToString) > -1 Then
+                If fusenData.IndexOf(NameNum) > -1 Then
                     ResultGrid.Item(3, idxSelect).Value = "●"
                 Else
                     ResultGrid.Item(3, idxSelect).Value = ""
                 End If
 
 
-                If shioriData.IndexOf(NameNum.ToString) > -1 Then
+                If shioriData.IndexOf(NameNum) > -1 Then
                     ResultGrid.Item(4, idxSelect).Value = "●"
                 Else
                     ResultGrid.Item(4, idxSelect).Value = ""
@@ -311,7 +311,7 @@ Public Class SearchForm
 
             ProgressBar.PerformStep()
             outData = Nothing
-            cmbNaiyou = Nothing
+            pageName = Nothing
             fusenData = Nothing
             shioriData = Nothing
             ResultGrid.ClearSelection()
@@ -321,7 +321,7 @@ Public Class SearchForm
 
         Finally
             Cursor = Cursors.Default
-            If llcount = 0 Or llcount = 2 Then
+            If stopReason = 0 Or stopReason = 2 Then
 
                 'プログレスバー非表示
                 CategoryComboBox.Enabled = True
@@ -349,13 +349,13 @@ Public Class SearchForm
     End Sub
 
     '処理種別２ オプション指定
-    Private Sub ShisaCheck2()
-        Dim cmbNaiyou As String
-        Dim pDateTo As String = ""
+    Private Sub RunOptionSearch()
+        Dim pageName As String
+        Dim pDateFrom As String = ""
         Dim pSaisyuDateTo As String = ""
-        Dim pFusen2 As Boolean
+        Dim pAttachment As Boolean
         Dim pDateDiv As Integer
-        Dim llcount As Integer
+        Dim stopReason As Integer
         Dim NameNum As String
         Dim searchWord As String = Trim(KeywordBox.Text)
 
@@ -393,9 +393,9 @@ Public Class SearchForm
 
         '添付
         If Me.AttachmentCheck.Checked = True Then
-            pFusen2 = True
+            pAttachment = True
         Else
-            pFusen2 = False
+            pAttachment = False
         End If
 
 
@@ -403,7 +403,7 @@ Public Class SearchForm
         If TodayRadio.Checked = True Then
 
             ' 本日の日付を取得.
-            pDateTo = Now.ToString("yyyyMMdd")
+            pDateFrom = Now.ToString("yyyyMMdd")
 
 
             '３日以内
@@ -411,7 +411,7 @@ Public Class SearchForm
 
             ' 2日前の日付を取得.
             Dim result2 = DateAdd(DateInterval.Day, -2, Now)
-            pDateTo = result2.ToString("yyyyMMdd")
+            pDateFrom = result2.ToString("yyyyMMdd")
 
 
             '７日以内
@@ -419,7 +419,7 @@ Public Class SearchForm
 
             ' 6日前の日付を取得.
             Dim result2 = DateAdd(DateInterval.Day, -6, Now)
-            pDateTo = result2.ToString("yyyyMMdd")
+            pDateFrom = result2.ToString("yyyyMMdd")
 
 
             '３１日以内
@@ -427,14 +427,14 @@ Public Class SearchForm
 
             ' 30日前の日付を取得.
             Dim result2 = DateAdd(DateInterval.Day, -30, Now)
-            pDateTo = result2.ToString("yyyyMMdd")
+            pDateFrom = result2.ToString("yyyyMMdd")
 
             '今週
         ElseIf ThisWeekRadio.Checked = True Then
             Dim result = Weekday(Now, FirstDayOfWeek.Sunday) * -1
             result = result + 1
             Dim result2 = DateAdd(DateInterval.Day, result, Now)
-            pDateTo = result2.ToString("yyyyMMdd")
+            pDateFrom = result2.ToString("yyyyMMdd")
 
             '先週
         ElseIf LastWeekRadio.Checked = True Then
@@ -443,7 +443,7 @@ Public Class SearchForm
             Dim result = Weekday(Now, FirstDayOfWeek.Sunday) * -1
             result = result - 6
             Dim result2 = DateAdd(DateInterval.Day, result, Now)
-            pDateTo = result2.ToString("yyyyMMdd")
+            pDateFrom = result2.ToString("yyyyMMdd")
 
             ' 先週の土曜日を取得.
             result2 = DateAdd(DateInterval.Day, result + 6, Now)
@@ -451,7 +451,7 @@ Public Class SearchForm
 
             '今月
         ElseIf ThisMonthRadio.Checked = True Then
-            pDateTo = Now.ToString("yyyyMM") + "01"
+            pDateFrom = Now.ToString("yyyyMM") + "01"
 
             '先月
         ElseIf LastMonthRadio.Checked = True Then
@@ -460,7 +460,7 @@ Public Class SearchForm
             Dim dd As Date = CDate(s)
             '先月末の日付を取得.
             Dim result2 = DateAdd(DateInterval.Day, -1, dd)
-            pDateTo = result2.ToString("yyyyMM") + "01"
+            pDateFrom = result2.ToString("yyyyMM") + "01"
             pSaisyuDateTo = result2.ToString("yyyyMMdd")
 
         ElseIf DateRangeRadio.Checked = True Then
@@ -475,7 +475,7 @@ Public Class SearchForm
 
                 Dim ss As Date
                 ss = CDate(pDate)
-                pDateTo = ss.ToString("yyyyMMdd")
+                pDateFrom = ss.ToString("yyyyMMdd")
 
             End If
 
@@ -492,9 +492,9 @@ Public Class SearchForm
 
         End If
 
-        llcount = 0
-        sort_cclumn = 0
-        cmbNaiyou = ""
+        stopReason = 0
+        _pageColumnSorted = 0
+        pageName = ""
         CountLabel.Text = "･･･"
 
         Try
@@ -520,7 +520,7 @@ Public Class SearchForm
 
             'プログレスバー表示
             ProgressPanel.Visible = True
-            kakunin_flg = False
+            _stopRequested = False
             StopButton.Focus()
 
             Cursor = Cursors.WaitCursor
@@ -589,8 +589,8 @@ Public Class SearchForm
 
 
                     Next
-                    ItemFilter(outData, srcNaiyou)
-                    ItemFilter3(outData, searchWord, CInt(pDateDiv), pDateTo, pSaisyuDateTo, "*.txt", pFusen2)
+                    FilterByCategory(outData, srcNaiyou)
+                    FilterByConditions(outData, searchWord, pDateDiv, pDateFrom, pSaisyuDateTo, "*.txt", pAttachment)
 
                 Case StickyCheck.Checked = False And BookmarkCheck.Checked = True
                     '第１条件　N/A　しおりありよみこみ　絞り込み　第２条件
@@ -605,8 +605,8 @@ Public Class SearchForm
                         outData(outData.Length - 1) = CInt(shioriData(ii)).ToString("00000")
 
                     Next
-                    ItemFilter(outData, srcNaiyou)
-                    ItemFilter3(outData, searchWord, CInt(pDateDiv), pDateTo, pSaisyuDateTo, "*.txt", pFusen2)
+                    FilterByCategory(outData, srcNaiyou)
+                    FilterByConditions(outData, searchWord, pDateDiv, pDateFrom, pSaisyuDateTo, "*.txt", pAttachment)
 
                 Case StickyCheck.Checked = True And BookmarkCheck.Checked = True
                     '第１条件　付箋ありよみこみ　しおりありよみこみ　絞り込み　第２条件
@@ -626,8 +626,8 @@ Public Class SearchForm
 
                         Next
                     Next
-                    ItemFilter(outData, srcNaiyou)
-                    ItemFilter3(outData, searchWord, CInt(pDateDiv), pDateTo, pSaisyuDateTo, "*.txt", pFusen2)
+                    FilterByCategory(outData, srcNaiyou)
+                    FilterByConditions(outData, searchWord, pDateDiv, pDateFrom, pSaisyuDateTo, "*.txt", pAttachment)
 
                 Case StickyCheck.Checked = False And BookmarkCheck.Checked = False And AttachmentCheck.Checked = False And DateCreatedCheck.Checked = False And DateUpCheck.Checked = False And searchWord = "" And srcNaiyou <> ""
                     'キーワードがない　分類で検索
@@ -639,7 +639,7 @@ Public Class SearchForm
                         ReDim inData(-1)
                         inData = AppSettings.FindDatNumbers(AppSettings.BackupFolder & PageCache.FolderPrefix(CInt(periodData(ii))), srcNaiyou, "*.dat")
                         '分類で絞り込む
-                        ItemFilter(inData, srcNaiyou)
+                        FilterByCategory(inData, srcNaiyou)
 
                         Dim s As Integer = outData.Length
                         ReDim Preserve outData(s + inData.Length - 1)
@@ -647,10 +647,10 @@ Public Class SearchForm
                             outData(s + jj) = inData(jj)
                         Next
                         If outData.Length >= 2000 Then
-                            llcount = 1
+                            stopReason = 1
                             Exit For
-                        ElseIf kakunin_flg = True Then
-                            llcount = 2
+                        ElseIf _stopRequested = True Then
+                            stopReason = 2
                             Exit For
                         End If
 
@@ -675,7 +675,7 @@ Public Class SearchForm
                         ReDim tmpDirList(-1)
 
                         datBuf = AppSettings.GetNumericSubfolders(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CInt(periodData(ii))), False)
-                        outData2 = AppSettings.FilterPageNames(PageCache.FolderPrefix(CInt(periodData(ii))), searchWord, pDateDiv, pDateTo, pSaisyuDateTo, "*.txt", pFusen2, srcNaiyou)
+                        outData2 = AppSettings.FilterPageNames(PageCache.FolderPrefix(CInt(periodData(ii))), searchWord, pDateDiv, pDateFrom, pSaisyuDateTo, "*.txt", pAttachment, srcNaiyou)
                         'キーワード/分類指定がない
                         If searchWord = String.Empty And srcNaiyou = String.Empty And pDateDiv = 0 Then
 
@@ -684,7 +684,7 @@ Public Class SearchForm
                                 datFilter = Filter(outData2, datBuf(k), True, CompareMethod.Text)
                                 If datFilter.Length = 0 Then
                                     ReDim Preserve outData2(outData2.Length)
-                                    outData2(outData2.Length - 1) = datBuf(k).ToString
+                                    outData2(outData2.Length - 1) = datBuf(k)
                                 End If
                             Next
 
@@ -699,14 +699,14 @@ Public Class SearchForm
                                 datFilter = Filter(outData2, tmpDirList(k), True, CompareMethod.Text)
                                 If datFilter.Length = 0 Then
                                     ReDim Preserve outData2(outData2.Length)
-                                    outData2(outData2.Length - 1) = tmpDirList(k).ToString
+                                    outData2(outData2.Length - 1) = tmpDirList(k)
                                 End If
                             Next
 
                         End If
 
                         '分類で絞り込む
-                        ItemFilter(outData2, srcNaiyou)
+                        FilterByCategory(outData2, srcNaiyou)
 
                         Dim s As Integer = outData.Length
                         ReDim Preserve outData(s + outData2.Length - 1)
@@ -721,10 +721,10 @@ Public Class SearchForm
                         Next
 
                         If outData.Length >= 2000 Then
-                            llcount = 1
+                            stopReason = 1
                             Exit For
-                        ElseIf kakunin_flg = True Then
-                            llcount = 2
+                        ElseIf _stopRequested = True Then
+                            stopReason = 2
                             Exit For
                         End If
 
@@ -784,8 +784,8 @@ Public Class SearchForm
             '各値セット
             For Each value As String In outData
 
-                cmbNaiyou = value
-                NameNum = Path.GetFileName(cmbNaiyou)
+                pageName = value
+                NameNum = Path.GetFileName(pageName)
                 NameNum = CInt(NameNum).ToString
                 ResultGrid.Item(0, idxSelect).Value = RSet(NameNum, 5)
                 If CategoryComboBox.Text = "" Then
@@ -797,17 +797,17 @@ Public Class SearchForm
 
                 '内容サンプル取得
                 Dim ss As String
-                ss = AppSettings.DataRootFolder & PageCache.FolderPrefix(CInt(cmbNaiyou)) & cmbNaiyou & ".txt"
+                ss = AppSettings.DataRootFolder & PageCache.FolderPrefix(CInt(pageName)) & pageName & ".txt"
                 ResultGrid.Item(2, idxSelect).Value = (Mid$(AppSettings.ReadFirstLines(ss, 1), 1, 256))
 
 
-                If fusenData.IndexOf(NameNum.ToString) > -1 Then
+                If fusenData.IndexOf(NameNum) > -1 Then
                     ResultGrid.Item(3, idxSelect).Value = "●"
                 Else
                     ResultGrid.Item(3, idxSelect).Value = ""
                 End If
 
-                If shioriData.IndexOf(NameNum.ToString) > -1 Then
+                If shioriData.IndexOf(NameNum) > -1 Then
                     ResultGrid.Item(4, idxSelect).Value = "●"
                 Else
                     ResultGrid.Item(4, idxSelect).Value = ""
@@ -845,7 +845,7 @@ Public Class SearchForm
 
             ProgressBar.PerformStep()
             outData = Nothing
-            cmbNaiyou = Nothing
+            pageName = Nothing
             fusenData = Nothing
             shioriData = Nothing
             ResultGrid.ClearSelection()
@@ -855,7 +855,7 @@ Public Class SearchForm
 
         Finally
             Cursor = Cursors.Default
-            If llcount = 0 Or llcount = 2 Then
+            If stopReason = 0 Or stopReason = 2 Then
 
                 'プログレスバー非表示
                 CategoryComboBox.Enabled = True
@@ -891,15 +891,15 @@ Public Class SearchForm
     Private Sub btnSearch_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SearchButton.Click
         If FindOptionCheck.Checked = True Then
 
-            ShisaCheck2()
+            RunOptionSearch()
         Else
-            ShisaCheck()
+            RunSearch()
         End If
 
     End Sub
 
     '一覧のクリックで対象をEditerにセット
-    Private Sub DataGridView1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ResultGrid.CellClick
+    Private Sub ResultGrid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ResultGrid.CellClick
 
         If ResultGrid.CurrentCell Is Nothing Then
             Exit Sub
@@ -934,9 +934,7 @@ Public Class SearchForm
     Private Sub btnDown_click(ByVal sender As Object, ByVal e As EventArgs) Handles DownButton.Click
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub '入力内容なしなら終了
-        Dim selectStart As Integer
-        selectStart = My.Forms.MainForm.DescriptionLabel.SelectionStart
-        Dim nSelectStart As Integer = CInt(selectStart.ToString)
+        Dim nSelectStart As Integer = My.Forms.MainForm.DescriptionLabel.SelectionStart
 
         '２回り目の対応　範囲選択の後はなぜか１足りない
         If My.Forms.MainForm.DescriptionLabel.SelectedText <> "" And nSelectStart = 0 Then
@@ -946,12 +944,12 @@ Public Class SearchForm
         Dim searchWord As String = AppSettings.NormalizeKanaMarks(KeywordBox.Text)
         searchWord = StrConv(searchWord, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
         Dim wordArray() As String = Trim(searchWord).Split()
-        Dim searchSql As String = ""
+        Dim searchPattern As String = ""
         For ii As Integer = 0 To UBound(wordArray)
             If ii = 0 Then
-                searchSql = searchSql + wordArray(ii)
+                searchPattern = searchPattern + wordArray(ii)
             Else
-                searchSql = searchSql + "|" & wordArray(ii)
+                searchPattern = searchPattern + "|" & wordArray(ii)
             End If
         Next
         'エディタ→選択位置文字列
@@ -963,7 +961,7 @@ Public Class SearchForm
 
         Dim reg As System.Text.RegularExpressions.Regex
         Dim mcs As System.Text.RegularExpressions.MatchCollection
-        reg = New System.Text.RegularExpressions.Regex(searchSql)
+        reg = New System.Text.RegularExpressions.Regex(searchPattern)
 
         Dim editerData As String
         editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.DescriptionLabel.Text)
@@ -983,7 +981,7 @@ Public Class SearchForm
         Else
 
             Dim reg2 As System.Text.RegularExpressions.Regex
-            reg2 = New System.Text.RegularExpressions.Regex(searchSql)
+            reg2 = New System.Text.RegularExpressions.Regex(searchPattern)
             Dim mcs2 As System.Text.RegularExpressions.MatchCollection
             mcs2 = reg2.Matches(editerData, 0)
             If mcs2.Count > 0 Then
@@ -1006,18 +1004,16 @@ Public Class SearchForm
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub '入力内容なしなら終了
 
-        Dim selectStart As Integer
-        selectStart = My.Forms.MainForm.DescriptionLabel.SelectionStart
-        Dim nSelectStart As Integer = CInt(selectStart.ToString)
+        Dim nSelectStart As Integer = My.Forms.MainForm.DescriptionLabel.SelectionStart
         Dim searchWord As String = AppSettings.NormalizeKanaMarks(KeywordBox.Text)
         searchWord = StrConv(searchWord, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
         Dim wordArray() As String = Trim(searchWord).Split()
-        Dim searchSql As String = ""
+        Dim searchPattern As String = ""
         For ii As Integer = 0 To UBound(wordArray)
             If ii = 0 Then
-                searchSql = searchSql + wordArray(ii)
+                searchPattern = searchPattern + wordArray(ii)
             Else
-                searchSql = searchSql + "|" & wordArray(ii)
+                searchPattern = searchPattern + "|" & wordArray(ii)
             End If
         Next
         'エディタ→選択位置文字列
@@ -1029,7 +1025,7 @@ Public Class SearchForm
 
         Dim reg As System.Text.RegularExpressions.Regex
         Dim mcs As System.Text.RegularExpressions.MatchCollection
-        reg = New System.Text.RegularExpressions.Regex(searchSql)
+        reg = New System.Text.RegularExpressions.Regex(searchPattern)
         Dim editerData As String
         editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.DescriptionLabel.Text)
         editerData = StrConv(editerData, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
@@ -1045,7 +1041,7 @@ Public Class SearchForm
         Else
 
             Dim reg2 As System.Text.RegularExpressions.Regex
-            reg2 = New System.Text.RegularExpressions.Regex(searchSql)
+            reg2 = New System.Text.RegularExpressions.Regex(searchPattern)
             Dim mcs2 As System.Text.RegularExpressions.MatchCollection
             mcs2 = reg2.Matches(editerData, 0)
             If mcs2.Count > 0 Then
@@ -1064,11 +1060,11 @@ Public Class SearchForm
     End Sub
 
     'Close
-    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CancelButton.Click
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click
         Close()
     End Sub
 
-    Private Sub DataGridView1_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ResultGrid.CurrentCellChanged
+    Private Sub ResultGrid_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ResultGrid.CurrentCellChanged
         If ResultGrid.CurrentCell Is Nothing Then
             Exit Sub
         End If
@@ -1102,7 +1098,7 @@ Public Class SearchForm
 
     End Sub
 
-    Private Sub DataGridView1_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ResultGrid.DoubleClick
+    Private Sub ResultGrid_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles ResultGrid.DoubleClick
         If ResultGrid.Rows.Count = 0 Then Exit Sub
         If ResultGrid.SelectedRows.Count = 0 Then Exit Sub
 
@@ -1115,7 +1111,7 @@ Public Class SearchForm
                     If PageCache.OpenPages(qq).CurrentNote.Top = CDbl(putNum) Then
                         If PageCache.OpenPages(qq).CloseBox.Visible = True Then
                             Exit For
-                        ElseIf PageCache.ShowMessage(10, "") = 7 Then
+                        ElseIf PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
                             Exit Sub
                         End If
                         Exit For
@@ -1159,7 +1155,7 @@ Public Class SearchForm
         Dim strMSG As String
         strMSG = StopButton.Text
         If strMSG = "中断" Then
-            kakunin_flg = True
+            _stopRequested = True
         ElseIf strMSG = "ＯＫ" Then
             SearchButton.Enabled = True
             FindOptionCheck.Enabled = True
@@ -1190,7 +1186,7 @@ Public Class SearchForm
         AppSettings.SpareCounterFour = Me.Width
         AppSettings.ConfirmDelete = FindOptionCheck.Checked
 
-        kakunin_flg = True
+        _stopRequested = True
     End Sub
 
     Private Sub txtKeyWord_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KeywordBox.KeyDown
@@ -1202,7 +1198,7 @@ Public Class SearchForm
 
     End Sub
 
-    Private Sub DataGridView1_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles ResultGrid.CellPainting
+    Private Sub ResultGrid_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles ResultGrid.CellPainting
 
         If e.ColumnIndex >= 0 And e.RowIndex >= 0 Then
             Dim paintParts As DataGridViewPaintParts = e.PaintParts And Not DataGridViewPaintParts.Focus
@@ -1239,25 +1235,24 @@ Public Class SearchForm
 
     End Sub
 
-    Private Sub DataGridView1_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles ResultGrid.ColumnHeaderMouseClick
+    Private Sub ResultGrid_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles ResultGrid.ColumnHeaderMouseClick
 
 
         Dim col As DataGridViewColumn = ResultGrid.Columns(e.ColumnIndex)
-        Dim sortCol As DataGridViewColumn = ResultGrid.Columns(col.Index)
         Dim SortType As System.ComponentModel.ListSortDirection
 
         Select Case col.Index
 
             Case 0
-                If sort_cclumn = 0 Then
+                If _pageColumnSorted = 0 Then
                     If AppSettings.PrintOffset = 1 Then
                         SortType = System.ComponentModel.ListSortDirection.Ascending
                     Else
                         SortType = System.ComponentModel.ListSortDirection.Descending
                     End If
-                    ResultGrid.Sort(sortCol, SortType)
+                    ResultGrid.Sort(col, SortType)
                     ResultGrid.Columns(col.Index).SortMode = DataGridViewColumnSortMode.Automatic
-                    sort_cclumn = 1
+                    _pageColumnSorted = 1
                 End If
             Case 1
             Case 2
@@ -1266,13 +1261,13 @@ Public Class SearchForm
 
             Case 3
                 SortType = System.ComponentModel.ListSortDirection.Descending
-                ResultGrid.Sort(sortCol, SortType)
+                ResultGrid.Sort(col, SortType)
             Case 4
                 SortType = System.ComponentModel.ListSortDirection.Descending
-                ResultGrid.Sort(sortCol, SortType)
+                ResultGrid.Sort(col, SortType)
             Case 5
                 SortType = System.ComponentModel.ListSortDirection.Descending
-                ResultGrid.Sort(sortCol, SortType)
+                ResultGrid.Sort(col, SortType)
 
             Case 6
             Case 7
@@ -1281,19 +1276,19 @@ Public Class SearchForm
         ResultGrid.ClearSelection()
     End Sub
 
-    Public Sub LoadPageText(ByRef obj As PrintableRichTextBox, ByVal StaffNumber As String)
+    Public Sub LoadPageText(ByRef obj As PrintableRichTextBox, ByVal pagePath As String)
 
         'ファイル読込前に本文消去
         obj.Clear()
 
         Try
-            If System.IO.File.Exists(StaffNumber + ".txt") = True Then
+            If System.IO.File.Exists(pagePath + ".txt") = True Then
                 Try
-                    obj.LoadFile(StaffNumber + ".txt", RichTextBoxStreamType.PlainText)
+                    obj.LoadFile(pagePath + ".txt", RichTextBoxStreamType.PlainText)
                 Catch ex As Exception
                     If AppSettings.ShowToolbar = False Then
                         Try
-                            File.Copy(StaffNumber + ".txt", AppSettings.ExportFolder & "tmp.txt", True)
+                            File.Copy(pagePath + ".txt", AppSettings.ExportFolder & "tmp.txt", True)
                             obj.LoadFile(AppSettings.ExportFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
                         Catch exx As Exception
                             Throw exx
@@ -1320,13 +1315,13 @@ Public Class SearchForm
 
         Dim fb As New FolderBrowserDialog
         Dim errFlg As Boolean = False
-        Dim intVacuumIndex As Integer
+        Dim stopReason As Integer
         fb.Description = "出力先フォルダを指定してください。"
 
         fb.RootFolder = Environment.SpecialFolder.Desktop
         fb.SelectedPath = 0
         fb.ShowNewFolderButton = True
-        Dim s_minifile As String = ""
+        Dim s_folder As String = ""
         Dim s_outputfile As String
         Dim s_filename As String = ""
         s_outputfile = AppSettings.WindowCaption + "検索結果一覧.csv"
@@ -1334,8 +1329,8 @@ Public Class SearchForm
         ' 保存先フォルダ(フォルダ選択ダイアログが表示される) 
         If fb.ShowDialog(Me) = DialogResult.Cancel Then Exit Sub
 
-        s_minifile = fb.SelectedPath
-        s_filename = s_minifile + "\" + s_outputfile
+        s_folder = fb.SelectedPath
+        s_filename = s_folder + "\" + s_outputfile
 
         Application.DoEvents()
         Try
@@ -1347,7 +1342,7 @@ Public Class SearchForm
             errFlg = True
             Exit Sub
         End Try
-        intVacuumIndex = 0
+        stopReason = 0
         StopButton.Text = "中断"
         StopLabel.Visible = False
 
@@ -1364,7 +1359,7 @@ Public Class SearchForm
 
         'プログレスバー表示
         ProgressPanel.Visible = True
-        kakunin_flg = False
+        _stopRequested = False
         StopButton.Focus()
         Cursor = Cursors.WaitCursor
 
@@ -1387,8 +1382,8 @@ Public Class SearchForm
                 objSw.Write(ControlChars.NewLine)
                 Using tmpObjRichTexting As New PrintableRichTextBox
                     For n As Integer = 0 To ResultGrid.RowCount - 1
-                        If kakunin_flg = True Then
-                            intVacuumIndex = 2
+                        If _stopRequested = True Then
+                            stopReason = 2
                             Exit For
                         End If
 
@@ -1409,9 +1404,9 @@ Public Class SearchForm
 
                         If AppSettings.ShowDateStamp = True Then
                             Dim inum As String = iPageNo.ToString("00000")
-                            Dim StaffNumber As String
-                            StaffNumber = AppSettings.DataRootFolder & PageCache.FolderPrefix(iPageNo) & inum
-                            LoadPageText(tmpObjRichTexting, StaffNumber)
+                            Dim pagePath As String
+                            pagePath = AppSettings.DataRootFolder & PageCache.FolderPrefix(iPageNo) & inum
+                            LoadPageText(tmpObjRichTexting, pagePath)
                             strData = strData + AppSettings.QuoteCsvField(Mid$(tmpObjRichTexting.Text, 1, 30000)) + ","
                         Else
                             strData = strData & AppSettings.QuoteCsvField(ss) & ","
@@ -1442,7 +1437,7 @@ Public Class SearchForm
             Exit Sub
         Finally
             Cursor = Cursors.Default
-            If intVacuumIndex = 0 Or intVacuumIndex = 2 Then
+            If stopReason = 0 Or stopReason = 2 Then
 
                 'プログレスバー非表示
                 CategoryComboBox.Enabled = True
@@ -1477,11 +1472,11 @@ Public Class SearchForm
         KeywordBox.Focus()
     End Sub
 
-    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs) Handles DateCreatedCheck.CheckedChanged
+    Private Sub DateCreatedCheck_CheckedChanged(sender As Object, e As EventArgs) Handles DateCreatedCheck.CheckedChanged
 
     End Sub
 
-    Private Sub RadioButton9_CheckedChanged(sender As Object, e As EventArgs) Handles DateRangeRadio.CheckedChanged
+    Private Sub DateRangeRadio_CheckedChanged(sender As Object, e As EventArgs) Handles DateRangeRadio.CheckedChanged
 
         DateFromBox.Enabled = DateRangeRadio.Checked
         DateSeparatorLabel.Enabled = DateRangeRadio.Checked
@@ -1489,12 +1484,12 @@ Public Class SearchForm
 
     End Sub
 
-    Private Sub af_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub frmSearch_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         ProgressPanel.Left = ResultGrid.Left + ((ResultGrid.Width - ProgressPanel.Width) / 2)
         ProgressPanel.Top = ResultGrid.Top + ((ResultGrid.Height - ProgressPanel.Height) / 2)
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles DateUpCheck.CheckedChanged
+    Private Sub DateUpCheck_CheckedChanged(sender As Object, e As EventArgs) Handles DateUpCheck.CheckedChanged
         If DateUpCheck.Checked = True Then
             DateGroup.Enabled = True
         Else
@@ -1526,7 +1521,7 @@ Public Class SearchForm
     End Sub
 
     '複数の分類を指定したときに分類を一つに絞り込む
-    Private Sub ItemFilter(ByRef DataList As String(), ByVal cmbValue As String)
+    Private Sub FilterByCategory(ByRef DataList As String(), ByVal cmbValue As String)
         'キーワードが空で分類のみの場合
         If cmbValue <> "" Then
             Dim datbuf() As String
@@ -1550,13 +1545,13 @@ Public Class SearchForm
     End Sub
 
     '条件に合うものに絞り込む
-    Private Sub ItemFilter3(ByRef DataList As String(), ByVal searchWord As String, ByVal iDiv As Integer, ByVal dateFrom As String, ByVal dateTo As String, ByVal searchPattern As String, ByVal pFusen As Boolean)
+    Private Sub FilterByConditions(ByRef DataList As String(), ByVal searchWord As String, ByVal iDiv As Integer, ByVal dateFrom As String, ByVal dateTo As String, ByVal searchPattern As String, ByVal pAttachment As Boolean)
         Dim blnRet As Boolean
         Dim datBuf() As String
         ReDim datBuf(-1)
         For sjj As Object = 0 To DataList.Length - 1
 
-            blnRet = AppSettings.PageMatches(DataList(sjj), searchWord, iDiv, dateFrom, dateTo, "*.txt", pFusen)
+            blnRet = AppSettings.PageMatches(DataList(sjj), searchWord, iDiv, dateFrom, dateTo, "*.txt", pAttachment)
             If blnRet = True Then
 
                 If UBound(datBuf) = -1 Then
