@@ -149,7 +149,7 @@ Public Class MemoTests
         Directory.CreateDirectory(Path.Combine(base, "DATA", "TEIKEI"))
         File.WriteAllText(Path.Combine(base, "DATA", "TEIKEI", "01.rtf"), "{\rtf1\ansi greeting\par}")
         StartTests.RunProgram(Sub()
-                   Dim open As ToolStripItem = My.MyProject.Forms.TopForm.TrayMenu2.Items("MI_開く")
+                   Dim open As ToolStripItem = My.MyProject.Forms.TopForm.TrayMenu.Items("MI_開く")
                    open.PerformClick()
                    My.MyProject.Forms.MainForm.AddItemButton.PerformClick()
                    AppSettings.ShowToolbar = True

@@ -25,7 +25,7 @@ Public Class OptionsTests
                                End Sub)
                    Assert.Equal(0.8, My.MyProject.Forms.MainForm.Opacity, 2)
                    Assert.Equal({"仕事", "旅行"}, File.ReadAllLines(Path.Combine(base, "DATA", "BUNRUI", "BUNRUI.MST"), Text.Encoding.GetEncoding(932)))
-                   top.ExitMenuItem2.PerformClick()
+                   top.ExitMenuItem.PerformClick()
                    Ui.Pump()
 
                    top = StartTests.StartProgram()
@@ -33,7 +33,7 @@ Public Class OptionsTests
                    Assert.Equal(0.8, My.MyProject.Forms.MainForm.Opacity, 2)
                    Assert.Equal({"", "仕事", "旅行"}, PageCache.Categories.Select(Function(c) c.Name).ToArray())
                    WithOptions(My.MyProject.Forms.MainForm, Sub(options) Assert.Equal(80D, options.IntervalNumeric.Value))
-                   top.ExitMenuItem2.PerformClick()
+                   top.ExitMenuItem.PerformClick()
                    Ui.Pump()
                End Sub)
     End Sub

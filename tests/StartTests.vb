@@ -19,7 +19,7 @@ Public Class StartTests
                    Try
                        body()
                    Finally
-                       top.ExitMenuItem2.PerformClick()
+                       top.ExitMenuItem.PerformClick()
                        Ui.Pump()
                    End Try
                End Sub)
@@ -55,7 +55,7 @@ Public Class StartTests
                    memo.Location = New Point(140, 90)
                    memo.GoToPage(3)
 
-                   top.ExitMenuItem2.PerformClick()
+                   top.ExitMenuItem.PerformClick()
                    Ui.Pump()
                    Assert.True(top.IsDisposed)
                    Assert.True(File.Exists(Path.Combine(base, "DATA", "SHIORI.DAT")))
@@ -66,7 +66,7 @@ Public Class StartTests
                    Assert.Equal(New Point(140, 90), memo.Location)
                    Assert.Equal(3, AppSettings.MinPageNumber)
                    Assert.Equal("- 3 -", memo.SearchTextBox.Text)
-                   top.ExitMenuItem2.PerformClick()
+                   top.ExitMenuItem.PerformClick()
                    Ui.Pump()
                End Sub)
     End Sub
@@ -78,7 +78,7 @@ Public Class StartTests
         Dim base As String = NewAppDataWith("MAIN", "LIVES=1" & vbCrLf & "LIVES_FAST_OPEN=0")
         Ui.Run(Sub()
                    Dim top As TopForm = StartProgram()
-                   Dim open As ToolStripItem = top.TrayMenu2.Items("MI_開く")
+                   Dim open As ToolStripItem = top.TrayMenu.Items("MI_開く")
                    open.PerformClick()
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
                    memo.GoToPage(2)
@@ -91,7 +91,7 @@ Public Class StartTests
                    Assert.Equal("- 2 -", memo.SearchTextBox.Text)
                    Assert.True(memo.PageBoxes(0).Visible)
                    memo.Location = New Point(140, 90)
-                   top.ExitMenuItem2.PerformClick()
+                   top.ExitMenuItem.PerformClick()
                    Ui.Pump()
                    Assert.True(top.IsDisposed)
                    Assert.Equal("2,", File.ReadAllText(Path.Combine(base, "DATA", "SHIORI.DAT")).Substring(0, 2))

@@ -25,7 +25,7 @@ Partial Class StickyNoteForm
     Me.FusenLayout = New System.Windows.Forms.TableLayoutPanel
     Me.TitleLayout = New System.Windows.Forms.TableLayoutPanel
     Me.TitleLabel = New System.Windows.Forms.Label
-    Me.TitleBar = New System.Windows.Forms.Panel
+    Me.ColorPanel = New System.Windows.Forms.Panel
     Me.ColorBox = New System.Windows.Forms.PictureBox
     Me.CloseBox = New System.Windows.Forms.PictureBox
     Me.MoveBox = New System.Windows.Forms.PictureBox
@@ -49,7 +49,7 @@ Partial Class StickyNoteForm
     Me.PageColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
     Me.FusenLayout.SuspendLayout()
     Me.TitleLayout.SuspendLayout()
-    Me.TitleBar.SuspendLayout()
+    Me.ColorPanel.SuspendLayout()
     CType(Me.ColorBox, System.ComponentModel.ISupportInitialize).BeginInit()
     CType(Me.CloseBox, System.ComponentModel.ISupportInitialize).BeginInit()
     CType(Me.MoveBox, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -100,7 +100,7 @@ Partial Class StickyNoteForm
     Me.TitleLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 19.0!))
     Me.TitleLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 16.0!))
     Me.TitleLayout.Controls.Add(Me.TitleLabel, 0, 0)
-    Me.TitleLayout.Controls.Add(Me.TitleBar, 2, 0)
+    Me.TitleLayout.Controls.Add(Me.ColorPanel, 2, 0)
     Me.TitleLayout.Controls.Add(Me.CloseBox, 4, 0)
     Me.TitleLayout.Controls.Add(Me.MoveBox, 1, 0)
     Me.TitleLayout.Controls.Add(Me.AttachBox, 3, 0)
@@ -125,16 +125,16 @@ Partial Class StickyNoteForm
     Me.TitleLabel.Size = New System.Drawing.Size(64, 15)
     Me.TitleLabel.TabIndex = 0
     '
-    'TitleBar
+    'ColorPanel
     '
-    Me.TitleBar.CausesValidation = False
-    Me.TitleBar.Controls.Add(Me.ColorBox)
-    Me.TitleBar.Dock = System.Windows.Forms.DockStyle.Fill
-    Me.TitleBar.Location = New System.Drawing.Point(84, 0)
-    Me.TitleBar.Margin = New System.Windows.Forms.Padding(0)
-    Me.TitleBar.Name = "Panel1"
-    Me.TitleBar.Size = New System.Drawing.Size(19, 17)
-    Me.TitleBar.TabIndex = 4
+    Me.ColorPanel.CausesValidation = False
+    Me.ColorPanel.Controls.Add(Me.ColorBox)
+    Me.ColorPanel.Dock = System.Windows.Forms.DockStyle.Fill
+    Me.ColorPanel.Location = New System.Drawing.Point(84, 0)
+    Me.ColorPanel.Margin = New System.Windows.Forms.Padding(0)
+    Me.ColorPanel.Name = "Panel1"
+    Me.ColorPanel.Size = New System.Drawing.Size(19, 17)
+    Me.ColorPanel.TabIndex = 4
     '
     'ColorBox
     '
@@ -365,7 +365,7 @@ Partial Class StickyNoteForm
     Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
     Me.FusenLayout.ResumeLayout(False)
     Me.TitleLayout.ResumeLayout(False)
-    Me.TitleBar.ResumeLayout(False)
+    Me.ColorPanel.ResumeLayout(False)
     CType(Me.ColorBox, System.ComponentModel.ISupportInitialize).EndInit()
     CType(Me.CloseBox, System.ComponentModel.ISupportInitialize).EndInit()
     CType(Me.MoveBox, System.ComponentModel.ISupportInitialize).EndInit()
@@ -380,7 +380,7 @@ Partial Class StickyNoteForm
   Friend WithEvents FusenLayout As System.Windows.Forms.TableLayoutPanel
   Friend WithEvents TitleLayout As System.Windows.Forms.TableLayoutPanel
   Friend WithEvents TitleLabel As System.Windows.Forms.Label
-  Friend WithEvents TitleBar As System.Windows.Forms.Panel
+  Friend WithEvents ColorPanel As System.Windows.Forms.Panel
   Friend WithEvents MoveBox As System.Windows.Forms.PictureBox
   Friend WithEvents LineBox As System.Windows.Forms.PictureBox
   Friend WithEvents NoteMenu As System.Windows.Forms.ContextMenuStrip

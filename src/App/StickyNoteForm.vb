@@ -23,10 +23,6 @@ Public Class StickyNoteForm
   Private _resizeMode As Integer = 5
   Private _hoverMode As Integer = 5
 
-  ''' <summary>
-  ''' These values must match the literals used in StickyNoteForm_MouseMove, which compares against
-  ''' the bare numbers.
-  ''' </summary>
   Private Const ResizeLeft = 4   '左サイズ変更操作
   Private Const ResizeRight = 6   '右サイズ変更操作
   Private Const ResizeTop = 8   '上サイズ変更操作
@@ -96,7 +92,7 @@ Public Class StickyNoteForm
   ''' The record fields map as they stand: Height supplies Top, Index supplies Height, and Top holds
   ''' the page number (0 for the table of contents). Keep this mapping when changing either side.
   ''' </summary>
-  Public Sub ShowNote(ByVal note As PageCache.LayoutRecord, ByVal index As Integer, Optional ByVal randomColor As Boolean = False)
+  Public Sub ShowNote(ByVal note As PageCache.LayoutRecord, ByVal colorSource As Integer, Optional ByVal randomColor As Boolean = False)
     Dim textColor As Color
     ContentBox.LanguageOption = AppSettings.ColorScheme
     CurrentNote = note
@@ -127,8 +123,8 @@ Public Class StickyNoteForm
     '' 付箋背景色
     If randomColor = True Then
       '' ランダム色生成
-      If index = 0 Then
-        ' Only index 0 gets a random colour; every other index uses the colour stored in Id.
+      If colorSource = 0 Then
+        ' Only colorSource 0 gets a random colour; every other value uses the colour stored in Id.
         VBMath.Randomize()
         ' Rnd is in [0, 1), so each channel is 1 to 255. For example, 0.5 gives Int(127.5) + 1 =
         ' 128.
@@ -169,7 +165,7 @@ Public Class StickyNoteForm
     AttachBox.Visible = _hasAttachments
 
     ' ZOrder 1 reparents the note under the "Program Manager" window so it stays on the desktop
-    ' layer. SetParent returns the previous parent, which SetPinnedToDesktop later restores.
+    ' layer. SetParent returns the previous parent, which SetForcedTopMost later restores.
     Select Case PageCache.WindowState.TopMostMode
       Case 0 : TopMost = False : '' 最前面に表示しない
       Case -1 : TopMost = True : '' 常に最前面に表示
@@ -217,8 +213,8 @@ Public Class StickyNoteForm
   ''' True puts the note back under its earlier parent and makes it topmost. False re-applies the
   ''' configured ZOrder.
   ''' </summary>
-  Public Sub SetPinnedToDesktop(ByVal pinned As Boolean)
-    If pinned Then
+  Public Sub SetForcedTopMost(ByVal forced As Boolean)
+    If forced Then
       If IsNothing(_parentHandle) = False Then
         SetParent(Me.Handle, _parentHandle)
       End If
@@ -437,28 +433,28 @@ Public Class StickyNoteForm
     ' win. On a 150-wide form the right band is X > 140.
     If e.X < 10 And e.Y < 10 Then
       '// 左上限界領域の判断
-      _hoverMode = 7                         '左上サイズ変更操作
+      _hoverMode = ResizeTopLeft             '左上サイズ変更操作
     ElseIf (Width - 10) < e.X And (Height - 10) < e.Y Then
       '// 右下限界領域の判断
-      _hoverMode = 3                         '右下サイズ変更操作
+      _hoverMode = ResizeBottomRight         '右下サイズ変更操作
     ElseIf (Width - 10) < e.X And e.Y < 10 Then
       '// 右上限界領域の判断
-      _hoverMode = 9                         '右上サイズ変更操作
+      _hoverMode = ResizeTopRight            '右上サイズ変更操作
     ElseIf 10 > e.X And (Height - 10) < e.Y Then
       '// 左下限界領域の判断
-      _hoverMode = 1                         '左下サイズ変更操作
+      _hoverMode = ResizeBottomLeft          '左下サイズ変更操作
     ElseIf e.X < 10 Then
       '// 左限界領域の判断
-      _hoverMode = 4                         '左サイズ変更操作
+      _hoverMode = ResizeLeft                '左サイズ変更操作
     ElseIf e.Y < 10 Then
       '// 上限界領域の判断
-      _hoverMode = 8                         '上サイズ変更操作
+      _hoverMode = ResizeTop                 '上サイズ変更操作
     ElseIf (Width - 10) < e.X Then
       '// 右限界領域の判断
-      _hoverMode = 6                         '右サイズ変更操作
+      _hoverMode = ResizeRight               '右サイズ変更操作
     ElseIf (Height - 10) < e.Y Then
       '// 下限界領域の判断
-      _hoverMode = 2                         '下サイズ変更操作
+      _hoverMode = ResizeBottom              '下サイズ変更操作
     Else
       _hoverMode = 5                         'Mouse_Downイベントのために必要
     End If

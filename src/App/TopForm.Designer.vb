@@ -21,51 +21,51 @@ Partial Class TopForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Me.TrayIcon2 = New System.Windows.Forms.NotifyIcon(Me.components)
-        Me.TrayMenu2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.MI_開く = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.SearchMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.TraySeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.TrayMenu2.SuspendLayout()
+        Me.TrayIcon = New System.Windows.Forms.NotifyIcon(Me.components)
+        Me.TrayMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SearchMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TraySeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.TrayMenu.SuspendLayout()
         Me.SuspendLayout()
         '
-        'TrayIcon2
+        'TrayIcon
         '
-        Me.TrayIcon2.ContextMenuStrip = Me.TrayMenu2
-        Me.TrayIcon2.Text = "Sorano's MemoNavi"
-        Me.TrayIcon2.Visible = True
+        Me.TrayIcon.ContextMenuStrip = Me.TrayMenu
+        Me.TrayIcon.Text = "Sorano's MemoNavi"
+        Me.TrayIcon.Visible = True
         '
-        'TrayMenu2
+        'TrayMenu
         '
-        Me.TrayMenu2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MI_開く, Me.SearchMenuItem2, Me.TraySeparator2, Me.ExitMenuItem2})
-        Me.TrayMenu2.Name = "ContextMenuStrip1"
-        Me.TrayMenu2.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
-        Me.TrayMenu2.ShowImageMargin = False
-        Me.TrayMenu2.Size = New System.Drawing.Size(164, 98)
+        Me.TrayMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.SearchMenuItem, Me.TraySeparator, Me.ExitMenuItem})
+        Me.TrayMenu.Name = "ContextMenuStrip1"
+        Me.TrayMenu.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.TrayMenu.ShowImageMargin = False
+        Me.TrayMenu.Size = New System.Drawing.Size(164, 98)
         '
-        'MI_開く
+        'OpenMenuItem
         '
-        Me.MI_開く.Name = "MI_開く"
-        Me.MI_開く.Size = New System.Drawing.Size(163, 22)
-        Me.MI_開く.Text = "Sorano's MemoNaviを開く"
+        Me.OpenMenuItem.Name = "MI_開く"
+        Me.OpenMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.OpenMenuItem.Text = "Sorano's MemoNaviを開く"
         '
-        'ExitMenuItem2
+        'ExitMenuItem
         '
-        Me.ExitMenuItem2.Name = "MI_終了"
-        Me.ExitMenuItem2.Size = New System.Drawing.Size(163, 22)
-        Me.ExitMenuItem2.Text = "終了"
+        Me.ExitMenuItem.Name = "MI_終了"
+        Me.ExitMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.ExitMenuItem.Text = "終了"
         '
-        'SearchMenuItem2
+        'SearchMenuItem
         '
-        Me.SearchMenuItem2.Name = "MI_検索"
-        Me.SearchMenuItem2.Size = New System.Drawing.Size(163, 22)
-        Me.SearchMenuItem2.Text = "検索画面を開く"
+        Me.SearchMenuItem.Name = "MI_検索"
+        Me.SearchMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.SearchMenuItem.Text = "検索画面を開く"
         '
-        'TraySeparator2
+        'TraySeparator
         '
-        Me.TraySeparator2.Name = "ToolStripSeparator1"
-        Me.TraySeparator2.Size = New System.Drawing.Size(160, 6)
+        Me.TraySeparator.Name = "ToolStripSeparator1"
+        Me.TraySeparator.Size = New System.Drawing.Size(160, 6)
         '
         'TopForm
         '
@@ -86,16 +86,16 @@ Partial Class TopForm
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.TopMost = True
         Me.TransparencyKey = System.Drawing.Color.White
-        Me.TrayMenu2.ResumeLayout(False)
+        Me.TrayMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents TrayIcon2 As System.Windows.Forms.NotifyIcon
-    Friend WithEvents TrayMenu2 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ExitMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents MI_開く As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SearchMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TraySeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TrayIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents TrayMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SearchMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TraySeparator As System.Windows.Forms.ToolStripSeparator
 
 End Class
 End Namespace

@@ -84,27 +84,25 @@ Partial Public Class TopForm
     ''' This reloads all settings and notes, then shows or hides the tray icon. If LoadSettings
     ''' returns False, the process exits without saving.
     ''' </summary>
-    Public Sub ApplyTrayState()
+    Public Sub ApplyStartupSettings()
         'フォームのプロパティ設定
         MyBase.FormBorderStyle = Windows.Forms.FormBorderStyle.None
 
         Me.Size = New System.Drawing.Size(50, 50)
-        Dim ic As Icon
 
         ' LoadSettings returns False only when the user declines to continue after a note or
         ' bookmark file fails to load.
         If LoadSettings() = True Then
             '成功の場合、常駐アイコンを表示する
-            ic = Properties.ImageResources.MemoNavi
-            TrayIcon2.Icon = ic
+            TrayIcon.Icon = Properties.ImageResources.MemoNavi
 
             '常駐するか否か？
             If AppSettings.IsLocked = True Then
                 ' The tray icon is shown only in resident mode. RegisterHotKeys likewise registers
                 ' nothing unless IsLocked is True.
-                TrayIcon2.Visible = True
+                TrayIcon.Visible = True
             Else
-                TrayIcon2.Visible = False
+                TrayIcon.Visible = False
             End If
         Else
             AppSettings.AutoSaveEnabled = True
@@ -124,7 +122,7 @@ Partial Public Class TopForm
             UnregisterHotKey(Me.Handle, HotKeyIds(ac))
         Next ac
         ' A tray icon left shown fails in its finalizer under Mono when the program ends.
-        TrayIcon2.Visible = False
+        TrayIcon.Visible = False
     End Sub
 #End Region
 
@@ -157,45 +155,45 @@ Partial Public Class TopForm
         End If
 
         If AppSettings.IsLocked = True Then
-            Dim ao As String = ""
-            Dim an As Boolean
+            Dim errorText As String = ""
+            Dim registered As Boolean
 
             ' ColorNames, ColorValues, HotKeyIds and HotKeyLParams are parallel arrays indexed by
             ' the same slot. ColorNames must have no more than nine entries.
             For ac As Integer = 0 To AppSettings.ColorNames.Length - 1
                 ' A blank or unrecognised key name gives -99999, and that slot is skipped without
                 ' any error.
-                Dim am As Integer = GetKeyNum(AppSettings.ColorNames(ac))
+                Dim keyCode As Integer = GetKeyNum(AppSettings.ColorNames(ac))
 
 
-                If am <> -99999 Then
+                If keyCode <> -99999 Then
                     ' HOT_MODE_nn = 0 selects Ctrl+Shift. Any other value selects Ctrl+Alt.
                     If AppSettings.ColorValues(ac) = 0 Then
                         'Ctrl + Shift
 
-                        an = RegisterHotKey(Me.Handle, am, _
+                        registered = RegisterHotKey(Me.Handle, keyCode, _
                                             HotKeyModifiers.Control Or HotKeyModifiers.Shift, HotKeyIds(ac), HotKeyLParams(ac))
                         ' Failures are collected so the user sees one message listing every key
                         ' that could not be registered, instead of one dialog per key.
-                        If an = False Then
-                            ao &= "[Ctrl+Shift+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
+                        If registered = False Then
+                            errorText &= "[Ctrl+Shift+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
                         End If
                     Else
                         'Ctrl + Alt
 
-                        an = RegisterHotKey(Me.Handle, am, _
+                        registered = RegisterHotKey(Me.Handle, keyCode, _
                                             HotKeyModifiers.Alt Or HotKeyModifiers.Control, HotKeyIds(ac), HotKeyLParams(ac))
-                        If an = False Then
-                            ao &= "[Ctrl+Alt+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
+                        If registered = False Then
+                            errorText &= "[Ctrl+Alt+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
                         End If
                     End If
                 End If
             Next
 
-            If ao <> "" Then
-                ao &= vbCrLf & "ホットキーが重複しています。（他のアプリケーションを含めて）"
-                ao &= vbCrLf & "設定画面（常駐タブ）のホットキー設定を見直して下さい。"
-                PageCache.ShowMessage(1, ao)
+            If errorText <> "" Then
+                errorText &= vbCrLf & "ホットキーが重複しています。（他のアプリケーションを含めて）"
+                errorText &= vbCrLf & "設定画面（常駐タブ）のホットキー設定を見直して下さい。"
+                PageCache.ShowMessage(1, errorText)
             End If
         End If
     End Sub
@@ -214,7 +212,7 @@ Partial Public Class TopForm
         End If
 
         ' This is the same base-folder choice LoadSettings makes. It is repeated here only so
-        ' RTB_LO can be read before ApplyTrayState runs.
+        ' RTB_LO can be read before ApplyStartupSettings runs.
         Dim prog As String = System.Reflection.Assembly.GetExecutingAssembly.Location
         Dim s_BaseLoc As String = Path.GetDirectoryName(prog)
 
@@ -242,7 +240,7 @@ Partial Public Class TopForm
         Ini = Nothing
 
         '起動時の設定
-        ApplyTrayState()
+        ApplyStartupSettings()
 
         'ホットキーの設定を行う
         RegisterHotKeys()
@@ -381,17 +379,17 @@ Partial Public Class TopForm
         AppSettings.ShowDateStamp = (Ini.GetInt("MAIN", "FIND_LIST_ALL_SAVE", 0) <> 0)
 
         '付箋の背景色
-        Dim ae_Total As Integer = 0
+        Dim colorTotal As Integer = 0
         ' A missing CUSTOM_COLOR_nn key reads as -1.
         For ac As Integer = 0 To PageCache.PageCounts.Length - 1
             PageCache.PageCounts(ac) = Ini.GetInt("MAIN", "CUSTOM_COLOR_" & ac.ToString("00"), -1)
-            ae_Total += PageCache.PageCounts(ac)
+            colorTotal += PageCache.PageCounts(ac)
         Next
 
         ' The total is 16 × -1 = -16 only when all sixteen keys are missing. In that case all
         ' sixteen default colours are filled in. If only some keys are missing, those entries stay
         ' at -1.
-        If ae_Total = ((-1) * 16) Then
+        If colorTotal = ((-1) * 16) Then
             PageCache.PageCounts(0) = &H6987FC
             PageCache.PageCounts(1) = &HE7DD30
             PageCache.PageCounts(2) = &HF5C889
@@ -459,20 +457,20 @@ Partial Public Class TopForm
             PageCache.OpenPages = Nothing
 
             'データ設定
-            Dim b_Taihi As Boolean = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
+            Dim b_NotesLoaded As Boolean = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
 
             ' A single retry runs after 5 seconds. Thread.Sleep blocks the UI thread for that
             ' time.
-            If b_Taihi = False Then
+            If b_NotesLoaded = False Then
                 '失敗の場合、5秒間待ってから再実行
                 Thread.Sleep(5000)
-                b_Taihi = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
+                b_NotesLoaded = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
             End If
 
-            If b_Taihi = False Then
+            If b_NotesLoaded = False Then
                 '失敗の場合、ユーザに確認する
 
-                Dim df_Cnt As Integer
+                Dim df_Answer As Integer
 
                 Dim str As String = ""
                 str &= "" & vbCrLf
@@ -487,12 +485,12 @@ Partial Public Class TopForm
                     str &= "※続行した場合、表示されていた付箋は表示されません。" & vbCrLf
                 End If
 
-                df_Cnt = PageCache.ShowMessage(20, str)
+                df_Answer = PageCache.ShowMessage(20, str)
 
                 ' Yes empties LayoutRecords. UBound is then -1, so no note windows are created.
                 ' Any other answer returns False, and the caller exits without saving over the
                 ' file.
-                If df_Cnt = Windows.Forms.DialogResult.Yes Then
+                If df_Answer = Windows.Forms.DialogResult.Yes Then
                     '再構築を行わない場合、データをクリア
                     ReDim PageCache.LayoutRecords(-1)
                 Else
@@ -518,12 +516,12 @@ Partial Public Class TopForm
                     PageCache.OpenPages(UBound(PageCache.OpenPages)).Opacity = PageCache.WindowState.Opacity * 0.01
                 End If
 
-                Dim str_Waku As String
+                Dim str_PageName As String
                 ' The attachment folder name is FolderPrefix(Top) followed by Top padded to five
                 ' digits. For example, Top = 42 gives "00042".
-                str_Waku = PageCache.LayoutRecords(ac).Top.ToString("00000")
+                str_PageName = PageCache.LayoutRecords(ac).Top.ToString("00000")
 
-                If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(PageCache.LayoutRecords(ac).Top) & str_Waku) Then
+                If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(PageCache.LayoutRecords(ac).Top) & str_PageName) Then
                     PageCache.OpenPages(ac)._hasAttachments = True
                 Else
                     PageCache.OpenPages(ac)._hasAttachments = False
@@ -549,19 +547,19 @@ Partial Public Class TopForm
         End If
 
         'しおり読込
-        Dim b_Taihi2 As Boolean = LoadBookmarks()
+        Dim b_BookmarksLoaded As Boolean = LoadBookmarks()
 
         ' This uses the same 5-second retry and user prompt as the note data above.
-        If b_Taihi2 = False Then
+        If b_BookmarksLoaded = False Then
             '失敗の場合、5秒間待ってから再実行
             Thread.Sleep(5000)
-            b_Taihi2 = LoadBookmarks()
+            b_BookmarksLoaded = LoadBookmarks()
         End If
 
-        If b_Taihi2 = False Then
+        If b_BookmarksLoaded = False Then
             '失敗の場合、ユーザに確認する
 
-            Dim sh_Cnt As Integer
+            Dim sh_Answer As Integer
 
             Dim str As String = ""
             str &= "" & vbCrLf
@@ -576,9 +574,9 @@ Partial Public Class TopForm
                 str &= "※続行した場合、表示されていたしおりは表示されません。" & vbCrLf
             End If
 
-            sh_Cnt = PageCache.ShowMessage(20, str)
+            sh_Answer = PageCache.ShowMessage(20, str)
 
-            If sh_Cnt = Windows.Forms.DialogResult.Yes Then
+            If sh_Answer = Windows.Forms.DialogResult.Yes Then
                 '再構築を行わない場合、データをクリア
                 For ac As Integer = 0 To 19
                     ' All twenty bookmark slots are reset. Number -1 marks a slot as empty.
@@ -608,7 +606,7 @@ Partial Public Class TopForm
     '[機能説明]
     'タスクトレイのアイコンがクリックされた時の処理
     '---------------------------------------------------------------------------
-    Private Sub TrayIcon2_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon2.MouseClick
+    Private Sub TrayIcon_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon.MouseClick
         ' Only the left button toggles the memo window. The right button opens the tray menu
         ' through ContextMenuStrip.
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -640,20 +638,20 @@ Partial Public Class TopForm
 #Region "付箋をまとめて移動する"
     ''' <summary>
     ''' This shifts every visible note by the same offset, except the note whose CurrentNote.Top
-    ''' equals fu_index. That note is left where it is.
+    ''' equals fu_Page. That note is left where it is.
     ''' </summary>
-    Public Sub MoveNotes(ByVal fu_AddLeft As Integer, ByVal fu_AddTop As Integer, ByVal fu_index As Integer)
+    Public Sub MoveNotes(ByVal fu_AddLeft As Integer, ByVal fu_AddTop As Integer, ByVal fu_Page As Integer)
         '閉じた付箋を整理する
         PageCache.RemoveClosedPages()
 
         ' The result is an empty array, never Nothing, so with no visible notes the loop does not
         ' run.
-        Dim vec As StickyNoteForm() = GetVisibleNotes()
+        Dim vec As StickyNoteForm() = GetMovableNotes()
 
         '基点以外の付箋を移動する
         For ac As Integer = 0 To UBound(vec)
             If IsNothing(vec(ac)) = False Then
-                If fu_index <> vec(ac).CurrentNote.Top Then
+                If fu_Page <> vec(ac).CurrentNote.Top Then
                     vec(ac).Top += fu_AddTop
                     vec(ac).Left += fu_AddLeft
                 End If
@@ -666,10 +664,10 @@ Partial Public Class TopForm
 
 #Region "ソート表示する"
     ''' <summary>
-    ''' n identifies the base note by CurrentNote.Top. If no visible note matches, note 0 is used.
+    ''' basePage identifies the base note by CurrentNote.Top. If no visible note matches, note 0 is used.
     ''' At least one visible note must exist, or vec(f_No) fails.
     ''' </summary>
-    Public Sub ArrangeNotes(ByVal n As Integer)
+    Public Sub ArrangeNotes(ByVal basePage As Integer)
         'ソート
         Dim c_View As Integer
         Dim g_BasePage(-1) As Integer
@@ -683,7 +681,7 @@ Partial Public Class TopForm
 
         'まず、閉じた付箋を整理して表示中の付箋を集める
         PageCache.RemoveClosedPages()
-        vec = GetVisibleNotes()
+        vec = GetMovableNotes()
 
         '基点付箋index検索
         Dim top_Basye As Object
@@ -695,7 +693,7 @@ Partial Public Class TopForm
 
         '基点付箋を見つける
         For ac As Integer = 0 To UBound(vec)
-            If vec(ac).CurrentNote.Top = n Then
+            If vec(ac).CurrentNote.Top = basePage Then
                 f_No = ac
                 Exit For
             End If
@@ -921,7 +919,7 @@ Partial Public Class TopForm
         For Each note As StickyNoteForm In PageCache.OpenPages
             note.Opacity = PageCache.WindowState.Opacity * 0.01
             note.LineBox.Visible = (PageCache.WindowState.TitleLineView = 1)
-            note.SetPinnedToDesktop(AppSettings.SelectedColorIndex)
+            note.SetForcedTopMost(AppSettings.SelectedColorIndex)
             If PageCache.WindowState.AutoScrollBar = True Then
                 note.TocGrid.ScrollBars = ScrollBars.Both
                 note.ContentBox.ScrollBars = RichTextBoxScrollBars.Both
@@ -936,7 +934,7 @@ Partial Public Class TopForm
 #End Region
 
 #Region "表示中の付箋を取得"
-    Public Function GetVisibleNotes() As StickyNoteForm()
+    Public Function GetMovableNotes() As StickyNoteForm()
         Dim vec(-1) As StickyNoteForm
 
         If IsNothing(PageCache.OpenPages) = False Then
@@ -1051,8 +1049,6 @@ Partial Public Class TopForm
 
         'ミリ秒を加算する
         chk_Time = chk_Time.AddMilliseconds(100)
-
-        Dim sa_Time = _lastHotKeyTime.Subtract(_prevHotKeyTime)
 
         ' For example, presses at 0 ms and 80 ms give False for the second press. A press at 250
         ' ms then gives True.
@@ -1205,7 +1201,7 @@ Partial Public Class TopForm
                         End If
 
                         For ac As Integer = 0 To UBound(PageCache.OpenPages)
-                            PageCache.OpenPages(ac).SetPinnedToDesktop(AppSettings.SelectedColorIndex)
+                            PageCache.OpenPages(ac).SetForcedTopMost(AppSettings.SelectedColorIndex)
                         Next
                         GoTo EndProc
                     Else
@@ -1380,7 +1376,7 @@ EndProc:
 #End Region
 
 #Region "検索画面表示"
-    Private Sub CMI_SearchView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchMenuItem2.Click
+    Private Sub CMI_SearchView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchMenuItem.Click
         ' Saved bounds are applied only when the window is hidden, so an already open window keeps
         ' its current position. It is activated either way.
         If My.Forms.SearchForm.Visible = True Then
@@ -1399,7 +1395,7 @@ EndProc:
 #End Region
 
 #Region "メモ一覧表示"
-    Private Sub CMI_Memo_View_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MI_開く.Click
+    Private Sub CMI_Memo_View_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
         My.Forms.MainForm.Show()
         My.Forms.MainForm.Activate()
     End Sub
@@ -1410,7 +1406,7 @@ EndProc:
     ''' The index window is closed first. Closing this form then unregisters the hotkeys and saves
     ''' the note list.
     ''' </summary>
-    Private Sub CMI_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
+    Private Sub CMI_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
         'Index画面を閉じる
         My.Forms.SearchForm.Close()
 
