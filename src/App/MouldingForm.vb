@@ -10,7 +10,7 @@ Public Class MouldingForm
         Public Y As Integer
     End Structure
    
-    Public IsDraggable       As Boolean              'リサイズ可否制御フラグ T=可 F=不可
+    Public IsResizable       As Boolean              'リサイズ可否制御フラグ T=可 F=不可
     Dim moveOrigin          As Point          'ウィンドウの移動用
     Dim resizeOrigin          As Point                'フォームのサイズ可変用
     ''' <summary>

@@ -325,10 +325,7 @@ Public Class PrintableRichTextBox
         Else
 
             ' With no selection, a single tab is inserted at the caret.
-            Dim that As String = Me.SelectedText
-
-            that = vbTab + that
-            Me.SelectedText = that
+            Me.SelectedText = vbTab + Me.SelectedText
 
         End If
     End Sub

@@ -101,7 +101,6 @@ Public Class RoundedFramePictureBox
         Dim corner As Integer = 4
         Dim margin As Integer = 4
         Dim bevel As Integer = 1
-        Dim points As Point()
         ' Three points per corner; the bevel point sits between the two corner ends and softens
         ' the cut.
         Dim ps(11) As Point
@@ -117,8 +116,7 @@ Public Class RoundedFramePictureBox
         ps(9) = New Point(0 + margin + corner + x, height - margin + y)
         ps(10) = New Point(0 + margin + bevel + x, height - margin - bevel + y)
         ps(11) = New Point(0 + margin + x, height - margin - corner + y)
-        points = ps
-        path.AddPolygon(points)
+        path.AddPolygon(ps)
     End Sub
 
 End Class
