@@ -13,9 +13,9 @@ Public Class MemoTests
 
     ' What the editor holds when it loses the focus is saved, as when the user leaves it.
     Private Shared Sub Write(ByVal memo As MainForm, ByVal text As String)
-        memo.DescriptionLabel.Text = text
-        memo.DescriptionLabel.Modified = True
-        Ui.Raise(memo.DescriptionLabel, "OnLostFocus", EventArgs.Empty)
+        memo.MemoBox.Text = text
+        memo.MemoBox.Modified = True
+        Ui.Raise(memo.MemoBox, "OnLostFocus", EventArgs.Empty)
     End Sub
 
     Private Shared Function PageFile(ByVal base As String, ByVal page As Integer, ByVal extension As String) As String
@@ -38,26 +38,26 @@ Public Class MemoTests
     Public Sub PageButtonsAndThePageBoxMoveBetweenPages()
         WithProgram(Sub(memo, base)
                         TestData.WritePage(7, "seven", Now)
-                        memo.SecondaryButton.PerformClick()
+                        memo.NextPageButton.PerformClick()
                         Assert.Equal(2, AppSettings.MinPageNumber)
-                        memo.PrimaryButton.PerformClick()
+                        memo.PreviousPageButton.PerformClick()
                         Assert.Equal(1, AppSettings.MinPageNumber)
-                        memo.MoveDownButton.PerformClick()
+                        memo.LastPageButton.PerformClick()
                         Assert.Equal(7, AppSettings.MinPageNumber)
-                        Assert.Equal("seven", memo.DescriptionLabel.Text)
-                        memo.ApplyButton.PerformClick()
+                        Assert.Equal("seven", memo.MemoBox.Text)
+                        memo.ContentsButton.PerformClick()
                         Assert.Equal(0, AppSettings.MinPageNumber)
-                        Assert.True(memo.CellGrid.Visible)
-                        memo.SearchTextBox.Text = "4"
-                        Ui.Raise(memo.SearchTextBox, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
+                        Assert.True(memo.ContentsGrid.Visible)
+                        memo.PageNumberBox.Text = "4"
+                        Ui.Raise(memo.PageNumberBox, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
                         Assert.Equal(4, AppSettings.MinPageNumber)
-                        Assert.True(memo.DescriptionLabel.Visible)
+                        Assert.True(memo.MemoBox.Visible)
                     End Sub)
     End Sub
 
     ' Right-clicks a tab, which gives it the tab menu, and clicks an item of that menu.
     Private Shared Sub TabMenu(ByVal memo As MainForm, ByVal tab As Integer, ByVal item As ToolStripMenuItem)
-        Ui.Raise(memo.PageBoxes(tab), "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        Ui.Raise(memo.IndexButtons(tab), "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
         item.PerformClick()
     End Sub
 
@@ -67,27 +67,27 @@ Public Class MemoTests
                             edit.ValueTextBox.Text = label
                             If confirm Then edit.OkButton.PerformClick() Else edit.CancelButton.PerformClick()
                         End Sub)
-        TabMenu(memo, tab, memo.ReadOnlyLabel3)
+        TabMenu(memo, tab, memo.EditTabMenuItem)
     End Sub
 
     <Fact>
     Public Sub BookmarkTabsAreMadeEditedAndKeptInShioriDat()
         WithProgram(Sub(memo, base)
-                        memo.PageSetupButton.PerformClick()
+                        memo.ToggleIndexTabButton.PerformClick()
                         memo.GoToPage(2)
-                        memo.PageSetupButton.PerformClick()
+                        memo.ToggleIndexTabButton.PerformClick()
                         Assert.Equal({1, 2}, PageCache.Records.Take(2).Select(Function(r) r.Number).ToArray())
-                        memo.PageBoxes(0).PerformClick()
+                        memo.IndexButtons(0).PerformClick()
                         Assert.Equal(1, AppSettings.MinPageNumber)
 
                         EditLabel(memo, 0, "仕事", True)
                         EditLabel(memo, 0, "xx", False)
                         Assert.Equal("仕事", PageCache.Records(0).Label)
-                        TabMenu(memo, 1, memo.PrintMenuItem2)
+                        TabMenu(memo, 1, memo.RemoveTabMenuItem)
                         Assert.Equal(-1, PageCache.Records(1).Number)
-                        memo.PageBoxes(0).Top = 200
-                        TabMenu(memo, 0, memo.PrintPreviewMenuItem)
-                        Assert.Equal(56, memo.PageBoxes(0).Top)
+                        memo.IndexButtons(0).Top = 200
+                        TabMenu(memo, 0, memo.ArrangeTabsMenuItem)
+                        Assert.Equal(56, memo.IndexButtons(0).Top)
 
                         memo.Close()
                         Dim saved As String() = File.ReadAllLines(Path.Combine(base, "DATA", "SHIORI.DAT"), ShiftJis)
@@ -101,20 +101,20 @@ Public Class MemoTests
                         TestData.WritePage(2, "two", Now)
                         TestData.WritePage(3, "three", Now)
                         Directory.CreateDirectory(Path.Combine(base, "DATA", "TENPU", "00000", "00003"))
-                        memo.ApplyButton.PerformClick()
-                        Assert.Equal(2, memo.CellGrid.RowCount)
-                        Assert.Equal({"3", "2"}, {memo.CellGrid(1, 0).Value.ToString(), memo.CellGrid(1, 1).Value.ToString()})
-                        memo.CellGrid.CurrentCell = memo.CellGrid(0, 1)
-                        Ui.Raise(memo.CellGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
+                        memo.ContentsButton.PerformClick()
+                        Assert.Equal(2, memo.ContentsGrid.RowCount)
+                        Assert.Equal({"3", "2"}, {memo.ContentsGrid(1, 0).Value.ToString(), memo.ContentsGrid(1, 1).Value.ToString()})
+                        memo.ContentsGrid.CurrentCell = memo.ContentsGrid(0, 1)
+                        Ui.Raise(memo.ContentsGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
                         Assert.Equal(2, AppSettings.MinPageNumber)
 
-                        memo.ApplyButton.PerformClick()
-                        memo.PrintMenuItem.PerformClick()
-                        Assert.False(memo.CellGrid.ReadOnly)
-                        Assert.False(memo.CellGrid.Columns(1).ReadOnly)
-                        memo.CellGrid(1, 0).Value = "3"
-                        memo.CellGrid.CurrentCell = memo.CellGrid(1, 0)
-                        memo.ItalicMenuItem.PerformClick()
+                        memo.ContentsButton.PerformClick()
+                        memo.GridLockMenuItem.PerformClick()
+                        Assert.False(memo.ContentsGrid.ReadOnly)
+                        Assert.False(memo.ContentsGrid.Columns(1).ReadOnly)
+                        memo.ContentsGrid(1, 0).Value = "3"
+                        memo.ContentsGrid.CurrentCell = memo.ContentsGrid(1, 0)
+                        memo.PasteFirstLineMenuItem.PerformClick()
                         Assert.Equal({"""three"",""3"""}, File.ReadAllLines(Path.Combine(base, "DATA", "MOKUJI.DAT"), ShiftJis))
                     End Sub)
     End Sub
@@ -126,17 +126,17 @@ Public Class MemoTests
         File.WriteAllText(Path.Combine(base, "DATA", "TEIKEI", "01.rtf"), "{\rtf1\ansi greeting\par}")
         StartTests.RunProgram(Sub()
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
-                   Assert.True(memo.RedoMenuItem.Available)
-                   Assert.False(memo.CopyMenuItem.Available)
-                   memo.RedoMenuItem.PerformClick()
-                   Assert.Contains("greeting", memo.DescriptionLabel.Text)
+                   Assert.True(memo.Template1MenuItem.Available)
+                   Assert.False(memo.Template2MenuItem.Available)
+                   memo.Template1MenuItem.PerformClick()
+                   Assert.Contains("greeting", memo.MemoBox.Text)
                    AppSettings.DateFormatCode = "011111111"
-                   memo.SortMenuItem.PerformClick()
-                   Assert.Contains(Now.ToString("yyyy-MM-dd"), memo.DescriptionLabel.Text)
+                   memo.InsertDateMenuItem.PerformClick()
+                   Assert.Contains(Now.ToString("yyyy-MM-dd"), memo.MemoBox.Text)
 
-                   memo.TitleLabel.PerformClick()
-                   Assert.True(memo.ReadOnlyLabel1.Visible)
-                   memo.ReadOnlyLabel1.SelectedItem = "学習"
+                   memo.CategoryToggleButton.PerformClick()
+                   Assert.True(memo.CategoryComboBox.Visible)
+                   memo.CategoryComboBox.SelectedItem = "学習"
                    Assert.Equal("学習", File.ReadAllText(Path.Combine(base, "DATA", "BUNRUI", "00000", "00001.dat"), ShiftJis))
                End Sub)
     End Sub
@@ -151,10 +151,10 @@ Public Class MemoTests
         StartTests.RunProgram(Sub()
                    Dim open As ToolStripItem = My.MyProject.Forms.TopForm.TrayMenu.Items("MI_開く")
                    open.PerformClick()
-                   My.MyProject.Forms.MainForm.AddItemButton.PerformClick()
+                   My.MyProject.Forms.MainForm.CloseButton.PerformClick()
                    AppSettings.ShowToolbar = True
                    open.PerformClick()
-                   Assert.False(My.MyProject.Forms.MainForm.RedoMenuItem.Available)
+                   Assert.False(My.MyProject.Forms.MainForm.Template1MenuItem.Available)
                End Sub)
     End Sub
 
@@ -163,12 +163,12 @@ Public Class MemoTests
     <Fact>
     Public Sub FindAndReplaceTakesTheWordsAsTheyAreAndWrapsToTheFirstMatch()
         WithProgram(Sub(memo, base)
-                        memo.DescriptionLabel.Text = "a[1] ab a[1]"
-                        memo.DescriptionLabel.Select(1, 0)
+                        memo.MemoBox.Text = "a[1] ab a[1]"
+                        memo.MemoBox.Select(1, 0)
                         memo.FindAndReplace("a[1]", "x")
-                        Assert.Equal("a[1] ab x", memo.DescriptionLabel.Text)
+                        Assert.Equal("a[1] ab x", memo.MemoBox.Text)
                         memo.FindAndReplace("a[1]", "y")
-                        Assert.Equal("y ab x", memo.DescriptionLabel.Text)
+                        Assert.Equal("y ab x", memo.MemoBox.Text)
                     End Sub)
     End Sub
 
@@ -184,7 +184,7 @@ Public Class MemoTests
     <Fact>
     Public Sub PressedButtonsKeepTheirShadeWhenRepaintedAndReleaseTheCopiesTheyReplace()
         WithProgram(Sub(memo, base)
-                        For Each button As Control In {memo.FitPageButton, memo.PageBoxes(0)}
+                        For Each button As Control In {memo.MarkerColorButton, memo.IndexButtons(0)}
                             Dim plain As Color = Drawn(button, 4, button.Height \ 2)
                             Ui.Raise(button, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 4, 4, 0))
                             Dim shaded As Color = Drawn(button, 4, button.Height \ 2)
@@ -192,7 +192,7 @@ Public Class MemoTests
                             Assert.Equal(shaded, Drawn(button, 4, button.Height \ 2))
                         Next
 
-                        Dim icon As ButtonControls.ShapedHoverButton = memo.TitleLabel
+                        Dim icon As ButtonControls.ShapedHoverButton = memo.CategoryToggleButton
                         Ui.Raise(icon, "OnMouseEnter", EventArgs.Empty)
                         Ui.Paint(icon).Dispose()
                         Dim hovered As Image = icon.BackgroundImage
@@ -214,16 +214,16 @@ Public Class MemoTests
         WithProgram(Sub(memo, base)
                         Dim folder As String = Path.Combine(base, "DATA", "TENPU", "00000", "00001")
                         Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped & ".txt", dropped})
-                        Ui.Raise(memo.PageList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                        Ui.Raise(memo.AttachmentList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                         Assert.Equal("attached", File.ReadAllText(Path.Combine(folder, name & ".txt")))
                         Assert.Equal("in the folder", File.ReadAllText(Path.Combine(folder, name, "inside.txt")))
-                        Assert.Equal({name, name & ".txt"}, memo.PageList.Items.Cast(Of String)().OrderBy(Function(item) item).ToArray())
+                        Assert.Equal({name, name & ".txt"}, memo.AttachmentList.Items.Cast(Of String)().OrderBy(Function(item) item).ToArray())
 
-                        For Each attachment As String In memo.PageList.Items.Cast(Of String)().ToArray()
-                            memo.PageList.SelectedItem = attachment
-                            Ui.Raise(memo.PageList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                        For Each attachment As String In memo.AttachmentList.Items.Cast(Of String)().ToArray()
+                            memo.AttachmentList.SelectedItem = attachment
+                            Ui.Raise(memo.AttachmentList, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                         Next
-                        Assert.Empty(memo.PageList.Items)
+                        Assert.Empty(memo.AttachmentList.Items)
                         Assert.False(Directory.Exists(folder))
                     End Sub)
     End Sub
@@ -232,22 +232,22 @@ Public Class MemoTests
     Public Sub DeletingAPageRemovesItsFilesCategoryAndAttachments()
         WithProgram(Sub(memo, base)
                         Write(memo, "to delete")
-                        memo.ReadOnlyLabel1.SelectedItem = "仕事"
+                        memo.CategoryComboBox.SelectedItem = "仕事"
                         Directory.CreateDirectory(Path.Combine(base, "DATA", "TENPU", "00000", "00001"))
                         File.WriteAllText(Path.Combine(base, "DATA", "TENPU", "00000", "00001", "a.txt"), "a")
                         Ui.OnNextDialog(Sub(box) box.DialogResult = DialogResult.Yes)
-                        memo.ToolbarHelpItem.PerformClick()
+                        memo.DeleteMemoButton.PerformClick()
                         Assert.False(File.Exists(PageFile(base, 1, ".txt")))
                         Assert.False(File.Exists(Path.Combine(base, "DATA", "BUNRUI", "00000", "00001.dat")))
                         Assert.False(Directory.Exists(Path.Combine(base, "DATA", "TENPU", "00000", "00001")))
-                        Assert.Equal("", memo.DescriptionLabel.Text)
+                        Assert.Equal("", memo.MemoBox.Text)
                     End Sub)
     End Sub
 
     <Fact>
     Public Sub PrintingEndsAfterThePagesOfTheText()
         WithProgram(Sub(memo, base)
-                        memo.DescriptionLabel.Text = "line one" & vbLf & "line two"
+                        memo.MemoBox.Text = "line one" & vbLf & "line two"
                         Dim preview As New Printing.PreviewPrintController()
                         memo.PrintJob.PrintController = preview
                         memo.PrintJob.Print()
@@ -276,7 +276,7 @@ Public Class MemoTests
                         AppSettings.IsDirty = False
 
                         ' Resident with LIVES_FAST_OPEN (the defaults), the close button hides the window.
-                        memo.AddItemButton.PerformClick()
+                        memo.CloseButton.PerformClick()
                         Assert.False(memo.Visible)
                     End Sub)
     End Sub

@@ -8,17 +8,17 @@ Public Class NotesTests
     Friend Shared Function NoteFor(ByVal page As Integer) As StickyNoteForm
         Dim memo As MainForm = My.MyProject.Forms.MainForm
         memo.GoToPage(page)
-        memo.DescriptionLabel.Text = "page " & page
+        memo.MemoBox.Text = "page " & page
         memo.SavePage(True)
-        memo.AboutMenuItem.PerformClick()
+        memo.NoteMenuItem.PerformClick()
         Ui.Pump()
         Return PageCache.OpenPages(UBound(PageCache.OpenPages))
     End Function
 
     ' Shows the contents list (page 0) as a note, as 付箋表示/非表示 does there.
     Private Shared Function ContentsNote(ByVal memo As MainForm) As StickyNoteForm
-        memo.ApplyButton.PerformClick()
-        memo.HelpMenuItem.PerformClick()
+        memo.ContentsButton.PerformClick()
+        memo.GridNoteMenuItem.PerformClick()
         Ui.Pump()
         Return PageCache.OpenPages(0)
     End Function
@@ -120,7 +120,7 @@ Public Class NotesTests
                        Dim contents As StickyNoteForm = ContentsNote(memo)
                        memo.GoToPage(1)
                        Dim data As New DataObject(DataFormats.FileDrop, New String() {dropped})
-                       Ui.Raise(memo.PageList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                       Ui.Raise(memo.AttachmentList, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
                        Assert.Equal({"仕事", "1"}, {contents.TocGrid(0, 0).Value, contents.TocGrid(1, 1).Value})
                        ' The heading's page cell as the plain list (TITLE_MODE 1) fills it.
                        contents.TocGrid(1, 0).Value = ""

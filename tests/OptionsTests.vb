@@ -10,7 +10,7 @@ Public Class OptionsTests
                              work(options)
                              options.Close()
                          End Sub)
-        memo.MoveUpButton.PerformClick()
+        memo.SettingsButton.PerformClick()
     End Sub
 
     <Fact>

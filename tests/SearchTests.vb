@@ -13,7 +13,7 @@ Public Class SearchTests
                                   TestData.WritePage(2, "banana apple", New Date(2026, 3, 10, 10, 0, 0))
                                   TestData.WritePage(3, "cherry", New Date(2026, 3, 20, 10, 0, 0))
                                   TestData.WritePage(105, "apple tart", New Date(2026, 4, 2, 10, 0, 0))
-                                  My.MyProject.Forms.MainForm.HelpButton.PerformClick()
+                                  My.MyProject.Forms.MainForm.SearchButton.PerformClick()
                                   body(My.MyProject.Forms.SearchForm)
                               End Sub)
     End Sub
@@ -73,8 +73,8 @@ Public Class SearchTests
         Dim folder As String = Path.Combine(Path.GetTempPath(), "memo-csv-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         WithSearch(Sub(search)
-                       My.MyProject.Forms.MainForm.TryCreatePage("1")
-                       My.MyProject.Forms.MainForm.ToggleSlot(2)
+                       My.MyProject.Forms.MainForm.TryCreateNote("1")
+                       My.MyProject.Forms.MainForm.ToggleIndexTab(2)
                        search.KeywordBox.Text = "apple"
                        search.SearchButton.PerformClick()
                        ' Under Mono the folder dialog is a form whose owner field is the FolderBrowserDialog.

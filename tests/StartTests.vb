@@ -65,7 +65,7 @@ Public Class StartTests
                    memo = My.MyProject.Forms.MainForm
                    Assert.Equal(New Point(140, 90), memo.Location)
                    Assert.Equal(3, AppSettings.MinPageNumber)
-                   Assert.Equal("- 3 -", memo.SearchTextBox.Text)
+                   Assert.Equal("- 3 -", memo.PageNumberBox.Text)
                    top.ExitMenuItem.PerformClick()
                    Ui.Pump()
                End Sub)
@@ -82,14 +82,14 @@ Public Class StartTests
                    open.PerformClick()
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
                    memo.GoToPage(2)
-                   memo.PageSetupButton.PerformClick()
-                   memo.AddItemButton.PerformClick()
+                   memo.ToggleIndexTabButton.PerformClick()
+                   memo.CloseButton.PerformClick()
                    Assert.True(memo.IsDisposed)
 
                    open.PerformClick()
                    memo = My.MyProject.Forms.MainForm
-                   Assert.Equal("- 2 -", memo.SearchTextBox.Text)
-                   Assert.True(memo.PageBoxes(0).Visible)
+                   Assert.Equal("- 2 -", memo.PageNumberBox.Text)
+                   Assert.True(memo.IndexButtons(0).Visible)
                    memo.Location = New Point(140, 90)
                    top.ExitMenuItem.PerformClick()
                    Ui.Pump()
@@ -108,7 +108,7 @@ Public Class StartTests
                    Dim top As TopForm = StartProgram()
                    Dim memo As MainForm = My.MyProject.Forms.MainForm
                    NotesTests.NoteFor(1)
-                   memo.AddItemButton.PerformClick()
+                   memo.CloseButton.PerformClick()
                    Ui.Pump()
                    Assert.True(memo.IsDisposed)
                    Assert.True(top.IsDisposed)

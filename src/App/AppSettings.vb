@@ -635,8 +635,8 @@ Namespace App
             ' Only the background components reach the two controls here; accent and text values
             ' are only stored. RGB packs red + green×256 + blue×65536 as FromWin32 expects, so
             ' theme 2 gives 130 + 19200 + 1310720 = 1330050.
-            My.Forms.MainForm.DescriptionLabel.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
-            My.Forms.MainForm.CellGrid.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
+            My.Forms.MainForm.MemoBox.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
+            My.Forms.MainForm.ContentsGrid.BackColor = System.Drawing.ColorTranslator.FromWin32(RGB(BackRed, BackGreen, BackBlue))
             My.Forms.MainForm.Refresh()
             My.Forms.MainForm.Refresh()
         End Sub

@@ -10,612 +10,612 @@ Partial Class MainForm
 
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
-        Me.TitleLabel = New ButtonControls.ShapedHoverButton
-        Me.DropPanel = New System.Windows.Forms.Panel
-        Me.ApplyButton = New ButtonControls.BackgroundImageButton
-        Me.PrimaryButton = New ButtonControls.BackgroundImageButton
-        Me.SecondaryButton = New ButtonControls.BackgroundImageButton
-        Me.MoveDownButton = New ButtonControls.BackgroundImageButton
-        Me.SearchTextBox = New System.Windows.Forms.TextBox
-        Me.TitleLabel3 = New System.Windows.Forms.Label
-        Me.MainLayout = New System.Windows.Forms.TableLayoutPanel
-        Me.ContentPanel = New System.Windows.Forms.Panel
-        Me.ToolbarExitItem = New ButtonControls.DimmableImageButton
-        Me.PageList = New System.Windows.Forms.ListBox
+        Me.CategoryToggleButton = New ButtonControls.ShapedHoverButton
+        Me.NavigationPanel = New System.Windows.Forms.Panel
+        Me.ContentsButton = New ButtonControls.BackgroundImageButton
+        Me.PreviousPageButton = New ButtonControls.BackgroundImageButton
+        Me.NextPageButton = New ButtonControls.BackgroundImageButton
+        Me.LastPageButton = New ButtonControls.BackgroundImageButton
+        Me.PageNumberBox = New System.Windows.Forms.TextBox
+        Me.WriteLamp = New System.Windows.Forms.Label
+        Me.AttachmentLayout = New System.Windows.Forms.TableLayoutPanel
+        Me.AttachmentFolderPanel = New System.Windows.Forms.Panel
+        Me.AttachmentFolderButton = New ButtonControls.DimmableImageButton
+        Me.AttachmentList = New System.Windows.Forms.ListBox
         Me.HintToolTip = New System.Windows.Forms.ToolTip(Me.components)
-        Me.ReadOnlyLabel2 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ReadOnlyLabel3 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExportSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.PrintMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintPreviewMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SearchMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DescriptionLabel = New PrintableRichTextBox
-        Me.ButtonLayout = New System.Windows.Forms.TableLayoutPanel
-        Me.DragTargetPanel = New System.Windows.Forms.Panel
-        Me.ReadOnlyLabel1 = New System.Windows.Forms.ComboBox
-        Me.FitPageButton = New ButtonControls.ShadedButton
-        Me.ZoomOutButton = New ButtonControls.ShadedButton
-        Me.ZoomInButton = New ButtonControls.ShadedButton
-        Me.ToolbarHelpItem = New ButtonControls.DimmableImageButton
-        Me.ToolbarPreviewItem = New ButtonControls.DimmableImageButton
-        Me.ToolbarPrintItem = New ButtonControls.DimmableImageButton
-        Me.ToolbarSaveItem = New ButtonControls.DimmableImageButton
-        Me.ToolbarOpenItem = New ButtonControls.DimmableImageButton
-        Me.LogoImage = New System.Windows.Forms.PictureBox
-        Me.BannerImage = New System.Windows.Forms.PictureBox
-        Me.ThumbnailImage = New System.Windows.Forms.PictureBox
-        Me.KeyInputPanel = New System.Windows.Forms.Panel
-        Me.StatusLabel = New System.Windows.Forms.Label
-        Me.PageSetupButton = New ButtonControls.ImageButton
-        Me.HelpButton = New ButtonControls.ImageButton
-        Me.MoveUpButton = New ButtonControls.ImageButton
-        Me.RemoveItemButton = New ButtonControls.ImageButton
-        Me.AddItemButton = New ButtonControls.ImageButton
-        Me.ReadOnlyLabel4 = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ColorMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AboutSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.RotateMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ZoomMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FlipMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UndoMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReloadMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ReloadSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SelectAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CloseMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CloseSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SortMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.RedoMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DeleteMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.BookmarkMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SignaturePreview = New System.Windows.Forms.PictureBox
+        Me.IndexTabMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.EditTabMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TabMenuSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.RemoveTabMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ArrangeTabsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TabColorMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MemoBox = New PrintableRichTextBox
+        Me.NavigationLayout = New System.Windows.Forms.TableLayoutPanel
+        Me.FormatToolbarPanel = New System.Windows.Forms.Panel
+        Me.CategoryComboBox = New System.Windows.Forms.ComboBox
+        Me.MarkerColorButton = New ButtonControls.ShadedButton
+        Me.MarkerButton = New ButtonControls.ShadedButton
+        Me.ClearMarkerButton = New ButtonControls.ShadedButton
+        Me.DeleteMemoButton = New ButtonControls.DimmableImageButton
+        Me.AlignRightButton = New ButtonControls.DimmableImageButton
+        Me.AlignCenterButton = New ButtonControls.DimmableImageButton
+        Me.AlignLeftButton = New ButtonControls.DimmableImageButton
+        Me.FontButton = New ButtonControls.DimmableImageButton
+        Me.MarkerColorFrame = New System.Windows.Forms.PictureBox
+        Me.MarkerFrame = New System.Windows.Forms.PictureBox
+        Me.ClearMarkerFrame = New System.Windows.Forms.PictureBox
+        Me.CommandPanel = New System.Windows.Forms.Panel
+        Me.ReadLamp = New System.Windows.Forms.Label
+        Me.ToggleIndexTabButton = New ButtonControls.ImageButton
+        Me.SearchButton = New ButtonControls.ImageButton
+        Me.SettingsButton = New ButtonControls.ImageButton
+        Me.HelpFileButton = New ButtonControls.ImageButton
+        Me.CloseButton = New ButtonControls.ImageButton
+        Me.MemoMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.NoteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FindMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FindSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.MemoCopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MemoCutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MemoPasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MemoSelectAllMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MemoUndoMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.ZoomInMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ZoomOutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ZoomSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.PageSetupMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PreviewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.InsertDateMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Template1MenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Template2MenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Template3MenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Template4MenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.Template5MenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MemoFrame = New System.Windows.Forms.PictureBox
         Me.PrintOptionsDialog = New System.Windows.Forms.PrintDialog
         Me.PrintJob = New System.Drawing.Printing.PrintDocument
         Me.PreviewDialog = New System.Windows.Forms.PrintPreviewDialog
         Me.PageLayoutDialog = New System.Windows.Forms.PageSetupDialog
-        Me.MouldingPanel = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.AttachmentMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DisplayMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteAttachmentMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Help = New System.Windows.Forms.HelpProvider
-        Me.CellGrid = New AutoWidthGrid
+        Me.ContentsGrid = New AutoWidthGrid
         Me.TitleColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.PageColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.ContentControl = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContentsGridMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.GridNoteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GridLockMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuSeparator1 = New System.Windows.Forms.ToolStripSeparator
-        Me.SaveMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DeleteMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.BoldMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GridCopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GridCutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.GridPasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.ItalicMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.UnderlineMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.Editor = New System.Windows.Forms.RichTextBox
+        Me.PasteFirstLineMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PasteAllFirstLinesMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ScratchRichTextBox = New System.Windows.Forms.RichTextBox
         Me.Tips = New System.Windows.Forms.ToolTip(Me.components)
-        Me.DropPanel.SuspendLayout()
-        Me.MainLayout.SuspendLayout()
-        Me.ContentPanel.SuspendLayout()
-        Me.ReadOnlyLabel2.SuspendLayout()
-        Me.ButtonLayout.SuspendLayout()
-        Me.DragTargetPanel.SuspendLayout()
-        CType(Me.LogoImage, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.BannerImage, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ThumbnailImage, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.KeyInputPanel.SuspendLayout()
-        Me.ReadOnlyLabel4.SuspendLayout()
-        CType(Me.SignaturePreview, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.MouldingPanel.SuspendLayout()
-        CType(Me.CellGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ContentControl.SuspendLayout()
+        Me.NavigationPanel.SuspendLayout()
+        Me.AttachmentLayout.SuspendLayout()
+        Me.AttachmentFolderPanel.SuspendLayout()
+        Me.IndexTabMenu.SuspendLayout()
+        Me.NavigationLayout.SuspendLayout()
+        Me.FormatToolbarPanel.SuspendLayout()
+        CType(Me.MarkerColorFrame, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.MarkerFrame, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ClearMarkerFrame, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.CommandPanel.SuspendLayout()
+        Me.MemoMenu.SuspendLayout()
+        CType(Me.MemoFrame, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.AttachmentMenu.SuspendLayout()
+        CType(Me.ContentsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ContentsGridMenu.SuspendLayout()
         Me.SuspendLayout()
-        'TitleLabel
-        Me.TitleLabel.BackgroundImage = Global.Properties.ImageResources.Switch
-        Me.TitleLabel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.TitleLabel.Location = New System.Drawing.Point(-1, 1)
-        Me.TitleLabel.Name = "ChengeBtn"
-        Me.TitleLabel.Size = New System.Drawing.Size(17, 17)
-        Me.TitleLabel.TabIndex = 42
-        Me.TitleLabel.Text = "OwnerDrawButton41"
-        Me.TitleLabel.UseVisualStyleBackColor = True
-        'DropPanel
-        Me.DropPanel.CausesValidation = False
-        Me.DropPanel.Controls.Add(Me.ApplyButton)
-        Me.DropPanel.Controls.Add(Me.PrimaryButton)
-        Me.DropPanel.Controls.Add(Me.SecondaryButton)
-        Me.DropPanel.Controls.Add(Me.MoveDownButton)
-        Me.DropPanel.Controls.Add(Me.SearchTextBox)
-        Me.DropPanel.Location = New System.Drawing.Point(2, 0)
-        Me.DropPanel.Margin = New System.Windows.Forms.Padding(0)
-        Me.DropPanel.Name = "Panel2"
-        Me.DropPanel.Size = New System.Drawing.Size(200, 22)
-        Me.DropPanel.TabIndex = 50
-        'ApplyButton
-        Me.ApplyButton.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        'CategoryToggleButton
+        Me.CategoryToggleButton.BackgroundImage = Global.Properties.ImageResources.Switch
+        Me.CategoryToggleButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.CategoryToggleButton.Location = New System.Drawing.Point(-1, 1)
+        Me.CategoryToggleButton.Name = "ChengeBtn"
+        Me.CategoryToggleButton.Size = New System.Drawing.Size(17, 17)
+        Me.CategoryToggleButton.TabIndex = 42
+        Me.CategoryToggleButton.Text = "OwnerDrawButton41"
+        Me.CategoryToggleButton.UseVisualStyleBackColor = True
+        'NavigationPanel
+        Me.NavigationPanel.CausesValidation = False
+        Me.NavigationPanel.Controls.Add(Me.ContentsButton)
+        Me.NavigationPanel.Controls.Add(Me.PreviousPageButton)
+        Me.NavigationPanel.Controls.Add(Me.NextPageButton)
+        Me.NavigationPanel.Controls.Add(Me.LastPageButton)
+        Me.NavigationPanel.Controls.Add(Me.PageNumberBox)
+        Me.NavigationPanel.Location = New System.Drawing.Point(2, 0)
+        Me.NavigationPanel.Margin = New System.Windows.Forms.Padding(0)
+        Me.NavigationPanel.Name = "Panel2"
+        Me.NavigationPanel.Size = New System.Drawing.Size(200, 22)
+        Me.NavigationPanel.TabIndex = 50
+        'ContentsButton
+        Me.ContentsButton.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
-        Me.ApplyButton.BackgroundImage = Global.Properties.ImageResources.FastLeft
-        Me.ApplyButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ApplyButton.CausesValidation = False
-        Me.ApplyButton.Location = New System.Drawing.Point(0, 0)
-        Me.ApplyButton.Name = "OwnerDrawButton24"
-        Me.ApplyButton.Size = New System.Drawing.Size(32, 21)
-        Me.ApplyButton.TabIndex = 4
-        Me.ApplyButton.TabStop = False
-        Me.ApplyButton.UseVisualStyleBackColor = True
-        'PrimaryButton
-        Me.PrimaryButton.BackgroundImage = Global.Properties.ImageResources.Left
-        Me.PrimaryButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.PrimaryButton.CausesValidation = False
-        Me.PrimaryButton.Location = New System.Drawing.Point(35, 0)
-        Me.PrimaryButton.Name = "OwnerDrawButton2"
-        Me.PrimaryButton.Size = New System.Drawing.Size(32, 21)
-        Me.PrimaryButton.TabIndex = 5
-        Me.PrimaryButton.TabStop = False
-        Me.PrimaryButton.UseVisualStyleBackColor = True
-        'SecondaryButton
-        Me.SecondaryButton.BackgroundImage = Global.Properties.ImageResources.Right
-        Me.SecondaryButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.SecondaryButton.CausesValidation = False
-        Me.SecondaryButton.Location = New System.Drawing.Point(133, 0)
-        Me.SecondaryButton.Name = "OwnerDrawButton1"
-        Me.SecondaryButton.Size = New System.Drawing.Size(32, 21)
-        Me.SecondaryButton.TabIndex = 7
-        Me.SecondaryButton.TabStop = False
-        Me.SecondaryButton.UseVisualStyleBackColor = True
-        'MoveDownButton
-        Me.MoveDownButton.BackgroundImage = Global.Properties.ImageResources.FastRight
-        Me.MoveDownButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.MoveDownButton.CausesValidation = False
-        Me.MoveDownButton.Location = New System.Drawing.Point(168, 0)
-        Me.MoveDownButton.Name = "OwnerDrawButton25"
-        Me.MoveDownButton.Size = New System.Drawing.Size(32, 21)
-        Me.MoveDownButton.TabIndex = 8
-        Me.MoveDownButton.TabStop = False
-        Me.MoveDownButton.UseVisualStyleBackColor = True
-        'SearchTextBox
-        Me.SearchTextBox.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.SearchTextBox.CausesValidation = False
-        Me.SearchTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable
-        Me.SearchTextBox.Location = New System.Drawing.Point(75, 5)
-        Me.SearchTextBox.MaxLength = 5
-        Me.SearchTextBox.Name = "txtPage"
-        Me.SearchTextBox.Size = New System.Drawing.Size(51, 12)
-        Me.SearchTextBox.TabIndex = 6
-        Me.SearchTextBox.TabStop = False
-        Me.SearchTextBox.Text = "1"
-        Me.SearchTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'TitleLabel3
-        Me.TitleLabel3.BackColor = System.Drawing.Color.OrangeRed
-        Me.TitleLabel3.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.TitleLabel3.Location = New System.Drawing.Point(101, 10)
-        Me.TitleLabel3.Name = "WriteRamp"
-        Me.TitleLabel3.Size = New System.Drawing.Size(3, 3)
-        Me.TitleLabel3.TabIndex = 9
-        Me.TitleLabel3.Visible = False
-        'MainLayout
-        Me.MainLayout.CausesValidation = False
-        Me.MainLayout.ColumnCount = 2
-        Me.MainLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.MainLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 35.0!))
-        Me.MainLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
-        Me.MainLayout.Controls.Add(Me.ContentPanel, 1, 0)
-        Me.MainLayout.Controls.Add(Me.PageList, 0, 0)
-        Me.MainLayout.Location = New System.Drawing.Point(24, 267)
-        Me.MainLayout.Margin = New System.Windows.Forms.Padding(2, 0, 1, 3)
-        Me.MainLayout.Name = "TableLayoutPanel3"
-        Me.MainLayout.RowCount = 1
-        Me.MainLayout.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.MainLayout.Size = New System.Drawing.Size(200, 39)
-        Me.MainLayout.TabIndex = 16
-        Me.MainLayout.Visible = False
-        'ContentPanel
-        Me.ContentPanel.BackColor = System.Drawing.Color.Transparent
-        Me.ContentPanel.CausesValidation = False
-        Me.ContentPanel.Controls.Add(Me.ToolbarExitItem)
-        Me.ContentPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ContentPanel.Location = New System.Drawing.Point(167, 3)
-        Me.ContentPanel.Margin = New System.Windows.Forms.Padding(2, 3, 6, 3)
-        Me.ContentPanel.Name = "Panel6"
-        Me.ContentPanel.Size = New System.Drawing.Size(27, 33)
-        Me.ContentPanel.TabIndex = 22
-        'ToolbarExitItem
-        Me.ToolbarExitItem.BackgroundImage = Global.Properties.ImageResources.Folder
-        Me.ToolbarExitItem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ToolbarExitItem.CausesValidation = False
-        Me.ToolbarExitItem.ImageAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.ToolbarExitItem.Location = New System.Drawing.Point(4, 4)
-        Me.ToolbarExitItem.Name = "PictureBox1"
-        Me.ToolbarExitItem.Size = New System.Drawing.Size(16, 16)
-        Me.ToolbarExitItem.TabIndex = 0
-        Me.ToolbarExitItem.TabStop = False
-        Me.ToolbarExitItem.UseVisualStyleBackColor = True
-        'PageList
-        Me.PageList.AllowDrop = True
-        Me.PageList.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.PageList.CausesValidation = False
-        Me.PageList.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.PageList.FormattingEnabled = True
-        Me.PageList.ItemHeight = 12
-        Me.PageList.Location = New System.Drawing.Point(0, 0)
-        Me.PageList.Margin = New System.Windows.Forms.Padding(0)
-        Me.PageList.Name = "ListTenpu"
-        Me.PageList.Size = New System.Drawing.Size(165, 38)
-        Me.PageList.TabIndex = 3
-        'ReadOnlyLabel2
-        Me.ReadOnlyLabel2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ReadOnlyLabel3, Me.ExportSeparator, Me.PrintMenuItem2, Me.PrintPreviewMenuItem, Me.SearchMenuItem})
-        Me.ReadOnlyLabel2.Name = "ContextMenuStrip1"
-        Me.ReadOnlyLabel2.ShowImageMargin = False
-        Me.ReadOnlyLabel2.Size = New System.Drawing.Size(92, 98)
-        'ReadOnlyLabel3
-        Me.ReadOnlyLabel3.Name = "CmsIndexItem1"
-        Me.ReadOnlyLabel3.Size = New System.Drawing.Size(91, 22)
-        Me.ReadOnlyLabel3.Text = "編集"
-        'ExportSeparator
-        Me.ExportSeparator.Name = "ToolStripSeparator1"
-        Me.ExportSeparator.Size = New System.Drawing.Size(88, 6)
-        'PrintMenuItem2
-        Me.PrintMenuItem2.Name = "はがすToolStripMenuItem"
-        Me.PrintMenuItem2.Size = New System.Drawing.Size(91, 22)
-        Me.PrintMenuItem2.Text = "はがす"
-        'PrintPreviewMenuItem
-        Me.PrintPreviewMenuItem.Name = "整列ToolStripMenuItem"
-        Me.PrintPreviewMenuItem.Size = New System.Drawing.Size(91, 22)
-        Me.PrintPreviewMenuItem.Text = "整列"
-        'SearchMenuItem
-        Me.SearchMenuItem.Name = "色の設定ToolStripMenuItem1"
-        Me.SearchMenuItem.Size = New System.Drawing.Size(91, 22)
-        Me.SearchMenuItem.Text = "色の設定"
-        'DescriptionLabel
-        Me.DescriptionLabel.AcceptsTab = True
-        Me.DescriptionLabel.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.DescriptionLabel.CausesValidation = False
-        Me.DescriptionLabel.EnableAutoDragDrop = True
-        Me.DescriptionLabel.ImeMode = System.Windows.Forms.ImeMode.Hiragana
-        Me.DescriptionLabel.Location = New System.Drawing.Point(24, 55)
-        Me.DescriptionLabel.Margin = New System.Windows.Forms.Padding(10)
-        Me.DescriptionLabel.MaxLength = 1000000
-        Me.DescriptionLabel.Name = "txtNAIYOU"
-        Me.DescriptionLabel.Size = New System.Drawing.Size(199, 210)
-        Me.DescriptionLabel.TabIndex = 0
-        Me.DescriptionLabel.Text = ""
-        'ButtonLayout
-        Me.ButtonLayout.CausesValidation = False
-        Me.ButtonLayout.ColumnCount = 3
-        Me.ButtonLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.ButtonLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
-        Me.ButtonLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.ButtonLayout.Controls.Add(Me.DropPanel, 1, 0)
-        Me.ButtonLayout.Location = New System.Drawing.Point(22, 312)
-        Me.ButtonLayout.Margin = New System.Windows.Forms.Padding(0)
-        Me.ButtonLayout.Name = "TableLayoutPanel1"
-        Me.ButtonLayout.RowCount = 1
-        Me.ButtonLayout.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
-        Me.ButtonLayout.Size = New System.Drawing.Size(204, 22)
-        Me.ButtonLayout.TabIndex = 50
-        'DragTargetPanel
-        Me.DragTargetPanel.CausesValidation = False
-        Me.DragTargetPanel.Controls.Add(Me.ReadOnlyLabel1)
-        Me.DragTargetPanel.Controls.Add(Me.FitPageButton)
-        Me.DragTargetPanel.Controls.Add(Me.ZoomOutButton)
-        Me.DragTargetPanel.Controls.Add(Me.ZoomInButton)
-        Me.DragTargetPanel.Controls.Add(Me.ToolbarHelpItem)
-        Me.DragTargetPanel.Controls.Add(Me.ToolbarPreviewItem)
-        Me.DragTargetPanel.Controls.Add(Me.ToolbarPrintItem)
-        Me.DragTargetPanel.Controls.Add(Me.ToolbarSaveItem)
-        Me.DragTargetPanel.Controls.Add(Me.ToolbarOpenItem)
-        Me.DragTargetPanel.Controls.Add(Me.LogoImage)
-        Me.DragTargetPanel.Controls.Add(Me.BannerImage)
-        Me.DragTargetPanel.Controls.Add(Me.ThumbnailImage)
-        Me.DragTargetPanel.Location = New System.Drawing.Point(18, 17)
-        Me.DragTargetPanel.Name = "Panel4"
-        Me.DragTargetPanel.Size = New System.Drawing.Size(135, 19)
-        Me.DragTargetPanel.TabIndex = 52
-        'ReadOnlyLabel1
-        Me.ReadOnlyLabel1.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
-        Me.ReadOnlyLabel1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ReadOnlyLabel1.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.ReadOnlyLabel1.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.ReadOnlyLabel1.FormattingEnabled = True
-        Me.ReadOnlyLabel1.IntegralHeight = False
-        Me.ReadOnlyLabel1.ItemHeight = 12
-        Me.ReadOnlyLabel1.Items.AddRange(New Object() {"", "業務", "学習", "日記"})
-        Me.ReadOnlyLabel1.Location = New System.Drawing.Point(0, 0)
-        Me.ReadOnlyLabel1.Margin = New System.Windows.Forms.Padding(0)
-        Me.ReadOnlyLabel1.MaxDropDownItems = 10
-        Me.ReadOnlyLabel1.Name = "cmbBunrui"
-        Me.ReadOnlyLabel1.Size = New System.Drawing.Size(111, 18)
-        Me.ReadOnlyLabel1.TabIndex = 57
-        'FitPageButton
-        Me.FitPageButton.BackColor = System.Drawing.Color.White
-        Me.FitPageButton.CausesValidation = False
-        Me.FitPageButton.Location = New System.Drawing.Point(85, 3)
-        Me.FitPageButton.Name = "IBt2"
-        Me.FitPageButton.Size = New System.Drawing.Size(7, 11)
-        Me.FitPageButton.TabIndex = 41
-        Me.FitPageButton.TabStop = False
-        Me.FitPageButton.UseVisualStyleBackColor = False
-        'ZoomOutButton
-        Me.ZoomOutButton.BackColor = System.Drawing.Color.White
-        Me.ZoomOutButton.CausesValidation = False
-        Me.ZoomOutButton.Location = New System.Drawing.Point(70, 2)
-        Me.ZoomOutButton.Name = "IBt1"
-        Me.ZoomOutButton.Size = New System.Drawing.Size(14, 13)
-        Me.ZoomOutButton.TabIndex = 40
-        Me.ZoomOutButton.TabStop = False
-        Me.ZoomOutButton.UseVisualStyleBackColor = False
-        'ZoomInButton
-        Me.ZoomInButton.BackColor = System.Drawing.Color.White
-        Me.ZoomInButton.CausesValidation = False
-        Me.ZoomInButton.Location = New System.Drawing.Point(97, 2)
-        Me.ZoomInButton.Name = "IBt3"
-        Me.ZoomInButton.Size = New System.Drawing.Size(13, 13)
-        Me.ZoomInButton.TabIndex = 39
-        Me.ZoomInButton.TabStop = False
-        Me.ZoomInButton.UseVisualStyleBackColor = False
-        'ToolbarHelpItem
-        Me.ToolbarHelpItem.BackgroundImage = Global.Properties.ImageResources.Delete
-        Me.ToolbarHelpItem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ToolbarHelpItem.CausesValidation = False
-        Me.ToolbarHelpItem.Location = New System.Drawing.Point(116, 1)
-        Me.ToolbarHelpItem.Name = "obtn5"
-        Me.ToolbarHelpItem.Size = New System.Drawing.Size(16, 16)
-        Me.ToolbarHelpItem.TabIndex = 38
-        Me.ToolbarHelpItem.TabStop = False
-        Me.ToolbarHelpItem.Text = "OwnerDrawButton31"
-        Me.ToolbarHelpItem.UseVisualStyleBackColor = True
-        'ToolbarPreviewItem
-        Me.ToolbarPreviewItem.BackgroundImage = Global.Properties.ImageResources.RightAligned
-        Me.ToolbarPreviewItem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ToolbarPreviewItem.CausesValidation = False
-        Me.ToolbarPreviewItem.Location = New System.Drawing.Point(51, 1)
-        Me.ToolbarPreviewItem.Name = "obtn4"
-        Me.ToolbarPreviewItem.Size = New System.Drawing.Size(16, 16)
-        Me.ToolbarPreviewItem.TabIndex = 37
-        Me.ToolbarPreviewItem.TabStop = False
-        Me.ToolbarPreviewItem.UseVisualStyleBackColor = True
-        'ToolbarPrintItem
-        Me.ToolbarPrintItem.BackgroundImage = Global.Properties.ImageResources.Center
-        Me.ToolbarPrintItem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ToolbarPrintItem.CausesValidation = False
-        Me.ToolbarPrintItem.Location = New System.Drawing.Point(34, 1)
-        Me.ToolbarPrintItem.Name = "obtn3"
-        Me.ToolbarPrintItem.Size = New System.Drawing.Size(16, 16)
-        Me.ToolbarPrintItem.TabIndex = 36
-        Me.ToolbarPrintItem.TabStop = False
-        Me.ToolbarPrintItem.UseVisualStyleBackColor = True
-        'ToolbarSaveItem
-        Me.ToolbarSaveItem.BackgroundImage = CType(resources.GetObject("obtn2.BackgroundImage"), System.Drawing.Image)
-        Me.ToolbarSaveItem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ToolbarSaveItem.CausesValidation = False
-        Me.ToolbarSaveItem.Location = New System.Drawing.Point(17, 1)
-        Me.ToolbarSaveItem.Name = "obtn2"
-        Me.ToolbarSaveItem.Size = New System.Drawing.Size(16, 16)
-        Me.ToolbarSaveItem.TabIndex = 35
-        Me.ToolbarSaveItem.TabStop = False
-        Me.ToolbarSaveItem.UseVisualStyleBackColor = True
-        'ToolbarOpenItem
-        Me.ToolbarOpenItem.BackgroundImage = Global.Properties.ImageResources.FontIcon
-        Me.ToolbarOpenItem.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.ToolbarOpenItem.CausesValidation = False
-        Me.ToolbarOpenItem.Location = New System.Drawing.Point(0, 1)
-        Me.ToolbarOpenItem.Name = "obtn1"
-        Me.ToolbarOpenItem.Size = New System.Drawing.Size(16, 16)
-        Me.ToolbarOpenItem.TabIndex = 34
-        Me.ToolbarOpenItem.TabStop = False
-        Me.ToolbarOpenItem.UseVisualStyleBackColor = True
-        'LogoImage
-        Me.LogoImage.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.LogoImage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.LogoImage.Location = New System.Drawing.Point(84, 2)
-        Me.LogoImage.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.LogoImage.Name = "PictureBox2"
-        Me.LogoImage.Size = New System.Drawing.Size(9, 13)
-        Me.LogoImage.TabIndex = 32
-        Me.LogoImage.TabStop = False
-        'BannerImage
-        Me.BannerImage.BackColor = System.Drawing.Color.White
-        Me.BannerImage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.BannerImage.Location = New System.Drawing.Point(69, 1)
-        Me.BannerImage.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.BannerImage.Name = "mk12"
-        Me.BannerImage.Size = New System.Drawing.Size(16, 15)
-        Me.BannerImage.TabIndex = 20
-        Me.BannerImage.TabStop = False
-        'ThumbnailImage
-        Me.ThumbnailImage.BackColor = System.Drawing.Color.White
-        Me.ThumbnailImage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.ThumbnailImage.Location = New System.Drawing.Point(96, 1)
-        Me.ThumbnailImage.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
-        Me.ThumbnailImage.Name = "mk4"
-        Me.ThumbnailImage.Size = New System.Drawing.Size(15, 15)
-        Me.ThumbnailImage.TabIndex = 21
-        Me.ThumbnailImage.TabStop = False
-        'KeyInputPanel
-        Me.KeyInputPanel.CausesValidation = False
-        Me.KeyInputPanel.Controls.Add(Me.TitleLabel)
-        Me.KeyInputPanel.Controls.Add(Me.StatusLabel)
-        Me.KeyInputPanel.Controls.Add(Me.TitleLabel3)
-        Me.KeyInputPanel.Controls.Add(Me.PageSetupButton)
-        Me.KeyInputPanel.Controls.Add(Me.HelpButton)
-        Me.KeyInputPanel.Controls.Add(Me.MoveUpButton)
-        Me.KeyInputPanel.Controls.Add(Me.RemoveItemButton)
-        Me.KeyInputPanel.Controls.Add(Me.AddItemButton)
-        Me.KeyInputPanel.Location = New System.Drawing.Point(157, 17)
-        Me.KeyInputPanel.Name = "Panel5"
-        Me.KeyInputPanel.Size = New System.Drawing.Size(106, 19)
-        Me.KeyInputPanel.TabIndex = 53
-        'StatusLabel
-        Me.StatusLabel.BackColor = System.Drawing.Color.YellowGreen
-        Me.StatusLabel.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.StatusLabel.Location = New System.Drawing.Point(101, 5)
-        Me.StatusLabel.Name = "ReadRamp"
-        Me.StatusLabel.Size = New System.Drawing.Size(3, 3)
-        Me.StatusLabel.TabIndex = 36
-        Me.StatusLabel.Visible = False
-        'PageSetupButton
-        Me.PageSetupButton.BackgroundImage = Global.Properties.ImageResources.Index
-        Me.PageSetupButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.PageSetupButton.CausesValidation = False
-        Me.PageSetupButton.Location = New System.Drawing.Point(15, -1)
-        Me.PageSetupButton.Name = "OwnerDrawButton3"
-        Me.PageSetupButton.Size = New System.Drawing.Size(19, 19)
-        Me.PageSetupButton.TabIndex = 35
-        Me.PageSetupButton.TabStop = False
-        Me.PageSetupButton.UseVisualStyleBackColor = True
-        'HelpButton
-        Me.HelpButton.BackgroundImage = CType(resources.GetObject("OwnerDrawButton26.BackgroundImage"), System.Drawing.Image)
-        Me.HelpButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.HelpButton.CausesValidation = False
-        Me.HelpButton.Location = New System.Drawing.Point(32, -1)
-        Me.HelpButton.Name = "OwnerDrawButton26"
-        Me.HelpButton.Size = New System.Drawing.Size(19, 19)
-        Me.HelpButton.TabIndex = 34
-        Me.HelpButton.TabStop = False
-        Me.HelpButton.UseVisualStyleBackColor = True
-        'MoveUpButton
-        Me.MoveUpButton.BackgroundImage = Global.Properties.ImageResources.Settings
-        Me.MoveUpButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.MoveUpButton.CausesValidation = False
-        Me.MoveUpButton.Location = New System.Drawing.Point(49, -1)
-        Me.MoveUpButton.Name = "OwnerDrawButton23"
-        Me.MoveUpButton.Size = New System.Drawing.Size(19, 19)
-        Me.MoveUpButton.TabIndex = 0
-        Me.MoveUpButton.TabStop = False
-        Me.MoveUpButton.UseVisualStyleBackColor = True
-        'RemoveItemButton
-        Me.RemoveItemButton.BackgroundImage = Global.Properties.ImageResources.Quest
-        Me.RemoveItemButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.RemoveItemButton.CausesValidation = False
-        Me.RemoveItemButton.Location = New System.Drawing.Point(66, -1)
-        Me.RemoveItemButton.Name = "OwnerDrawButton22"
-        Me.RemoveItemButton.Size = New System.Drawing.Size(19, 19)
-        Me.RemoveItemButton.TabIndex = 1
-        Me.RemoveItemButton.TabStop = False
-        Me.RemoveItemButton.UseVisualStyleBackColor = True
-        'AddItemButton
-        Me.AddItemButton.BackgroundImage = Global.Properties.ImageResources.Close
-        Me.AddItemButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
-        Me.AddItemButton.CausesValidation = False
-        Me.AddItemButton.Location = New System.Drawing.Point(83, -1)
-        Me.AddItemButton.Name = "OwnerDrawButton21"
-        Me.AddItemButton.Size = New System.Drawing.Size(19, 19)
-        Me.AddItemButton.TabIndex = 2
-        Me.AddItemButton.TabStop = False
-        Me.AddItemButton.UseVisualStyleBackColor = True
-        'ReadOnlyLabel4
-        Me.ReadOnlyLabel4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutMenuItem, Me.ColorMenuItem, Me.AboutSeparator, Me.RotateMenuItem, Me.ZoomMenuItem, Me.FlipMenuItem, Me.UndoMenuItem, Me.ReloadMenuItem, Me.ReloadSeparator, Me.SelectAllMenuItem, Me.CloseMenuItem, Me.CloseSeparator, Me.HelpMenuItem2, Me.OptionsMenuItem, Me.HelpSeparator, Me.SortMenuItem, Me.RedoMenuItem, Me.CopyMenuItem, Me.PasteMenuItem, Me.DeleteMenuItem2, Me.BookmarkMenuItem})
-        Me.ReadOnlyLabel4.Name = "ContextMenuStrip1"
-        Me.ReadOnlyLabel4.ShowImageMargin = False
-        Me.ReadOnlyLabel4.Size = New System.Drawing.Size(174, 402)
-        'AboutMenuItem
-        Me.AboutMenuItem.Name = "ToolStripMenuItem10"
-        Me.AboutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
-        Me.AboutMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.AboutMenuItem.Text = "付箋表示/非表示"
-        'ColorMenuItem
-        Me.ColorMenuItem.Name = "ToolStripMenuItem13"
-        Me.ColorMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
-        Me.ColorMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.ColorMenuItem.Text = "検索"
-        'AboutSeparator
-        Me.AboutSeparator.Name = "ToolStripSeparator6"
-        Me.AboutSeparator.Size = New System.Drawing.Size(170, 6)
-        'RotateMenuItem
-        Me.RotateMenuItem.Name = "コピーToolStripMenuItem"
-        Me.RotateMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.RotateMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.RotateMenuItem.Text = "コピー"
-        'ZoomMenuItem
-        Me.ZoomMenuItem.Name = "切り取りToolStripMenuItem"
-        Me.ZoomMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
-        Me.ZoomMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.ZoomMenuItem.Text = "切り取り"
-        'FlipMenuItem
-        Me.FlipMenuItem.Name = "貼り付けToolStripMenuItem"
-        Me.FlipMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.FlipMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.FlipMenuItem.Text = "貼り付け"
-        'UndoMenuItem
-        Me.UndoMenuItem.Name = "ToolStripMenuItem4"
-        Me.UndoMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
-        Me.UndoMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.UndoMenuItem.Text = "すべて選択"
-        'ReloadMenuItem
-        Me.ReloadMenuItem.Name = "タブToolStripMenuItem"
-        Me.ReloadMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Z), System.Windows.Forms.Keys)
-        Me.ReloadMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.ReloadMenuItem.Text = "元に戻す"
-        'ReloadSeparator
-        Me.ReloadSeparator.Name = "ToolStripSeparator3"
-        Me.ReloadSeparator.Size = New System.Drawing.Size(170, 6)
-        'SelectAllMenuItem
-        Me.SelectAllMenuItem.Name = "ZOOMToolStripMenuItem"
-        Me.SelectAllMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.U), System.Windows.Forms.Keys)
-        Me.SelectAllMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.SelectAllMenuItem.Text = "ZOOM（+）"
-        'CloseMenuItem
-        Me.CloseMenuItem.Name = "ZOOMToolStripMenuItem1"
-        Me.CloseMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
-        Me.CloseMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.CloseMenuItem.Text = "ZOOM（-）"
-        'CloseSeparator
-        Me.CloseSeparator.Name = "ToolStripSeparator4"
-        Me.CloseSeparator.Size = New System.Drawing.Size(170, 6)
-        'HelpMenuItem2
-        Me.HelpMenuItem2.Name = "印刷設定ToolStripMenuItem"
-        Me.HelpMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.HelpMenuItem2.Size = New System.Drawing.Size(173, 22)
-        Me.HelpMenuItem2.Text = "印刷ページ設定"
-        'OptionsMenuItem
-        Me.OptionsMenuItem.Name = "プレビューToolStripMenuItem"
-        Me.OptionsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.OptionsMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.OptionsMenuItem.Text = "印刷プレビュー"
-        'HelpSeparator
-        Me.HelpSeparator.Name = "ToolStripSeparator5"
-        Me.HelpSeparator.Size = New System.Drawing.Size(170, 6)
-        'SortMenuItem
-        Me.SortMenuItem.Name = "マークToolStripMenuItem"
-        Me.SortMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.SortMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.SortMenuItem.Text = "日付挿入"
-        'RedoMenuItem
-        Me.RedoMenuItem.Name = "ToolStripMenuItem5"
-        Me.RedoMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D1), System.Windows.Forms.Keys)
-        Me.RedoMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.RedoMenuItem.Text = "定型文１挿入"
-        'CopyMenuItem
-        Me.CopyMenuItem.Name = "ToolStripMenuItem6"
-        Me.CopyMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D2), System.Windows.Forms.Keys)
-        Me.CopyMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.CopyMenuItem.Text = "定型文２挿入"
-        'PasteMenuItem
-        Me.PasteMenuItem.Name = "ToolStripMenuItem7"
-        Me.PasteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D3), System.Windows.Forms.Keys)
-        Me.PasteMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.PasteMenuItem.Text = "定型文３挿入"
-        'DeleteMenuItem2
-        Me.DeleteMenuItem2.Name = "ToolStripMenuItem8"
-        Me.DeleteMenuItem2.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D4), System.Windows.Forms.Keys)
-        Me.DeleteMenuItem2.Size = New System.Drawing.Size(173, 22)
-        Me.DeleteMenuItem2.Text = "定型文４挿入"
-        'BookmarkMenuItem
-        Me.BookmarkMenuItem.Name = "ToolStripMenuItem9"
-        Me.BookmarkMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D5), System.Windows.Forms.Keys)
-        Me.BookmarkMenuItem.Size = New System.Drawing.Size(173, 22)
-        Me.BookmarkMenuItem.Text = "定型文５挿入"
-        'SignaturePreview
-        Me.SignaturePreview.BackColor = System.Drawing.Color.Orange
-        Me.SignaturePreview.Location = New System.Drawing.Point(21, 52)
-        Me.SignaturePreview.Name = "PictureBox4"
-        Me.SignaturePreview.Size = New System.Drawing.Size(206, 215)
-        Me.SignaturePreview.TabIndex = 54
-        Me.SignaturePreview.TabStop = False
+        Me.ContentsButton.BackgroundImage = Global.Properties.ImageResources.FastLeft
+        Me.ContentsButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.ContentsButton.CausesValidation = False
+        Me.ContentsButton.Location = New System.Drawing.Point(0, 0)
+        Me.ContentsButton.Name = "OwnerDrawButton24"
+        Me.ContentsButton.Size = New System.Drawing.Size(32, 21)
+        Me.ContentsButton.TabIndex = 4
+        Me.ContentsButton.TabStop = False
+        Me.ContentsButton.UseVisualStyleBackColor = True
+        'PreviousPageButton
+        Me.PreviousPageButton.BackgroundImage = Global.Properties.ImageResources.Left
+        Me.PreviousPageButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.PreviousPageButton.CausesValidation = False
+        Me.PreviousPageButton.Location = New System.Drawing.Point(35, 0)
+        Me.PreviousPageButton.Name = "OwnerDrawButton2"
+        Me.PreviousPageButton.Size = New System.Drawing.Size(32, 21)
+        Me.PreviousPageButton.TabIndex = 5
+        Me.PreviousPageButton.TabStop = False
+        Me.PreviousPageButton.UseVisualStyleBackColor = True
+        'NextPageButton
+        Me.NextPageButton.BackgroundImage = Global.Properties.ImageResources.Right
+        Me.NextPageButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.NextPageButton.CausesValidation = False
+        Me.NextPageButton.Location = New System.Drawing.Point(133, 0)
+        Me.NextPageButton.Name = "OwnerDrawButton1"
+        Me.NextPageButton.Size = New System.Drawing.Size(32, 21)
+        Me.NextPageButton.TabIndex = 7
+        Me.NextPageButton.TabStop = False
+        Me.NextPageButton.UseVisualStyleBackColor = True
+        'LastPageButton
+        Me.LastPageButton.BackgroundImage = Global.Properties.ImageResources.FastRight
+        Me.LastPageButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.LastPageButton.CausesValidation = False
+        Me.LastPageButton.Location = New System.Drawing.Point(168, 0)
+        Me.LastPageButton.Name = "OwnerDrawButton25"
+        Me.LastPageButton.Size = New System.Drawing.Size(32, 21)
+        Me.LastPageButton.TabIndex = 8
+        Me.LastPageButton.TabStop = False
+        Me.LastPageButton.UseVisualStyleBackColor = True
+        'PageNumberBox
+        Me.PageNumberBox.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.PageNumberBox.CausesValidation = False
+        Me.PageNumberBox.ImeMode = System.Windows.Forms.ImeMode.Disable
+        Me.PageNumberBox.Location = New System.Drawing.Point(75, 5)
+        Me.PageNumberBox.MaxLength = 5
+        Me.PageNumberBox.Name = "txtPage"
+        Me.PageNumberBox.Size = New System.Drawing.Size(51, 12)
+        Me.PageNumberBox.TabIndex = 6
+        Me.PageNumberBox.TabStop = False
+        Me.PageNumberBox.Text = "1"
+        Me.PageNumberBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        'WriteLamp
+        Me.WriteLamp.BackColor = System.Drawing.Color.OrangeRed
+        Me.WriteLamp.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.WriteLamp.Location = New System.Drawing.Point(101, 10)
+        Me.WriteLamp.Name = "WriteRamp"
+        Me.WriteLamp.Size = New System.Drawing.Size(3, 3)
+        Me.WriteLamp.TabIndex = 9
+        Me.WriteLamp.Visible = False
+        'AttachmentLayout
+        Me.AttachmentLayout.CausesValidation = False
+        Me.AttachmentLayout.ColumnCount = 2
+        Me.AttachmentLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.AttachmentLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 35.0!))
+        Me.AttachmentLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
+        Me.AttachmentLayout.Controls.Add(Me.AttachmentFolderPanel, 1, 0)
+        Me.AttachmentLayout.Controls.Add(Me.AttachmentList, 0, 0)
+        Me.AttachmentLayout.Location = New System.Drawing.Point(24, 267)
+        Me.AttachmentLayout.Margin = New System.Windows.Forms.Padding(2, 0, 1, 3)
+        Me.AttachmentLayout.Name = "TableLayoutPanel3"
+        Me.AttachmentLayout.RowCount = 1
+        Me.AttachmentLayout.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.AttachmentLayout.Size = New System.Drawing.Size(200, 39)
+        Me.AttachmentLayout.TabIndex = 16
+        Me.AttachmentLayout.Visible = False
+        'AttachmentFolderPanel
+        Me.AttachmentFolderPanel.BackColor = System.Drawing.Color.Transparent
+        Me.AttachmentFolderPanel.CausesValidation = False
+        Me.AttachmentFolderPanel.Controls.Add(Me.AttachmentFolderButton)
+        Me.AttachmentFolderPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.AttachmentFolderPanel.Location = New System.Drawing.Point(167, 3)
+        Me.AttachmentFolderPanel.Margin = New System.Windows.Forms.Padding(2, 3, 6, 3)
+        Me.AttachmentFolderPanel.Name = "Panel6"
+        Me.AttachmentFolderPanel.Size = New System.Drawing.Size(27, 33)
+        Me.AttachmentFolderPanel.TabIndex = 22
+        'AttachmentFolderButton
+        Me.AttachmentFolderButton.BackgroundImage = Global.Properties.ImageResources.Folder
+        Me.AttachmentFolderButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.AttachmentFolderButton.CausesValidation = False
+        Me.AttachmentFolderButton.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.AttachmentFolderButton.Location = New System.Drawing.Point(4, 4)
+        Me.AttachmentFolderButton.Name = "PictureBox1"
+        Me.AttachmentFolderButton.Size = New System.Drawing.Size(16, 16)
+        Me.AttachmentFolderButton.TabIndex = 0
+        Me.AttachmentFolderButton.TabStop = False
+        Me.AttachmentFolderButton.UseVisualStyleBackColor = True
+        'AttachmentList
+        Me.AttachmentList.AllowDrop = True
+        Me.AttachmentList.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.AttachmentList.CausesValidation = False
+        Me.AttachmentList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.AttachmentList.FormattingEnabled = True
+        Me.AttachmentList.ItemHeight = 12
+        Me.AttachmentList.Location = New System.Drawing.Point(0, 0)
+        Me.AttachmentList.Margin = New System.Windows.Forms.Padding(0)
+        Me.AttachmentList.Name = "ListTenpu"
+        Me.AttachmentList.Size = New System.Drawing.Size(165, 38)
+        Me.AttachmentList.TabIndex = 3
+        'IndexTabMenu
+        Me.IndexTabMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditTabMenuItem, Me.TabMenuSeparator, Me.RemoveTabMenuItem, Me.ArrangeTabsMenuItem, Me.TabColorMenuItem})
+        Me.IndexTabMenu.Name = "ContextMenuStrip1"
+        Me.IndexTabMenu.ShowImageMargin = False
+        Me.IndexTabMenu.Size = New System.Drawing.Size(92, 98)
+        'EditTabMenuItem
+        Me.EditTabMenuItem.Name = "CmsIndexItem1"
+        Me.EditTabMenuItem.Size = New System.Drawing.Size(91, 22)
+        Me.EditTabMenuItem.Text = "編集"
+        'TabMenuSeparator
+        Me.TabMenuSeparator.Name = "ToolStripSeparator1"
+        Me.TabMenuSeparator.Size = New System.Drawing.Size(88, 6)
+        'RemoveTabMenuItem
+        Me.RemoveTabMenuItem.Name = "はがすToolStripMenuItem"
+        Me.RemoveTabMenuItem.Size = New System.Drawing.Size(91, 22)
+        Me.RemoveTabMenuItem.Text = "はがす"
+        'ArrangeTabsMenuItem
+        Me.ArrangeTabsMenuItem.Name = "整列ToolStripMenuItem"
+        Me.ArrangeTabsMenuItem.Size = New System.Drawing.Size(91, 22)
+        Me.ArrangeTabsMenuItem.Text = "整列"
+        'TabColorMenuItem
+        Me.TabColorMenuItem.Name = "色の設定ToolStripMenuItem1"
+        Me.TabColorMenuItem.Size = New System.Drawing.Size(91, 22)
+        Me.TabColorMenuItem.Text = "色の設定"
+        'MemoBox
+        Me.MemoBox.AcceptsTab = True
+        Me.MemoBox.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.MemoBox.CausesValidation = False
+        Me.MemoBox.EnableAutoDragDrop = True
+        Me.MemoBox.ImeMode = System.Windows.Forms.ImeMode.Hiragana
+        Me.MemoBox.Location = New System.Drawing.Point(24, 55)
+        Me.MemoBox.Margin = New System.Windows.Forms.Padding(10)
+        Me.MemoBox.MaxLength = 1000000
+        Me.MemoBox.Name = "txtNAIYOU"
+        Me.MemoBox.Size = New System.Drawing.Size(199, 210)
+        Me.MemoBox.TabIndex = 0
+        Me.MemoBox.Text = ""
+        'NavigationLayout
+        Me.NavigationLayout.CausesValidation = False
+        Me.NavigationLayout.ColumnCount = 3
+        Me.NavigationLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.NavigationLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
+        Me.NavigationLayout.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.NavigationLayout.Controls.Add(Me.NavigationPanel, 1, 0)
+        Me.NavigationLayout.Location = New System.Drawing.Point(22, 312)
+        Me.NavigationLayout.Margin = New System.Windows.Forms.Padding(0)
+        Me.NavigationLayout.Name = "TableLayoutPanel1"
+        Me.NavigationLayout.RowCount = 1
+        Me.NavigationLayout.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.NavigationLayout.Size = New System.Drawing.Size(204, 22)
+        Me.NavigationLayout.TabIndex = 50
+        'FormatToolbarPanel
+        Me.FormatToolbarPanel.CausesValidation = False
+        Me.FormatToolbarPanel.Controls.Add(Me.CategoryComboBox)
+        Me.FormatToolbarPanel.Controls.Add(Me.MarkerColorButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.MarkerButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.ClearMarkerButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.DeleteMemoButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.AlignRightButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.AlignCenterButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.AlignLeftButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.FontButton)
+        Me.FormatToolbarPanel.Controls.Add(Me.MarkerColorFrame)
+        Me.FormatToolbarPanel.Controls.Add(Me.MarkerFrame)
+        Me.FormatToolbarPanel.Controls.Add(Me.ClearMarkerFrame)
+        Me.FormatToolbarPanel.Location = New System.Drawing.Point(18, 17)
+        Me.FormatToolbarPanel.Name = "Panel4"
+        Me.FormatToolbarPanel.Size = New System.Drawing.Size(135, 19)
+        Me.FormatToolbarPanel.TabIndex = 52
+        'CategoryComboBox
+        Me.CategoryComboBox.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
+        Me.CategoryComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CategoryComboBox.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.CategoryComboBox.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.CategoryComboBox.FormattingEnabled = True
+        Me.CategoryComboBox.IntegralHeight = False
+        Me.CategoryComboBox.ItemHeight = 12
+        Me.CategoryComboBox.Items.AddRange(New Object() {"", "業務", "学習", "日記"})
+        Me.CategoryComboBox.Location = New System.Drawing.Point(0, 0)
+        Me.CategoryComboBox.Margin = New System.Windows.Forms.Padding(0)
+        Me.CategoryComboBox.MaxDropDownItems = 10
+        Me.CategoryComboBox.Name = "cmbBunrui"
+        Me.CategoryComboBox.Size = New System.Drawing.Size(111, 18)
+        Me.CategoryComboBox.TabIndex = 57
+        'MarkerColorButton
+        Me.MarkerColorButton.BackColor = System.Drawing.Color.White
+        Me.MarkerColorButton.CausesValidation = False
+        Me.MarkerColorButton.Location = New System.Drawing.Point(85, 3)
+        Me.MarkerColorButton.Name = "IBt2"
+        Me.MarkerColorButton.Size = New System.Drawing.Size(7, 11)
+        Me.MarkerColorButton.TabIndex = 41
+        Me.MarkerColorButton.TabStop = False
+        Me.MarkerColorButton.UseVisualStyleBackColor = False
+        'MarkerButton
+        Me.MarkerButton.BackColor = System.Drawing.Color.White
+        Me.MarkerButton.CausesValidation = False
+        Me.MarkerButton.Location = New System.Drawing.Point(70, 2)
+        Me.MarkerButton.Name = "IBt1"
+        Me.MarkerButton.Size = New System.Drawing.Size(14, 13)
+        Me.MarkerButton.TabIndex = 40
+        Me.MarkerButton.TabStop = False
+        Me.MarkerButton.UseVisualStyleBackColor = False
+        'ClearMarkerButton
+        Me.ClearMarkerButton.BackColor = System.Drawing.Color.White
+        Me.ClearMarkerButton.CausesValidation = False
+        Me.ClearMarkerButton.Location = New System.Drawing.Point(97, 2)
+        Me.ClearMarkerButton.Name = "IBt3"
+        Me.ClearMarkerButton.Size = New System.Drawing.Size(13, 13)
+        Me.ClearMarkerButton.TabIndex = 39
+        Me.ClearMarkerButton.TabStop = False
+        Me.ClearMarkerButton.UseVisualStyleBackColor = False
+        'DeleteMemoButton
+        Me.DeleteMemoButton.BackgroundImage = Global.Properties.ImageResources.Delete
+        Me.DeleteMemoButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.DeleteMemoButton.CausesValidation = False
+        Me.DeleteMemoButton.Location = New System.Drawing.Point(116, 1)
+        Me.DeleteMemoButton.Name = "obtn5"
+        Me.DeleteMemoButton.Size = New System.Drawing.Size(16, 16)
+        Me.DeleteMemoButton.TabIndex = 38
+        Me.DeleteMemoButton.TabStop = False
+        Me.DeleteMemoButton.Text = "OwnerDrawButton31"
+        Me.DeleteMemoButton.UseVisualStyleBackColor = True
+        'AlignRightButton
+        Me.AlignRightButton.BackgroundImage = Global.Properties.ImageResources.RightAligned
+        Me.AlignRightButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.AlignRightButton.CausesValidation = False
+        Me.AlignRightButton.Location = New System.Drawing.Point(51, 1)
+        Me.AlignRightButton.Name = "obtn4"
+        Me.AlignRightButton.Size = New System.Drawing.Size(16, 16)
+        Me.AlignRightButton.TabIndex = 37
+        Me.AlignRightButton.TabStop = False
+        Me.AlignRightButton.UseVisualStyleBackColor = True
+        'AlignCenterButton
+        Me.AlignCenterButton.BackgroundImage = Global.Properties.ImageResources.Center
+        Me.AlignCenterButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.AlignCenterButton.CausesValidation = False
+        Me.AlignCenterButton.Location = New System.Drawing.Point(34, 1)
+        Me.AlignCenterButton.Name = "obtn3"
+        Me.AlignCenterButton.Size = New System.Drawing.Size(16, 16)
+        Me.AlignCenterButton.TabIndex = 36
+        Me.AlignCenterButton.TabStop = False
+        Me.AlignCenterButton.UseVisualStyleBackColor = True
+        'AlignLeftButton
+        Me.AlignLeftButton.BackgroundImage = CType(resources.GetObject("obtn2.BackgroundImage"), System.Drawing.Image)
+        Me.AlignLeftButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.AlignLeftButton.CausesValidation = False
+        Me.AlignLeftButton.Location = New System.Drawing.Point(17, 1)
+        Me.AlignLeftButton.Name = "obtn2"
+        Me.AlignLeftButton.Size = New System.Drawing.Size(16, 16)
+        Me.AlignLeftButton.TabIndex = 35
+        Me.AlignLeftButton.TabStop = False
+        Me.AlignLeftButton.UseVisualStyleBackColor = True
+        'FontButton
+        Me.FontButton.BackgroundImage = Global.Properties.ImageResources.FontIcon
+        Me.FontButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.FontButton.CausesValidation = False
+        Me.FontButton.Location = New System.Drawing.Point(0, 1)
+        Me.FontButton.Name = "obtn1"
+        Me.FontButton.Size = New System.Drawing.Size(16, 16)
+        Me.FontButton.TabIndex = 34
+        Me.FontButton.TabStop = False
+        Me.FontButton.UseVisualStyleBackColor = True
+        'MarkerColorFrame
+        Me.MarkerColorFrame.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.MarkerColorFrame.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MarkerColorFrame.Location = New System.Drawing.Point(84, 2)
+        Me.MarkerColorFrame.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.MarkerColorFrame.Name = "PictureBox2"
+        Me.MarkerColorFrame.Size = New System.Drawing.Size(9, 13)
+        Me.MarkerColorFrame.TabIndex = 32
+        Me.MarkerColorFrame.TabStop = False
+        'MarkerFrame
+        Me.MarkerFrame.BackColor = System.Drawing.Color.White
+        Me.MarkerFrame.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MarkerFrame.Location = New System.Drawing.Point(69, 1)
+        Me.MarkerFrame.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.MarkerFrame.Name = "mk12"
+        Me.MarkerFrame.Size = New System.Drawing.Size(16, 15)
+        Me.MarkerFrame.TabIndex = 20
+        Me.MarkerFrame.TabStop = False
+        'ClearMarkerFrame
+        Me.ClearMarkerFrame.BackColor = System.Drawing.Color.White
+        Me.ClearMarkerFrame.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.ClearMarkerFrame.Location = New System.Drawing.Point(96, 1)
+        Me.ClearMarkerFrame.Margin = New System.Windows.Forms.Padding(2, 3, 2, 3)
+        Me.ClearMarkerFrame.Name = "mk4"
+        Me.ClearMarkerFrame.Size = New System.Drawing.Size(15, 15)
+        Me.ClearMarkerFrame.TabIndex = 21
+        Me.ClearMarkerFrame.TabStop = False
+        'CommandPanel
+        Me.CommandPanel.CausesValidation = False
+        Me.CommandPanel.Controls.Add(Me.CategoryToggleButton)
+        Me.CommandPanel.Controls.Add(Me.ReadLamp)
+        Me.CommandPanel.Controls.Add(Me.WriteLamp)
+        Me.CommandPanel.Controls.Add(Me.ToggleIndexTabButton)
+        Me.CommandPanel.Controls.Add(Me.SearchButton)
+        Me.CommandPanel.Controls.Add(Me.SettingsButton)
+        Me.CommandPanel.Controls.Add(Me.HelpFileButton)
+        Me.CommandPanel.Controls.Add(Me.CloseButton)
+        Me.CommandPanel.Location = New System.Drawing.Point(157, 17)
+        Me.CommandPanel.Name = "Panel5"
+        Me.CommandPanel.Size = New System.Drawing.Size(106, 19)
+        Me.CommandPanel.TabIndex = 53
+        'ReadLamp
+        Me.ReadLamp.BackColor = System.Drawing.Color.YellowGreen
+        Me.ReadLamp.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.ReadLamp.Location = New System.Drawing.Point(101, 5)
+        Me.ReadLamp.Name = "ReadRamp"
+        Me.ReadLamp.Size = New System.Drawing.Size(3, 3)
+        Me.ReadLamp.TabIndex = 36
+        Me.ReadLamp.Visible = False
+        'ToggleIndexTabButton
+        Me.ToggleIndexTabButton.BackgroundImage = Global.Properties.ImageResources.Index
+        Me.ToggleIndexTabButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.ToggleIndexTabButton.CausesValidation = False
+        Me.ToggleIndexTabButton.Location = New System.Drawing.Point(15, -1)
+        Me.ToggleIndexTabButton.Name = "OwnerDrawButton3"
+        Me.ToggleIndexTabButton.Size = New System.Drawing.Size(19, 19)
+        Me.ToggleIndexTabButton.TabIndex = 35
+        Me.ToggleIndexTabButton.TabStop = False
+        Me.ToggleIndexTabButton.UseVisualStyleBackColor = True
+        'SearchButton
+        Me.SearchButton.BackgroundImage = CType(resources.GetObject("OwnerDrawButton26.BackgroundImage"), System.Drawing.Image)
+        Me.SearchButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.SearchButton.CausesValidation = False
+        Me.SearchButton.Location = New System.Drawing.Point(32, -1)
+        Me.SearchButton.Name = "OwnerDrawButton26"
+        Me.SearchButton.Size = New System.Drawing.Size(19, 19)
+        Me.SearchButton.TabIndex = 34
+        Me.SearchButton.TabStop = False
+        Me.SearchButton.UseVisualStyleBackColor = True
+        'SettingsButton
+        Me.SettingsButton.BackgroundImage = Global.Properties.ImageResources.Settings
+        Me.SettingsButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.SettingsButton.CausesValidation = False
+        Me.SettingsButton.Location = New System.Drawing.Point(49, -1)
+        Me.SettingsButton.Name = "OwnerDrawButton23"
+        Me.SettingsButton.Size = New System.Drawing.Size(19, 19)
+        Me.SettingsButton.TabIndex = 0
+        Me.SettingsButton.TabStop = False
+        Me.SettingsButton.UseVisualStyleBackColor = True
+        'HelpFileButton
+        Me.HelpFileButton.BackgroundImage = Global.Properties.ImageResources.Quest
+        Me.HelpFileButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.HelpFileButton.CausesValidation = False
+        Me.HelpFileButton.Location = New System.Drawing.Point(66, -1)
+        Me.HelpFileButton.Name = "OwnerDrawButton22"
+        Me.HelpFileButton.Size = New System.Drawing.Size(19, 19)
+        Me.HelpFileButton.TabIndex = 1
+        Me.HelpFileButton.TabStop = False
+        Me.HelpFileButton.UseVisualStyleBackColor = True
+        'CloseButton
+        Me.CloseButton.BackgroundImage = Global.Properties.ImageResources.Close
+        Me.CloseButton.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.CloseButton.CausesValidation = False
+        Me.CloseButton.Location = New System.Drawing.Point(83, -1)
+        Me.CloseButton.Name = "OwnerDrawButton21"
+        Me.CloseButton.Size = New System.Drawing.Size(19, 19)
+        Me.CloseButton.TabIndex = 2
+        Me.CloseButton.TabStop = False
+        Me.CloseButton.UseVisualStyleBackColor = True
+        'MemoMenu
+        Me.MemoMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.NoteMenuItem, Me.FindMenuItem, Me.FindSeparator, Me.MemoCopyMenuItem, Me.MemoCutMenuItem, Me.MemoPasteMenuItem, Me.MemoSelectAllMenuItem, Me.MemoUndoMenuItem, Me.EditSeparator, Me.ZoomInMenuItem, Me.ZoomOutMenuItem, Me.ZoomSeparator, Me.PageSetupMenuItem, Me.PreviewMenuItem, Me.PrintSeparator, Me.InsertDateMenuItem, Me.Template1MenuItem, Me.Template2MenuItem, Me.Template3MenuItem, Me.Template4MenuItem, Me.Template5MenuItem})
+        Me.MemoMenu.Name = "ContextMenuStrip1"
+        Me.MemoMenu.ShowImageMargin = False
+        Me.MemoMenu.Size = New System.Drawing.Size(174, 402)
+        'NoteMenuItem
+        Me.NoteMenuItem.Name = "ToolStripMenuItem10"
+        Me.NoteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
+        Me.NoteMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.NoteMenuItem.Text = "付箋表示/非表示"
+        'FindMenuItem
+        Me.FindMenuItem.Name = "ToolStripMenuItem13"
+        Me.FindMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
+        Me.FindMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.FindMenuItem.Text = "検索"
+        'FindSeparator
+        Me.FindSeparator.Name = "ToolStripSeparator6"
+        Me.FindSeparator.Size = New System.Drawing.Size(170, 6)
+        'MemoCopyMenuItem
+        Me.MemoCopyMenuItem.Name = "コピーToolStripMenuItem"
+        Me.MemoCopyMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.MemoCopyMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.MemoCopyMenuItem.Text = "コピー"
+        'MemoCutMenuItem
+        Me.MemoCutMenuItem.Name = "切り取りToolStripMenuItem"
+        Me.MemoCutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.MemoCutMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.MemoCutMenuItem.Text = "切り取り"
+        'MemoPasteMenuItem
+        Me.MemoPasteMenuItem.Name = "貼り付けToolStripMenuItem"
+        Me.MemoPasteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.MemoPasteMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.MemoPasteMenuItem.Text = "貼り付け"
+        'MemoSelectAllMenuItem
+        Me.MemoSelectAllMenuItem.Name = "ToolStripMenuItem4"
+        Me.MemoSelectAllMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.MemoSelectAllMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.MemoSelectAllMenuItem.Text = "すべて選択"
+        'MemoUndoMenuItem
+        Me.MemoUndoMenuItem.Name = "タブToolStripMenuItem"
+        Me.MemoUndoMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Z), System.Windows.Forms.Keys)
+        Me.MemoUndoMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.MemoUndoMenuItem.Text = "元に戻す"
+        'EditSeparator
+        Me.EditSeparator.Name = "ToolStripSeparator3"
+        Me.EditSeparator.Size = New System.Drawing.Size(170, 6)
+        'ZoomInMenuItem
+        Me.ZoomInMenuItem.Name = "ZOOMToolStripMenuItem"
+        Me.ZoomInMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.U), System.Windows.Forms.Keys)
+        Me.ZoomInMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.ZoomInMenuItem.Text = "ZOOM（+）"
+        'ZoomOutMenuItem
+        Me.ZoomOutMenuItem.Name = "ZOOMToolStripMenuItem1"
+        Me.ZoomOutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
+        Me.ZoomOutMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.ZoomOutMenuItem.Text = "ZOOM（-）"
+        'ZoomSeparator
+        Me.ZoomSeparator.Name = "ToolStripSeparator4"
+        Me.ZoomSeparator.Size = New System.Drawing.Size(170, 6)
+        'PageSetupMenuItem
+        Me.PageSetupMenuItem.Name = "印刷設定ToolStripMenuItem"
+        Me.PageSetupMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.PageSetupMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.PageSetupMenuItem.Text = "印刷ページ設定"
+        'PreviewMenuItem
+        Me.PreviewMenuItem.Name = "プレビューToolStripMenuItem"
+        Me.PreviewMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.PreviewMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.PreviewMenuItem.Text = "印刷プレビュー"
+        'PrintSeparator
+        Me.PrintSeparator.Name = "ToolStripSeparator5"
+        Me.PrintSeparator.Size = New System.Drawing.Size(170, 6)
+        'InsertDateMenuItem
+        Me.InsertDateMenuItem.Name = "マークToolStripMenuItem"
+        Me.InsertDateMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.InsertDateMenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.InsertDateMenuItem.Text = "日付挿入"
+        'Template1MenuItem
+        Me.Template1MenuItem.Name = "ToolStripMenuItem5"
+        Me.Template1MenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D1), System.Windows.Forms.Keys)
+        Me.Template1MenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.Template1MenuItem.Text = "定型文１挿入"
+        'Template2MenuItem
+        Me.Template2MenuItem.Name = "ToolStripMenuItem6"
+        Me.Template2MenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D2), System.Windows.Forms.Keys)
+        Me.Template2MenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.Template2MenuItem.Text = "定型文２挿入"
+        'Template3MenuItem
+        Me.Template3MenuItem.Name = "ToolStripMenuItem7"
+        Me.Template3MenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D3), System.Windows.Forms.Keys)
+        Me.Template3MenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.Template3MenuItem.Text = "定型文３挿入"
+        'Template4MenuItem
+        Me.Template4MenuItem.Name = "ToolStripMenuItem8"
+        Me.Template4MenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D4), System.Windows.Forms.Keys)
+        Me.Template4MenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.Template4MenuItem.Text = "定型文４挿入"
+        'Template5MenuItem
+        Me.Template5MenuItem.Name = "ToolStripMenuItem9"
+        Me.Template5MenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.D5), System.Windows.Forms.Keys)
+        Me.Template5MenuItem.Size = New System.Drawing.Size(173, 22)
+        Me.Template5MenuItem.Text = "定型文５挿入"
+        'MemoFrame
+        Me.MemoFrame.BackColor = System.Drawing.Color.Orange
+        Me.MemoFrame.Location = New System.Drawing.Point(21, 52)
+        Me.MemoFrame.Name = "PictureBox4"
+        Me.MemoFrame.Size = New System.Drawing.Size(206, 215)
+        Me.MemoFrame.TabIndex = 54
+        Me.MemoFrame.TabStop = False
         'PrintOptionsDialog
         Me.PrintOptionsDialog.Document = Me.PrintJob
         Me.PrintOptionsDialog.UseEXDialog = True
@@ -630,47 +630,47 @@ Partial Class MainForm
         Me.PreviewDialog.Visible = False
         'PageLayoutDialog
         Me.PageLayoutDialog.Document = Me.PrintJob
-        'MouldingPanel
-        Me.MouldingPanel.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.DisplayMenuItem})
-        Me.MouldingPanel.Name = "ContextMenuStrip2"
-        Me.MouldingPanel.ShowImageMargin = False
-        Me.MouldingPanel.ShowItemToolTips = False
-        Me.MouldingPanel.Size = New System.Drawing.Size(70, 48)
+        'AttachmentMenu
+        Me.AttachmentMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMenuItem, Me.DeleteAttachmentMenuItem})
+        Me.AttachmentMenu.Name = "ContextMenuStrip2"
+        Me.AttachmentMenu.ShowImageMargin = False
+        Me.AttachmentMenu.ShowItemToolTips = False
+        Me.AttachmentMenu.Size = New System.Drawing.Size(70, 48)
         'OpenMenuItem
         Me.OpenMenuItem.Name = "ToolStripMenuItem11"
         Me.OpenMenuItem.Size = New System.Drawing.Size(69, 22)
         Me.OpenMenuItem.Text = "開く"
-        'DisplayMenuItem
-        Me.DisplayMenuItem.Name = "削除ToolStripMenuItem"
-        Me.DisplayMenuItem.Size = New System.Drawing.Size(69, 22)
-        Me.DisplayMenuItem.Text = "削除"
+        'DeleteAttachmentMenuItem
+        Me.DeleteAttachmentMenuItem.Name = "削除ToolStripMenuItem"
+        Me.DeleteAttachmentMenuItem.Size = New System.Drawing.Size(69, 22)
+        Me.DeleteAttachmentMenuItem.Text = "削除"
         'Help
         Me.Help.HelpNamespace = "MemoNavi.chm"
-        'CellGrid
-        Me.CellGrid.AllowUserToAddRows = False
-        Me.CellGrid.AllowUserToDeleteRows = False
-        Me.CellGrid.AllowUserToResizeColumns = False
-        Me.CellGrid.AllowUserToResizeRows = False
-        Me.CellGrid.BackgroundColor = System.Drawing.Color.White
-        Me.CellGrid.CausesValidation = False
-        Me.CellGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
-        Me.CellGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
-        Me.CellGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.CellGrid.ColumnHeadersVisible = False
-        Me.CellGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TitleColumn, Me.PageColumn})
-        Me.CellGrid.GridColor = System.Drawing.Color.Silver
-        Me.CellGrid.Location = New System.Drawing.Point(31, 62)
-        Me.CellGrid.MultiSelect = False
-        Me.CellGrid.Name = "Grd_Mokuji"
-        Me.CellGrid.ReadOnly = True
-        Me.CellGrid.RowHeadersVisible = False
-        Me.CellGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.CellGrid.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.White
-        Me.CellGrid.RowTemplate.Height = 19
-        Me.CellGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.CellGrid.Size = New System.Drawing.Size(37, 38)
-        Me.CellGrid.TabIndex = 0
-        Me.CellGrid.Visible = False
+        'ContentsGrid
+        Me.ContentsGrid.AllowUserToAddRows = False
+        Me.ContentsGrid.AllowUserToDeleteRows = False
+        Me.ContentsGrid.AllowUserToResizeColumns = False
+        Me.ContentsGrid.AllowUserToResizeRows = False
+        Me.ContentsGrid.BackgroundColor = System.Drawing.Color.White
+        Me.ContentsGrid.CausesValidation = False
+        Me.ContentsGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
+        Me.ContentsGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.ContentsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.ContentsGrid.ColumnHeadersVisible = False
+        Me.ContentsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TitleColumn, Me.PageColumn})
+        Me.ContentsGrid.GridColor = System.Drawing.Color.Silver
+        Me.ContentsGrid.Location = New System.Drawing.Point(31, 62)
+        Me.ContentsGrid.MultiSelect = False
+        Me.ContentsGrid.Name = "Grd_Mokuji"
+        Me.ContentsGrid.ReadOnly = True
+        Me.ContentsGrid.RowHeadersVisible = False
+        Me.ContentsGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.ContentsGrid.RowTemplate.DefaultCellStyle.BackColor = System.Drawing.Color.White
+        Me.ContentsGrid.RowTemplate.Height = 19
+        Me.ContentsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.ContentsGrid.Size = New System.Drawing.Size(37, 38)
+        Me.ContentsGrid.TabIndex = 0
+        Me.ContentsGrid.Visible = False
         'TitleColumn
         Me.TitleColumn.HeaderText = "内容"
         Me.TitleColumn.MaxInputLength = 256
@@ -683,196 +683,196 @@ Partial Class MainForm
         Me.PageColumn.Name = "MoPage"
         Me.PageColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.PageColumn.Width = 50
-        'ContentControl
-        Me.ContentControl.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpMenuItem, Me.PrintMenuItem, Me.MenuSeparator1, Me.SaveMenuItem, Me.DeleteMenuItem, Me.BoldMenuItem, Me.MenuSeparator2, Me.ItalicMenuItem, Me.UnderlineMenuItem})
-        Me.ContentControl.Name = "ContextMenuStrip1"
-        Me.ContentControl.ShowImageMargin = False
-        Me.ContentControl.Size = New System.Drawing.Size(245, 170)
-        'HelpMenuItem
-        Me.HelpMenuItem.Name = "ToolStripMenuItem1"
-        Me.HelpMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
-        Me.HelpMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.HelpMenuItem.Text = "付箋表示/非表示"
-        'PrintMenuItem
-        Me.PrintMenuItem.Name = "ToolStripMenuItem25"
-        Me.PrintMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
-        Me.PrintMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.PrintMenuItem.Text = "編集する"
+        'ContentsGridMenu
+        Me.ContentsGridMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GridNoteMenuItem, Me.GridLockMenuItem, Me.MenuSeparator1, Me.GridCopyMenuItem, Me.GridCutMenuItem, Me.GridPasteMenuItem, Me.MenuSeparator2, Me.PasteFirstLineMenuItem, Me.PasteAllFirstLinesMenuItem})
+        Me.ContentsGridMenu.Name = "ContextMenuStrip1"
+        Me.ContentsGridMenu.ShowImageMargin = False
+        Me.ContentsGridMenu.Size = New System.Drawing.Size(245, 170)
+        'GridNoteMenuItem
+        Me.GridNoteMenuItem.Name = "ToolStripMenuItem1"
+        Me.GridNoteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.H), System.Windows.Forms.Keys)
+        Me.GridNoteMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.GridNoteMenuItem.Text = "付箋表示/非表示"
+        'GridLockMenuItem
+        Me.GridLockMenuItem.Name = "ToolStripMenuItem25"
+        Me.GridLockMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
+        Me.GridLockMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.GridLockMenuItem.Text = "編集する"
         'MenuSeparator1
         Me.MenuSeparator1.Name = "ToolStripSeparator11"
         Me.MenuSeparator1.Size = New System.Drawing.Size(241, 6)
-        'SaveMenuItem
-        Me.SaveMenuItem.Name = "ToolStripMenuItem2"
-        Me.SaveMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
-        Me.SaveMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.SaveMenuItem.Text = "コピー"
-        'DeleteMenuItem
-        Me.DeleteMenuItem.Name = "ToolStripMenuItem3"
-        Me.DeleteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
-        Me.DeleteMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.DeleteMenuItem.Text = "切り取り"
-        'BoldMenuItem
-        Me.BoldMenuItem.Name = "ToolStripMenuItem12"
-        Me.BoldMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.BoldMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.BoldMenuItem.Text = "貼り付け"
+        'GridCopyMenuItem
+        Me.GridCopyMenuItem.Name = "ToolStripMenuItem2"
+        Me.GridCopyMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.C), System.Windows.Forms.Keys)
+        Me.GridCopyMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.GridCopyMenuItem.Text = "コピー"
+        'GridCutMenuItem
+        Me.GridCutMenuItem.Name = "ToolStripMenuItem3"
+        Me.GridCutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.GridCutMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.GridCutMenuItem.Text = "切り取り"
+        'GridPasteMenuItem
+        Me.GridPasteMenuItem.Name = "ToolStripMenuItem12"
+        Me.GridPasteMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.GridPasteMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.GridPasteMenuItem.Text = "貼り付け"
         'MenuSeparator2
         Me.MenuSeparator2.Name = "ToolStripSeparator8"
         Me.MenuSeparator2.Size = New System.Drawing.Size(241, 6)
-        'ItalicMenuItem
-        Me.ItalicMenuItem.Name = "ページの一行目を貼り付けToolStripMenuItem"
-        Me.ItalicMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.ItalicMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.ItalicMenuItem.Text = "ページの一行目を貼り付け"
-        'UnderlineMenuItem
-        Me.UnderlineMenuItem.Name = "全行にページの一行目を貼り付けToolStripMenuItem"
-        Me.UnderlineMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.M), System.Windows.Forms.Keys)
-        Me.UnderlineMenuItem.Size = New System.Drawing.Size(244, 22)
-        Me.UnderlineMenuItem.Text = "全行にページの一行目を貼り付け"
-        'Editor
-        Me.Editor.BackColor = System.Drawing.SystemColors.GradientActiveCaption
-        Me.Editor.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.Editor.CausesValidation = False
-        Me.Editor.DetectUrls = False
-        Me.Editor.Location = New System.Drawing.Point(195, 239)
-        Me.Editor.Name = "TempRichTextBox"
-        Me.Editor.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
-        Me.Editor.ShortcutsEnabled = False
-        Me.Editor.Size = New System.Drawing.Size(22, 21)
-        Me.Editor.TabIndex = 56
-        Me.Editor.TabStop = False
-        Me.Editor.Text = ""
-        Me.Editor.Visible = False
-        Me.Editor.WordWrap = False
+        'PasteFirstLineMenuItem
+        Me.PasteFirstLineMenuItem.Name = "ページの一行目を貼り付けToolStripMenuItem"
+        Me.PasteFirstLineMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.PasteFirstLineMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.PasteFirstLineMenuItem.Text = "ページの一行目を貼り付け"
+        'PasteAllFirstLinesMenuItem
+        Me.PasteAllFirstLinesMenuItem.Name = "全行にページの一行目を貼り付けToolStripMenuItem"
+        Me.PasteAllFirstLinesMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.M), System.Windows.Forms.Keys)
+        Me.PasteAllFirstLinesMenuItem.Size = New System.Drawing.Size(244, 22)
+        Me.PasteAllFirstLinesMenuItem.Text = "全行にページの一行目を貼り付け"
+        'ScratchRichTextBox
+        Me.ScratchRichTextBox.BackColor = System.Drawing.SystemColors.GradientActiveCaption
+        Me.ScratchRichTextBox.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.ScratchRichTextBox.CausesValidation = False
+        Me.ScratchRichTextBox.DetectUrls = False
+        Me.ScratchRichTextBox.Location = New System.Drawing.Point(195, 239)
+        Me.ScratchRichTextBox.Name = "TempRichTextBox"
+        Me.ScratchRichTextBox.ScrollBars = System.Windows.Forms.RichTextBoxScrollBars.None
+        Me.ScratchRichTextBox.ShortcutsEnabled = False
+        Me.ScratchRichTextBox.Size = New System.Drawing.Size(22, 21)
+        Me.ScratchRichTextBox.TabIndex = 56
+        Me.ScratchRichTextBox.TabStop = False
+        Me.ScratchRichTextBox.Text = ""
+        Me.ScratchRichTextBox.Visible = False
+        Me.ScratchRichTextBox.WordWrap = False
         'MainForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.CausesValidation = False
         Me.ClientSize = New System.Drawing.Size(286, 360)
-        Me.Controls.Add(Me.Editor)
-        Me.Controls.Add(Me.CellGrid)
-        Me.Controls.Add(Me.MainLayout)
-        Me.Controls.Add(Me.DescriptionLabel)
-        Me.Controls.Add(Me.SignaturePreview)
-        Me.Controls.Add(Me.KeyInputPanel)
-        Me.Controls.Add(Me.DragTargetPanel)
-        Me.Controls.Add(Me.ButtonLayout)
+        Me.Controls.Add(Me.ScratchRichTextBox)
+        Me.Controls.Add(Me.ContentsGrid)
+        Me.Controls.Add(Me.AttachmentLayout)
+        Me.Controls.Add(Me.MemoBox)
+        Me.Controls.Add(Me.MemoFrame)
+        Me.Controls.Add(Me.CommandPanel)
+        Me.Controls.Add(Me.FormatToolbarPanel)
+        Me.Controls.Add(Me.NavigationLayout)
         Me.DoubleBuffered = True
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximumSize = New System.Drawing.Size(1200, 930)
         Me.MinimumSize = New System.Drawing.Size(270, 360)
         Me.Name = "FrmMemo"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
-        Me.Controls.SetChildIndex(Me.ButtonLayout, 0)
-        Me.Controls.SetChildIndex(Me.DragTargetPanel, 0)
-        Me.Controls.SetChildIndex(Me.KeyInputPanel, 0)
-        Me.Controls.SetChildIndex(Me.SignaturePreview, 0)
-        Me.Controls.SetChildIndex(Me.DescriptionLabel, 0)
-        Me.Controls.SetChildIndex(Me.MainLayout, 0)
-        Me.Controls.SetChildIndex(Me.CellGrid, 0)
-        Me.Controls.SetChildIndex(Me.Editor, 0)
-        Me.DropPanel.ResumeLayout(False)
-        Me.DropPanel.PerformLayout()
-        Me.MainLayout.ResumeLayout(False)
-        Me.ContentPanel.ResumeLayout(False)
-        Me.ReadOnlyLabel2.ResumeLayout(False)
-        Me.ButtonLayout.ResumeLayout(False)
-        Me.DragTargetPanel.ResumeLayout(False)
-        CType(Me.LogoImage, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.BannerImage, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ThumbnailImage, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.KeyInputPanel.ResumeLayout(False)
-        Me.ReadOnlyLabel4.ResumeLayout(False)
-        CType(Me.SignaturePreview, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.MouldingPanel.ResumeLayout(False)
-        CType(Me.CellGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ContentControl.ResumeLayout(False)
+        Me.Controls.SetChildIndex(Me.NavigationLayout, 0)
+        Me.Controls.SetChildIndex(Me.FormatToolbarPanel, 0)
+        Me.Controls.SetChildIndex(Me.CommandPanel, 0)
+        Me.Controls.SetChildIndex(Me.MemoFrame, 0)
+        Me.Controls.SetChildIndex(Me.MemoBox, 0)
+        Me.Controls.SetChildIndex(Me.AttachmentLayout, 0)
+        Me.Controls.SetChildIndex(Me.ContentsGrid, 0)
+        Me.Controls.SetChildIndex(Me.ScratchRichTextBox, 0)
+        Me.NavigationPanel.ResumeLayout(False)
+        Me.NavigationPanel.PerformLayout()
+        Me.AttachmentLayout.ResumeLayout(False)
+        Me.AttachmentFolderPanel.ResumeLayout(False)
+        Me.IndexTabMenu.ResumeLayout(False)
+        Me.NavigationLayout.ResumeLayout(False)
+        Me.FormatToolbarPanel.ResumeLayout(False)
+        CType(Me.MarkerColorFrame, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.MarkerFrame, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ClearMarkerFrame, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.CommandPanel.ResumeLayout(False)
+        Me.MemoMenu.ResumeLayout(False)
+        CType(Me.MemoFrame, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.AttachmentMenu.ResumeLayout(False)
+        CType(Me.ContentsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ContentsGridMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
 
-    Friend WithEvents DropPanel As System.Windows.Forms.Panel
-    Friend WithEvents ApplyButton As ButtonControls.BackgroundImageButton
-    Friend WithEvents PrimaryButton As ButtonControls.BackgroundImageButton
-    Friend WithEvents SecondaryButton As ButtonControls.BackgroundImageButton
-    Friend WithEvents MoveDownButton As ButtonControls.BackgroundImageButton
-    Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents TitleLabel3 As System.Windows.Forms.Label
-    Friend WithEvents MainLayout As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents ContentPanel As System.Windows.Forms.Panel
-    Friend WithEvents ToolbarExitItem As ButtonControls.DimmableImageButton
-    Friend WithEvents PageList As System.Windows.Forms.ListBox
+    Friend WithEvents NavigationPanel As System.Windows.Forms.Panel
+    Friend WithEvents ContentsButton As ButtonControls.BackgroundImageButton
+    Friend WithEvents PreviousPageButton As ButtonControls.BackgroundImageButton
+    Friend WithEvents NextPageButton As ButtonControls.BackgroundImageButton
+    Friend WithEvents LastPageButton As ButtonControls.BackgroundImageButton
+    Friend WithEvents PageNumberBox As System.Windows.Forms.TextBox
+    Friend WithEvents WriteLamp As System.Windows.Forms.Label
+    Friend WithEvents AttachmentLayout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents AttachmentFolderPanel As System.Windows.Forms.Panel
+    Friend WithEvents AttachmentFolderButton As ButtonControls.DimmableImageButton
+    Friend WithEvents AttachmentList As System.Windows.Forms.ListBox
     Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
-    Friend WithEvents ReadOnlyLabel2 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ReadOnlyLabel3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExportSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents PrintMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintPreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SearchMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DescriptionLabel As PrintableRichTextBox
-    Friend WithEvents ButtonLayout As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents DragTargetPanel As System.Windows.Forms.Panel
-    Friend WithEvents FitPageButton As ButtonControls.ShadedButton
-    Friend WithEvents ZoomOutButton As ButtonControls.ShadedButton
-    Friend WithEvents ZoomInButton As ButtonControls.ShadedButton
-    Friend WithEvents ToolbarHelpItem As ButtonControls.DimmableImageButton
-    Friend WithEvents ToolbarPreviewItem As ButtonControls.DimmableImageButton
-    Friend WithEvents ToolbarPrintItem As ButtonControls.DimmableImageButton
-    Friend WithEvents ToolbarSaveItem As ButtonControls.DimmableImageButton
-    Friend WithEvents ToolbarOpenItem As ButtonControls.DimmableImageButton
-    Friend WithEvents LogoImage As System.Windows.Forms.PictureBox
-    Friend WithEvents BannerImage As System.Windows.Forms.PictureBox
-    Friend WithEvents ThumbnailImage As System.Windows.Forms.PictureBox
-    Friend WithEvents KeyInputPanel As System.Windows.Forms.Panel
-    Friend WithEvents StatusLabel As System.Windows.Forms.Label
-    Friend WithEvents PageSetupButton As ButtonControls.ImageButton
-    Friend Shadows WithEvents HelpButton As ButtonControls.ImageButton
-    Friend WithEvents MoveUpButton As ButtonControls.ImageButton
-    Friend WithEvents RemoveItemButton As ButtonControls.ImageButton
-    Friend WithEvents AddItemButton As ButtonControls.ImageButton
-    Friend WithEvents ReadOnlyLabel4 As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ColorMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AboutSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents RotateMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ZoomMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FlipMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UndoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReloadMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ReloadSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SelectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CloseMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CloseSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SortMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RedoMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeleteMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BookmarkMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SignaturePreview As System.Windows.Forms.PictureBox
+    Friend WithEvents IndexTabMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents EditTabMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabMenuSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RemoveTabMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArrangeTabsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabColorMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoBox As PrintableRichTextBox
+    Friend WithEvents NavigationLayout As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents FormatToolbarPanel As System.Windows.Forms.Panel
+    Friend WithEvents MarkerColorButton As ButtonControls.ShadedButton
+    Friend WithEvents MarkerButton As ButtonControls.ShadedButton
+    Friend WithEvents ClearMarkerButton As ButtonControls.ShadedButton
+    Friend WithEvents DeleteMemoButton As ButtonControls.DimmableImageButton
+    Friend WithEvents AlignRightButton As ButtonControls.DimmableImageButton
+    Friend WithEvents AlignCenterButton As ButtonControls.DimmableImageButton
+    Friend WithEvents AlignLeftButton As ButtonControls.DimmableImageButton
+    Friend WithEvents FontButton As ButtonControls.DimmableImageButton
+    Friend WithEvents MarkerColorFrame As System.Windows.Forms.PictureBox
+    Friend WithEvents MarkerFrame As System.Windows.Forms.PictureBox
+    Friend WithEvents ClearMarkerFrame As System.Windows.Forms.PictureBox
+    Friend WithEvents CommandPanel As System.Windows.Forms.Panel
+    Friend WithEvents ReadLamp As System.Windows.Forms.Label
+    Friend WithEvents ToggleIndexTabButton As ButtonControls.ImageButton
+    Friend WithEvents SearchButton As ButtonControls.ImageButton
+    Friend WithEvents SettingsButton As ButtonControls.ImageButton
+    Friend WithEvents HelpFileButton As ButtonControls.ImageButton
+    Friend WithEvents CloseButton As ButtonControls.ImageButton
+    Friend WithEvents MemoMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents NoteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FindSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MemoCopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoCutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoPasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoSelectAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoUndoMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ZoomInMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomOutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ZoomSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PageSetupMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents InsertDateMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Template1MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Template2MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Template3MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Template4MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Template5MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MemoFrame As System.Windows.Forms.PictureBox
     Friend WithEvents PrintOptionsDialog As System.Windows.Forms.PrintDialog
     Friend WithEvents PrintJob As System.Drawing.Printing.PrintDocument
     Friend WithEvents PreviewDialog As System.Windows.Forms.PrintPreviewDialog
     Friend WithEvents PageLayoutDialog As System.Windows.Forms.PageSetupDialog
-    Friend WithEvents MouldingPanel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents AttachmentMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DisplayMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteAttachmentMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Help As System.Windows.Forms.HelpProvider
-    Friend WithEvents CellGrid As AutoWidthGrid
+    Friend WithEvents ContentsGrid As AutoWidthGrid
     Friend WithEvents TitleColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents PageColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridNoteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridLockMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SaveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeleteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents BoldMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridCopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridCutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GridPasteMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ItalicMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents UnderlineMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents Editor As System.Windows.Forms.RichTextBox
+    Friend WithEvents PasteFirstLineMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteAllFirstLinesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScratchRichTextBox As System.Windows.Forms.RichTextBox
     Friend WithEvents Tips As System.Windows.Forms.ToolTip
 End Class
 End Namespace

@@ -12,24 +12,21 @@ Partial Public Class MainForm
     '' <param name="forceOverwrite"> forceOverwrite = Trueの時は必ず上書き </param>
     Public Sub SavePage(Optional ByVal forceOverwrite As Boolean = False)
         If _editorReady Then
-            Dim pageText As String = ""
-            Dim folderText As String = ""
-            Dim editor As PrintableRichTextBox = DescriptionLabel
             '初回saveじゃないとき、ソフト起動から本編に来たときは強制上書き
             Try
-                PageFiles.SavePageRichText(AppSettings.MinPageNumber, AppSettings.DataRootFolder, editor, forceOverwrite)
+                PageFiles.SavePageRichText(AppSettings.MinPageNumber, AppSettings.DataRootFolder, MemoBox, forceOverwrite)
                 'schedule以外の場合
                 If AppSettings.PendingChanges = 2 And AppSettings.RetryCount = 1 Then
                     'Scheduleの場合は保存処理をしない
                 Else
                     'コレよりも上に持っていくと２回書込をしてしまう
-                    Dim pageIndex As Integer = Me.FindBlankPage
+                    Dim pageIndex As Integer = Me.FindContentsNote
 
                     Dim firstLine As String = ""
-                    If DescriptionLabel.Lines.Length = 0 Then
+                    If MemoBox.Lines.Length = 0 Then
                         firstLine = ""
                     Else
-                        firstLine = DescriptionLabel.Lines(0).ToString
+                        firstLine = MemoBox.Lines(0).ToString
                     End If
 
                     'メモの書き込み
@@ -45,11 +42,10 @@ Partial Public Class MainForm
             If IsNothing(PageCache.OpenPages) Then
             Else
 
-                Dim records(-1) As PageCache.LayoutRecord
                 Dim i As Object
                 For i = 0 To UBound(PageCache.OpenPages)
                     If PageCache.OpenPages(i).Visible AndAlso PageCache.OpenPages(i).CurrentNote.Top = AppSettings.MinPageNumber Then
-                        PageCache.OpenPages(i).ApplyRtf(DescriptionLabel)
+                        PageCache.OpenPages(i).ApplyRtf(MemoBox)
                     End If
                 Next
             End If
@@ -57,43 +53,43 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub ApplyHighlightColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomOutButton.Click
-        DescriptionLabel.SelectionBackColor = ZoomOutButton.BackColor
-        DescriptionLabel.Focus()
+    Private Sub ApplyHighlightColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarkerButton.Click
+        MemoBox.SelectionBackColor = MarkerButton.BackColor
+        MemoBox.Focus()
     End Sub
 
-    Private Sub ChooseHighlightColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles FitPageButton.Click
-        DescriptionLabel.HideSelection = False
-        My.Forms.ColorSetForm.SetTarget(ZoomOutButton)
+    Private Sub ChooseHighlightColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles MarkerColorButton.Click
+        MemoBox.HideSelection = False
+        My.Forms.ColorSetForm.SetTarget(MarkerButton)
         My.Forms.ColorSetForm.ShowDialog()
         If _applyColorAfterDialog = True Then
-            DescriptionLabel.SelectionBackColor = ZoomOutButton.BackColor
-            DescriptionLabel.Focus()
+            MemoBox.SelectionBackColor = MarkerButton.BackColor
+            MemoBox.Focus()
         End If
-        FitPageButton.ResetRequested = True
+        MarkerColorButton.ResetRequested = True
     End Sub
 
-    Private Sub ClearHighlight(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomInButton.Click
-        DescriptionLabel.SelectedRtf = Regex.Replace(DescriptionLabel.SelectedRtf, "\\[h^\\]ighlight[0-9]* |\\[h^\\]ighlight[0-9]*", "")
-        DescriptionLabel.Focus()
+    Private Sub ClearHighlight(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearMarkerButton.Click
+        MemoBox.SelectedRtf = Regex.Replace(MemoBox.SelectedRtf, "\\[h^\\]ighlight[0-9]* |\\[h^\\]ighlight[0-9]*", "")
+        MemoBox.Focus()
     End Sub
-    Private Sub AlignLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarSaveItem.Click
-        DescriptionLabel.SelectionAlignment = HorizontalAlignment.Left
-        DescriptionLabel.Focus()
-    End Sub
-
-    Private Sub AlignCenter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarPrintItem.Click
-        DescriptionLabel.SelectionAlignment = HorizontalAlignment.Center
-        DescriptionLabel.Focus()
+    Private Sub AlignLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlignLeftButton.Click
+        MemoBox.SelectionAlignment = HorizontalAlignment.Left
+        MemoBox.Focus()
     End Sub
 
-    Private Sub AlignRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarPreviewItem.Click
-        DescriptionLabel.SelectionAlignment = HorizontalAlignment.Right
-        DescriptionLabel.Focus()
+    Private Sub AlignCenter(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlignCenterButton.Click
+        MemoBox.SelectionAlignment = HorizontalAlignment.Center
+        MemoBox.Focus()
     End Sub
 
-    Private Sub ChooseFont(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarOpenItem.Click
-        DescriptionLabel.Focus()
+    Private Sub AlignRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlignRightButton.Click
+        MemoBox.SelectionAlignment = HorizontalAlignment.Right
+        MemoBox.Focus()
+    End Sub
+
+    Private Sub ChooseFont(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontButton.Click
+        MemoBox.Focus()
         Dim fd As New FontDialog
         '文字の大きさ
         fd.MaxSize = 72 'フォントサイズの上限
@@ -106,10 +102,10 @@ Partial Public Class MainForm
         fd.AllowVectorFonts = True
         If fd.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
             Dim knj As New Font(fd.Font.FontFamily, fd.Font.Size, fd.Font.Style)
-            DescriptionLabel.SelectionFont = knj
-            DescriptionLabel.SelectionColor = fd.Color
+            MemoBox.SelectionFont = knj
+            MemoBox.SelectionColor = fd.Color
         End If
-        ToolbarOpenItem.ResetRequested = True
+        FontButton.ResetRequested = True
 
 
     End Sub
@@ -117,10 +113,10 @@ Partial Public Class MainForm
     Private Sub GoToNextPage(ByVal sender As Object, ByVal e As System.EventArgs)
         If AppSettings.UpperPageLimit > AppSettings.MinPageNumber Then
             AppSettings.MinPageNumber += 1
-            SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
             RefreshFileList(AppSettings.MinPageNumber)
         End If
     End Sub
@@ -128,10 +124,10 @@ Partial Public Class MainForm
     Private Sub GoToPreviousPage(ByVal sender As Object, ByVal e As System.EventArgs)
         If AppSettings.MinPageNumber > 1 Then
             AppSettings.MinPageNumber -= 1
-            SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
             RefreshFileList(AppSettings.MinPageNumber)
         End If
     End Sub
@@ -146,21 +142,21 @@ Partial Public Class MainForm
             If AppSettings.MinPageNumber > 0 Then
                 'RTFファイルが見つかれば読み込み、無かったら空にする
                 LoadPageFile(richBox, pagePath)
-                PageCache.LoadPageCategory(ReadOnlyLabel1, AppSettings.MinPageNumber)
+                PageCache.LoadPageCategory(CategoryComboBox, AppSettings.MinPageNumber)
                 If AppSettings.ShowToolbar Then
-                    If AppSettings.UseDefaultColors Then MyBase.ReadOnlyLabel3.Text = Me.ReadOnlyLabel1.Text
+                    If AppSettings.UseDefaultColors Then MyBase.ReadOnlyLabel3.Text = Me.CategoryComboBox.Text
                 End If
             Else
-                PageCache.RefreshGrid(Me.CellGrid, 0)
+                PageCache.RefreshGrid(Me.ContentsGrid, 0)
                 SetViewMode(0)
                 RefreshGridRows()
             End If
             'ブックマークのカラーを取得
-            UpdateColorButtons()
+            UpdateIndexButtons()
             'メモの自動書込実行可能
             _editorReady = True
             '読み込み後、書き込み範囲外となったテキストを削除されないようにする
-            DescriptionLabel.Modified = False
+            MemoBox.Modified = False
         Catch ex As Exception
             Throw ex
         End Try
@@ -171,8 +167,8 @@ Partial Public Class MainForm
     '' </Summary>
     Public Sub LoadPageFile(ByRef richBox As PrintableRichTextBox, ByVal pagePath As String)
         'ロード中の表示
-        StatusLabel.Visible = True
-        StatusLabel.Refresh()
+        ReadLamp.Visible = True
+        ReadLamp.Refresh()
         Try
             If File.Exists(pagePath & ".rtf") Then
                 Try
@@ -211,18 +207,18 @@ Partial Public Class MainForm
         Catch ex As Exception
             Throw ex
         End Try
-        StatusLabel.Visible = False
-        StatusLabel.Refresh()
+        ReadLamp.Visible = False
+        ReadLamp.Refresh()
     End Sub
 
     Private Sub UpdateListState()
-        If PageList.Items.Count = 0 Then
-            If ToolbarExitItem.Visible Then ToolbarExitItem.Visible = False
-            MainLayout.Visible = False
+        If AttachmentList.Items.Count = 0 Then
+            If AttachmentFolderButton.Visible Then AttachmentFolderButton.Visible = False
+            AttachmentLayout.Visible = False
         Else
-            If ToolbarExitItem.Visible = False Then ToolbarExitItem.Visible = True
-            MainLayout.Visible = True
-            PageList.SetSelected(0, True)
+            If AttachmentFolderButton.Visible = False Then AttachmentFolderButton.Visible = True
+            AttachmentLayout.Visible = True
+            AttachmentList.SetSelected(0, True)
         End If
         LayoutControls()
 
@@ -239,7 +235,6 @@ Partial Public Class MainForm
         If fileName.Contains("\") Then
             fullPath = fileName
         Else
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
             fullPath = AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber & "\" & fileName
         End If
 
@@ -263,16 +258,16 @@ Partial Public Class MainForm
     ''' <Summary>
     ''''Drag Drop Option 
     ''' </Summary>
-    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles PageList.DragDrop
+    Private Sub HandleDragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles AttachmentList.DragDrop
         Dim droppedFiles As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop, False), String())
 
         For Each droppedPath As String In droppedFiles
             PageFiles.ImportAttachment(AppSettings.MinPageNumber, droppedPath)
         Next
         Me.RefreshFileList(AppSettings.MinPageNumber)
-        CloseCurrentPages()
+        UpdateNoteAttachments()
     End Sub
-    Private Sub HandleDragDropNoEffect(ByVal sender As Object, ByVal e As DragEventArgs) Handles DescriptionLabel.DragDrop
+    Private Sub HandleMemoDragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles MemoBox.DragDrop
         e.Effect = DragDropEffects.None
         Dim droppedFiles As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop, False), String())
 
@@ -280,9 +275,9 @@ Partial Public Class MainForm
             PageFiles.ImportAttachment(AppSettings.MinPageNumber, droppedPath)
         Next
         Me.RefreshFileList(AppSettings.MinPageNumber)
-        CloseCurrentPages()
+        UpdateNoteAttachments()
     End Sub
-    Private Sub HandleDragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles PageList.DragEnter
+    Private Sub HandleDragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles AttachmentList.DragEnter
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
         Else
@@ -290,7 +285,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub HandleDragOverCursor(ByVal sender As Object, ByVal e As DragEventArgs) Handles DescriptionLabel.DragEnter
+    Private Sub HandleMemoDragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles MemoBox.DragEnter
         Me.Cursor = Cursors.Cross
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.Copy
@@ -301,9 +296,9 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub OpenSelectedItem(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageList.DoubleClick
-        If Not IsNothing(PageList.SelectedItem) Then
-            Dim item As Object = PageList.SelectedItem
+    Private Sub OpenSelectedItem(ByVal sender As Object, ByVal e As System.EventArgs) Handles AttachmentList.DoubleClick
+        If Not IsNothing(AttachmentList.SelectedItem) Then
+            Dim item As Object = AttachmentList.SelectedItem
             Dim Extension As String = IO.Path.GetExtension(item).ToUpper
             Select Case Extension
                 Case ".URL"
@@ -346,26 +341,26 @@ Partial Public Class MainForm
         Dim folderPath As String
         Dim pageNumber As String = pageNo.ToString("00000")
         folderPath = AppSettings.ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageNumber
-        Me.PageList.Items.Clear()
+        Me.AttachmentList.Items.Clear()
         If IO.Directory.Exists(folderPath) = True Then
 
             Dim entry As String
             For Each entry In IO.Directory.GetFileSystemEntries(folderPath)
-                PageList.Items.Add(Path.GetFileName(entry))
+                AttachmentList.Items.Add(Path.GetFileName(entry))
             Next
         End If
         UpdateListState()
     End Sub
 
-    Private Sub HandleListKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles PageList.KeyDown
-        If PageList.Items.Count > 0 Then
+    Private Sub HandleListKeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles AttachmentList.KeyDown
+        If AttachmentList.Items.Count > 0 Then
             If e.KeyCode = Keys.Delete Then
                 'スケジュールの場合は編集ボタンが無くなったので、デリートキー操作でぶっ壊れる
                 If AppSettings.ShowToolbar Then Exit Sub
 
-                If Not IsNothing(PageList.SelectedItem) Then
-                    If PageFiles.DeleteAttachment(PageList.SelectedItem.ToString, AppSettings.MinPageNumber) = True Then
-                        Me.PageList.Items.Remove(PageList.SelectedItem.ToString)
+                If Not IsNothing(AttachmentList.SelectedItem) Then
+                    If PageFiles.DeleteAttachment(AttachmentList.SelectedItem.ToString, AppSettings.MinPageNumber) = True Then
+                        Me.AttachmentList.Items.Remove(AttachmentList.SelectedItem.ToString)
                     End If
                     Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
                     If PageCache.CountEntries(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber) = 0 Then
@@ -383,39 +378,38 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub OpenPageFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarExitItem.Click
+    Private Sub OpenAttachmentFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles AttachmentFolderButton.Click
         Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-        Dim folderNumber As String = CInt(pageNumber).ToString("00000")
-        If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CInt(pageNumber)) & folderNumber) = True Then
-            Diagnostics.Process.Start(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CInt(pageNumber)) & folderNumber)
+        If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber) = True Then
+            Diagnostics.Process.Start(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber)
         End If
     End Sub
 
-    Public Sub PreviousPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrimaryButton.Click
+    Public Sub PreviousPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousPageButton.Click
         If AppSettings.MinPageNumber > 0 Then
             AppSettings.MinPageNumber -= 1
-            SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
             RefreshFileList(AppSettings.MinPageNumber)
         End If
 
     End Sub
 
-    Public Sub NextPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondaryButton.Click
+    Public Sub NextPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextPageButton.Click
         If AppSettings.UpperPageLimit > AppSettings.MinPageNumber Then
             AppSettings.MinPageNumber += 1
-            SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
             RefreshFileList(AppSettings.MinPageNumber)
         End If
 
     End Sub
 
-    Private Sub HideOrClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddItemButton.Click
+    Private Sub HideOrClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         If (AppSettings.IsLocked = True) And (AppSettings.AllowResize = True) Then
             Me.Visible = False
         Else
@@ -423,18 +417,18 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Public Sub FirstPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
+    Public Sub ContentsPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentsButton.Click
         If 0 < AppSettings.MinPageNumber Then
             AppSettings.MinPageNumber = 0
-            SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
             RefreshFileList(AppSettings.MinPageNumber)
         End If
     End Sub
 
-    Public Sub LoadLatestPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveDownButton.Click
+    Public Sub LoadLatestPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles LastPageButton.Click
         Try
             Dim memoMax As Integer = -1
             Dim folderMax As Integer = -1
@@ -481,16 +475,16 @@ Partial Public Class MainForm
                     AppSettings.MinPageNumber = folderMax
                 End If
 
-                SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
                 Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
                 Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-                OpenPage(DescriptionLabel, pagePath)
+                OpenPage(MemoBox, pagePath)
                 RefreshFileList(AppSettings.MinPageNumber)
             Else
                 AppSettings.MinPageNumber = 1
-                SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
                 Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & AppSettings.MinPageNumber.ToString("00000")
-                OpenPage(DescriptionLabel, pagePath)
+                OpenPage(MemoBox, pagePath)
                 RefreshFileList(AppSettings.MinPageNumber)
             End If
         Catch ex As Exception
@@ -502,27 +496,27 @@ Partial Public Class MainForm
     Public Sub GoToPage(ByVal pageNo As Integer)
         If AppSettings.MinPageNumber <> pageNo Then
             AppSettings.MinPageNumber = pageNo
-            SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
             RefreshFileList(AppSettings.MinPageNumber)
         End If
         If Not Me.Visible = True Then Me.Visible = True
     End Sub
     Public Sub ShowPage(ByVal pageNo As Integer)
         AppSettings.MinPageNumber = pageNo
-        SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+        PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
         Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
         Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-        OpenPage(DescriptionLabel, pagePath)
+        OpenPage(MemoBox, pagePath)
         RefreshFileList(AppSettings.MinPageNumber)
     End Sub
 
     Private Sub DeleteEmptyPage(ByVal pageNo As Integer)
         Dim pageNumber As String = pageNo.ToString("00000")
         Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(pageNo) & pageNumber
-        If DescriptionLabel.Text = "" Then
+        If MemoBox.Text = "" Then
         Else
             Exit Sub
         End If
@@ -540,38 +534,37 @@ Partial Public Class MainForm
         PageFiles.DeletePageFiles(pageNo)
     End Sub
 
-    Private Sub AddNewPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolbarHelpItem.Click
+    Private Sub DeleteCurrentPage(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteMemoButton.Click
         Dim answer As Integer = PageCache.ShowMessage(10, "")
         If answer = vbNo Then
-            ToolbarHelpItem.ResetRequested = True
+            DeleteMemoButton.ResetRequested = True
         Else
             PageFiles.DeletePageFiles(AppSettings.MinPageNumber)
             Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
             Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
-            OpenPage(DescriptionLabel, pagePath)
+            OpenPage(MemoBox, pagePath)
 
             RefreshFileList(AppSettings.MinPageNumber)
             If Not IsNothing(PageCache.OpenPages) Then
 
-                Dim records(-1) As PageCache.LayoutRecord
                 Dim index As Object
                 For index = 0 To UBound(PageCache.OpenPages)
                     If PageCache.OpenPages(index).Visible AndAlso PageCache.OpenPages(index).CurrentNote.Top = AppSettings.MinPageNumber Then
-                        PageCache.OpenPages(index).ApplyRtf(DescriptionLabel)
+                        PageCache.OpenPages(index).ApplyRtf(MemoBox)
                         PageCache.OpenPages(index).UpdateAttachmentVisibility()
                     End If
                 Next
             End If
             PageFiles.DeletePageData(AppSettings.MinPageNumber)
 
-            PageCache.LoadPageCategory(ReadOnlyLabel1, AppSettings.MinPageNumber)
+            PageCache.LoadPageCategory(CategoryComboBox, AppSettings.MinPageNumber)
 
-            ToolbarHelpItem.ResetRequested = True
+            DeleteMemoButton.ResetRequested = True
         End If
     End Sub
 
 
-    Private Sub ShowSideWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpButton.Click
+    Private Sub ShowSearchWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.Click
         If My.Forms.SearchForm.Visible = True Then
         Else
             My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
@@ -585,67 +578,67 @@ Partial Public Class MainForm
         My.Forms.SearchForm.TopMost = False
     End Sub
 
-    Public Sub UpdateColorButtons()
+    Public Sub UpdateIndexButtons()
         Dim i As Integer
-        For i = 0 To PageBoxes.Length - 1
+        For i = 0 To IndexButtons.Length - 1
             If PageCache.Records(i).Number <> AppSettings.MinPageNumber Then
                 If PageCache.Records(i).Number > -1 Then
-                    PageBoxes(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
-                    PageBoxes(i).Left = 3
-                    PageBoxes(i).Width = 17
-                    PageBoxes(i).BringToFront()
-                    PageBoxes(i).Visible = True
-                    PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
+                    IndexButtons(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
+                    IndexButtons(i).Left = 3
+                    IndexButtons(i).Width = 17
+                    IndexButtons(i).BringToFront()
+                    IndexButtons(i).Visible = True
+                    IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
                 Else
-                    PageBoxes(i).Visible = False
-                    PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
+                    IndexButtons(i).Visible = False
+                    IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
                 End If
             End If
 
         Next
-        For i = 0 To PageBoxes.Length - 1
+        For i = 0 To IndexButtons.Length - 1
             If PageCache.Records(i).Number = AppSettings.MinPageNumber Then
-                PageBoxes(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
-                PageBoxes(i).Left = 2
-                PageBoxes(i).Width = 20
-                PageBoxes(i).BringToFront()
-                PageBoxes(i).Visible = True
-                PageBoxes(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
+                IndexButtons(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
+                IndexButtons(i).Left = 2
+                IndexButtons(i).Width = 20
+                IndexButtons(i).BringToFront()
+                IndexButtons(i).Visible = True
+                IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
             End If
         Next
 
         Dim found As Boolean = False
-        For i = 0 To PageBoxes.Length - 1
+        For i = 0 To IndexButtons.Length - 1
             If PageCache.Records(i).Number = AppSettings.MinPageNumber Then
-                SignaturePreview.BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
+                MemoFrame.BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
                 found = True
                 Exit For
             End If
         Next
         If found = False Then
-            SignaturePreview.BackColor = Color.White
+            MemoFrame.BackColor = Color.White
         End If
 
-        For i = 0 To PageBoxes.Length - 1
-            If CInt(PageBoxes(i).BackColor.GetBrightness * 100) <= 48 Then
-                PageBoxes(i).ForeColor = Color.White
+        For i = 0 To IndexButtons.Length - 1
+            If CInt(IndexButtons(i).BackColor.GetBrightness * 100) <= 48 Then
+                IndexButtons(i).ForeColor = Color.White
             Else
-                PageBoxes(i).ForeColor = Color.Black
+                IndexButtons(i).ForeColor = Color.Black
             End If
         Next
 
     End Sub
 
-    Private Sub ShowSettingsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveUpButton.Click
+    Private Sub ShowSettingsDialog(ByVal sender As Object, ByVal e As System.EventArgs) Handles SettingsButton.Click
         My.Forms.OptionsForm.ShowDialog()
-        MoveUpButton.ResetRequested = True
+        SettingsButton.ResetRequested = True
     End Sub
 
-    Private Sub EditButtonLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadOnlyLabel3.Click
+    Private Sub EditButtonLabel(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditTabMenuItem.Click
         Dim buttonIndex As Integer = 0
 
         Do
-            If Not IsNothing(PageBoxes(buttonIndex).ContextMenuStrip) Then
+            If Not IsNothing(IndexButtons(buttonIndex).ContextMenuStrip) Then
                 Exit Do
             End If
             buttonIndex += 1
@@ -657,28 +650,28 @@ Partial Public Class MainForm
         editForm.ShowDialog()
         If editForm.Confirmed = True Then
             PageCache.Records(buttonIndex).Label = editForm.EditedValue
-            UpdateColorButtons()
+            UpdateIndexButtons()
         End If
         editForm.Dispose()
     End Sub
-    Private Sub ClearButtonAssignments(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintMenuItem2.Click
+    Private Sub ClearButtonAssignments(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveTabMenuItem.Click
         Dim buttonIndex As Integer = 0
         Do
-            If Not IsNothing(PageBoxes(buttonIndex).ContextMenuStrip) Then
+            If Not IsNothing(IndexButtons(buttonIndex).ContextMenuStrip) Then
                 PageCache.Records(buttonIndex).Number = -1
             End If
             buttonIndex += 1
         Loop Until buttonIndex > 19
 
-        UpdateColorButtons()
+        UpdateIndexButtons()
     End Sub
 
-    Private Sub ArrangeButtons(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintPreviewMenuItem.Click
-        Dim tops(PageBoxes.Length - 1) As Integer
-        Dim order(PageBoxes.Length - 1) As Integer
+    Private Sub ArrangeButtons(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArrangeTabsMenuItem.Click
+        Dim tops(IndexButtons.Length - 1) As Integer
+        Dim order(IndexButtons.Length - 1) As Integer
         Dim boxIndex As Integer
-        For boxIndex = 0 To PageBoxes.Length - 1
-            tops(boxIndex) = PageBoxes(boxIndex).Top
+        For boxIndex = 0 To IndexButtons.Length - 1
+            tops(boxIndex) = IndexButtons(boxIndex).Top
             order(boxIndex) = boxIndex
         Next
         Array.Sort(tops, order)
@@ -692,9 +685,9 @@ Partial Public Class MainForm
 
         For boxIndex = 0 To 19
             If PageCache.Records(order(boxIndex)).Number > -1 Then
-                nextTop = 56 + slot * PageBoxes(0).Height
-                PageBoxes(order(boxIndex)).Top = nextTop
-                If maxTop >= nextTop + PageBoxes(0).Height Then
+                nextTop = 56 + slot * IndexButtons(0).Height
+                IndexButtons(order(boxIndex)).Top = nextTop
+                If maxTop >= nextTop + IndexButtons(0).Height Then
                     slot += 1
                 End If
 

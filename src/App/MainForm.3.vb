@@ -7,7 +7,7 @@ Namespace App
 
 #Region " subroutine of Wakeup Process "
 
-        Private Sub PickColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchMenuItem.Click
+        Private Sub PickColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabColorMenuItem.Click
             ' 色選択ダイアログを使う
             Dim cd As New ColorDialog()
             ' 独自の色を選択できるようにする
@@ -24,7 +24,7 @@ Namespace App
             If cd.ShowDialog() = DialogResult.OK Then
                 Dim i As Integer
                 For i = 0 To 19
-                    If IsNothing(PageBoxes(i).ContextMenuStrip) = False Then
+                    If IsNothing(IndexButtons(i).ContextMenuStrip) = False Then
                         PageCache.Records(i).Kind = AppSettings.ColorToArgb(cd.Color)
                     End If
                 Next i
@@ -33,36 +33,36 @@ Namespace App
                     PageCache.PageCounts(i) = cd.CustomColors(i)
                 Next
             End If
-            Call UpdateColorButtons()
+            Call UpdateIndexButtons()
         End Sub
 
-        Private Sub OnToggleSlotClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageSetupButton.Click
-            Call ToggleSlot(AppSettings.MinPageNumber)
+        Private Sub OnToggleIndexTabClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleIndexTabButton.Click
+            Call ToggleIndexTab(AppSettings.MinPageNumber)
         End Sub
 
-        Public Function ToggleSlot(ByVal pageNumber As Integer) As Integer
+        Public Function ToggleIndexTab(ByVal pageNumber As Integer) As Integer
             Dim i As Integer
-            Dim show, empty As Integer
-            show = -1
+            Dim existing, empty As Integer
+            existing = -1
             empty = -1
 
             For i = 0 To 19
                 If PageCache.Records(i).Number = pageNumber Then
-                    show = i
+                    existing = i
                     Exit For
                 End If
             Next i
 
-            If show > -1 Then
-                PageCache.Records(show).Number = -1
-                PageCache.Records(show).Label = ""
-                ToggleSlot = 2
+            If existing > -1 Then
+                PageCache.Records(existing).Number = -1
+                PageCache.Records(existing).Label = ""
+                ToggleIndexTab = 2
             Else
                 Dim btm As Integer = 0
                 For i = 0 To 19
                     If PageCache.Records(i).Number > -1 Then
-                        If btm < PageBoxes(i).Top Then
-                            btm = PageBoxes(i).Top
+                        If btm < IndexButtons(i).Top Then
+                            btm = IndexButtons(i).Top
                         End If
                     End If
                 Next i
@@ -85,13 +85,13 @@ Namespace App
                     PageCache.Records(empty).Kind = AppSettings.ColorToArgb(ColorTranslator.FromWin32(RGB(c(0), c(1), c(2))))
                     PageCache.Records(empty).Label = ""
                     If btm = 0 Then
-                        PageBoxes(empty).Top = 56
+                        IndexButtons(empty).Top = 56
                     Else
                         Dim ibtm As Integer = Screen.GetWorkingArea(Me).Height - 180
-                        If (btm + PageBoxes(0).Height) > ibtm Then
-                            PageBoxes(empty).Top = btm
+                        If (btm + IndexButtons(0).Height) > ibtm Then
+                            IndexButtons(empty).Top = btm
                         Else
-                            PageBoxes(empty).Top = btm + PageBoxes(0).Height
+                            IndexButtons(empty).Top = btm + IndexButtons(0).Height
                         End If
                     End If
                 Else
@@ -99,9 +99,9 @@ Namespace App
                     Return 0
 
                 End If
-                ToggleSlot = 1
+                ToggleIndexTab = 1
             End If
-            Call UpdateColorButtons()
+            Call UpdateIndexButtons()
             Call LayoutControls()
         End Function
 
@@ -111,49 +111,49 @@ Namespace App
         End Sub
 
         Public Sub LayoutControls()
-            CellGrid.Top = DescriptionLabel.Top
-            CellGrid.Left = DescriptionLabel.Left
-            CellGrid.Height = Me.Height - 132 + 39 - 5
-            CellGrid.Width = Me.Width - 43 - 6
+            ContentsGrid.Top = MemoBox.Top
+            ContentsGrid.Left = MemoBox.Left
+            ContentsGrid.Height = Me.Height - 132 + 39 - 5
+            ContentsGrid.Width = Me.Width - 43 - 6
 
 
-            If (Me.PageList.Items.Count > 0) Then
-                If Me.PageList.Items.Count <= 3 Then
-                    DescriptionLabel.Height = Me.Height - 133 - 4
-                    MainLayout.Height = 38
+            If (Me.AttachmentList.Items.Count > 0) Then
+                If Me.AttachmentList.Items.Count <= 3 Then
+                    MemoBox.Height = Me.Height - 133 - 4
+                    AttachmentLayout.Height = 38
                 Else
-                    DescriptionLabel.Height = Me.Height - 157 - 4
-                    MainLayout.Height = 62
+                    MemoBox.Height = Me.Height - 157 - 4
+                    AttachmentLayout.Height = 62
                 End If
 
-                MainLayout.Top = DescriptionLabel.Bottom + 0
-                ButtonLayout.Top = MainLayout.Bottom + 4
+                AttachmentLayout.Top = MemoBox.Bottom + 0
+                NavigationLayout.Top = AttachmentLayout.Bottom + 4
 
             Else
-                DescriptionLabel.Height = Me.Height - 132 + 38 - 5
-                ButtonLayout.Top = DescriptionLabel.Bottom + 4
+                MemoBox.Height = Me.Height - 132 + 38 - 5
+                NavigationLayout.Top = MemoBox.Bottom + 4
             End If
 
-            DescriptionLabel.Width = Me.Width - 43 - 6
-            SignaturePreview.Top = DescriptionLabel.Top - 3
-            SignaturePreview.Left = DescriptionLabel.Left - 3
-            SignaturePreview.Width = DescriptionLabel.Width + 6
-            SignaturePreview.Height = ButtonLayout.Top - 53
+            MemoBox.Width = Me.Width - 43 - 6
+            MemoFrame.Top = MemoBox.Top - 3
+            MemoFrame.Left = MemoBox.Left - 3
+            MemoFrame.Width = MemoBox.Width + 6
+            MemoFrame.Height = NavigationLayout.Top - 53
 
 
-            KeyInputPanel.Left = Me.Width - 120
-            MainLayout.Width = Me.Width - 49
-            ButtonLayout.Width = Me.Width - 45
+            CommandPanel.Left = Me.Width - 120
+            AttachmentLayout.Width = Me.Width - 49
+            NavigationLayout.Width = Me.Width - 45
 
             '高さの条件付きアジャスト
             Dim hg As Integer = 44
-            If IsNothing(PageBoxes) = False Then
+            If IsNothing(IndexButtons) = False Then
                 Dim i As Integer
-                For i = 0 To PageBoxes.Length - 1
-                    If (Me.Height - PageBoxes(i).Top - hg) > AppSettings.ItemsPerPage Then
-                        PageBoxes(i).Height = AppSettings.ItemsPerPage
+                For i = 0 To IndexButtons.Length - 1
+                    If (Me.Height - IndexButtons(i).Top - hg) > AppSettings.ItemsPerPage Then
+                        IndexButtons(i).Height = AppSettings.ItemsPerPage
                     Else
-                        PageBoxes(i).Height = Me.Height - PageBoxes(i).Top - hg
+                        IndexButtons(i).Height = Me.Height - IndexButtons(i).Top - hg
                     End If
 
                 Next i
@@ -178,112 +178,112 @@ Namespace App
             InsertLineBreaks = j
         End Function
 
-        Private Sub OnUndoClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReloadMenuItem.Click
-            DescriptionLabel.Undo()
+        Private Sub OnUndoClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoUndoMenuItem.Click
+            MemoBox.Undo()
         End Sub
 
-        Private Sub OnCutClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomMenuItem.Click
-            DescriptionLabel.Cut()
+        Private Sub OnCutClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoCutMenuItem.Click
+            MemoBox.Cut()
         End Sub
 
-        Private Sub OnCopyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RotateMenuItem.Click
-            DescriptionLabel.Copy()
-            Editor.Paste()
-            Editor.Clear()
+        Private Sub OnCopyClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoCopyMenuItem.Click
+            MemoBox.Copy()
+            ScratchRichTextBox.Paste()
+            ScratchRichTextBox.Clear()
         End Sub
 
-        Private Sub OnPasteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlipMenuItem.Click
-            DescriptionLabel.Paste()
-            DescriptionLabel.Focus()
+        Private Sub OnPasteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoPasteMenuItem.Click
+            MemoBox.Paste()
+            MemoBox.Focus()
         End Sub
 
-        Private Sub OnSelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UndoMenuItem.Click
-            DescriptionLabel.SelectAll()
+        Private Sub OnSelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoSelectAllMenuItem.Click
+            MemoBox.SelectAll()
         End Sub
 
-        Private Sub OnInsertTextClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SortMenuItem.Click
-            DescriptionLabel.SelectedText = AppSettings.FormatCurrentDate()
+        Private Sub OnInsertDateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertDateMenuItem.Click
+            MemoBox.SelectedText = AppSettings.FormatCurrentDate()
         End Sub
 
-        Private Sub OnLoadTemplate01Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RedoMenuItem.Click
+        Private Sub OnLoadTemplate01Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template1MenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "01.rtf") = True Then
-                DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "01.rtf")
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "01.rtf")
             End If
         End Sub
 
-        Private Sub OnLoadTemplate02Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CopyMenuItem.Click
+        Private Sub OnLoadTemplate02Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template2MenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "02.rtf") = True Then
-                DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "02.rtf")
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "02.rtf")
             End If
         End Sub
 
-        Private Sub OnLoadTemplate03Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteMenuItem.Click
+        Private Sub OnLoadTemplate03Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template3MenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "03.rtf") = True Then
-                DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "03.rtf")
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "03.rtf")
             End If
         End Sub
 
-        Private Sub OnLoadTemplate04Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteMenuItem2.Click
+        Private Sub OnLoadTemplate04Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template4MenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "04.rtf") = True Then
-                DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "04.rtf")
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "04.rtf")
             End If
         End Sub
 
-        Private Sub OnLoadTemplate05Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BookmarkMenuItem.Click
+        Private Sub OnLoadTemplate05Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template5MenuItem.Click
             If System.IO.File.Exists(AppSettings.TemplateText & "05.rtf") = True Then
-                DescriptionLabel.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "05.rtf")
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "05.rtf")
             End If
         End Sub
 
-        Private Sub OnPageNumberKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SearchTextBox.KeyPress
+        Private Sub OnPageNumberKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PageNumberBox.KeyPress
             '入力されたキーが 0～9 以外の場合はイベントをキャンセルする
-            If ((e.KeyChar < CChar("0") Or CChar("9") < e.KeyChar) And _
+            If ((e.KeyChar < "0"c Or "9"c < e.KeyChar) And _
                     e.KeyChar <> vbBack) Then
                 e.Handled = True
             End If
 
-            If IsNumeric(SearchTextBox.Text) = False Then
-                SearchTextBox.Text = ""
+            If IsNumeric(PageNumberBox.Text) = False Then
+                PageNumberBox.Text = ""
             End If
 
             If e.KeyChar = ControlChars.Cr Then
-                If Integer.TryParse(SearchTextBox.Text, Nothing) = False Then
-                    SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                If Integer.TryParse(PageNumberBox.Text, Nothing) = False Then
+                    PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
                     Return
                 End If
-                If CInt(SearchTextBox.Text) < 0 Then
-                    SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                If CInt(PageNumberBox.Text) < 0 Then
+                    PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
                     Return
                 End If
 
-                If CInt(SearchTextBox.Text) <> 0 Then
-                    GoToPage(CInt(SearchTextBox.Text))
+                If CInt(PageNumberBox.Text) <> 0 Then
+                    GoToPage(CInt(PageNumberBox.Text))
                 Else
-                    SetViewMode(CInt(SearchTextBox.Text))
+                    SetViewMode(CInt(PageNumberBox.Text))
                     Call RefreshGridRows()
                 End If
             End If
         End Sub
 
-        Private Sub OnZoomInClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllMenuItem.Click
-            Dim i = CInt(DescriptionLabel.ZoomFactor + (DescriptionLabel.ZoomFactor / 5))
+        Private Sub OnZoomInClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomInMenuItem.Click
+            Dim i = CInt(MemoBox.ZoomFactor + (MemoBox.ZoomFactor / 5))
             If i < 63 Then
-                DescriptionLabel.ZoomFactor = DescriptionLabel.ZoomFactor + (DescriptionLabel.ZoomFactor / 5)
+                MemoBox.ZoomFactor = MemoBox.ZoomFactor + (MemoBox.ZoomFactor / 5)
             End If
         End Sub
 
-        Private Sub OnZoomOutClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenuItem.Click
-            If DescriptionLabel.ZoomFactor > 0 Then
-                Dim i = DescriptionLabel.ZoomFactor - (DescriptionLabel.ZoomFactor / 5)
+        Private Sub OnZoomOutClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ZoomOutMenuItem.Click
+            If MemoBox.ZoomFactor > 0 Then
+                Dim i = MemoBox.ZoomFactor - (MemoBox.ZoomFactor / 5)
                 If i <= 0.2 Then
-                    DescriptionLabel.ZoomFactor = 0.2
+                    MemoBox.ZoomFactor = 0.2
                 Else
-                    DescriptionLabel.ZoomFactor = DescriptionLabel.ZoomFactor - (DescriptionLabel.ZoomFactor / 5)
+                    MemoBox.ZoomFactor = MemoBox.ZoomFactor - (MemoBox.ZoomFactor / 5)
                 End If
             End If
         End Sub
 
-        Private Sub OnOpenSettingsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionsMenuItem.Click
+        Private Sub OnPrintPreviewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviewMenuItem.Click
             PreviewDialog.ShowDialog()
         End Sub
 
@@ -295,16 +295,16 @@ Namespace App
         End Sub
 
         Private Sub OnPrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles PrintJob.PrintPage
-            _printOffset = DescriptionLabel.FormatRange(_printOffset, DescriptionLabel.TextLength, ev)
+            _printOffset = MemoBox.FormatRange(_printOffset, MemoBox.TextLength, ev)
 
-            If _printOffset < DescriptionLabel.TextLength Then
+            If _printOffset < MemoBox.TextLength Then
                 ev.HasMorePages = True
             Else
                 ev.HasMorePages = False
             End If
         End Sub
 
-        Private Sub OnPageSetupClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMenuItem2.Click
+        Private Sub OnPageSetupClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageSetupMenuItem.Click
 
             If RegionInfo.CurrentRegion.IsMetric Then
                 PageLayoutDialog.PageSettings.Margins.Top = CInt(PageLayoutDialog.PageSettings.Margins.Top * 2.54)
@@ -328,26 +328,26 @@ Namespace App
 
 #Region " subroutine of searchword "
 
-        Private Sub OnPageNumberEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTextBox.LostFocus
-            If IsNumeric(SearchTextBox.Text) = False Then
-                SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+        Private Sub OnPageNumberLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageNumberBox.LostFocus
+            If IsNumeric(PageNumberBox.Text) = False Then
+                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
                 Return
             End If
-            If CInt(SearchTextBox.Text) < 0 Then
-                SearchTextBox.Text = "- " & AppSettings.MinPageNumber & " -"
+            If CInt(PageNumberBox.Text) < 0 Then
+                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
                 Return
             End If
-            If CInt(SearchTextBox.Text) <> 0 Then
-                GoToPage(CInt(SearchTextBox.Text))
+            If CInt(PageNumberBox.Text) <> 0 Then
+                GoToPage(CInt(PageNumberBox.Text))
             Else
-                SetViewMode(CInt(SearchTextBox.Text))
+                SetViewMode(CInt(PageNumberBox.Text))
                 Call RefreshGridRows()
             End If
         End Sub
 
-        Public Function TryCreatePage(ByVal pageNumber As String) As Boolean
+        Public Function TryCreateNote(ByVal pageNumber As String) As Boolean
             Dim rec As PageCache.LayoutRecord
-            TryCreatePage = False
+            TryCreateNote = False
             Call PageCache.RemoveClosedPages()
             rec.Top = CInt(pageNumber)
             rec.Left = 20
@@ -405,8 +405,8 @@ Namespace App
         End Function
 
         Public Sub FindAndReplace(ByVal word As String, ByVal replacement As String)
-            Dim pos As Integer = CInt(DescriptionLabel.SelectionStart.ToString())
-            If DescriptionLabel.SelectedText <> "" And pos = 0 Then
+            Dim pos As Integer = MemoBox.SelectionStart
+            If MemoBox.SelectedText <> "" And pos = 0 Then
                 pos = 1
             End If
 
@@ -429,40 +429,40 @@ Namespace App
 
             If pos < 1 Then
                 pos = 0
-            ElseIf DescriptionLabel.Text.Length > pos Then
+            ElseIf MemoBox.Text.Length > pos Then
                 pos = pos + 1
             End If
 
             '検索
             'Regexオブジェクトの作成
             r = New Regex(searchword)
-            matchResult = r.Matches(DescriptionLabel.Text, pos)
+            matchResult = r.Matches(MemoBox.Text, pos)
 
             If matchResult.Count > 0 Then
                 pos = matchResult.Item(0).Index
                 If pos > -1 Then
-                    DescriptionLabel.Select(pos, matchResult.Item(0).ToString().Length)
-                    DescriptionLabel.SelectedText = replacement
-                    DescriptionLabel.Focus()
+                    MemoBox.Select(pos, matchResult.Item(0).ToString().Length)
+                    MemoBox.SelectedText = replacement
+                    MemoBox.Focus()
                 End If
             Else 'もし見つからなかったらはじめから検索
                 r2 = New Regex(searchword)
-                matchResult2 = r2.Matches(DescriptionLabel.Text, 0)
+                matchResult2 = r2.Matches(MemoBox.Text, 0)
 
                 If matchResult2.Count > 0 Then
                     pos = matchResult2.Item(0).Index
-                    DescriptionLabel.Select(pos, matchResult2.Item(0).ToString().Length)
-                    DescriptionLabel.SelectedText = replacement
-                    DescriptionLabel.Focus()
+                    MemoBox.Select(pos, matchResult2.Item(0).ToString().Length)
+                    MemoBox.SelectedText = replacement
+                    MemoBox.Focus()
                 End If
             End If
         End Sub
 
-        Private Sub OnShowPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
+        Private Sub OnToggleNoteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoteMenuItem.Click
 
             Dim objstr As String = AppSettings.MinPageNumber.ToString("00000")
 
-            If TryCreatePage(objstr) = False Then
+            If TryCreateNote(objstr) = False Then
                 Dim i As Integer
                 For i = 0 To UBound(PageCache.OpenPages)
                     If PageCache.OpenPages(i).CurrentNote.Top = objstr Then
@@ -484,7 +484,7 @@ Namespace App
                     End If
                 Next i
             Else
-                DescriptionLabel.Focus()
+                MemoBox.Focus()
             End If
         End Sub
 
@@ -492,7 +492,7 @@ Namespace App
 
 #Region " subroutine of Memoup"
 
-        Public Sub CloseCurrentPages()
+        Public Sub UpdateNoteAttachments()
             If IsNothing(PageCache.OpenPages) = False Then
                 Dim i As Object
 
@@ -510,15 +510,15 @@ Namespace App
 
 #Region " subroutine of Command "
 
-        Private Sub OnDeletePageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DisplayMenuItem.Click
+        Private Sub OnDeleteAttachmentClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteAttachmentMenuItem.Click
 
             If AppSettings.ShowToolbar = True Then
                 Exit Sub
             Else
-                If Me.PageList.Items.Count > 0 Then
-                    If IsNothing(Me.PageList.SelectedItem) = False Then
-                        If PageFiles.DeleteAttachment(Me.PageList.SelectedItem.ToString(), AppSettings.MinPageNumber) = True Then
-                            Me.PageList.Items.Remove(Me.PageList.SelectedItem.ToString())
+                If Me.AttachmentList.Items.Count > 0 Then
+                    If IsNothing(Me.AttachmentList.SelectedItem) = False Then
+                        If PageFiles.DeleteAttachment(Me.AttachmentList.SelectedItem.ToString(), AppSettings.MinPageNumber) = True Then
+                            Me.AttachmentList.Items.Remove(Me.AttachmentList.SelectedItem.ToString())
                         End If
                         Dim objstr As String = AppSettings.MinPageNumber.ToString("00000")
                         If PageCache.CountEntries(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & objstr) = 0 Then
@@ -536,9 +536,9 @@ Namespace App
         End Sub
 
         Private Sub OnOpenItemClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenMenuItem.Click
-            If IsNothing(Me.PageList.SelectedItem) = False Then
+            If IsNothing(Me.AttachmentList.SelectedItem) = False Then
                 Dim fpath As Object
-                fpath = Me.PageList.SelectedItem
+                fpath = Me.AttachmentList.SelectedItem
 
                 Dim ext As String
                 ext = System.IO.Path.GetExtension(fpath).ToUpper
@@ -554,7 +554,7 @@ Namespace App
             End If
         End Sub
 
-        Private Sub OnHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveItemButton.Click
+        Private Sub OnHelpClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpFileButton.Click
             System.Windows.Forms.Help.ShowHelp(Me, Me.Help.HelpNamespace)
         End Sub
 
@@ -565,7 +565,7 @@ Namespace App
         Private Sub RefreshGridRows()
 
             If AppSettings.SnapToGrid = False Then
-                CellGrid.RowCount = 300
+                ContentsGrid.RowCount = 300
             End If
 
             UpdateEditMode()
@@ -573,60 +573,60 @@ Namespace App
 
         Private Sub UpdateEditMode()
             If AppSettings.ShowToolbar = True Then
-                CellGrid.ReadOnly = True
-                CellGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-                CellGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
-                PrintMenuItem.Visible = False
-                SaveMenuItem.Visible = False
-                DeleteMenuItem.Visible = False
-                BoldMenuItem.Visible = False
+                ContentsGrid.ReadOnly = True
+                ContentsGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                ContentsGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
+                GridLockMenuItem.Visible = False
+                GridCopyMenuItem.Visible = False
+                GridCutMenuItem.Visible = False
+                GridPasteMenuItem.Visible = False
                 MenuSeparator1.Visible = False
                 MenuSeparator2.Visible = False
-                ItalicMenuItem.Visible = False
-                UnderlineMenuItem.Visible = False
+                PasteFirstLineMenuItem.Visible = False
+                PasteAllFirstLinesMenuItem.Visible = False
 
             Else
                 If AppSettings.SnapToGrid = True Then
-                    CellGrid.ReadOnly = True
-                    CellGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-                    CellGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
-                    PrintMenuItem.Text = "編集する"
-                    SaveMenuItem.Visible = False
-                    DeleteMenuItem.Visible = False
-                    BoldMenuItem.Visible = False
+                    ContentsGrid.ReadOnly = True
+                    ContentsGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                    ContentsGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
+                    GridLockMenuItem.Text = "編集する"
+                    GridCopyMenuItem.Visible = False
+                    GridCutMenuItem.Visible = False
+                    GridPasteMenuItem.Visible = False
                     MenuSeparator1.Visible = False
                     MenuSeparator2.Visible = False
-                    ItalicMenuItem.Visible = False
-                    UnderlineMenuItem.Visible = False
+                    PasteFirstLineMenuItem.Visible = False
+                    PasteAllFirstLinesMenuItem.Visible = False
                 Else
-                    CellGrid.ReadOnly = False
-                    CellGrid.SelectionMode = DataGridViewSelectionMode.CellSelect
-                    PrintMenuItem.Text = "編集をロックする"
-                    SaveMenuItem.Visible = True
-                    DeleteMenuItem.Visible = True
-                    BoldMenuItem.Visible = True
+                    ContentsGrid.ReadOnly = False
+                    ContentsGrid.SelectionMode = DataGridViewSelectionMode.CellSelect
+                    GridLockMenuItem.Text = "編集をロックする"
+                    GridCopyMenuItem.Visible = True
+                    GridCutMenuItem.Visible = True
+                    GridPasteMenuItem.Visible = True
                     MenuSeparator1.Visible = True
                     MenuSeparator2.Visible = True
-                    ItalicMenuItem.Visible = True
-                    UnderlineMenuItem.Visible = True
-                    CellGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
+                    PasteFirstLineMenuItem.Visible = True
+                    PasteAllFirstLinesMenuItem.Visible = True
+                    ContentsGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
                 End If
             End If
         End Sub
 
 
-        Private Sub OnCellContextCancel(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles CellGrid.CellBeginEdit
-            CellGrid.ContextMenuStrip = New ContextMenuStrip
+        Private Sub OnCellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles ContentsGrid.CellBeginEdit
+            ContentsGrid.ContextMenuStrip = New ContextMenuStrip
         End Sub
 
-        Private Sub OnCellContextMenu(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CellGrid.CellEndEdit
-            CellGrid.ContextMenuStrip = ContentControl
+        Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ContentsGrid.CellEndEdit
+            ContentsGrid.ContextMenuStrip = ContentsGridMenu
             If AppSettings.SnapToGrid = False Then
-                PageFiles.ExportCsv(CellGrid, LastFilledRow())
+                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
             End If
         End Sub
 
-        Public Function FindBlankPage() As Integer
+        Public Function FindContentsNote() As Integer
             If IsNothing(PageCache.OpenPages) = False Then
                 Dim i As Object
                 For i = 0 To UBound(PageCache.OpenPages)
@@ -643,8 +643,8 @@ Namespace App
         Private Function LastFilledRow() As Integer
             Dim i As Integer
             Dim data As String
-            For i = CellGrid.RowCount - 1 To 0 Step -1
-                data = Trim(CellGrid.Item(0, i).Value & CellGrid.Item(1, i).Value)
+            For i = ContentsGrid.RowCount - 1 To 0 Step -1
+                data = Trim(ContentsGrid.Item(0, i).Value & ContentsGrid.Item(1, i).Value)
                 If data.Equals(String.Empty) = False Then
                     Exit For
                 End If
@@ -652,40 +652,40 @@ Namespace App
             Return (i)
         End Function
 
-        Private Sub OnGridKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CellGrid.KeyDown
+        Private Sub OnGridKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ContentsGrid.KeyDown
 
             If AppSettings.SnapToGrid = True Then Exit Sub
 
             If e.KeyCode = Keys.Delete Then
-                CellGrid.CurrentCell.Value() = ""
-                PageFiles.ExportCsv(CellGrid, LastFilledRow())
+                ContentsGrid.CurrentCell.Value() = ""
+                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
             End If
 
-            If e.Control AndAlso e.KeyCode = Keys.C AndAlso CStr(CellGrid.CurrentCell.Value) <> "" Then
-                Clipboard.SetText(CellGrid.CurrentCell.Value)
+            If e.Control AndAlso e.KeyCode = Keys.C AndAlso CStr(ContentsGrid.CurrentCell.Value) <> "" Then
+                Clipboard.SetText(ContentsGrid.CurrentCell.Value)
             End If
 
             If e.Control AndAlso e.KeyCode = Keys.V Then
                 Dim iData As IDataObject = Clipboard.GetDataObject()
                 If iData.GetDataPresent(DataFormats.Text) Then
-                    CellGrid.CurrentCell.Value() = CType(iData.GetData(DataFormats.Text), String)
-                    PageFiles.ExportCsv(CellGrid, LastFilledRow())
+                    ContentsGrid.CurrentCell.Value() = CType(iData.GetData(DataFormats.Text), String)
+                    PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
                 End If
             End If
 
             If e.Control AndAlso e.KeyCode = Keys.X Then
-                If CStr(CellGrid.CurrentCell.Value) <> "" Then
-                    Clipboard.SetText(CellGrid.CurrentCell.Value)
+                If CStr(ContentsGrid.CurrentCell.Value) <> "" Then
+                    Clipboard.SetText(ContentsGrid.CurrentCell.Value)
                 End If
-                CellGrid.CurrentCell.Value() = ""
-                PageFiles.ExportCsv(CellGrid, LastFilledRow())
+                ContentsGrid.CurrentCell.Value() = ""
+                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
             End If
         End Sub
 
-        Private Sub OnCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CellGrid.CellDoubleClick
+        Private Sub OnCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ContentsGrid.CellDoubleClick
             Dim data As String
             If AppSettings.SnapToGrid = True Then
-                data = CellGrid.Item(1, CellGrid.CurrentCell.RowIndex).Value
+                data = ContentsGrid.Item(1, ContentsGrid.CurrentCell.RowIndex).Value
                 If IsNumeric(data) = False Then Exit Sub
                 If CInt(data) > 0 And CInt(data) <= AppSettings.UpperPageLimit Then
                     GoToPage(CInt(data))
@@ -693,7 +693,7 @@ Namespace App
             End If
         End Sub
 
-        Private Sub OnRowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) Handles CellGrid.RowPrePaint
+        Private Sub OnRowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) Handles ContentsGrid.RowPrePaint
             e.PaintParts = e.PaintParts And Not DataGridViewPaintParts.Focus
         End Sub
 
@@ -701,7 +701,7 @@ Namespace App
 
 #Region "Command Menu Process"
 
-        Private Sub OnToggleLockClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintMenuItem.Click
+        Private Sub OnToggleLockClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridLockMenuItem.Click
             If AppSettings.SnapToGrid = True Then
                 AppSettings.SnapToGrid = False
             Else
@@ -709,43 +709,43 @@ Namespace App
             End If
 
             UpdateEditMode()
-            PageCache.RefreshGrid(CellGrid, 0)
+            PageCache.RefreshGrid(ContentsGrid, 0)
         End Sub
 
 
 #End Region
 
 
-        Private Sub OnCopyCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveMenuItem.Click
+        Private Sub OnCopyCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridCopyMenuItem.Click
             Try
-                CellGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
-                Clipboard.SetText(CellGrid.CurrentCell.Value.ToString())
+                ContentsGrid.CommitEdit(DataGridViewDataErrorContexts.Commit)
+                Clipboard.SetText(ContentsGrid.CurrentCell.Value.ToString())
             Catch ex As Exception
             End Try
         End Sub
 
-        Private Sub OnCutCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
+        Private Sub OnCutCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridCutMenuItem.Click
             If AppSettings.SnapToGrid = True Then
                 Exit Sub
             End If
             Try
-                Clipboard.SetText(CellGrid.CurrentCell.Value)
-                CellGrid.CurrentCell.Value() = ""
-                PageFiles.ExportCsv(CellGrid, LastFilledRow())
+                Clipboard.SetText(ContentsGrid.CurrentCell.Value)
+                ContentsGrid.CurrentCell.Value() = ""
+                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
             Catch ex As Exception
 
             End Try
         End Sub
 
-        Private Sub OnPasteCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoldMenuItem.Click
+        Private Sub OnPasteCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridPasteMenuItem.Click
             If AppSettings.SnapToGrid = True Then
                 Exit Sub
             End If
             Try
                 Dim iData As IDataObject = Clipboard.GetDataObject()
                 If iData.GetDataPresent(DataFormats.Text) Then
-                    CellGrid.CurrentCell.Value() = CType(iData.GetData(DataFormats.Text), String)
-                    PageFiles.ExportCsv(CellGrid, LastFilledRow())
+                    ContentsGrid.CurrentCell.Value() = CType(iData.GetData(DataFormats.Text), String)
+                    PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
                 End If
             Catch ex As Exception
 

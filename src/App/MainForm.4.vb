@@ -3,37 +3,37 @@ Namespace App
 Partial Public Class MainForm
     Inherits MouldingForm
 
-    Private Sub SetViewMode(ByVal Index As Integer)
-        If Index Then
-            Me.CellGrid.Visible = False
-            Me.DescriptionLabel.Visible = True
-            Me.TitleLabel.Visible = True
+    Private Sub SetViewMode(ByVal pageNo As Integer)
+        If pageNo Then
+            Me.ContentsGrid.Visible = False
+            Me.MemoBox.Visible = True
+            Me.CategoryToggleButton.Visible = True
             If AppSettings.ShowToolbar Then
-                Me.DragTargetPanel.Visible = False
+                Me.FormatToolbarPanel.Visible = False
                 MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath
             Else
-                Me.DragTargetPanel.Visible = True
+                Me.FormatToolbarPanel.Visible = True
             End If
             MyBase.TitleLabel.Visible = False
         Else
-            Me.CellGrid.Visible = True
-            Me.DescriptionLabel.Visible = False
-            Me.DragTargetPanel.Visible = False
-            Me.MainLayout.Visible = False
-            Me.TitleLabel.Visible = False
+            Me.ContentsGrid.Visible = True
+            Me.MemoBox.Visible = False
+            Me.FormatToolbarPanel.Visible = False
+            Me.AttachmentLayout.Visible = False
+            Me.CategoryToggleButton.Visible = False
             If AppSettings.ShowToolbar Then
                 MyBase.TitleLabel.Visible = False
                 MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath & " 【目次】"
             Else
                 MyBase.TitleLabel.Visible = True
             End If
-            UpdateColorButtons()
+            UpdateIndexButtons()
         End If
     End Sub
 
-    Private Sub NavigateToPage(ByVal sender As Object, ByVal e As EventArgs) Handles HelpMenuItem.Click
+    Private Sub OnGridToggleNoteClick(ByVal sender As Object, ByVal e As EventArgs) Handles GridNoteMenuItem.Click
         Dim alPage As String = AppSettings.MinPageNumber.ToString("00000")
-        If Me.TryCreatePage(alPage) = True Then
+        If Me.TryCreateNote(alPage) = True Then
             Exit Sub
         End If
         Dim f As Integer
@@ -57,16 +57,16 @@ Partial Public Class MainForm
 
 
 
-    Private Sub OnPageCellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles CellGrid.CellEnter
+    Private Sub OnPageCellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ContentsGrid.CellEnter
         Select Case e.ColumnIndex
             Case 0 '文章
-                Me.CellGrid.ImeMode = System.Windows.Forms.ImeMode.Hiragana
+                Me.ContentsGrid.ImeMode = System.Windows.Forms.ImeMode.Hiragana
             Case 1 'ページ
-                Me.CellGrid.ImeMode = System.Windows.Forms.ImeMode.Disable
+                Me.ContentsGrid.ImeMode = System.Windows.Forms.ImeMode.Disable
         End Select
     End Sub
 
-    Private Sub OnDigitKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles CellGrid.KeyPress
+    Private Sub OnDigitKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ContentsGrid.KeyPress
         Call FilterDigitsOnly(e)
     End Sub
 
@@ -76,23 +76,22 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub LoadRowPageText(ByVal sender As Object, ByVal e As System.EventArgs) Handles ItalicMenuItem.Click
+    Private Sub LoadRowPageText(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteFirstLineMenuItem.Click
         If AppSettings.SnapToGrid Then Exit Sub
-        Dim alPage As String = Me.CellGrid(1, Me.CellGrid.CurrentCell.RowIndex).Value
+        Dim alPage As String = Me.ContentsGrid(1, Me.ContentsGrid.CurrentCell.RowIndex).Value
         If IsNumeric(alPage) Then
             Dim ap As Integer = CInt(alPage)
             If ap > 0 Then
-                Dim Chapter As String = ap.ToString("00000")
-                Dim fPath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(ap) & Chapter & ".txt"
-                Me.CellGrid(0, Me.CellGrid.CurrentCell.RowIndex).Value = AppSettings.ReadFirstLines(fPath, 1)
-                PageFiles.ExportCsv(CellGrid, MyClass.LastFilledRow)
+                Dim pageText As String = ap.ToString("00000")
+                Dim fPath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(ap) & pageText & ".txt"
+                Me.ContentsGrid(0, Me.ContentsGrid.CurrentCell.RowIndex).Value = AppSettings.ReadFirstLines(fPath, 1)
+                PageFiles.ExportCsv(ContentsGrid, MyClass.LastFilledRow)
             End If
         End If
     End Sub
 
-    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnderlineMenuItem.Click
+    Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteAllFirstLinesMenuItem.Click
         If AppSettings.SnapToGrid Then Exit Sub
-        Dim alLastRow As Integer = MyClass.LastFilledRow
         If PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -102,26 +101,26 @@ Partial Public Class MainForm
     Private Sub RefreshAllPageTexts()
         Dim i As Integer
         Dim Page As String
-        Dim Chapter As String
+        Dim pageText As String
         Dim FilePath As String
 
         For i = 0 To MyClass.LastFilledRow
-            Page = CellGrid(1, i).Value
+            Page = ContentsGrid(1, i).Value
             If IsNumeric(Page) Then
                 Dim ap As Integer = CInt(Page)
                 If ap > 0 Then
-                    Chapter = ap.ToString("00000")
-                    FilePath = AppSettings.DataRootFolder & PageCache.FolderPrefix(ap) & Chapter & ".txt"
-                    Me.CellGrid(0, i).Value = AppSettings.ReadFirstLines(FilePath, 1)
+                    pageText = ap.ToString("00000")
+                    FilePath = AppSettings.DataRootFolder & PageCache.FolderPrefix(ap) & pageText & ".txt"
+                    Me.ContentsGrid(0, i).Value = AppSettings.ReadFirstLines(FilePath, 1)
                 End If
             End If
         Next
-        PageFiles.ExportCsv(CellGrid, MyClass.LastFilledRow)
+        PageFiles.ExportCsv(ContentsGrid, MyClass.LastFilledRow)
         Exit Sub
     End Sub
 
 
-    Private Sub OnEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles CellGrid.EditingControlShowing
+    Private Sub OnEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles ContentsGrid.EditingControlShowing
 
         If TypeOf e.Control Is TextBox Then
             ' 対象となるコントロールをTextBoxにキャスト
@@ -149,7 +148,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub ShowToolWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorMenuItem.Click
+    Private Sub ShowSearchWindowFromMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles FindMenuItem.Click
         If My.Forms.SearchForm.Visible = True Then
         Else
             My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
@@ -163,27 +162,27 @@ Partial Public Class MainForm
         My.Forms.SearchForm.TopMost = False
     End Sub
 
-    Private Sub ToggleTocVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLabel.Click
+    Private Sub ToggleCategoryVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryToggleButton.Click
         If AppSettings.UseDefaultColors Then
             AppSettings.UseDefaultColors = False
         Else
             AppSettings.UseDefaultColors = True
         End If
 
-        Me.ReadOnlyLabel1.Visible = AppSettings.UseDefaultColors
+        Me.CategoryComboBox.Visible = AppSettings.UseDefaultColors
         If AppSettings.ShowToolbar Then
             If AppSettings.UseDefaultColors = False Then
                 MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath
             Else
-                MyBase.ReadOnlyLabel3.Text = Me.ReadOnlyLabel1.Text
+                MyBase.ReadOnlyLabel3.Text = Me.CategoryComboBox.Text
             End If
         End If
     End Sub
 
-    Private Sub SaveNote(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadOnlyLabel1.SelectedValueChanged
+    Private Sub SavePageCategory(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryComboBox.SelectedValueChanged
 
-        If Me.ReadOnlyLabel1.Text <> "" Then
-            PageFiles.SavePageData(AppSettings.MinPageNumber, Me.ReadOnlyLabel1.Text)
+        If Me.CategoryComboBox.Text <> "" Then
+            PageFiles.SavePageData(AppSettings.MinPageNumber, Me.CategoryComboBox.Text)
         Else
             PageFiles.DeletePageData(AppSettings.MinPageNumber)
         End If

@@ -3,7 +3,7 @@ Namespace App
 Partial Class MainForm
     Inherits MouldingForm
 
-    Public PageBoxes As ButtonControls.TabShapedButton()
+    Public IndexButtons As ButtonControls.TabShapedButton()
     Public _applyColorAfterDialog As Boolean
     Private _printOffset As Integer
     Private _lastMousePoint As System.Drawing.Point

@@ -5,9 +5,9 @@ Namespace App
 Partial Public Class MainForm
     Inherits MouldingForm
 
-    Friend Shadows WithEvents ContentControl As System.Windows.Forms.ContextMenuStrip
-    Friend Shadows WithEvents ReadOnlyLabel1 As System.Windows.Forms.ComboBox
-    Friend Shadows WithEvents TitleLabel As ButtonControls.ShapedHoverButton
+    Friend WithEvents ContentsGridMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents CategoryComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CategoryToggleButton As ButtonControls.ShapedHoverButton
 
 #Region "フォームCLOSE"
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -30,9 +30,9 @@ Partial Public Class MainForm
         _editorReady = True
         ' Also stops the blinking started by a selection, as IndexButton_Click does.
         AppSettings.ActiveIndex = -1                                          'メモのデータセットを示す
-        DescriptionLabel.ContextMenuStrip = Me.ReadOnlyLabel4     'ボタンの無いRTB
-        Me.PageList.ContextMenuStrip = MouldingPanel          'ツリーボタン
-        Me.CellGrid.ContextMenuStrip = ContentControl           '分類タブボタン
+        MemoBox.ContextMenuStrip = Me.MemoMenu     'ボタンの無いRTB
+        Me.AttachmentList.ContextMenuStrip = AttachmentMenu          'ツリーボタン
+        Me.ContentsGrid.ContextMenuStrip = ContentsGridMenu           '分類タブボタン
 
         ' The settings file sits in the SearchText folder.
         Dim ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
@@ -44,16 +44,16 @@ Partial Public Class MainForm
         AppSettings.IsDirty = ini.GetInt("MAIN", "SIZE_MOVE_GUARD", 0)
         AppSettings.ZoomPercent = ini.GetInt("MAIN", "OPACITY", 100)                          'ウィンドウタイトルの透明値
         ' OPACITY is stored as a percentage, so 80 becomes 0.8.
-        Me.Opacity = CDbl(AppSettings.ZoomPercent * CDbl(0.01))
+        Me.Opacity = AppSettings.ZoomPercent * 0.01
         AppSettings.PrintOffset = ini.GetInt("FIND", "FIND_SORT", 0)                         '検索の並べ方
         AppSettings.ThemeId = ini.GetInt("MAIN", "DESIGN_TYPE", 4)                       '最後に保存した型紙タイプ
         AppSettings.ShowGrid = ini.GetInt("MAIN", "TOPMOST", 0)                                 '常に前面に表示
         Me.TopMost = AppSettings.ShowGrid
         AppSettings.UseDefaultColors = ini.GetInt("MAIN", "BUNRUI_DISP", 0)                       '最後に保存した分類表示状態
-        Me.ReadOnlyLabel1.Visible = AppSettings.UseDefaultColors
+        Me.CategoryComboBox.Visible = AppSettings.UseDefaultColors
         AppSettings.MinPageNumber = ini.GetInt("MAIN", "PAGE", 1)                                       '最後に保存したページ
         ' The default colour is given as a number in a string and passed to ParseColor.
-        Me.ZoomOutButton.BackColor = AppSettings.ParseColor(ini("MAIN", "MARKER_COLOR", CStr(-5374161)))    'マーキングの色
+        Me.MarkerButton.BackColor = AppSettings.ParseColor(ini("MAIN", "MARKER_COLOR", CStr(-5374161)))    'マーキングの色
         AppSettings.SpareCounterOne = ini.GetInt("FIND", "TOP", 25)                              '検索画面の設定
         AppSettings.SpareCounterTwo = ini.GetInt("FIND", "LEFT", 25)
         AppSettings.SpareCounterThree = ini.GetInt("FIND", "HEIGHT", 381)
@@ -79,11 +79,11 @@ Partial Public Class MainForm
         AppSettings.RecentFiles(4) = ini("TEIKEI", "TEIKEI_NAME_04", "定型文５")
         ' Menu item labels are the template names 0 to 4 followed by 挿入. File checks at 218 pair
         ' with them in the same order, using 01 to 05.
-        Me.RedoMenuItem.Text = AppSettings.RecentFiles(0) & "挿入"
-        Me.CopyMenuItem.Text = AppSettings.RecentFiles(1) & "挿入"
-        Me.PasteMenuItem.Text = AppSettings.RecentFiles(2) & "挿入"
-        Me.DeleteMenuItem2.Text = AppSettings.RecentFiles(3) & "挿入"
-        Me.BookmarkMenuItem.Text = AppSettings.RecentFiles(4) & "挿入"
+        Me.Template1MenuItem.Text = AppSettings.RecentFiles(0) & "挿入"
+        Me.Template2MenuItem.Text = AppSettings.RecentFiles(1) & "挿入"
+        Me.Template3MenuItem.Text = AppSettings.RecentFiles(2) & "挿入"
+        Me.Template4MenuItem.Text = AppSettings.RecentFiles(3) & "挿入"
+        Me.Template5MenuItem.Text = AppSettings.RecentFiles(4) & "挿入"
 
         ' The INI object is not used after the reads above.
         ini = Nothing
@@ -174,7 +174,7 @@ Partial Public Class MainForm
         End If
         '画面範囲の設定-----------------------------------------------------------------------------END
 
-        DescriptionLabel.AcceptsTab = True '前項インデント用---------タブキーを取得できるようにする
+        MemoBox.AcceptsTab = True '前項インデント用---------タブキーを取得できるようにする
 
 
         ' Each corner gets three figures: a 10x10 square, a quarter pie of radius 10, and the full
@@ -223,41 +223,41 @@ Partial Public Class MainForm
         ' A template menu item shows only when its numbered rtf file exists under TemplateText, and
         ' never while ShowToolbar is on.
         If File.Exists(AppSettings.TemplateText & "01.rtf") = True And AppSettings.ShowToolbar = False Then
-            RedoMenuItem.Visible = True
+            Template1MenuItem.Visible = True
         Else
-            RedoMenuItem.Visible = False
+            Template1MenuItem.Visible = False
         End If
         If File.Exists(AppSettings.TemplateText & "02.rtf") = True And AppSettings.ShowToolbar = False Then
-            CopyMenuItem.Visible = True
+            Template2MenuItem.Visible = True
         Else
-            CopyMenuItem.Visible = False
+            Template2MenuItem.Visible = False
         End If
         If File.Exists(AppSettings.TemplateText & "03.rtf") = True And AppSettings.ShowToolbar = False Then
-            PasteMenuItem.Visible = True
+            Template3MenuItem.Visible = True
         Else
-            PasteMenuItem.Visible = False
+            Template3MenuItem.Visible = False
         End If
         If File.Exists(AppSettings.TemplateText & "04.rtf") = True And AppSettings.ShowToolbar = False Then
-            DeleteMenuItem2.Visible = True
+            Template4MenuItem.Visible = True
         Else
-            DeleteMenuItem2.Visible = False
+            Template4MenuItem.Visible = False
         End If
         If File.Exists(AppSettings.TemplateText & "05.rtf") = True And AppSettings.ShowToolbar = False Then
-            BookmarkMenuItem.Visible = True
+            Template5MenuItem.Visible = True
         Else
-            BookmarkMenuItem.Visible = False
+            Template5MenuItem.Visible = False
         End If
 
     End Sub
 
     Private Sub SetupCategoryBox(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.ReadOnlyLabel1.DrawMode = DrawMode.OwnerDrawFixed
+        Me.CategoryComboBox.DrawMode = DrawMode.OwnerDrawFixed
         ' Every item is drawn at 12 pixels high by DrawCategoryItem.
-        Me.ReadOnlyLabel1.ItemHeight = 12
-        AddHandler Me.ReadOnlyLabel1.DrawItem, AddressOf DrawCategoryItem
+        Me.CategoryComboBox.ItemHeight = 12
+        AddHandler Me.CategoryComboBox.DrawItem, AddressOf DrawCategoryItem
         ' A memo window made anew after a close (resident, LIVES_FAST_OPEN off) gets the start-up
         ' that TopForm_Shown gave the first one.
-        If PageBoxes Is Nothing Then BuildIndexButtons()
+        If IndexButtons Is Nothing Then BuildIndexButtons()
     End Sub
 
     Private Sub DrawCategoryItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs)
@@ -299,28 +299,28 @@ Partial Public Class MainForm
 
         ' Allocates 20 tabs, indexes 0 to 19. The loop at 303 also stops at 19, so
         ' PageCache.Records needs at least 20 entries.
-        ReDim PageBoxes(19)                          '初期設定を行う ボタンの個数
+        ReDim IndexButtons(19)                          '初期設定を行う ボタンの個数
 
         Me.SuspendLayout()
-        For i = 0 To PageBoxes.Length - 1
-            PageBoxes(i) = New ButtonControls.TabShapedButton
+        For i = 0 To IndexButtons.Length - 1
+            IndexButtons(i) = New ButtonControls.TabShapedButton
             'ボタンの設定
-            PageBoxes(i).Name = "IndexButton_" & i.ToString
-            PageBoxes(i).Text = i.ToString
-            PageBoxes(i).Size = New Size(14, 51)
+            IndexButtons(i).Name = "IndexButton_" & i.ToString
+            IndexButtons(i).Text = i.ToString
+            IndexButtons(i).Size = New Size(14, 51)
             ' The Y value of 10 is replaced by Records(i).Sequence at 304.
-            PageBoxes(i).Location = New Point(i * 30, 10)
+            IndexButtons(i).Location = New Point(i * 30, 10)
 
-            AddHandler Me.PageBoxes(i).Click, AddressOf IndexButton_Click
-            AddHandler Me.PageBoxes(i).MouseDown, AddressOf IndexButton_MouseDown
-            AddHandler Me.PageBoxes(i).MouseMove, AddressOf IndexButton_MouseMove
+            AddHandler Me.IndexButtons(i).Click, AddressOf IndexButton_Click
+            AddHandler Me.IndexButtons(i).MouseDown, AddressOf IndexButton_MouseDown
+            AddHandler Me.IndexButtons(i).MouseMove, AddressOf IndexButton_MouseMove
         Next
         ' Tabs are positioned before AddRange, inside the suspended layout.
         For i = 0 To 19
-            Me.PageBoxes(i).Top = PageCache.Records(i).Sequence
+            Me.IndexButtons(i).Top = PageCache.Records(i).Sequence
         Next
         'ボタンを一括してFormのコントロールとして登録
-        Me.Controls.AddRange(PageBoxes)
+        Me.Controls.AddRange(IndexButtons)
         ' Passing False resumes layout without forcing an immediate layout pass.
         Me.ResumeLayout(False)
 
@@ -328,55 +328,55 @@ Partial Public Class MainForm
         '＊配置しなおしたら必ずも一度設定する
         Tips.ShowAlways = True
         Tips.InitialDelay = 1000
-        Tips.SetToolTip(Me.ToolbarOpenItem, "フォントの設定")
-        Tips.SetToolTip(Me.ToolbarSaveItem, "左揃え")
-        Tips.SetToolTip(Me.ToolbarPrintItem, "中央揃え")
-        Tips.SetToolTip(Me.ToolbarPreviewItem, "右揃え")
-        Tips.SetToolTip(Me.ToolbarHelpItem, "メモの削除")
-        Tips.SetToolTip(Me.ZoomOutButton, "マーカーを塗る")
-        Tips.SetToolTip(Me.FitPageButton, "マーカー色の選択")
-        Tips.SetToolTip(Me.ZoomInButton, "マーカーのクリアー")
-        Tips.SetToolTip(Me.ReadOnlyLabel1, "分類の設定")
-        Tips.SetToolTip(Me.TitleLabel, "分類表示/非表示")
-        Tips.SetToolTip(Me.PageSetupButton, "しおりを付ける又は剥がす")
-        Tips.SetToolTip(Me.HelpButton, "検索")
+        Tips.SetToolTip(Me.FontButton, "フォントの設定")
+        Tips.SetToolTip(Me.AlignLeftButton, "左揃え")
+        Tips.SetToolTip(Me.AlignCenterButton, "中央揃え")
+        Tips.SetToolTip(Me.AlignRightButton, "右揃え")
+        Tips.SetToolTip(Me.DeleteMemoButton, "メモの削除")
+        Tips.SetToolTip(Me.MarkerButton, "マーカーを塗る")
+        Tips.SetToolTip(Me.MarkerColorButton, "マーカー色の選択")
+        Tips.SetToolTip(Me.ClearMarkerButton, "マーカーのクリアー")
+        Tips.SetToolTip(Me.CategoryComboBox, "分類の設定")
+        Tips.SetToolTip(Me.CategoryToggleButton, "分類表示/非表示")
+        Tips.SetToolTip(Me.ToggleIndexTabButton, "しおりを付ける又は剥がす")
+        Tips.SetToolTip(Me.SearchButton, "検索")
         If AppSettings.ShowToolbar = True Then
-            Tips.SetToolTip(Me.MoveUpButton, "バージョン")
+            Tips.SetToolTip(Me.SettingsButton, "バージョン")
         Else
-            Tips.SetToolTip(Me.MoveUpButton, "設定")
+            Tips.SetToolTip(Me.SettingsButton, "設定")
         End If
-        Tips.SetToolTip(Me.RemoveItemButton, "ヘルプ")
-        Tips.SetToolTip(Me.AddItemButton, "閉じる")
-        Tips.SetToolTip(Me.ToolbarExitItem, "添付フォルダを開く")
-        Tips.SetToolTip(Me.ApplyButton, "目次へ")
-        Tips.SetToolTip(Me.PrimaryButton, "前項へ")
-        Tips.SetToolTip(Me.SecondaryButton, "次項へ")
-        Tips.SetToolTip(Me.MoveDownButton, "最終項へ")
+        Tips.SetToolTip(Me.HelpFileButton, "ヘルプ")
+        Tips.SetToolTip(Me.CloseButton, "閉じる")
+        Tips.SetToolTip(Me.AttachmentFolderButton, "添付フォルダを開く")
+        Tips.SetToolTip(Me.ContentsButton, "目次へ")
+        Tips.SetToolTip(Me.PreviousPageButton, "前項へ")
+        Tips.SetToolTip(Me.NextPageButton, "次項へ")
+        Tips.SetToolTip(Me.LastPageButton, "最終項へ")
 
         If AppSettings.ShowToolbar = True Then
-            DragTargetPanel.Visible = False
+            FormatToolbarPanel.Visible = False
             MyBase.ReadOnlyLabel1.Visible = True
             MyBase.ReadOnlyLabel2.Visible = True
             MyBase.ReadOnlyLabel3.Visible = True
             MyBase.ReadOnlyLabel4.Visible = True
 
-            Me.ReadOnlyLabel3.Visible = False
-            ' When ShowToolbar is on, these menu items are hidden and DescriptionLabel shortcuts
+            Me.EditTabMenuItem.Visible = False
+            ' When ShowToolbar is on, these menu items are hidden and MemoBox shortcuts
             ' are suppressed.
-            ExportSeparator.Visible = False
-            ZoomMenuItem.Visible = False
-            FlipMenuItem.Visible = False
-            ReloadMenuItem.Visible = False
-            SortMenuItem.Visible = False
-            RedoMenuItem.Visible = False
-            CopyMenuItem.Visible = False
-            PasteMenuItem.Visible = False
-            DeleteMenuItem2.Visible = False
-            BookmarkMenuItem.Visible = False
-            HelpSeparator.Visible = False
-            DisplayMenuItem.Visible = False
-            DescriptionLabel.SuppressShortcuts = True
-            PrintMenuItem.Visible = False
+            TabMenuSeparator.Visible = False
+            MemoCutMenuItem.Visible = False
+            MemoPasteMenuItem.Visible = False
+            MemoUndoMenuItem.Visible = False
+            InsertDateMenuItem.Visible = False
+            Template1MenuItem.Visible = False
+            Template2MenuItem.Visible = False
+            Template3MenuItem.Visible = False
+            Template4MenuItem.Visible = False
+            Template5MenuItem.Visible = False
+            PrintSeparator.Visible = False
+            DeleteAttachmentMenuItem.Visible = False
+            MemoBox.SuppressShortcuts = True
+            GridLockMenuItem.Visible = False
         End If
 
         ' Reads the same settings file as LoadSettings does, for the font keys only.
@@ -393,8 +393,8 @@ Partial Public Class MainForm
 
         '設定したフォントを反映させる
         PageCache.RebuildFont()
-        Me.DescriptionLabel.Font = PageCache.CurrentFont.CurrentFontObject
-        Me.DescriptionLabel.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
+        Me.MemoBox.Font = PageCache.CurrentFont.CurrentFontObject
+        Me.MemoBox.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
 
         ' LoadSettings runs after the ShowToolbar block above. Its file checks keep the five
         ' template items hidden while ShowToolbar is on.
@@ -409,15 +409,14 @@ Partial Public Class MainForm
         '---選択している時の点滅を止める
         AppSettings.ActiveIndex = -1
 
-        Dim tagStr As String = CType(sender, ButtonControls.TabShapedButton).Name
-        Dim str As String = tagStr.Replace("IndexButton_", "")
+        Dim str As String = CType(sender, ButtonControls.TabShapedButton).Name.Replace("IndexButton_", "")
 
         Dim index As Integer = CInt(str)
 
         ' Only a value above -1 navigates. A tab holding -1 does nothing on click.
         If PageCache.Records(index).Number > -1 Then
             GoToPage(PageCache.Records(index).Number)
-            UpdateColorButtons()
+            UpdateIndexButtons()
         End If
     End Sub
 
@@ -431,10 +430,10 @@ Partial Public Class MainForm
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             _lastMousePoint = e.Location
         ElseIf (e.Button And MouseButtons.Right) = MouseButtons.Right Then
-            For Each box As ButtonControls.TabShapedButton In PageBoxes
+            For Each box As ButtonControls.TabShapedButton In IndexButtons
                 box.ContextMenuStrip = Nothing
             Next
-            CType(sender, ButtonControls.TabShapedButton).ContextMenuStrip = Me.ReadOnlyLabel2
+            CType(sender, ButtonControls.TabShapedButton).ContextMenuStrip = Me.IndexTabMenu
         End If
     End Sub
 
@@ -453,8 +452,6 @@ Partial Public Class MainForm
 
             'マウスがクライアント領域のどこにあるか調べる
             Dim newTop As Integer
-            newTop = CType(sender, ButtonControls.TabShapedButton).Top
-            newTop = e.Y - _lastMousePoint.Y
             ' The position is the tab's Top plus the mouse movement since _lastMousePoint.
             newTop = CType(sender, ButtonControls.TabShapedButton).Top + e.Y - _lastMousePoint.Y
 
@@ -475,13 +472,13 @@ Partial Public Class MainForm
     ''' Applies the window opacity chosen in the options window. ZoomPercent holds [MAIN] OPACITY as
     ''' a percentage, as LoadSettings reads it.
     ''' </summary>
-    Public Sub ApplyTitleWidth()
-        Me.Opacity = CDbl(AppSettings.ZoomPercent * CDbl(0.01))
+    Public Sub ApplyOpacity()
+        Me.Opacity = AppSettings.ZoomPercent * 0.01
     End Sub
 #End Region
 
 #Region "画面表示"
-    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles DescriptionLabel.LinkClicked
+    Private Sub OnLinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles MemoBox.LinkClicked
         '----これを組み込んで置かないと、リンク先でエラーと出る
         Try
             ' Any failure to open the link is swallowed, so a bad link does nothing.
@@ -490,31 +487,24 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OnFormHiding(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionLabel.LostFocus
+    Private Sub OnMemoLostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoBox.LostFocus
         ' Only a modified page is saved on losing focus. DeleteEmptyPage runs in either case.
-        If DescriptionLabel.Modified = True Then
+        If MemoBox.Modified = True Then
             SavePage(True)              '文字の修正を示す<REPLACE属性なし>
         End If
         DeleteEmptyPage(AppSettings.MinPageNumber)
     End Sub
 
-    Private Sub OnDeactivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionLabel.TextChanged
+    Private Sub OnMemoTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoBox.TextChanged
         ' When EnableSearch is on, every text change saves the page.
         If AppSettings.EnableSearch Then
             SavePage(False)             'link有り REPLACE属性無し
         End If
     End Sub
 
-    Public Sub SaveCurrentPage()
-        Dim pageIndex As Integer = FindBlankPage()
-        Dim firstLine As String = ""
-        ' Lines is empty for empty text, so index 0 cannot be read there.
-        If DescriptionLabel.Lines.Length = 0 Then
-            firstLine = ""
-        Else
-            firstLine = DescriptionLabel.Lines(0).ToString
-        End If
-        ' FindBlankPage returns -1 when there is nothing to act on.
+    Public Sub RefreshContentsNote()
+        Dim pageIndex As Integer = FindContentsNote()
+        ' FindContentsNote returns -1 when there is nothing to act on.
         If pageIndex > -1 Then
             PageCache.OpenPages(pageIndex).RefreshGridRows()
         End If

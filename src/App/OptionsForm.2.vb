@@ -136,7 +136,7 @@ Partial Public Class OptionsForm
             My.Forms.MainForm.LoadSettings()
             PageCache.LoadCategories(AppSettings.BackupFolder)
             With My.Forms.MainForm
-                PageCache.LoadPageCategory(.ReadOnlyLabel1, AppSettings.MinPageNumber)
+                PageCache.LoadPageCategory(.CategoryComboBox, AppSettings.MinPageNumber)
             End With
         End If
     End Sub

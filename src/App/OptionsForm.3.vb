@@ -573,9 +573,9 @@ Partial Public Class OptionsForm
         If _initialized = True Then
             AppSettings.ItemsPerPage = Convert.ToInt32(ScaleInput.Value)
 
-            For i As Integer = 0 To My.Forms.MainForm.PageBoxes.Length - 1
+            For i As Integer = 0 To My.Forms.MainForm.IndexButtons.Length - 1
 
-                My.Forms.MainForm.PageBoxes(i).Height = AppSettings.ItemsPerPage
+                My.Forms.MainForm.IndexButtons(i).Height = AppSettings.ItemsPerPage
 
             Next
 
@@ -733,7 +733,7 @@ Partial Public Class OptionsForm
             AppSettings.ZoomPercent = Convert.ToInt32(IntervalNumeric.Value)
 
             PageFiles.SaveAppSettings()
-            My.Forms.MainForm.ApplyTitleWidth()
+            My.Forms.MainForm.ApplyOpacity()
 
         End If
     End Sub
@@ -747,7 +747,7 @@ Partial Public Class OptionsForm
             If FirstOptionRadio.Checked = True Then
                 AppSettings.PrintOffset = 0
                 PageFiles.SaveAppSettings()
-                My.Forms.MainForm.ApplyTitleWidth()
+                My.Forms.MainForm.ApplyOpacity()
 
             End If
         End If
@@ -761,7 +761,7 @@ Partial Public Class OptionsForm
             If SecondOptionRadio.Checked = True Then
                 AppSettings.PrintOffset = 1
                 PageFiles.SaveAppSettings()
-                My.Forms.MainForm.ApplyTitleWidth()
+                My.Forms.MainForm.ApplyOpacity()
 
             End If
         End If
@@ -877,7 +877,7 @@ Partial Public Class OptionsForm
             End If
 
             PageFiles.SaveAppSettings()
-            My.Forms.MainForm.SaveCurrentPage()
+            My.Forms.MainForm.RefreshContentsNote()
             If AppSettings.MinPageNumber = 0 Then
                 My.Forms.MainForm.ShowPage(0)
             End If
@@ -1567,7 +1567,7 @@ Partial Public Class OptionsForm
             End If
 
             PageFiles.SaveAppSettings()
-            My.Forms.MainForm.DescriptionLabel.Update()
+            My.Forms.MainForm.MemoBox.Update()
         End If
     End Sub
 

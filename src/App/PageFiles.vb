@@ -68,7 +68,7 @@ Module PageFiles
         ini.WriteInt("MAIN", "HEIGHT", My.Forms.MainForm.Height)
         ini.WriteInt("MAIN", "WIDTH", My.Forms.MainForm.Width)
         ini.WriteInt("MAIN", "PAGE", MinPageNumber)
-        ini.WriteInt("MAIN", "MARKER_COLOR", ColorToArgb(My.Forms.MainForm.ZoomOutButton.BackColor))
+        ini.WriteInt("MAIN", "MARKER_COLOR", ColorToArgb(My.Forms.MainForm.MarkerButton.BackColor))
         ini.WriteInt("MAIN", "BUNRUI_DISP", CInt(UseDefaultColors))
         ini.WriteInt("FIND", "TOP", SpareCounterOne)
         ini.WriteInt("FIND", "LEFT", SpareCounterTwo)
@@ -165,7 +165,7 @@ Module PageFiles
         ' Records and IndexItems need at least 20 entries. This copy runs outside the Try, so an
         ' error here is not swallowed.
         For index = 0 To 19
-            PageCache.Records(index).Sequence = My.Forms.MainForm.PageBoxes(index).Top
+            PageCache.Records(index).Sequence = My.Forms.MainForm.IndexButtons(index).Top
         Next
         Dim buffer As String = ""
         Try
@@ -223,7 +223,7 @@ Module PageFiles
                 System.IO.Directory.Delete(ArchiveRoot & PageCache.FolderPrefix(pageNo), True)
             End If
         End If
-        My.Forms.MainForm.SaveCurrentPage()
+        My.Forms.MainForm.RefreshContentsNote()
 
 
     End Sub
@@ -236,11 +236,11 @@ Module PageFiles
 
         If ShowToolbar = True Then Exit Sub
         Dim pageText As String = Format(pageNo, "00000")
-        If My.Forms.MainForm.DescriptionLabel.Focused = True Or force = True Then
+        If My.Forms.MainForm.MemoBox.Focused = True Or force = True Then
 
-            My.Forms.MainForm.DescriptionLabel.Modified = False
-            My.Forms.MainForm.TitleLabel3.Visible = True
-            My.Forms.MainForm.TitleLabel3.Refresh()
+            My.Forms.MainForm.MemoBox.Modified = False
+            My.Forms.MainForm.WriteLamp.Visible = True
+            My.Forms.MainForm.WriteLamp.Refresh()
             Try
 
                 If System.IO.Directory.Exists(folder & "\" & PageCache.FolderPrefix(pageNo)) = False Then
@@ -294,18 +294,18 @@ Module PageFiles
                 ' The Finally block still hides the saving label when the exception is passed on.
                 Throw ex
             Finally
-                My.Forms.MainForm.TitleLabel3.Visible = False
-                My.Forms.MainForm.TitleLabel3.Refresh()
+                My.Forms.MainForm.WriteLamp.Visible = False
+                My.Forms.MainForm.WriteLamp.Refresh()
             End Try
             ' When PendingChanges is 2 and RetryCount is 1, the open note is not refreshed. The
             ' same check follows attachment import and delete.
             If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
-            Dim noteIndex As Integer = My.Forms.MainForm.FindBlankPage()
+            Dim noteIndex As Integer = My.Forms.MainForm.FindContentsNote()
             Dim firstLine As String = ""
-            If My.Forms.MainForm.DescriptionLabel.Lines.Length = 0 Then
+            If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
                 firstLine = ""
             Else
-                firstLine = My.Forms.MainForm.DescriptionLabel.Lines(0).ToString
+                firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
             End If
 
             ' FindOpenNoteIndex gives -1 when there is no open note. The note is refreshed only
@@ -348,12 +348,12 @@ Module PageFiles
         End If
 
         If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
-        noteIndex = My.Forms.MainForm.FindBlankPage()
+        noteIndex = My.Forms.MainForm.FindContentsNote()
         firstLine = ""
-        If My.Forms.MainForm.DescriptionLabel.Lines.Length = 0 Then
+        If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
             firstLine = ""
         Else
-            firstLine = My.Forms.MainForm.DescriptionLabel.Lines(0).ToString
+            firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
         End If
 
         If noteIndex > -1 Then
@@ -387,16 +387,16 @@ Module PageFiles
                 End If
         End Select
 
-        My.Forms.MainForm.CloseCurrentPages()
+        My.Forms.MainForm.UpdateNoteAttachments()
 
         If PendingChanges = 2 And RetryCount = 1 Then Exit Function
 
-        Dim noteIndex As Integer = My.Forms.MainForm.FindBlankPage()
+        Dim noteIndex As Integer = My.Forms.MainForm.FindContentsNote()
         Dim firstLine As String = ""
-        If My.Forms.MainForm.DescriptionLabel.Lines.Length = 0 Then
+        If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
             firstLine = ""
         Else
-            firstLine = My.Forms.MainForm.DescriptionLabel.Lines(0).ToString
+            firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
         End If
 
         If noteIndex > -1 Then

@@ -925,7 +925,7 @@ Public Class SearchForm
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub
         DownButton.PerformClick()
-        My.Forms.MainForm.DescriptionLabel.HideSelection = False
+        My.Forms.MainForm.MemoBox.HideSelection = False
         ResultGrid.Focus()
 
     End Sub
@@ -934,10 +934,10 @@ Public Class SearchForm
     Private Sub btnDown_click(ByVal sender As Object, ByVal e As EventArgs) Handles DownButton.Click
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub '入力内容なしなら終了
-        Dim nSelectStart As Integer = My.Forms.MainForm.DescriptionLabel.SelectionStart
+        Dim nSelectStart As Integer = My.Forms.MainForm.MemoBox.SelectionStart
 
         '２回り目の対応　範囲選択の後はなぜか１足りない
-        If My.Forms.MainForm.DescriptionLabel.SelectedText <> "" And nSelectStart = 0 Then
+        If My.Forms.MainForm.MemoBox.SelectedText <> "" And nSelectStart = 0 Then
             nSelectStart = 1
         End If
 
@@ -955,7 +955,7 @@ Public Class SearchForm
         'エディタ→選択位置文字列
         If nSelectStart < 1 Then
             nSelectStart = 0
-        ElseIf My.Forms.MainForm.DescriptionLabel.Text.Length > nSelectStart Then
+        ElseIf My.Forms.MainForm.MemoBox.Text.Length > nSelectStart Then
             nSelectStart = nSelectStart + 1
         End If
 
@@ -964,7 +964,7 @@ Public Class SearchForm
         reg = New System.Text.RegularExpressions.Regex(searchPattern)
 
         Dim editerData As String
-        editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.DescriptionLabel.Text)
+        editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.MemoBox.Text)
         editerData = StrConv(editerData, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
 
         mcs = reg.Matches(editerData, nSelectStart)
@@ -974,8 +974,8 @@ Public Class SearchForm
 
             nSelectStart = mcs(0).Index
             If nSelectStart > -1 Then
-                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs(0).ToString.Length)
-                My.Forms.MainForm.DescriptionLabel.Focus()
+                My.Forms.MainForm.MemoBox.Select(nSelectStart, mcs(0).ToString.Length)
+                My.Forms.MainForm.MemoBox.Focus()
             End If
 
         Else
@@ -987,8 +987,8 @@ Public Class SearchForm
             If mcs2.Count > 0 Then
                 nSelectStart = mcs2(mcs2.Count - 1).Index
 
-                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs2(mcs2.Count - 1).ToString.Length)
-                My.Forms.MainForm.DescriptionLabel.Focus()
+                My.Forms.MainForm.MemoBox.Select(nSelectStart, mcs2(mcs2.Count - 1).ToString.Length)
+                My.Forms.MainForm.MemoBox.Focus()
 
 
             End If
@@ -1004,7 +1004,7 @@ Public Class SearchForm
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub '入力内容なしなら終了
 
-        Dim nSelectStart As Integer = My.Forms.MainForm.DescriptionLabel.SelectionStart
+        Dim nSelectStart As Integer = My.Forms.MainForm.MemoBox.SelectionStart
         Dim searchWord As String = AppSettings.NormalizeKanaMarks(KeywordBox.Text)
         searchWord = StrConv(searchWord, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
         Dim wordArray() As String = Trim(searchWord).Split()
@@ -1019,7 +1019,7 @@ Public Class SearchForm
         'エディタ→選択位置文字列
         If nSelectStart < 1 Then
             nSelectStart = 0
-        ElseIf My.Forms.MainForm.DescriptionLabel.Text.Length > nSelectStart Then
+        ElseIf My.Forms.MainForm.MemoBox.Text.Length > nSelectStart Then
             nSelectStart = nSelectStart - 1
         End If
 
@@ -1027,15 +1027,15 @@ Public Class SearchForm
         Dim mcs As System.Text.RegularExpressions.MatchCollection
         reg = New System.Text.RegularExpressions.Regex(searchPattern)
         Dim editerData As String
-        editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.DescriptionLabel.Text)
+        editerData = AppSettings.NormalizeKanaMarks(My.Forms.MainForm.MemoBox.Text)
         editerData = StrConv(editerData, VbStrConv.Uppercase Or VbStrConv.Wide Or VbStrConv.Hiragana)
         mcs = reg.Matches(editerData.Substring(0, nSelectStart), 0)
         If mcs.Count > 0 Then
 
             nSelectStart = mcs(mcs.Count - 1).Index
             If nSelectStart > -1 Then
-                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs(mcs.Count - 1).ToString.Length)
-                My.Forms.MainForm.DescriptionLabel.Focus()
+                My.Forms.MainForm.MemoBox.Select(nSelectStart, mcs(mcs.Count - 1).ToString.Length)
+                My.Forms.MainForm.MemoBox.Focus()
             End If
 
         Else
@@ -1046,15 +1046,15 @@ Public Class SearchForm
             mcs2 = reg2.Matches(editerData, 0)
             If mcs2.Count > 0 Then
                 nSelectStart = mcs2(0).Index
-                My.Forms.MainForm.DescriptionLabel.Select(nSelectStart, mcs2(0).ToString.Length)
-                My.Forms.MainForm.DescriptionLabel.Focus()
+                My.Forms.MainForm.MemoBox.Select(nSelectStart, mcs2(0).ToString.Length)
+                My.Forms.MainForm.MemoBox.Focus()
 
 
             End If
 
         End If
 
-        My.Forms.MainForm.DescriptionLabel.HideSelection = False
+        My.Forms.MainForm.MemoBox.HideSelection = False
         ResultGrid.Focus()
 
     End Sub
@@ -1082,9 +1082,9 @@ Public Class SearchForm
         putNum = ResultGrid.Rows(selindex).Cells(0).Value.ToString
 
         If AppSettings.MinPageNumber = CInt(putNum) Then
-            My.Forms.MainForm.DescriptionLabel.SelectionStart = 0
+            My.Forms.MainForm.MemoBox.SelectionStart = 0
             DownButton.PerformClick()
-            My.Forms.MainForm.DescriptionLabel.HideSelection = False
+            My.Forms.MainForm.MemoBox.HideSelection = False
             ResultGrid.Focus()
 
             Exit Sub
@@ -1093,7 +1093,7 @@ Public Class SearchForm
 
         If Trim(KeywordBox.Text).Equals(String.Empty) Then Exit Sub
         DownButton.PerformClick()
-        My.Forms.MainForm.DescriptionLabel.HideSelection = False
+        My.Forms.MainForm.MemoBox.HideSelection = False
         ResultGrid.Focus()
 
     End Sub
@@ -1128,7 +1128,7 @@ Public Class SearchForm
                 Next
             Else
 
-                If My.Forms.MainForm.TryCreatePage(putNum) Then
+                If My.Forms.MainForm.TryCreateNote(putNum) Then
                     ResultGrid.Rows(idxSelect).Cells(3).Value = "●"
                     ResultGrid.Focus()
                 End If
@@ -1138,7 +1138,7 @@ Public Class SearchForm
 
         If ResultGrid.CurrentCell.ColumnIndex = 4 Then
             Dim iSelect As Integer
-            iSelect = My.Forms.MainForm.ToggleSlot(CInt(putNum))
+            iSelect = My.Forms.MainForm.ToggleIndexTab(CInt(putNum))
             Select Case iSelect
                 Case 0
                     Exit Sub

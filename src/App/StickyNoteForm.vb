@@ -723,7 +723,7 @@ Public Class StickyNoteForm
     Dim pageText As String = TocGrid.Rows(rowIndex).Cells(1).Value.ToString
     My.Forms.MainForm.ShowPage(CInt(pageText))
     My.Forms.MainForm.Activate()
-    My.Forms.MainForm.DescriptionLabel.HideSelection = False
+    My.Forms.MainForm.MemoBox.HideSelection = False
     Me.TocGrid.Focus()
   End Sub
   Private Sub TocGrid_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
@@ -774,7 +774,7 @@ Public Class StickyNoteForm
     Dim pageText As String = TocGrid.Rows(rowIndex).Cells(1).Value.ToString
     My.Forms.MainForm.ShowPage(CInt(pageText))
     My.Forms.MainForm.Activate()
-    My.Forms.MainForm.DescriptionLabel.HideSelection = False
+    My.Forms.MainForm.MemoBox.HideSelection = False
     Me.TocGrid.Focus()
   End Sub
   Private Sub TocGrid_RowPrePaint(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowPrePaintEventArgs) _

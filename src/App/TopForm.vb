@@ -1089,7 +1089,7 @@ Partial Public Class TopForm
                 End If
 
                 'しおりへ移動
-                My.Forms.MainForm.PageSetupButton.PerformClick()
+                My.Forms.MainForm.ToggleIndexTabButton.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1101,7 +1101,7 @@ Partial Public Class TopForm
                 End If
 
                 '検索
-                My.Forms.MainForm.HelpButton.PerformClick()
+                My.Forms.MainForm.SearchButton.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1113,7 +1113,7 @@ Partial Public Class TopForm
                 End If
 
                 '古いメモ
-                My.Forms.MainForm.PrimaryButton.PerformClick()
+                My.Forms.MainForm.PreviousPageButton.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1125,7 +1125,7 @@ Partial Public Class TopForm
                 End If
 
                 '付箋削除
-                My.Forms.MainForm.ToolbarHelpItem.PerformClick()
+                My.Forms.MainForm.DeleteMemoButton.PerformClick()
                 GoTo EndProc
             End If
         End If
@@ -1173,7 +1173,7 @@ Partial Public Class TopForm
                     GoTo EndProc
                 End If
 
-                My.Forms.MainForm.AboutMenuItem.PerformClick()
+                My.Forms.MainForm.NoteMenuItem.PerformClick()
                 GoTo EndProc
             End If
         End If
