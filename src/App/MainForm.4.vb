@@ -14,7 +14,7 @@ Partial Public Class MainForm
             Else
                 Me.FormatToolbarPanel.Visible = True
             End If
-            MyBase.TitleLabel.Visible = False
+            MyBase.TocLabel.Visible = False
         Else
             Me.ContentsGrid.Visible = True
             Me.MemoBox.Visible = False
@@ -22,10 +22,10 @@ Partial Public Class MainForm
             Me.AttachmentLayout.Visible = False
             Me.CategoryToggleButton.Visible = False
             If AppSettings.ShowToolbar Then
-                MyBase.TitleLabel.Visible = False
+                MyBase.TocLabel.Visible = False
                 MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath & " 【目次】"
             Else
-                MyBase.TitleLabel.Visible = True
+                MyBase.TocLabel.Visible = True
             End If
             UpdateIndexButtons()
         End If

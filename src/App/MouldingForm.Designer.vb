@@ -24,7 +24,7 @@ Partial Class MouldingForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.MouldingPanel = New System.Windows.Forms.Panel
-        Me.TitleLabel = New System.Windows.Forms.Label
+        Me.TocLabel = New System.Windows.Forms.Label
         Me.ReadOnlyLabel3 = New System.Windows.Forms.Label
         Me.ReadOnlyLabel4 = New System.Windows.Forms.Label
         Me.ReadOnlyLabel2 = New System.Windows.Forms.Label
@@ -36,7 +36,7 @@ Partial Class MouldingForm
         '
         'MouldingPanel
         '
-        Me.MouldingPanel.Controls.Add(Me.TitleLabel)
+        Me.MouldingPanel.Controls.Add(Me.TocLabel)
         Me.MouldingPanel.Controls.Add(Me.ReadOnlyLabel3)
         Me.MouldingPanel.Controls.Add(Me.ReadOnlyLabel4)
         Me.MouldingPanel.Controls.Add(Me.ReadOnlyLabel2)
@@ -48,19 +48,19 @@ Partial Class MouldingForm
         Me.MouldingPanel.Size = New System.Drawing.Size(249, 346)
         Me.MouldingPanel.TabIndex = 1
         '
-        'TitleLabel
+        'TocLabel
         '
-        Me.TitleLabel.AutoEllipsis = True
-        Me.TitleLabel.BackColor = System.Drawing.Color.Black
-        Me.TitleLabel.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.TitleLabel.ForeColor = System.Drawing.Color.White
-        Me.TitleLabel.Location = New System.Drawing.Point(20, 17)
-        Me.TitleLabel.Name = "lbl_MOKUJI"
-        Me.TitleLabel.Size = New System.Drawing.Size(118, 16)
-        Me.TitleLabel.TabIndex = 47
-        Me.TitleLabel.Text = "目　次"
-        Me.TitleLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.TitleLabel.Visible = False
+        Me.TocLabel.AutoEllipsis = True
+        Me.TocLabel.BackColor = System.Drawing.Color.Black
+        Me.TocLabel.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.TocLabel.ForeColor = System.Drawing.Color.White
+        Me.TocLabel.Location = New System.Drawing.Point(20, 17)
+        Me.TocLabel.Name = "lbl_MOKUJI"
+        Me.TocLabel.Size = New System.Drawing.Size(118, 16)
+        Me.TocLabel.TabIndex = 47
+        Me.TocLabel.Text = "目　次"
+        Me.TocLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.TocLabel.Visible = False
         '
         'ReadOnlyLabel3
         '
@@ -152,6 +152,6 @@ Partial Class MouldingForm
     Friend WithEvents ReadOnlyLabel2 As System.Windows.Forms.Label
     Friend WithEvents ReadOnlyLabel1 As System.Windows.Forms.Label
     Friend WithEvents ReadOnlyLabel4 As System.Windows.Forms.Label
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents TocLabel As System.Windows.Forms.Label
 End Class
 End Namespace
