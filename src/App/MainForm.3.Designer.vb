@@ -1,6 +1,0 @@
-Namespace App
-Partial Class MainForm
-    Inherits MouldingForm
-
-End Class
-End Namespace
