@@ -39,18 +39,18 @@ Public Class MemoTests
         WithProgram(Sub(memo, base)
                         TestData.WritePage(7, "seven", Now)
                         memo.NextPageButton.PerformClick()
-                        Assert.Equal(2, AppSettings.MinPageNumber)
+                        Assert.Equal(2, AppSettings.CurrentPage)
                         memo.PreviousPageButton.PerformClick()
-                        Assert.Equal(1, AppSettings.MinPageNumber)
+                        Assert.Equal(1, AppSettings.CurrentPage)
                         memo.LastPageButton.PerformClick()
-                        Assert.Equal(7, AppSettings.MinPageNumber)
+                        Assert.Equal(7, AppSettings.CurrentPage)
                         Assert.Equal("seven", memo.MemoBox.Text)
                         memo.ContentsButton.PerformClick()
-                        Assert.Equal(0, AppSettings.MinPageNumber)
+                        Assert.Equal(0, AppSettings.CurrentPage)
                         Assert.True(memo.ContentsGrid.Visible)
                         memo.PageNumberBox.Text = "4"
                         Ui.Raise(memo.PageNumberBox, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
-                        Assert.Equal(4, AppSettings.MinPageNumber)
+                        Assert.Equal(4, AppSettings.CurrentPage)
                         Assert.True(memo.MemoBox.Visible)
                     End Sub)
     End Sub
@@ -76,22 +76,22 @@ Public Class MemoTests
                         memo.ToggleIndexTabButton.PerformClick()
                         memo.GoToPage(2)
                         memo.ToggleIndexTabButton.PerformClick()
-                        Assert.Equal({1, 2}, PageCache.Records.Take(2).Select(Function(r) r.Number).ToArray())
+                        Assert.Equal({1, 2}, PageCache.Bookmarks.Take(2).Select(Function(r) r.Number).ToArray())
                         memo.IndexButtons(0).PerformClick()
-                        Assert.Equal(1, AppSettings.MinPageNumber)
+                        Assert.Equal(1, AppSettings.CurrentPage)
 
                         EditLabel(memo, 0, "仕事", True)
                         EditLabel(memo, 0, "xx", False)
-                        Assert.Equal("仕事", PageCache.Records(0).Label)
+                        Assert.Equal("仕事", PageCache.Bookmarks(0).Label)
                         TabMenu(memo, 1, memo.RemoveTabMenuItem)
-                        Assert.Equal(-1, PageCache.Records(1).Number)
+                        Assert.Equal(-1, PageCache.Bookmarks(1).Number)
                         memo.IndexButtons(0).Top = 200
                         TabMenu(memo, 0, memo.ArrangeTabsMenuItem)
                         Assert.Equal(56, memo.IndexButtons(0).Top)
 
                         memo.Close()
                         Dim saved As String() = File.ReadAllLines(Path.Combine(base, "DATA", "SHIORI.DAT"), ShiftJis)
-                        Assert.Equal({"1," & PageCache.Records(0).Kind & ",56,""仕事"""}, saved)
+                        Assert.Equal({"1," & PageCache.Bookmarks(0).Color & ",56,""仕事"""}, saved)
                     End Sub)
     End Sub
 
@@ -106,7 +106,7 @@ Public Class MemoTests
                         Assert.Equal({"3", "2"}, {memo.ContentsGrid(1, 0).Value.ToString(), memo.ContentsGrid(1, 1).Value.ToString()})
                         memo.ContentsGrid.CurrentCell = memo.ContentsGrid(0, 1)
                         Ui.Raise(memo.ContentsGrid, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
-                        Assert.Equal(2, AppSettings.MinPageNumber)
+                        Assert.Equal(2, AppSettings.CurrentPage)
 
                         memo.ContentsButton.PerformClick()
                         memo.GridLockMenuItem.PerformClick()
@@ -152,7 +152,7 @@ Public Class MemoTests
                    Dim open As ToolStripItem = My.MyProject.Forms.TopForm.TrayMenu.Items("MI_開く")
                    open.PerformClick()
                    My.MyProject.Forms.MainForm.CloseButton.PerformClick()
-                   AppSettings.ShowToolbar = True
+                   AppSettings.ReadOnlyMode = True
                    open.PerformClick()
                    Assert.False(My.MyProject.Forms.MainForm.Template1MenuItem.Available)
                End Sub)
@@ -268,12 +268,12 @@ Public Class MemoTests
                         Assert.Equal(width + 20, memo.Width)
                         Assert.Equal(right, memo.Right)
 
-                        AppSettings.IsDirty = True
+                        AppSettings.SizeMoveGuard = True
                         Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 2, 150, 0))
                         Ui.Raise(frame, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 2, 150, 0))
                         Ui.Raise(frame, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, -18, 150, 0))
                         Assert.Equal(width + 20, memo.Width)
-                        AppSettings.IsDirty = False
+                        AppSettings.SizeMoveGuard = False
 
                         ' Resident with LIVES_FAST_OPEN (the defaults), the close button hides the window.
                         memo.CloseButton.PerformClick()

@@ -12,7 +12,7 @@ Public Class NotesTests
         memo.SavePage(True)
         memo.NoteMenuItem.PerformClick()
         Ui.Pump()
-        Return PageCache.OpenPages(UBound(PageCache.OpenPages))
+        Return PageCache.OpenNotes(UBound(PageCache.OpenNotes))
     End Function
 
     ' Shows the contents list (page 0) as a note, as 付箋表示/非表示 does there.
@@ -20,7 +20,7 @@ Public Class NotesTests
         memo.ContentsButton.PerformClick()
         memo.GridNoteMenuItem.PerformClick()
         Ui.Pump()
-        Return PageCache.OpenPages(0)
+        Return PageCache.OpenNotes(0)
     End Function
 
     <Fact>
@@ -41,7 +41,7 @@ Public Class NotesTests
         Assert.Equal({"3,200,300,240,100,-16711936,False,True,""予定"""},
                      File.ReadAllLines(Path.Combine(base, "DATA", "FUSEN.DAT"), Text.Encoding.GetEncoding(932)))
         StartTests.RunProgram(Sub()
-                       Dim note As StickyNoteForm = PageCache.OpenPages(0)
+                       Dim note As StickyNoteForm = PageCache.OpenNotes(0)
                        Assert.Equal(New Rectangle(300, 200, 240, 100), note.Bounds)
                        Assert.Equal(Color.FromArgb(-16711936), note.FusenLayout.BackColor)
                        Assert.Equal("予定", note.TitleLabel.Text)
@@ -90,12 +90,12 @@ Public Class NotesTests
         StartTests.RunProgram(Sub()
                        Dim memo As MainForm = My.MyProject.Forms.MainForm
                        Dim contents As StickyNoteForm = ContentsNote(memo)
-                       Dim custom As Integer() = CType(PageCache.PageCounts.Clone(), Integer())
+                       Dim custom As Integer() = CType(PageCache.CustomColors.Clone(), Integer())
                        Ui.OnNextDialog(Sub(dialog) dialog.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick())
                        Ui.Raise(contents.ColorBox, "OnClick", EventArgs.Empty)
                        Assert.Equal(Color.Black.ToArgb(), contents.FusenLayout.BackColor.ToArgb())
                        Assert.Equal(Color.White, contents.TocGrid.ForeColor)
-                       Assert.Equal(custom, PageCache.PageCounts)
+                       Assert.Equal(custom, PageCache.CustomColors)
 
                        ' Its right edge dragged in past the list's page column, the note still paints its list.
                        Ui.Raise(contents, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, contents.Width - 2, 30, 0))

@@ -29,7 +29,7 @@ Public Class OptionsTests
                    Ui.Pump()
 
                    top = StartTests.StartProgram()
-                   Assert.Equal(80, AppSettings.ZoomPercent)
+                   Assert.Equal(80, AppSettings.OpacityPercent)
                    Assert.Equal(0.8, My.MyProject.Forms.MainForm.Opacity, 2)
                    Assert.Equal({"", "仕事", "旅行"}, PageCache.Categories.Select(Function(c) c.Name).ToArray())
                    WithOptions(My.MyProject.Forms.MainForm, Sub(options) Assert.Equal(80D, options.IntervalNumeric.Value))

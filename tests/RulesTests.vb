@@ -40,7 +40,7 @@ Public Class RulesTests
         TestData.NewBase()
         TestData.WritePage(8, "memo", Now)
         Assert.False(AppSettings.PageMatches("8", "", 0, "", "", "*.txt", True))
-        Directory.CreateDirectory(AppSettings.ArchiveRoot & PageCache.FolderPrefix(8) & "00008")
+        Directory.CreateDirectory(AppSettings.AttachmentFolder & PageCache.FolderPrefix(8) & "00008")
         Assert.True(AppSettings.PageMatches("8", "", 0, "", "", "*.txt", True))
     End Sub
 

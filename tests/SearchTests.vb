@@ -48,20 +48,20 @@ Public Class SearchTests
                        search.ResultGrid.CurrentCell = search.ResultGrid(3, 2)
                        Ui.Raise(search.ResultGrid, "OnDoubleClick", EventArgs.Empty)
                        Assert.Equal("●", search.ResultGrid(3, 2).Value)
-                       Assert.Equal(105, PageCache.OpenPages(0).CurrentNote.Top)
+                       Assert.Equal(105, PageCache.OpenNotes(0).CurrentNote.PageNumber)
                        search.ResultGrid.CurrentCell = search.ResultGrid(4, 2)
                        Ui.Raise(search.ResultGrid, "OnDoubleClick", EventArgs.Empty)
                        Assert.Equal("●", search.ResultGrid(4, 2).Value)
-                       Assert.Equal(105, PageCache.Records(0).Number)
+                       Assert.Equal(105, PageCache.Bookmarks(0).Number)
                    End Sub)
     End Sub
 
     <Fact>
     Public Sub ACategoryAloneFindsThePagesFiledUnderIt()
         WithSearch(Sub(search)
-                       PageFiles.SavePageData(3, "仕事")
-                       PageFiles.SavePageData(105, "仕事")
-                       PageFiles.SavePageData(2, "趣味")
+                       PageFiles.SavePageCategory(3, "仕事")
+                       PageFiles.SavePageCategory(105, "仕事")
+                       PageFiles.SavePageCategory(2, "趣味")
                        search.CategoryComboBox.Text = "仕事"
                        search.SearchButton.PerformClick()
                        Assert.Equal({3, 105}, Found(search))

@@ -18,9 +18,9 @@ Public Class SettingsFileTests
     <Fact>
     Public Sub ReadOnlyModeWritesNothing()
         Dim ini As New IniFile(TestData.NewBase() & "\" & AppSettings.SettingsFileName)
-        AppSettings.ShowToolbar = True
+        AppSettings.ReadOnlyMode = True
         ini.WriteInt("FUSEN", "WIDTH", 215)
-        AppSettings.ShowToolbar = False
+        AppSettings.ReadOnlyMode = False
         Assert.Equal(-1, ini.GetInt("FUSEN", "WIDTH", -1))
     End Sub
 End Class

@@ -64,7 +64,7 @@ Public Class StartTests
                    top = StartProgram()
                    memo = My.MyProject.Forms.MainForm
                    Assert.Equal(New Point(140, 90), memo.Location)
-                   Assert.Equal(3, AppSettings.MinPageNumber)
+                   Assert.Equal(3, AppSettings.CurrentPage)
                    Assert.Equal("- 3 -", memo.PageNumberBox.Text)
                    top.ExitMenuItem.PerformClick()
                    Ui.Pump()

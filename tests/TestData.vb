@@ -9,22 +9,22 @@ Friend Module TestData
     Friend Function NewBase() As String
         Dim base As String = Path.Combine(Path.GetTempPath(), "memo-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(base)
-        AppSettings.ShowToolbar = False
-        AppSettings.SearchText = base
-        AppSettings.DataRootFolder = base & "\DATA\MEMO\"
-        AppSettings.ArchiveRoot = base & "\DATA\TENPU\"
-        AppSettings.TemplateText = base & "\DATA\TEIKEI\"
-        AppSettings.ExportFolder = base & "\DATA\WORK\"
-        AppSettings.BackupFolder = base & "\DATA\BUNRUI\"
+        AppSettings.ReadOnlyMode = False
+        AppSettings.BaseFolder = base
+        AppSettings.MemoFolder = base & "\DATA\MEMO\"
+        AppSettings.AttachmentFolder = base & "\DATA\TENPU\"
+        AppSettings.TemplateFolder = base & "\DATA\TEIKEI\"
+        AppSettings.WorkFolder = base & "\DATA\WORK\"
+        AppSettings.CategoryFolder = base & "\DATA\BUNRUI\"
         AppSettings.LayoutFilePath = base & "\DATA\FUSEN.DAT"
-        AppSettings.StatusMessage = base & "\DATA\SHIORI.DAT"
-        AppSettings.LastError = base & "\DATA\MOKUJI.DAT"
+        AppSettings.BookmarkFilePath = base & "\DATA\SHIORI.DAT"
+        AppSettings.ContentsFilePath = base & "\DATA\MOKUJI.DAT"
         Return base
     End Function
 
     ' Writes a page's .txt the way the search reads it, and dates its last write.
     Friend Sub WritePage(ByVal page As Integer, ByVal text As String, ByVal written As Date)
-        Dim folder As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(page)
+        Dim folder As String = AppSettings.MemoFolder & PageCache.FolderPrefix(page)
         Directory.CreateDirectory(folder)
         Dim file As String = folder & page.ToString("00000") & ".txt"
         IO.File.WriteAllText(file, text, System.Text.Encoding.GetEncoding(932))

@@ -5,7 +5,7 @@ Imports System.Globalization
 Namespace App
     ''' <summary>
     ''' Module members are shared by the whole program. The search and folder functions read
-    ''' DataRootFolder, BackupFolder and ArchiveRoot from here, so those must be set before any
+    ''' MemoFolder, CategoryFolder and AttachmentFolder from here, so those must be set before any
     ''' call.
     ''' </summary>
     Module AppSettings
@@ -18,58 +18,58 @@ Namespace App
 #End Region
 
 #Region "変数宣言"
-        Public SpareCounterOne As Integer
-        Public SpareCounterTwo As Integer
-        Public SpareCounterThree As Integer
-        Public SpareCounterFour As Integer
+        Public FindTop As Integer
+        Public FindLeft As Integer
+        Public FindHeight As Integer
+        Public FindWidth As Integer
         Public SavedIndexes() As Integer
         Public ActiveIndex As Integer
-        Public LastPageNumber As Integer
-        Public SelectedPage As Integer
-        Public AutoSaveEnabled As Boolean = False
+        Public ScreenBottom As Integer
+        Public ScreenRight As Integer
+        Public ExitWithoutSaving As Boolean = False
         Public Version As String = "1.06"
         Public WindowCaption As String = "Shelf's MemoNavi"
         Public SettingsFileName As String = "MemoNavi.ini"
-        Public ShowToolbar As Boolean = True
-        Public LastOpenedPath As String = ""
-        Public IsDirty As Boolean = False
-        Public ZoomPercent As Integer = 100
-        Public PrintOffset As Integer = 0
-        Public ConfirmDelete As Boolean = True
-        Public MinPageNumber As Integer = 1
+        Public ReadOnlyMode As Boolean = True
+        Public ReadModeTitle As String = ""
+        Public SizeMoveGuard As Boolean = False
+        Public OpacityPercent As Integer = 100
+        Public FindSortOrder As Integer = 0
+        Public FindOption As Boolean = True
+        Public CurrentPage As Integer = 1
         Public UpperPageLimit As Integer = 99999
-        Public PendingChanges As Integer = 0
-        Public RetryCount As Integer = 0
-        Public PageSpacing As Integer = 10
-        Public FontIndex As Integer = 0
-        Public EnableSearch As Boolean = True
-        Public SnapToGrid As Boolean = True
-        Public IsLocked As Boolean = False
-        Public AllowResize As Boolean = True
-        Public ShowGrid As Boolean = False
-        Public ShowDateStamp As Boolean = True
+        Public ContentsSortMode As Integer = 0
+        Public ContentsTitleMode As Integer = 0
+        Public ContentsSortCount As Integer = 10
+        Public ContentsStartRange As Integer = 0
+        Public KeyInputSave As Boolean = True
+        Public ContentsLocked As Boolean = True
+        Public IsResident As Boolean = False
+        Public FastOpen As Boolean = True
+        Public AlwaysOnTop As Boolean = False
+        Public FindListAllSave As Boolean = True
         ''' <summary>
         ''' Nine flag digits, each read by position in FormatCurrentDate: 1 calendar, 2 separator, 3
         ''' time, 4 colon or kanji time, 5 twelve-hour with AM/PM, 6 English AM/PM, 7 zero padding,
         ''' 8 full-width, 9 weekday. Position 5 acts on "1"; the others act on "0".
         ''' </summary>
         Public DateFormatCode As String = "000000000"
-        Public SearchText As String = ""
-        Public DataRootFolder As String = ""
-        Public ArchiveRoot As String = ""
-        Public BackupFolder As String = ""
-        Public ExportFolder As String = ""
-        Public TemplateText As String = ""
-        Public StatusMessage As String = ""
+        Public BaseFolder As String = ""
+        Public MemoFolder As String = ""
+        Public AttachmentFolder As String = ""
+        Public CategoryFolder As String = ""
+        Public WorkFolder As String = ""
+        Public TemplateFolder As String = ""
+        Public BookmarkFilePath As String = ""
         Public LayoutFilePath As String = ""
-        Public LastError As String = ""
-        Public RecentFiles(4) As String
-        Public UseDefaultColors As Boolean = True
-        Public ColorNames(8) As String
-        Public ColorValues(8) As Integer
-        Public SelectedColorIndex As Integer = 0
-        Public ColorScheme As Integer = 2
-        Public TitleStyle As Integer = 2
+        Public ContentsFilePath As String = ""
+        Public TemplateNames(4) As String
+        Public ShowCategory As Boolean = True
+        Public HotKeyNames(8) As String
+        Public HotKeyModes(8) As Integer
+        Public NotesTopMost As Integer = 0
+        Public RtbLanguageOption As Integer = 2
+        Public SavedRtbLanguageOption As Integer = 2
         Public AccentRed As Integer = 0
         Public AccentGreen As Integer = 0
         Public AccentBlue As Integer = 0
@@ -83,7 +83,7 @@ Namespace App
         ''' Selects the palette in ApplyColorScheme; only 1 to 8 change the colours.
         ''' </summary>
         Public ThemeId As Integer = 2
-        Public ItemsPerPage As Integer = 50
+        Public IndexTabHeight As Integer = 50
 
 #End Region
 
@@ -142,14 +142,14 @@ Namespace App
             Dim irec As Integer = 0 '検索対象件数
             Dim pbackhead As String
             Dim arr As New ArrayList
-            ' Dates and page text are always read from the .txt under DataRootFolder. Only the
-            ' file listing moves to BackupFolder when backshu is not empty.
-            pbackhead = System.IO.Path.Combine(DataRootFolder, pback)
+            ' Dates and page text are always read from the .txt under MemoFolder. Only the
+            ' file listing moves to CategoryFolder when backshu is not empty.
+            pbackhead = System.IO.Path.Combine(MemoFolder, pback)
             Dim chksers As String = ""
             If backshu = "" Then
                 chksers = pbackhead
             Else
-                chksers = System.IO.Path.Combine(BackupFolder, pback)
+                chksers = System.IO.Path.Combine(CategoryFolder, pback)
             End If
             If System.IO.Directory.Exists(chksers) Then
                 Dim di As New System.IO.DirectoryInfo(chksers)
@@ -180,24 +180,24 @@ Namespace App
                 End If
 
                 Dim spfi As System.IO.FileInfo
-                Dim tmppath As String
+                Dim pagenum As String
                 For Each spfi In spfis
                     irec = irec + 1
-                    tmppath = Path.GetFileName(spfi.Name)
+                    pagenum = Path.GetFileName(spfi.Name)
                     If backshu = "" Then
                         ' The name is reparsed as Integer and reformatted, so "123.txt" gives
                         ' "00123". A name that is not a whole number makes CType throw and ends
                         ' the whole search.
-                        tmppath = CType(Path.GetFileName(Replace(spfi.Name, ".txt", "")), Integer).ToString("00000")
+                        pagenum = CType(Path.GetFileName(Replace(spfi.Name, ".txt", "")), Integer).ToString("00000")
                     Else
-                        tmppath = CType(Path.GetFileName(Replace(spfi.Name, ".dat", "")), Integer).ToString("00000")
+                        pagenum = CType(Path.GetFileName(Replace(spfi.Name, ".dat", "")), Integer).ToString("00000")
                     End If
                     ' With pattern 3, both the creation day and the last-write day must fall in
                     ' range. Any pattern other than 1, 2 or 3 applies no date test.
                     If dattype = 1 Or dattype = 3 Then
                         ' File.GetCreationTime on a missing file returns a fixed very early time
                         ' instead of throwing, so a number with no .txt fails any start bound.
-                        dtmp = File.GetCreationTime(Path.Combine(pbackhead, tmppath + ".txt"))
+                        dtmp = File.GetCreationTime(Path.Combine(pbackhead, pagenum + ".txt"))
                         ire = CType(dtmp.ToString("yyyyMMdd"), Long)
                         If Not edate1.Equals(String.Empty) Then
                             If istmp > ire Then
@@ -212,7 +212,7 @@ Namespace App
                     End If
 
                     If dattype = 2 Or dattype = 3 Then
-                        dtmp = File.GetLastWriteTime(System.IO.Path.Combine(pbackhead, tmppath + ".txt"))
+                        dtmp = File.GetLastWriteTime(System.IO.Path.Combine(pbackhead, pagenum + ".txt"))
                         ire = CType(dtmp.ToString("yyyyMMdd"), Long)
                         If Not edate1.Equals(String.Empty) Then
                             If istmp > ire Then
@@ -226,10 +226,10 @@ Namespace App
                         End If
                     End If
 
-                    ' smart looks for the page folder under ArchiveRoot through PageFolderExists,
+                    ' smart looks for the page folder under AttachmentFolder through AttachmentFolderExists,
                     ' not under pbackhead.
                     If smart Then
-                        If Not PageFolderExists(tmppath) Then
+                        If Not AttachmentFolderExists(pagenum) Then
                             Continue For
                         End If
                     End If
@@ -237,12 +237,12 @@ Namespace App
                     ' With no search words the number is kept without opening any file. With
                     ' words, a number whose .txt is missing is dropped.
                     If serStr.Equals(String.Empty) Then
-                        arr.Add(CType(tmppath, String))
+                        arr.Add(pagenum)
                     Else
                         '00000.txtを開いて検索
-                        If System.IO.File.Exists(System.IO.Path.Combine(pbackhead, tmppath + ".txt")) Then
-                            If ChkSubserch(System.IO.Path.Combine(pbackhead, tmppath + ".txt"), serStr) Then
-                                arr.Add(CType(tmppath, String))
+                        If System.IO.File.Exists(System.IO.Path.Combine(pbackhead, pagenum + ".txt")) Then
+                            If ChkSubserch(System.IO.Path.Combine(pbackhead, pagenum + ".txt"), serStr) Then
+                                arr.Add(pagenum)
                             End If
                         End If
                     End If
@@ -271,9 +271,9 @@ Namespace App
         ''' <returns>検索条件に合致すればTrue</returns>
         Public Function PageMatches(ByVal serf As String, ByVal serstr As String, ByVal vDattype As Integer, ByVal proDate1 As String, ByVal proDate2 As String, ByVal vDatFileName As String, ByVal smart As Boolean) As Boolean
             ' The path is joined by plain concatenation, so any separators must come from
-            ' DataRootFolder or PageCache.FolderPrefix. A serf that is not a whole number makes
+            ' MemoFolder or PageCache.FolderPrefix. A serf that is not a whole number makes
             ' CType throw.
-            Dim tarf As String = DataRootFolder + PageCache.FolderPrefix(CType(serf, Integer)) + CType(serf, Integer).ToString("00000") + ".txt"
+            Dim tarf As String = MemoFolder + PageCache.FolderPrefix(CType(serf, Integer)) + CType(serf, Integer).ToString("00000") + ".txt"
             Dim sfi As System.IO.FileInfo
 
             If File.Exists(tarf) Then
@@ -323,7 +323,7 @@ Namespace App
 
                 'smartセレクト状態の除外項目チェック
                 If smart Then
-                    If Not PageFolderExists(CType(serf, Integer).ToString("00000")) Then
+                    If Not AttachmentFolderExists(CType(serf, Integer).ToString("00000")) Then
                         Return False
                     End If
                 End If
@@ -349,7 +349,7 @@ Namespace App
                 End If
                 'smartセレクト状態の除外項目チェック
                 If smart Then
-                    If Not PageFolderExists(CType(serf, Integer).ToString("00000")) Then
+                    If Not AttachmentFolderExists(CType(serf, Integer).ToString("00000")) Then
                         Return False
                     End If
                 End If
@@ -474,7 +474,6 @@ Namespace App
         ''' <param name="b">キーワードが含まれているか調べる元</param>
         ''' <returns>１つでも含まれていない値があればfalseを返す</returns>
         Public Function ContainsAllWords(ByRef a As String, ByVal b As String) As Boolean
-            Dim bmax As Integer = -1
             Dim gyo() As String
             Dim spc() As String
             Dim str0 As String = ""
@@ -511,8 +510,8 @@ Namespace App
                 ' fails the match.
                 If InStr(1, source, spc(i)) = 0 Then Return False
             Next
-            ' Reaching here means every word was found; bmax is -1, which converts to True.
-            Return bmax
+            ' Reaching here means every word was found.
+            Return True
         End Function
 
         '選択した00000.txtファイルの内容を確認する
@@ -781,9 +780,6 @@ Namespace App
             Dim str As String
             '
             Try
-                Dim fl_attribute As IO.FileAttributes
-                Dim cv_path As String = vp
-                fl_attribute = Nothing
                 ' A byte order mark in the file overrides shift_jis because detection is on.
                 ts = New StreamReader(vp, System.Text.Encoding.GetEncoding("shift_jis"), True)
                 str = ts.ReadToEnd
@@ -825,7 +821,7 @@ Namespace App
         ''' <returns>argb数値に変換して返す</returns>
         Public Function ColorToArgb(ByVal z As Color) As Integer
             '
-            Return CType(z.ToArgb, Integer)
+            Return z.ToArgb
 
         End Function
         ''' <summary>
@@ -860,13 +856,11 @@ Namespace App
         Public Function LoadLayoutItems(ByRef z() As PageCache.LayoutRecord) As Boolean
             '
             Dim dta As New DataTable
-            Dim bdd As String
             ' Cleared first, so the caller never keeps records from an earlier load.
             ReDim z(-1)
             '
 
             'ファイル読み込み部分
-            bdd = LayoutFilePath
             ' A missing layout file counts as success with an empty array, so True does not mean
             ' any rows were read.
             If Not System.IO.File.Exists(LayoutFilePath) Then
@@ -875,7 +869,7 @@ Namespace App
 
             Try
                 ' Code page 932 is Shift_JIS, the same encoding ReadFileShiftJis uses.
-                Using parser As New FileIO.TextFieldParser(bdd, System.Text.Encoding.GetEncoding(932))
+                Using parser As New FileIO.TextFieldParser(LayoutFilePath, System.Text.Encoding.GetEncoding(932))
                     dta.Columns.Add("INO", Type.GetType("System.String"))
                     dta.Columns.Add("top", Type.GetType("System.String"))
                     dta.Columns.Add("left", Type.GetType("System.String"))
@@ -904,14 +898,14 @@ Namespace App
                             ReDim Preserve z(UBound(z) + 1)
                         End If
                         '
-                        z(UBound(z)).Top = CType(inewrow(0), Integer)
-                        z(UBound(z)).Height = CType(inewrow(1), Integer)
+                        z(UBound(z)).PageNumber = CType(inewrow(0), Integer)
+                        z(UBound(z)).Top = CType(inewrow(1), Integer)
                         z(UBound(z)).Left = CType(inewrow(2), Integer)
                         z(UBound(z)).Width = CType(inewrow(3), Integer)
-                        z(UBound(z)).Index = CType(inewrow(4), Integer)
-                        z(UBound(z)).Id = CType(inewrow(5), Integer)
-                        z(UBound(z)).IsVisible = CType(inewrow(6), Boolean)
-                        z(UBound(z)).IsDefault = CType(inewrow(7), Boolean)
+                        z(UBound(z)).Height = CType(inewrow(4), Integer)
+                        z(UBound(z)).Color = CType(inewrow(5), Integer)
+                        z(UBound(z)).CloseBoxVisible = CType(inewrow(6), Boolean)
+                        z(UBound(z)).MoveBoxVisible = CType(inewrow(7), Boolean)
                         z(UBound(z)).Title = CType(inewrow(8), String)
                     End While
                 End Using
@@ -934,10 +928,10 @@ Namespace App
         Public Function IsItemInUse(ByRef z As PageCache.LayoutRecord) As Object
             '
             Dim atari As Integer = 0
-            If Not IsNothing(PageCache.OpenPages) Then
-                For atari = 0 To UBound(PageCache.OpenPages)
+            If Not IsNothing(PageCache.OpenNotes) Then
+                For atari = 0 To UBound(PageCache.OpenNotes)
                     '配列内をなめて
-                    If PageCache.OpenPages(atari).CurrentNote.Top = z.Top Then
+                    If PageCache.OpenNotes(atari).CurrentNote.PageNumber = z.PageNumber Then
                         Return True     '探すものがあればtrueを返す
                     End If
                 Next
@@ -990,9 +984,9 @@ Namespace App
         ''' </summary>
         ''' <param name="z">5けた自然数文字列</param>
         ''' <returns>存在するならTrue</returns>
-        Public Function PageFolderExists(ByVal z As String) As Boolean
+        Public Function AttachmentFolderExists(ByVal z As String) As Boolean
             '
-            Dim zoru As String = ArchiveRoot + PageCache.FolderPrefix(CType(z, Integer)) + CType(z, Integer).ToString("00000")
+            Dim zoru As String = AttachmentFolder + PageCache.FolderPrefix(CType(z, Integer)) + CType(z, Integer).ToString("00000")
             '
             If System.IO.Directory.Exists(zoru) Then
                 Return True
@@ -1047,8 +1041,8 @@ Namespace App
         ''' 5けた数字名のサブフォルダを配列で返す
         ''' </summary>
         ''' <param name="pback">目当てのフォルダ</param>
-        ''' <param name="shortName">Trueならフルパス、Falseならフォルダ名のみ</param>
-        Public Function GetNumericSubfolders(ByVal pback As String, Optional ByVal shortName As Boolean = True) As String()
+        ''' <param name="fullPath">Trueならフルパス、Falseならフォルダ名のみ</param>
+        Public Function GetNumericSubfolders(ByVal pback As String, Optional ByVal fullPath As Boolean = True) As String()
             '
             Dim adrname() As String = New String() {}
             '
@@ -1063,10 +1057,10 @@ Namespace App
                     ' Only names of exactly five digits pass.
                     If System.Text.RegularExpressions.Regex.IsMatch(System.IO.Path.GetFileName(adrname(zn)), "^[0-9]{5}$") Then
                         'ここで追加
-                        If shortName Then
-                            ' shortName True keeps the full path; False keeps just the folder
+                        If fullPath Then
+                            ' fullPath True keeps the full path; False keeps just the folder
                             ' name.
-                            arr.Add(CType(adrname(zn), String))
+                            arr.Add(adrname(zn))
                         Else
                             arr.Add(System.IO.Path.GetFileName(adrname(zn)))
                         End If
@@ -1091,7 +1085,7 @@ Namespace App
             Dim blglist() As String = New String() {}
             Dim baklist() As String = New String() {}
             '
-            alllist = GetNumericSubfolders(ArchiveRoot, True)
+            alllist = GetNumericSubfolders(AttachmentFolder, True)
             Dim zsk As Object
             Dim zsk2 As Object
             For ena = 0 To alllist.Length - 1
@@ -1099,11 +1093,11 @@ Namespace App
                 ' calls below compare.
                 alllist(ena) = CType(System.IO.Path.GetFileName(alllist(ena)), Integer).ToString("00000")
             Next
-            blglist = GetNumericSubfolders(DataRootFolder, True)
+            blglist = GetNumericSubfolders(MemoFolder, True)
             For ena = 0 To blglist.Length - 1
                 blglist(ena) = CType(System.IO.Path.GetFileName(blglist(ena)), Integer).ToString("00000")
             Next
-            baklist = GetNumericSubfolders(BackupFolder, True)
+            baklist = GetNumericSubfolders(CategoryFolder, True)
             For ena = 0 To baklist.Length - 1
                 baklist(ena) = CType(System.IO.Path.GetFileName(baklist(ena)), Integer).ToString("00000")
             Next

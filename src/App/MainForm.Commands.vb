@@ -15,29 +15,29 @@ Namespace App
             '純色だけに制限する
             cd.SolidColorOnly = False
 
-            cd.CustomColors = New Integer(15) {PageCache.PageCounts(0), PageCache.PageCounts(1), PageCache.PageCounts(2), PageCache.PageCounts(3), _
-            PageCache.PageCounts(4), PageCache.PageCounts(5), PageCache.PageCounts(6), PageCache.PageCounts(7), _
-            PageCache.PageCounts(8), PageCache.PageCounts(9), PageCache.PageCounts(10), PageCache.PageCounts(11), _
-            PageCache.PageCounts(12), PageCache.PageCounts(13), PageCache.PageCounts(14), PageCache.PageCounts(15)}
+            cd.CustomColors = New Integer(15) {PageCache.CustomColors(0), PageCache.CustomColors(1), PageCache.CustomColors(2), PageCache.CustomColors(3), _
+            PageCache.CustomColors(4), PageCache.CustomColors(5), PageCache.CustomColors(6), PageCache.CustomColors(7), _
+            PageCache.CustomColors(8), PageCache.CustomColors(9), PageCache.CustomColors(10), PageCache.CustomColors(11), _
+            PageCache.CustomColors(12), PageCache.CustomColors(13), PageCache.CustomColors(14), PageCache.CustomColors(15)}
 
             '色選択ダイアログを表示する
             If cd.ShowDialog() = DialogResult.OK Then
                 Dim i As Integer
                 For i = 0 To 19
                     If IsNothing(IndexButtons(i).ContextMenuStrip) = False Then
-                        PageCache.Records(i).Kind = AppSettings.ColorToArgb(cd.Color)
+                        PageCache.Bookmarks(i).Color = AppSettings.ColorToArgb(cd.Color)
                     End If
                 Next i
 
-                For i = 0 To PageCache.PageCounts.Length - 1
-                    PageCache.PageCounts(i) = cd.CustomColors(i)
+                For i = 0 To PageCache.CustomColors.Length - 1
+                    PageCache.CustomColors(i) = cd.CustomColors(i)
                 Next
             End If
             Call UpdateIndexButtons()
         End Sub
 
         Private Sub OnToggleIndexTabClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleIndexTabButton.Click
-            Call ToggleIndexTab(AppSettings.MinPageNumber)
+            Call ToggleIndexTab(AppSettings.CurrentPage)
         End Sub
 
         Public Function ToggleIndexTab(ByVal pageNumber As Integer) As Integer
@@ -47,20 +47,20 @@ Namespace App
             empty = -1
 
             For i = 0 To 19
-                If PageCache.Records(i).Number = pageNumber Then
+                If PageCache.Bookmarks(i).Number = pageNumber Then
                     existing = i
                     Exit For
                 End If
             Next i
 
             If existing > -1 Then
-                PageCache.Records(existing).Number = -1
-                PageCache.Records(existing).Label = ""
+                PageCache.Bookmarks(existing).Number = -1
+                PageCache.Bookmarks(existing).Label = ""
                 ToggleIndexTab = 2
             Else
                 Dim btm As Integer = 0
                 For i = 0 To 19
-                    If PageCache.Records(i).Number > -1 Then
+                    If PageCache.Bookmarks(i).Number > -1 Then
                         If btm < IndexButtons(i).Top Then
                             btm = IndexButtons(i).Top
                         End If
@@ -68,22 +68,22 @@ Namespace App
                 Next i
 
                 For i = 0 To 19
-                    If PageCache.Records(i).Number = -1 Then
+                    If PageCache.Bookmarks(i).Number = -1 Then
                         empty = i
                         Exit For
                     End If
                 Next i
 
                 If empty > -1 Then
-                    PageCache.Records(empty).Number = pageNumber
+                    PageCache.Bookmarks(empty).Number = pageNumber
                     Randomize()
                     Dim c(2) As Integer
                     c(0) = Int((255) * Rnd()) + 1
                     c(1) = Int((255) * Rnd()) + 1
                     c(2) = Int((255) * Rnd()) + 1
 
-                    PageCache.Records(empty).Kind = AppSettings.ColorToArgb(ColorTranslator.FromWin32(RGB(c(0), c(1), c(2))))
-                    PageCache.Records(empty).Label = ""
+                    PageCache.Bookmarks(empty).Color = AppSettings.ColorToArgb(ColorTranslator.FromWin32(RGB(c(0), c(1), c(2))))
+                    PageCache.Bookmarks(empty).Label = ""
                     If btm = 0 Then
                         IndexButtons(empty).Top = 56
                     Else
@@ -150,8 +150,8 @@ Namespace App
             If IsNothing(IndexButtons) = False Then
                 Dim i As Integer
                 For i = 0 To IndexButtons.Length - 1
-                    If (Me.Height - IndexButtons(i).Top - hg) > AppSettings.ItemsPerPage Then
-                        IndexButtons(i).Height = AppSettings.ItemsPerPage
+                    If (Me.Height - IndexButtons(i).Top - hg) > AppSettings.IndexTabHeight Then
+                        IndexButtons(i).Height = AppSettings.IndexTabHeight
                     Else
                         IndexButtons(i).Height = Me.Height - IndexButtons(i).Top - hg
                     End If
@@ -206,32 +206,32 @@ Namespace App
         End Sub
 
         Private Sub OnLoadTemplate01Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template1MenuItem.Click
-            If System.IO.File.Exists(AppSettings.TemplateText & "01.rtf") = True Then
-                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "01.rtf")
+            If System.IO.File.Exists(AppSettings.TemplateFolder & "01.rtf") = True Then
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & "01.rtf")
             End If
         End Sub
 
         Private Sub OnLoadTemplate02Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template2MenuItem.Click
-            If System.IO.File.Exists(AppSettings.TemplateText & "02.rtf") = True Then
-                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "02.rtf")
+            If System.IO.File.Exists(AppSettings.TemplateFolder & "02.rtf") = True Then
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & "02.rtf")
             End If
         End Sub
 
         Private Sub OnLoadTemplate03Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template3MenuItem.Click
-            If System.IO.File.Exists(AppSettings.TemplateText & "03.rtf") = True Then
-                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "03.rtf")
+            If System.IO.File.Exists(AppSettings.TemplateFolder & "03.rtf") = True Then
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & "03.rtf")
             End If
         End Sub
 
         Private Sub OnLoadTemplate04Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template4MenuItem.Click
-            If System.IO.File.Exists(AppSettings.TemplateText & "04.rtf") = True Then
-                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "04.rtf")
+            If System.IO.File.Exists(AppSettings.TemplateFolder & "04.rtf") = True Then
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & "04.rtf")
             End If
         End Sub
 
         Private Sub OnLoadTemplate05Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Template5MenuItem.Click
-            If System.IO.File.Exists(AppSettings.TemplateText & "05.rtf") = True Then
-                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & "05.rtf")
+            If System.IO.File.Exists(AppSettings.TemplateFolder & "05.rtf") = True Then
+                MemoBox.SelectedRtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & "05.rtf")
             End If
         End Sub
 
@@ -248,11 +248,11 @@ Namespace App
 
             If e.KeyChar = ControlChars.Cr Then
                 If Integer.TryParse(PageNumberBox.Text, Nothing) = False Then
-                    PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                    PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
                     Return
                 End If
                 If CInt(PageNumberBox.Text) < 0 Then
-                    PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                    PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
                     Return
                 End If
 
@@ -330,11 +330,11 @@ Namespace App
 
         Private Sub OnPageNumberLostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles PageNumberBox.LostFocus
             If IsNumeric(PageNumberBox.Text) = False Then
-                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
                 Return
             End If
             If CInt(PageNumberBox.Text) < 0 Then
-                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
+                PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
                 Return
             End If
             If CInt(PageNumberBox.Text) <> 0 Then
@@ -348,24 +348,24 @@ Namespace App
         Public Function TryCreateNote(ByVal pageNumber As String) As Boolean
             Dim rec As PageCache.LayoutRecord
             TryCreateNote = False
-            Call PageCache.RemoveClosedPages()
-            rec.Top = CInt(pageNumber)
+            Call PageCache.RemoveClosedNotes()
+            rec.PageNumber = CInt(pageNumber)
             rec.Left = 20
-            rec.Height = 20
-            rec.Width = PageCache.WindowState.Width
-            rec.Index = PageCache.WindowState.Height
-            rec.Id = PageCache.WindowState.Color
+            rec.Top = 20
+            rec.Width = PageCache.NoteSettings.Width
+            rec.Height = PageCache.NoteSettings.Height
+            rec.Color = PageCache.NoteSettings.Color
             rec.Title = ""
-            rec.IsVisible = True
+            rec.CloseBoxVisible = True
             rec.IsLocked = True
-            rec.IsDefault = True
+            rec.MoveBoxVisible = True
             If CBool(AppSettings.IsItemInUse(rec)) Then
                 Return False
             End If
 
             Dim cnt As Integer = 0
-            If IsNothing(PageCache.OpenPages) = False Then
-                cnt = PageCache.OpenPages.Length
+            If IsNothing(PageCache.OpenNotes) = False Then
+                cnt = PageCache.OpenNotes.Length
             End If
             If 19 < cnt Then
                 PageCache.ShowMessage(0, "")
@@ -373,33 +373,33 @@ Namespace App
             End If
 
             ' Once notes are open, a new one goes below the lowest of them (TopForm.FindFreePosition).
-            If IsNothing(PageCache.OpenPages) = False Then
-                My.Forms.TopForm.FindFreePosition(rec.Height, rec.Left)
+            If IsNothing(PageCache.OpenNotes) = False Then
+                My.Forms.TopForm.FindFreePosition(rec.Top, rec.Left)
             End If
 
-            If IsNothing(PageCache.OpenPages) Then
-                ReDim PageCache.OpenPages(0)
-                PageCache.OpenPages(0) = New StickyNoteForm()
+            If IsNothing(PageCache.OpenNotes) Then
+                ReDim PageCache.OpenNotes(0)
+                PageCache.OpenNotes(0) = New StickyNoteForm()
             Else
-                ReDim Preserve PageCache.OpenPages(UBound(PageCache.OpenPages) + 1)
-                PageCache.OpenPages(UBound(PageCache.OpenPages)) = New StickyNoteForm()
+                ReDim Preserve PageCache.OpenNotes(UBound(PageCache.OpenNotes) + 1)
+                PageCache.OpenNotes(UBound(PageCache.OpenNotes)) = New StickyNoteForm()
             End If
 
-            If PageCache.WindowState.TitleLineView = 1 Then
-                PageCache.OpenPages(UBound(PageCache.OpenPages)).LineBox.Visible = True
+            If PageCache.NoteSettings.TitleLineView = 1 Then
+                PageCache.OpenNotes(UBound(PageCache.OpenNotes)).LineBox.Visible = True
             Else
-                PageCache.OpenPages(UBound(PageCache.OpenPages)).LineBox.Visible = False
+                PageCache.OpenNotes(UBound(PageCache.OpenNotes)).LineBox.Visible = False
             End If
 
-            If PageCache.WindowState.ColorMode = 1 Then
-                PageCache.OpenPages(UBound(PageCache.OpenPages)).ShowNote(rec, 0, True)
+            If PageCache.NoteSettings.ColorMode = 1 Then
+                PageCache.OpenNotes(UBound(PageCache.OpenNotes)).ShowNote(rec, 0, True)
             Else
-                rec.Id = PageCache.WindowState.Color
-                PageCache.OpenPages(UBound(PageCache.OpenPages)).ShowNote(rec, 1, True)
+                rec.Color = PageCache.NoteSettings.Color
+                PageCache.OpenNotes(UBound(PageCache.OpenNotes)).ShowNote(rec, 1, True)
             End If
 
-            If IsNothing(PageCache.OpenPages(UBound(PageCache.OpenPages))) = False Then
-                PageCache.OpenPages(UBound(PageCache.OpenPages)).Show()
+            If IsNothing(PageCache.OpenNotes(UBound(PageCache.OpenNotes))) = False Then
+                PageCache.OpenNotes(UBound(PageCache.OpenNotes)).Show()
             End If
             Return True
         End Function
@@ -460,13 +460,13 @@ Namespace App
 
         Private Sub OnToggleNoteClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoteMenuItem.Click
 
-            Dim objstr As String = AppSettings.MinPageNumber.ToString("00000")
+            Dim objstr As String = AppSettings.CurrentPage.ToString("00000")
 
             If TryCreateNote(objstr) = False Then
                 Dim i As Integer
-                For i = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(i).CurrentNote.Top = objstr Then
-                        If PageCache.OpenPages(i).CloseBox.Visible = True Then
+                For i = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(i).CurrentNote.PageNumber = objstr Then
+                        If PageCache.OpenNotes(i).CloseBox.Visible = True Then
                             Exit For
                         Else
                             If PageCache.ShowMessage(10, "") = vbNo Then
@@ -478,9 +478,9 @@ Namespace App
                     End If
                 Next i
 
-                For i = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(i).CurrentNote.Top = objstr Then
-                        PageCache.OpenPages(i).CloseNote()
+                For i = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(i).CurrentNote.PageNumber = objstr Then
+                        PageCache.OpenNotes(i).CloseNote()
                     End If
                 Next i
             Else
@@ -493,13 +493,13 @@ Namespace App
 #Region " subroutine of Memoup"
 
         Public Sub UpdateNoteAttachments()
-            If IsNothing(PageCache.OpenPages) = False Then
+            If IsNothing(PageCache.OpenNotes) = False Then
                 Dim i As Object
 
-                For i = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(i).Visible = True Then
-                        If PageCache.OpenPages(i).CurrentNote.Top = AppSettings.MinPageNumber Then
-                            PageCache.OpenPages(i).UpdateAttachmentVisibility()
+                For i = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(i).Visible = True Then
+                        If PageCache.OpenNotes(i).CurrentNote.PageNumber = AppSettings.CurrentPage Then
+                            PageCache.OpenNotes(i).UpdateAttachmentVisibility()
                         End If
                     End If
                 Next i
@@ -512,24 +512,24 @@ Namespace App
 
         Private Sub OnDeleteAttachmentClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteAttachmentMenuItem.Click
 
-            If AppSettings.ShowToolbar = True Then
+            If AppSettings.ReadOnlyMode = True Then
                 Exit Sub
             Else
                 If Me.AttachmentList.Items.Count > 0 Then
                     If IsNothing(Me.AttachmentList.SelectedItem) = False Then
-                        If PageFiles.DeleteAttachment(Me.AttachmentList.SelectedItem.ToString(), AppSettings.MinPageNumber) = True Then
+                        If PageFiles.DeleteAttachment(Me.AttachmentList.SelectedItem.ToString(), AppSettings.CurrentPage) = True Then
                             Me.AttachmentList.Items.Remove(Me.AttachmentList.SelectedItem.ToString())
                         End If
-                        Dim objstr As String = AppSettings.MinPageNumber.ToString("00000")
-                        If PageCache.CountEntries(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & objstr) = 0 Then
-                            PageCache.DeleteFolder(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & objstr)
+                        Dim objstr As String = AppSettings.CurrentPage.ToString("00000")
+                        If PageCache.CountEntries(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & objstr) = 0 Then
+                            PageCache.DeleteFolder(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & objstr)
                         End If
 
-                        If PageCache.CountEntries(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber)) <= 0 Then
-                            System.IO.Directory.Delete(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber), True)
+                        If PageCache.CountEntries(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage)) <= 0 Then
+                            System.IO.Directory.Delete(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage), True)
                         End If
                     End If
-                    DeleteEmptyPage(AppSettings.MinPageNumber)
+                    DeleteEmptyPage(AppSettings.CurrentPage)
                     UpdateListState()
                 End If
             End If
@@ -564,7 +564,7 @@ Namespace App
 
         Private Sub RefreshGridRows()
 
-            If AppSettings.SnapToGrid = False Then
+            If AppSettings.ContentsLocked = False Then
                 ContentsGrid.RowCount = 300
             End If
 
@@ -572,7 +572,7 @@ Namespace App
         End Sub
 
         Private Sub UpdateEditMode()
-            If AppSettings.ShowToolbar = True Then
+            If AppSettings.ReadOnlyMode = True Then
                 ContentsGrid.ReadOnly = True
                 ContentsGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                 ContentsGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
@@ -586,7 +586,7 @@ Namespace App
                 PasteAllFirstLinesMenuItem.Visible = False
 
             Else
-                If AppSettings.SnapToGrid = True Then
+                If AppSettings.ContentsLocked = True Then
                     ContentsGrid.ReadOnly = True
                     ContentsGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
                     ContentsGrid.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.None
@@ -621,17 +621,17 @@ Namespace App
 
         Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ContentsGrid.CellEndEdit
             ContentsGrid.ContextMenuStrip = ContentsGridMenu
-            If AppSettings.SnapToGrid = False Then
-                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
+            If AppSettings.ContentsLocked = False Then
+                PageFiles.SaveContentsFile(ContentsGrid, LastFilledRow())
             End If
         End Sub
 
         Public Function FindContentsNote() As Integer
-            If IsNothing(PageCache.OpenPages) = False Then
+            If IsNothing(PageCache.OpenNotes) = False Then
                 Dim i As Object
-                For i = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(i).Visible = True Then
-                        If PageCache.OpenPages(i).CurrentNote.Top = 0 Then
+                For i = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(i).Visible = True Then
+                        If PageCache.OpenNotes(i).CurrentNote.PageNumber = 0 Then
                             Return i
                         End If
                     End If
@@ -654,11 +654,11 @@ Namespace App
 
         Private Sub OnGridKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ContentsGrid.KeyDown
 
-            If AppSettings.SnapToGrid = True Then Exit Sub
+            If AppSettings.ContentsLocked = True Then Exit Sub
 
             If e.KeyCode = Keys.Delete Then
                 ContentsGrid.CurrentCell.Value() = ""
-                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
+                PageFiles.SaveContentsFile(ContentsGrid, LastFilledRow())
             End If
 
             If e.Control AndAlso e.KeyCode = Keys.C AndAlso CStr(ContentsGrid.CurrentCell.Value) <> "" Then
@@ -669,7 +669,7 @@ Namespace App
                 Dim iData As IDataObject = Clipboard.GetDataObject()
                 If iData.GetDataPresent(DataFormats.Text) Then
                     ContentsGrid.CurrentCell.Value() = CType(iData.GetData(DataFormats.Text), String)
-                    PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
+                    PageFiles.SaveContentsFile(ContentsGrid, LastFilledRow())
                 End If
             End If
 
@@ -678,13 +678,13 @@ Namespace App
                     Clipboard.SetText(ContentsGrid.CurrentCell.Value)
                 End If
                 ContentsGrid.CurrentCell.Value() = ""
-                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
+                PageFiles.SaveContentsFile(ContentsGrid, LastFilledRow())
             End If
         End Sub
 
         Private Sub OnCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ContentsGrid.CellDoubleClick
             Dim data As String
-            If AppSettings.SnapToGrid = True Then
+            If AppSettings.ContentsLocked = True Then
                 data = ContentsGrid.Item(1, ContentsGrid.CurrentCell.RowIndex).Value
                 If IsNumeric(data) = False Then Exit Sub
                 If CInt(data) > 0 And CInt(data) <= AppSettings.UpperPageLimit Then
@@ -702,10 +702,10 @@ Namespace App
 #Region "Command Menu Process"
 
         Private Sub OnToggleLockClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridLockMenuItem.Click
-            If AppSettings.SnapToGrid = True Then
-                AppSettings.SnapToGrid = False
+            If AppSettings.ContentsLocked = True Then
+                AppSettings.ContentsLocked = False
             Else
-                AppSettings.SnapToGrid = True
+                AppSettings.ContentsLocked = True
             End If
 
             UpdateEditMode()
@@ -725,27 +725,27 @@ Namespace App
         End Sub
 
         Private Sub OnCutCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridCutMenuItem.Click
-            If AppSettings.SnapToGrid = True Then
+            If AppSettings.ContentsLocked = True Then
                 Exit Sub
             End If
             Try
                 Clipboard.SetText(ContentsGrid.CurrentCell.Value)
                 ContentsGrid.CurrentCell.Value() = ""
-                PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
+                PageFiles.SaveContentsFile(ContentsGrid, LastFilledRow())
             Catch ex As Exception
 
             End Try
         End Sub
 
         Private Sub OnPasteCellClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridPasteMenuItem.Click
-            If AppSettings.SnapToGrid = True Then
+            If AppSettings.ContentsLocked = True Then
                 Exit Sub
             End If
             Try
                 Dim iData As IDataObject = Clipboard.GetDataObject()
                 If iData.GetDataPresent(DataFormats.Text) Then
                     ContentsGrid.CurrentCell.Value() = CType(iData.GetData(DataFormats.Text), String)
-                    PageFiles.ExportCsv(ContentsGrid, LastFilledRow())
+                    PageFiles.SaveContentsFile(ContentsGrid, LastFilledRow())
                 End If
             Catch ex As Exception
 

@@ -8,9 +8,9 @@ Partial Public Class MainForm
             Me.ContentsGrid.Visible = False
             Me.MemoBox.Visible = True
             Me.CategoryToggleButton.Visible = True
-            If AppSettings.ShowToolbar Then
+            If AppSettings.ReadOnlyMode Then
                 Me.FormatToolbarPanel.Visible = False
-                MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath
+                MyBase.ReadOnlyLabel3.Text = AppSettings.ReadModeTitle
             Else
                 Me.FormatToolbarPanel.Visible = True
             End If
@@ -21,9 +21,9 @@ Partial Public Class MainForm
             Me.FormatToolbarPanel.Visible = False
             Me.AttachmentLayout.Visible = False
             Me.CategoryToggleButton.Visible = False
-            If AppSettings.ShowToolbar Then
+            If AppSettings.ReadOnlyMode Then
                 MyBase.TocLabel.Visible = False
-                MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath & " 【目次】"
+                MyBase.ReadOnlyLabel3.Text = AppSettings.ReadModeTitle & " 【目次】"
             Else
                 MyBase.TocLabel.Visible = True
             End If
@@ -32,14 +32,14 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub OnGridToggleNoteClick(ByVal sender As Object, ByVal e As EventArgs) Handles GridNoteMenuItem.Click
-        Dim alPage As String = AppSettings.MinPageNumber.ToString("00000")
+        Dim alPage As String = AppSettings.CurrentPage.ToString("00000")
         If Me.TryCreateNote(alPage) = True Then
             Exit Sub
         End If
         Dim f As Integer
-        For f = 0 To UBound(PageCache.OpenPages)
-            If PageCache.OpenPages(f).CurrentNote.Top = alPage Then
-                If PageCache.OpenPages(f).CloseBox.Visible = False Then
+        For f = 0 To UBound(PageCache.OpenNotes)
+            If PageCache.OpenNotes(f).CurrentNote.PageNumber = alPage Then
+                If PageCache.OpenNotes(f).CloseBox.Visible = False Then
                     '非表示なら表示
                     If PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
                         Exit Sub
@@ -48,9 +48,9 @@ Partial Public Class MainForm
                 Exit For
             End If
         Next
-        For f = 0 To UBound(PageCache.OpenPages)
-            If PageCache.OpenPages(f).CurrentNote.Top = alPage Then
-                PageCache.OpenPages(f).CloseNote()
+        For f = 0 To UBound(PageCache.OpenNotes)
+            If PageCache.OpenNotes(f).CurrentNote.PageNumber = alPage Then
+                PageCache.OpenNotes(f).CloseNote()
             End If
         Next
     End Sub
@@ -77,21 +77,21 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub LoadRowPageText(ByVal sender As Object, ByVal e As System.EventArgs) Handles PasteFirstLineMenuItem.Click
-        If AppSettings.SnapToGrid Then Exit Sub
+        If AppSettings.ContentsLocked Then Exit Sub
         Dim alPage As String = Me.ContentsGrid(1, Me.ContentsGrid.CurrentCell.RowIndex).Value
         If IsNumeric(alPage) Then
             Dim ap As Integer = CInt(alPage)
             If ap > 0 Then
                 Dim pageText As String = ap.ToString("00000")
-                Dim fPath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(ap) & pageText & ".txt"
+                Dim fPath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(ap) & pageText & ".txt"
                 Me.ContentsGrid(0, Me.ContentsGrid.CurrentCell.RowIndex).Value = AppSettings.ReadFirstLines(fPath, 1)
-                PageFiles.ExportCsv(ContentsGrid, MyClass.LastFilledRow)
+                PageFiles.SaveContentsFile(ContentsGrid, MyClass.LastFilledRow)
             End If
         End If
     End Sub
 
     Private Sub OnRefreshClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteAllFirstLinesMenuItem.Click
-        If AppSettings.SnapToGrid Then Exit Sub
+        If AppSettings.ContentsLocked Then Exit Sub
         If PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
             Exit Sub
         End If
@@ -110,12 +110,12 @@ Partial Public Class MainForm
                 Dim ap As Integer = CInt(Page)
                 If ap > 0 Then
                     pageText = ap.ToString("00000")
-                    FilePath = AppSettings.DataRootFolder & PageCache.FolderPrefix(ap) & pageText & ".txt"
+                    FilePath = AppSettings.MemoFolder & PageCache.FolderPrefix(ap) & pageText & ".txt"
                     Me.ContentsGrid(0, i).Value = AppSettings.ReadFirstLines(FilePath, 1)
                 End If
             End If
         Next
-        PageFiles.ExportCsv(ContentsGrid, MyClass.LastFilledRow)
+        PageFiles.SaveContentsFile(ContentsGrid, MyClass.LastFilledRow)
         Exit Sub
     End Sub
 
@@ -151,11 +151,11 @@ Partial Public Class MainForm
     Private Sub ShowSearchWindowFromMenu(ByVal sender As Object, ByVal e As System.EventArgs) Handles FindMenuItem.Click
         If My.Forms.SearchForm.Visible = True Then
         Else
-            My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
-            My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
-            My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
-            My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
-            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
+            My.Forms.SearchForm.Top = AppSettings.FindTop
+            My.Forms.SearchForm.Left = AppSettings.FindLeft
+            My.Forms.SearchForm.Height = AppSettings.FindHeight
+            My.Forms.SearchForm.Width = AppSettings.FindWidth
+            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.FindOption
         End If
         My.Forms.SearchForm.TopMost = True
         My.Forms.SearchForm.Show()
@@ -163,28 +163,28 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub ToggleCategoryVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryToggleButton.Click
-        If AppSettings.UseDefaultColors Then
-            AppSettings.UseDefaultColors = False
+        If AppSettings.ShowCategory Then
+            AppSettings.ShowCategory = False
         Else
-            AppSettings.UseDefaultColors = True
+            AppSettings.ShowCategory = True
         End If
 
-        Me.CategoryComboBox.Visible = AppSettings.UseDefaultColors
-        If AppSettings.ShowToolbar Then
-            If AppSettings.UseDefaultColors = False Then
-                MyBase.ReadOnlyLabel3.Text = AppSettings.LastOpenedPath
+        Me.CategoryComboBox.Visible = AppSettings.ShowCategory
+        If AppSettings.ReadOnlyMode Then
+            If AppSettings.ShowCategory = False Then
+                MyBase.ReadOnlyLabel3.Text = AppSettings.ReadModeTitle
             Else
                 MyBase.ReadOnlyLabel3.Text = Me.CategoryComboBox.Text
             End If
         End If
     End Sub
 
-    Private Sub SavePageCategory(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryComboBox.SelectedValueChanged
+    Private Sub OnCategoryChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryComboBox.SelectedValueChanged
 
         If Me.CategoryComboBox.Text <> "" Then
-            PageFiles.SavePageData(AppSettings.MinPageNumber, Me.CategoryComboBox.Text)
+            PageFiles.SavePageCategory(AppSettings.CurrentPage, Me.CategoryComboBox.Text)
         Else
-            PageFiles.DeletePageData(AppSettings.MinPageNumber)
+            PageFiles.DeletePageCategory(AppSettings.CurrentPage)
         End If
 
     End Sub

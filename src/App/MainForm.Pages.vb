@@ -14,9 +14,9 @@ Partial Public Class MainForm
         If _editorReady Then
             '初回saveじゃないとき、ソフト起動から本編に来たときは強制上書き
             Try
-                PageFiles.SavePageRichText(AppSettings.MinPageNumber, AppSettings.DataRootFolder, MemoBox, forceOverwrite)
+                PageFiles.SavePageRichText(AppSettings.CurrentPage, AppSettings.MemoFolder, MemoBox, forceOverwrite)
                 'schedule以外の場合
-                If AppSettings.PendingChanges = 2 And AppSettings.RetryCount = 1 Then
+                If AppSettings.ContentsSortMode = 2 And AppSettings.ContentsTitleMode = 1 Then
                     'Scheduleの場合は保存処理をしない
                 Else
                     'コレよりも上に持っていくと２回書込をしてしまう
@@ -31,21 +31,21 @@ Partial Public Class MainForm
 
                     'メモの書き込み
                     'ファイルパス、１行目第１段を保存
-                    If pageIndex > -1 Then PageCache.OpenPages(pageIndex).UpdateGridTitle(AppSettings.MinPageNumber, firstLine)
+                    If pageIndex > -1 Then PageCache.OpenNotes(pageIndex).UpdateGridTitle(AppSettings.CurrentPage, firstLine)
                 End If
             Catch ex As IO.IOException
-                PageCache.ShowMessage(1, AppSettings.MinPageNumber & "ページの更新は出来ませんでした。" & vbNewLine & "他のアプリケーションで開かれていないか確認して下さい。")
+                PageCache.ShowMessage(1, AppSettings.CurrentPage & "ページの更新は出来ませんでした。" & vbNewLine & "他のアプリケーションで開かれていないか確認して下さい。")
             Catch ex As Exception
                 PageCache.ShowMessage(1, ex.ToString)
             End Try
             '該当ページのブックマークがビジブルであればフォーカスをとり、テキストの変更をしてそのページのものを表示する
-            If IsNothing(PageCache.OpenPages) Then
+            If IsNothing(PageCache.OpenNotes) Then
             Else
 
                 Dim i As Object
-                For i = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(i).Visible AndAlso PageCache.OpenPages(i).CurrentNote.Top = AppSettings.MinPageNumber Then
-                        PageCache.OpenPages(i).ApplyRtf(MemoBox)
+                For i = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(i).Visible AndAlso PageCache.OpenNotes(i).CurrentNote.PageNumber = AppSettings.CurrentPage Then
+                        PageCache.OpenNotes(i).ApplyRtf(MemoBox)
                     End If
                 Next
             End If
@@ -111,40 +111,40 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub GoToNextPage(ByVal sender As Object, ByVal e As System.EventArgs)
-        If AppSettings.UpperPageLimit > AppSettings.MinPageNumber Then
-            AppSettings.MinPageNumber += 1
-            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        If AppSettings.UpperPageLimit > AppSettings.CurrentPage Then
+            AppSettings.CurrentPage += 1
+            PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
-            RefreshFileList(AppSettings.MinPageNumber)
+            RefreshFileList(AppSettings.CurrentPage)
         End If
     End Sub
 
     Private Sub GoToPreviousPage(ByVal sender As Object, ByVal e As System.EventArgs)
-        If AppSettings.MinPageNumber > 1 Then
-            AppSettings.MinPageNumber -= 1
-            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        If AppSettings.CurrentPage > 1 Then
+            AppSettings.CurrentPage -= 1
+            PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
-            RefreshFileList(AppSettings.MinPageNumber)
+            RefreshFileList(AppSettings.CurrentPage)
         End If
     End Sub
 
     Public Sub OpenPage(ByRef richBox As PrintableRichTextBox, ByVal pagePath As String)
-        SetViewMode(AppSettings.MinPageNumber)
+        SetViewMode(AppSettings.CurrentPage)
         Try
             _editorReady = False
             'テキストの位置は左に初期化
             richBox.SelectionAlignment = HorizontalAlignment.Left
 
-            If AppSettings.MinPageNumber > 0 Then
+            If AppSettings.CurrentPage > 0 Then
                 'RTFファイルが見つかれば読み込み、無かったら空にする
                 LoadPageFile(richBox, pagePath)
-                PageCache.LoadPageCategory(CategoryComboBox, AppSettings.MinPageNumber)
-                If AppSettings.ShowToolbar Then
-                    If AppSettings.UseDefaultColors Then MyBase.ReadOnlyLabel3.Text = Me.CategoryComboBox.Text
+                PageCache.LoadPageCategory(CategoryComboBox, AppSettings.CurrentPage)
+                If AppSettings.ReadOnlyMode Then
+                    If AppSettings.ShowCategory Then MyBase.ReadOnlyLabel3.Text = Me.CategoryComboBox.Text
                 End If
             Else
                 PageCache.RefreshGrid(Me.ContentsGrid, 0)
@@ -174,12 +174,12 @@ Partial Public Class MainForm
                 Try
                     richBox.Rtf = AppSettings.ReadFileShiftJis(pagePath & ".rtf")
                 Catch ex As Exception
-                    If AppSettings.ShowToolbar = True Then
+                    If AppSettings.ReadOnlyMode = True Then
                     Else
                         Try
                             'ファイルコピー処理の追加
-                            File.Copy(pagePath & ".rtf", AppSettings.ExportFolder & "tmp.rtf", True)
-                            richBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.ExportFolder & "\tmp.rtf")
+                            File.Copy(pagePath & ".rtf", AppSettings.WorkFolder & "tmp.rtf", True)
+                            richBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.WorkFolder & "\tmp.rtf")
                         Catch exx As Exception
                             Throw exx
                         End Try
@@ -190,12 +190,12 @@ Partial Public Class MainForm
                 Try
                     richBox.LoadFile(pagePath & ".txt", RichTextBoxStreamType.PlainText)
                 Catch ex As Exception
-                    If AppSettings.ShowToolbar = True Then
+                    If AppSettings.ReadOnlyMode = True Then
                     Else
                         Try
                             'ファイルコピー処理の追加
-                            File.Copy(pagePath & ".txt", AppSettings.ExportFolder & "tmp.txt", True)
-                            richBox.LoadFile(AppSettings.ExportFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
+                            File.Copy(pagePath & ".txt", AppSettings.WorkFolder & "tmp.txt", True)
+                            richBox.LoadFile(AppSettings.WorkFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
                         Catch exx As Exception
                             Throw exx
                         End Try
@@ -231,11 +231,11 @@ Partial Public Class MainForm
         If IsNothing(fileName) Then Exit Sub
         Dim fullPath As String = ""
         Dim executable As StringBuilder
-        Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
+        Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
         If fileName.Contains("\") Then
             fullPath = fileName
         Else
-            fullPath = AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber & "\" & fileName
+            fullPath = AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber & "\" & fileName
         End If
 
         executable = New StringBuilder(255)
@@ -262,9 +262,9 @@ Partial Public Class MainForm
         Dim droppedFiles As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop, False), String())
 
         For Each droppedPath As String In droppedFiles
-            PageFiles.ImportAttachment(AppSettings.MinPageNumber, droppedPath)
+            PageFiles.ImportAttachment(AppSettings.CurrentPage, droppedPath)
         Next
-        Me.RefreshFileList(AppSettings.MinPageNumber)
+        Me.RefreshFileList(AppSettings.CurrentPage)
         UpdateNoteAttachments()
     End Sub
     Private Sub HandleMemoDragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles MemoBox.DragDrop
@@ -272,9 +272,9 @@ Partial Public Class MainForm
         Dim droppedFiles As String() = DirectCast(e.Data.GetData(DataFormats.FileDrop, False), String())
 
         For Each droppedPath As String In droppedFiles
-            PageFiles.ImportAttachment(AppSettings.MinPageNumber, droppedPath)
+            PageFiles.ImportAttachment(AppSettings.CurrentPage, droppedPath)
         Next
-        Me.RefreshFileList(AppSettings.MinPageNumber)
+        Me.RefreshFileList(AppSettings.CurrentPage)
         UpdateNoteAttachments()
     End Sub
     Private Sub HandleDragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles AttachmentList.DragEnter
@@ -316,11 +316,11 @@ Partial Public Class MainForm
         'パス入り文字か確認
         If IsNothing(fileName) Then Exit Sub
         Dim fullPath As String = ""
-        Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
+        Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
         If fileName.Contains("\") Then
             fullPath = fileName
         Else
-            fullPath = AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber & "\" & fileName
+            fullPath = AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber & "\" & fileName
         End If
         Diagnostics.Process.Start(fullPath)
     End Sub
@@ -328,11 +328,11 @@ Partial Public Class MainForm
         'パス入り文字か確認
         If IsNothing(fileName) Then Exit Sub
         Dim fullPath As String = ""
-        Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
+        Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
         If fileName.Contains("\") Then
             fullPath = fileName
         Else
-            fullPath = AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber & "\" & fileName
+            fullPath = AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber & "\" & fileName
         End If
         Diagnostics.Process.Start(fullPath)
     End Sub
@@ -340,7 +340,7 @@ Partial Public Class MainForm
         'Relationalファイル一覧を表示させる
         Dim folderPath As String
         Dim pageNumber As String = pageNo.ToString("00000")
-        folderPath = AppSettings.ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageNumber
+        folderPath = AppSettings.AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageNumber
         Me.AttachmentList.Items.Clear()
         If IO.Directory.Exists(folderPath) = True Then
 
@@ -356,61 +356,61 @@ Partial Public Class MainForm
         If AttachmentList.Items.Count > 0 Then
             If e.KeyCode = Keys.Delete Then
                 'スケジュールの場合は編集ボタンが無くなったので、デリートキー操作でぶっ壊れる
-                If AppSettings.ShowToolbar Then Exit Sub
+                If AppSettings.ReadOnlyMode Then Exit Sub
 
                 If Not IsNothing(AttachmentList.SelectedItem) Then
-                    If PageFiles.DeleteAttachment(AttachmentList.SelectedItem.ToString, AppSettings.MinPageNumber) = True Then
+                    If PageFiles.DeleteAttachment(AttachmentList.SelectedItem.ToString, AppSettings.CurrentPage) = True Then
                         Me.AttachmentList.Items.Remove(AttachmentList.SelectedItem.ToString)
                     End If
-                    Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-                    If PageCache.CountEntries(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber) = 0 Then
-                        PageCache.DeleteFolder(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber)
+                    Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+                    If PageCache.CountEntries(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber) = 0 Then
+                        PageCache.DeleteFolder(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber)
                     End If
 
-                    If PageCache.CountEntries(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber)) <= 0 Then
-                        Directory.Delete(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber), True)
+                    If PageCache.CountEntries(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage)) <= 0 Then
+                        Directory.Delete(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage), True)
                     End If
                 End If
             End If
-            DeleteEmptyPage(AppSettings.MinPageNumber)
+            DeleteEmptyPage(AppSettings.CurrentPage)
             UpdateListState()
         End If
 
     End Sub
 
     Private Sub OpenAttachmentFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles AttachmentFolderButton.Click
-        Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-        If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber) = True Then
-            Diagnostics.Process.Start(AppSettings.ArchiveRoot & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber)
+        Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+        If Directory.Exists(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber) = True Then
+            Diagnostics.Process.Start(AppSettings.AttachmentFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber)
         End If
     End Sub
 
     Public Sub PreviousPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviousPageButton.Click
-        If AppSettings.MinPageNumber > 0 Then
-            AppSettings.MinPageNumber -= 1
-            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        If AppSettings.CurrentPage > 0 Then
+            AppSettings.CurrentPage -= 1
+            PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
-            RefreshFileList(AppSettings.MinPageNumber)
+            RefreshFileList(AppSettings.CurrentPage)
         End If
 
     End Sub
 
     Public Sub NextPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextPageButton.Click
-        If AppSettings.UpperPageLimit > AppSettings.MinPageNumber Then
-            AppSettings.MinPageNumber += 1
-            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        If AppSettings.UpperPageLimit > AppSettings.CurrentPage Then
+            AppSettings.CurrentPage += 1
+            PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
-            RefreshFileList(AppSettings.MinPageNumber)
+            RefreshFileList(AppSettings.CurrentPage)
         End If
 
     End Sub
 
     Private Sub HideOrClose(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
-        If (AppSettings.IsLocked = True) And (AppSettings.AllowResize = True) Then
+        If (AppSettings.IsResident = True) And (AppSettings.FastOpen = True) Then
             Me.Visible = False
         Else
             Me.Close()
@@ -418,13 +418,13 @@ Partial Public Class MainForm
     End Sub
 
     Public Sub ContentsPageClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentsButton.Click
-        If 0 < AppSettings.MinPageNumber Then
-            AppSettings.MinPageNumber = 0
-            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        If 0 < AppSettings.CurrentPage Then
+            AppSettings.CurrentPage = 0
+            PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
-            RefreshFileList(AppSettings.MinPageNumber)
+            RefreshFileList(AppSettings.CurrentPage)
         End If
     End Sub
 
@@ -433,7 +433,7 @@ Partial Public Class MainForm
             Dim memoMax As Integer = -1
             Dim folderMax As Integer = -1
 
-            Dim memoFolders As String() = AppSettings.GetNumericSubfolders(AppSettings.DataRootFolder, True)
+            Dim memoFolders As String() = AppSettings.GetNumericSubfolders(AppSettings.MemoFolder, True)
             Dim lastMemoFolder As String = ""
             If memoFolders.Length > 0 Then
                 Array.Sort(memoFolders)
@@ -450,7 +450,7 @@ Partial Public Class MainForm
                 End If
             End If
 
-            Dim archiveFolders As String() = AppSettings.GetNumericSubfolders(AppSettings.ArchiveRoot, True)
+            Dim archiveFolders As String() = AppSettings.GetNumericSubfolders(AppSettings.AttachmentFolder, True)
             Dim lastArchiveFolder As String = ""
             If archiveFolders.Length > 0 Then
                 Array.Sort(archiveFolders)
@@ -470,22 +470,22 @@ Partial Public Class MainForm
             If memoMax <> -1 Or folderMax <> -1 Then
                 'スケジュールでない時だけmax値をメモとツリーで揃える
                 If memoMax > folderMax Then
-                    AppSettings.MinPageNumber = memoMax
+                    AppSettings.CurrentPage = memoMax
                 Else
-                    AppSettings.MinPageNumber = folderMax
+                    AppSettings.CurrentPage = folderMax
                 End If
 
-                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-                Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-                Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+                PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+                Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+                Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
                 OpenPage(MemoBox, pagePath)
-                RefreshFileList(AppSettings.MinPageNumber)
+                RefreshFileList(AppSettings.CurrentPage)
             Else
-                AppSettings.MinPageNumber = 1
-                PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-                Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & AppSettings.MinPageNumber.ToString("00000")
+                AppSettings.CurrentPage = 1
+                PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+                Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & AppSettings.CurrentPage.ToString("00000")
                 OpenPage(MemoBox, pagePath)
-                RefreshFileList(AppSettings.MinPageNumber)
+                RefreshFileList(AppSettings.CurrentPage)
             End If
         Catch ex As Exception
 
@@ -494,28 +494,28 @@ Partial Public Class MainForm
 
 
     Public Sub GoToPage(ByVal pageNo As Integer)
-        If AppSettings.MinPageNumber <> pageNo Then
-            AppSettings.MinPageNumber = pageNo
-            PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        If AppSettings.CurrentPage <> pageNo Then
+            AppSettings.CurrentPage = pageNo
+            PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
-            RefreshFileList(AppSettings.MinPageNumber)
+            RefreshFileList(AppSettings.CurrentPage)
         End If
         If Not Me.Visible = True Then Me.Visible = True
     End Sub
     Public Sub ShowPage(ByVal pageNo As Integer)
-        AppSettings.MinPageNumber = pageNo
-        PageNumberBox.Text = "- " & AppSettings.MinPageNumber & " -"
-        Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-        Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+        AppSettings.CurrentPage = pageNo
+        PageNumberBox.Text = "- " & AppSettings.CurrentPage & " -"
+        Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+        Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
         OpenPage(MemoBox, pagePath)
-        RefreshFileList(AppSettings.MinPageNumber)
+        RefreshFileList(AppSettings.CurrentPage)
     End Sub
 
     Private Sub DeleteEmptyPage(ByVal pageNo As Integer)
         Dim pageNumber As String = pageNo.ToString("00000")
-        Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(pageNo) & pageNumber
+        Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(pageNo) & pageNumber
         If MemoBox.Text = "" Then
         Else
             Exit Sub
@@ -528,7 +528,7 @@ Partial Public Class MainForm
                 Exit Sub
             End If
         End Using
-        Dim attachmentFolder As String = AppSettings.ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageNumber
+        Dim attachmentFolder As String = AppSettings.AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageNumber
         If PageCache.CountEntries(attachmentFolder) > 0 Then Exit Sub
 
         PageFiles.DeletePageFiles(pageNo)
@@ -539,25 +539,25 @@ Partial Public Class MainForm
         If answer = vbNo Then
             DeleteMemoButton.ResetRequested = True
         Else
-            PageFiles.DeletePageFiles(AppSettings.MinPageNumber)
-            Dim pageNumber As String = AppSettings.MinPageNumber.ToString("00000")
-            Dim pagePath As String = AppSettings.DataRootFolder & PageCache.FolderPrefix(AppSettings.MinPageNumber) & pageNumber
+            PageFiles.DeletePageFiles(AppSettings.CurrentPage)
+            Dim pageNumber As String = AppSettings.CurrentPage.ToString("00000")
+            Dim pagePath As String = AppSettings.MemoFolder & PageCache.FolderPrefix(AppSettings.CurrentPage) & pageNumber
             OpenPage(MemoBox, pagePath)
 
-            RefreshFileList(AppSettings.MinPageNumber)
-            If Not IsNothing(PageCache.OpenPages) Then
+            RefreshFileList(AppSettings.CurrentPage)
+            If Not IsNothing(PageCache.OpenNotes) Then
 
                 Dim index As Object
-                For index = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(index).Visible AndAlso PageCache.OpenPages(index).CurrentNote.Top = AppSettings.MinPageNumber Then
-                        PageCache.OpenPages(index).ApplyRtf(MemoBox)
-                        PageCache.OpenPages(index).UpdateAttachmentVisibility()
+                For index = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(index).Visible AndAlso PageCache.OpenNotes(index).CurrentNote.PageNumber = AppSettings.CurrentPage Then
+                        PageCache.OpenNotes(index).ApplyRtf(MemoBox)
+                        PageCache.OpenNotes(index).UpdateAttachmentVisibility()
                     End If
                 Next
             End If
-            PageFiles.DeletePageData(AppSettings.MinPageNumber)
+            PageFiles.DeletePageCategory(AppSettings.CurrentPage)
 
-            PageCache.LoadPageCategory(CategoryComboBox, AppSettings.MinPageNumber)
+            PageCache.LoadPageCategory(CategoryComboBox, AppSettings.CurrentPage)
 
             DeleteMemoButton.ResetRequested = True
         End If
@@ -567,11 +567,11 @@ Partial Public Class MainForm
     Private Sub ShowSearchWindow(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.Click
         If My.Forms.SearchForm.Visible = True Then
         Else
-            My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
-            My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
-            My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
-            My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
-            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
+            My.Forms.SearchForm.Top = AppSettings.FindTop
+            My.Forms.SearchForm.Left = AppSettings.FindLeft
+            My.Forms.SearchForm.Height = AppSettings.FindHeight
+            My.Forms.SearchForm.Width = AppSettings.FindWidth
+            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.FindOption
         End If
         My.Forms.SearchForm.TopMost = True
         My.Forms.SearchForm.Show()
@@ -581,36 +581,36 @@ Partial Public Class MainForm
     Public Sub UpdateIndexButtons()
         Dim i As Integer
         For i = 0 To IndexButtons.Length - 1
-            If PageCache.Records(i).Number <> AppSettings.MinPageNumber Then
-                If PageCache.Records(i).Number > -1 Then
-                    IndexButtons(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
+            If PageCache.Bookmarks(i).Number <> AppSettings.CurrentPage Then
+                If PageCache.Bookmarks(i).Number > -1 Then
+                    IndexButtons(i).BackColor = AppSettings.ParseColor(PageCache.Bookmarks(i).Color)
                     IndexButtons(i).Left = 3
                     IndexButtons(i).Width = 17
                     IndexButtons(i).BringToFront()
                     IndexButtons(i).Visible = True
-                    IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
+                    IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Bookmarks(i).Label))
                 Else
                     IndexButtons(i).Visible = False
-                    IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
+                    IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Bookmarks(i).Label))
                 End If
             End If
 
         Next
         For i = 0 To IndexButtons.Length - 1
-            If PageCache.Records(i).Number = AppSettings.MinPageNumber Then
-                IndexButtons(i).BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
+            If PageCache.Bookmarks(i).Number = AppSettings.CurrentPage Then
+                IndexButtons(i).BackColor = AppSettings.ParseColor(PageCache.Bookmarks(i).Color)
                 IndexButtons(i).Left = 2
                 IndexButtons(i).Width = 20
                 IndexButtons(i).BringToFront()
                 IndexButtons(i).Visible = True
-                IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Records(i).Label))
+                IndexButtons(i).Text = InsertLineBreaks(AppSettings.EmptyIfNull(PageCache.Bookmarks(i).Label))
             End If
         Next
 
         Dim found As Boolean = False
         For i = 0 To IndexButtons.Length - 1
-            If PageCache.Records(i).Number = AppSettings.MinPageNumber Then
-                MemoFrame.BackColor = AppSettings.ParseColor(PageCache.Records(i).Kind)
+            If PageCache.Bookmarks(i).Number = AppSettings.CurrentPage Then
+                MemoFrame.BackColor = AppSettings.ParseColor(PageCache.Bookmarks(i).Color)
                 found = True
                 Exit For
             End If
@@ -646,10 +646,10 @@ Partial Public Class MainForm
 
         Dim editForm As New ValueEditForm
         editForm.Confirmed = False
-        editForm.SetInitialValue(PageCache.Records(buttonIndex).Label, 10)
+        editForm.SetInitialValue(PageCache.Bookmarks(buttonIndex).Label, 10)
         editForm.ShowDialog()
         If editForm.Confirmed = True Then
-            PageCache.Records(buttonIndex).Label = editForm.EditedValue
+            PageCache.Bookmarks(buttonIndex).Label = editForm.EditedValue
             UpdateIndexButtons()
         End If
         editForm.Dispose()
@@ -658,7 +658,7 @@ Partial Public Class MainForm
         Dim buttonIndex As Integer = 0
         Do
             If Not IsNothing(IndexButtons(buttonIndex).ContextMenuStrip) Then
-                PageCache.Records(buttonIndex).Number = -1
+                PageCache.Bookmarks(buttonIndex).Number = -1
             End If
             buttonIndex += 1
         Loop Until buttonIndex > 19
@@ -684,7 +684,7 @@ Partial Public Class MainForm
         maxTop = Screen.GetWorkingArea(Me).Height - 180
 
         For boxIndex = 0 To 19
-            If PageCache.Records(order(boxIndex)).Number > -1 Then
+            If PageCache.Bookmarks(order(boxIndex)).Number > -1 Then
                 nextTop = 56 + slot * IndexButtons(0).Height
                 IndexButtons(order(boxIndex)).Top = nextTop
                 If maxTop >= nextTop + IndexButtons(0).Height Then

@@ -12,14 +12,14 @@ Partial Public Class MainForm
 #Region "フォームCLOSE"
     Private Sub OnFormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Runs before the two saves below, so those saves happen after this window is closed. When
-        ' IsLocked is True, the form closes but the application keeps running.
+        ' IsResident is True, the form closes but the application keeps running.
         My.Forms.SearchForm.Close()
 
         PageFiles.SaveWindowSettings()
-        PageFiles.SaveIndexFile()
-        If AppSettings.IsLocked = False Then
+        PageFiles.SaveBookmarks()
+        If AppSettings.IsResident = False Then
             ' Under Mono, Application.Exit does not raise TopForm's FormClosed, which saves the notes.
-            If AppSettings.AutoSaveEnabled = False Then PageFiles.SaveFusenList()
+            If AppSettings.ExitWithoutSaving = False Then PageFiles.SaveFusenList()
             Application.Exit()
         End If
     End Sub
@@ -34,79 +34,79 @@ Partial Public Class MainForm
         Me.AttachmentList.ContextMenuStrip = AttachmentMenu          'ツリーボタン
         Me.ContentsGrid.ContextMenuStrip = ContentsGridMenu           '分類タブボタン
 
-        ' The settings file sits in the SearchText folder.
-        Dim ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
+        ' The settings file sits in the BaseFolder folder.
+        Dim ini As New IniFile(AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName)
         Dim helpMode As Integer, w As Integer, screenIndex As Integer, h As Integer
         Me.Top = ini.GetInt("MAIN", "TOP", 25)
         Me.Left = ini.GetInt("MAIN", "LEFT", 25)
         Me.Height = ini.GetInt("MAIN", "HEIGHT", 350)
         Me.Width = ini.GetInt("MAIN", "WIDTH", 270)
-        AppSettings.IsDirty = ini.GetInt("MAIN", "SIZE_MOVE_GUARD", 0)
-        AppSettings.ZoomPercent = ini.GetInt("MAIN", "OPACITY", 100)                          'ウィンドウタイトルの透明値
+        AppSettings.SizeMoveGuard = ini.GetInt("MAIN", "SIZE_MOVE_GUARD", 0)
+        AppSettings.OpacityPercent = ini.GetInt("MAIN", "OPACITY", 100)                          'ウィンドウタイトルの透明値
         ' OPACITY is stored as a percentage, so 80 becomes 0.8.
-        Me.Opacity = AppSettings.ZoomPercent * 0.01
-        AppSettings.PrintOffset = ini.GetInt("FIND", "FIND_SORT", 0)                         '検索の並べ方
+        Me.Opacity = AppSettings.OpacityPercent * 0.01
+        AppSettings.FindSortOrder = ini.GetInt("FIND", "FIND_SORT", 0)                         '検索の並べ方
         AppSettings.ThemeId = ini.GetInt("MAIN", "DESIGN_TYPE", 4)                       '最後に保存した型紙タイプ
-        AppSettings.ShowGrid = ini.GetInt("MAIN", "TOPMOST", 0)                                 '常に前面に表示
-        Me.TopMost = AppSettings.ShowGrid
-        AppSettings.UseDefaultColors = ini.GetInt("MAIN", "BUNRUI_DISP", 0)                       '最後に保存した分類表示状態
-        Me.CategoryComboBox.Visible = AppSettings.UseDefaultColors
-        AppSettings.MinPageNumber = ini.GetInt("MAIN", "PAGE", 1)                                       '最後に保存したページ
+        AppSettings.AlwaysOnTop = ini.GetInt("MAIN", "TOPMOST", 0)                                 '常に前面に表示
+        Me.TopMost = AppSettings.AlwaysOnTop
+        AppSettings.ShowCategory = ini.GetInt("MAIN", "BUNRUI_DISP", 0)                       '最後に保存した分類表示状態
+        Me.CategoryComboBox.Visible = AppSettings.ShowCategory
+        AppSettings.CurrentPage = ini.GetInt("MAIN", "PAGE", 1)                                       '最後に保存したページ
         ' The default colour is given as a number in a string and passed to ParseColor.
         Me.MarkerButton.BackColor = AppSettings.ParseColor(ini("MAIN", "MARKER_COLOR", CStr(-5374161)))    'マーキングの色
-        AppSettings.SpareCounterOne = ini.GetInt("FIND", "TOP", 25)                              '検索画面の設定
-        AppSettings.SpareCounterTwo = ini.GetInt("FIND", "LEFT", 25)
-        AppSettings.SpareCounterThree = ini.GetInt("FIND", "HEIGHT", 381)
-        AppSettings.SpareCounterFour = ini.GetInt("FIND", "WIDTH", 785)
-        AppSettings.ConfirmDelete = ini.GetInt("FIND", "OPTION", 0)                           '検索オプションの保存
+        AppSettings.FindTop = ini.GetInt("FIND", "TOP", 25)                              '検索画面の設定
+        AppSettings.FindLeft = ini.GetInt("FIND", "LEFT", 25)
+        AppSettings.FindHeight = ini.GetInt("FIND", "HEIGHT", 381)
+        AppSettings.FindWidth = ini.GetInt("FIND", "WIDTH", 785)
+        AppSettings.FindOption = ini.GetInt("FIND", "OPTION", 0)                           '検索オプションの保存
 
         'ヘルプモード
         screenIndex = 0
         helpMode = 0
-        AppSettings.LastOpenedPath = ini("MAIN", "READ_MODE_TITLE", "READ ONLY")
+        AppSettings.ReadModeTitle = ini("MAIN", "READ_MODE_TITLE", "READ ONLY")
 
         ' A missing LOCK key reads as -1.
-        AppSettings.SnapToGrid = ini.GetInt("MOKUJI", "LOCK", -1)                                   '目次欄の幅を保存
-        AppSettings.ItemsPerPage = ini.GetInt("INDEX", "HEIGHT", 50)                                   '目次欄の高さを保存
+        AppSettings.ContentsLocked = ini.GetInt("MOKUJI", "LOCK", -1)                                   '目次欄の幅を保存
+        AppSettings.IndexTabHeight = ini.GetInt("INDEX", "HEIGHT", 50)                                   '目次欄の高さを保存
 
         '定型文
         AppSettings.DateFormatCode = ini("TEIKEI", "DATE_MODE", "000000000")
         ' These defaults apply when a template name key is absent.
-        AppSettings.RecentFiles(0) = ini("TEIKEI", "TEIKEI_NAME_00", "定型文１") '定型文名
-        AppSettings.RecentFiles(1) = ini("TEIKEI", "TEIKEI_NAME_01", "定型文２")
-        AppSettings.RecentFiles(2) = ini("TEIKEI", "TEIKEI_NAME_02", "定型文３")
-        AppSettings.RecentFiles(3) = ini("TEIKEI", "TEIKEI_NAME_03", "定型文４")
-        AppSettings.RecentFiles(4) = ini("TEIKEI", "TEIKEI_NAME_04", "定型文５")
+        AppSettings.TemplateNames(0) = ini("TEIKEI", "TEIKEI_NAME_00", "定型文１") '定型文名
+        AppSettings.TemplateNames(1) = ini("TEIKEI", "TEIKEI_NAME_01", "定型文２")
+        AppSettings.TemplateNames(2) = ini("TEIKEI", "TEIKEI_NAME_02", "定型文３")
+        AppSettings.TemplateNames(3) = ini("TEIKEI", "TEIKEI_NAME_03", "定型文４")
+        AppSettings.TemplateNames(4) = ini("TEIKEI", "TEIKEI_NAME_04", "定型文５")
         ' Menu item labels are the template names 0 to 4 followed by 挿入. File checks at 218 pair
         ' with them in the same order, using 01 to 05.
-        Me.Template1MenuItem.Text = AppSettings.RecentFiles(0) & "挿入"
-        Me.Template2MenuItem.Text = AppSettings.RecentFiles(1) & "挿入"
-        Me.Template3MenuItem.Text = AppSettings.RecentFiles(2) & "挿入"
-        Me.Template4MenuItem.Text = AppSettings.RecentFiles(3) & "挿入"
-        Me.Template5MenuItem.Text = AppSettings.RecentFiles(4) & "挿入"
+        Me.Template1MenuItem.Text = AppSettings.TemplateNames(0) & "挿入"
+        Me.Template2MenuItem.Text = AppSettings.TemplateNames(1) & "挿入"
+        Me.Template3MenuItem.Text = AppSettings.TemplateNames(2) & "挿入"
+        Me.Template4MenuItem.Text = AppSettings.TemplateNames(3) & "挿入"
+        Me.Template5MenuItem.Text = AppSettings.TemplateNames(4) & "挿入"
 
         ' The INI object is not used after the reads above.
         ini = Nothing
 
         Dim cornerSize As Integer, screenCount As Integer, path As GraphicsPath, pieSize As Integer, right As Integer
 
-        ' LastPageNumber and SelectedPage hold the largest bottom and right edges over all
+        ' ScreenBottom and ScreenRight hold the largest bottom and right edges over all
         ' screens. Seeding them from screen 0 means the loops can only raise them. For two
         ' 1920x1080 screens side by side, the result is 1080 and 3840.
-        AppSettings.LastPageNumber = Screen.AllScreens(0).Bounds.Bottom '0番目のスクリーン
-        AppSettings.SelectedPage = Screen.AllScreens(0).Bounds.Right '0番目のスクリーン
+        AppSettings.ScreenBottom = Screen.AllScreens(0).Bounds.Bottom '0番目のスクリーン
+        AppSettings.ScreenRight = Screen.AllScreens(0).Bounds.Right '0番目のスクリーン
         screenCount = Screen.AllScreens.Length 'スクリーンの数を調べる
 
         For screenIndex = 0 To screenCount - 1
             h = Screen.AllScreens(screenIndex).Bounds.Bottom
-            If AppSettings.LastPageNumber < h Then
-                AppSettings.LastPageNumber = h
+            If AppSettings.ScreenBottom < h Then
+                AppSettings.ScreenBottom = h
             End If
         Next
         For screenIndex = 0 To screenCount - 1
             right = Screen.AllScreens(screenIndex).Bounds.Right
-            If AppSettings.SelectedPage < right Then
-                AppSettings.SelectedPage = right
+            If AppSettings.ScreenRight < right Then
+                AppSettings.ScreenRight = right
             End If
         Next
 
@@ -133,44 +133,44 @@ Partial Public Class MainForm
 
         ' The limit is the bounding box of all screens, so a position in a gap between screens of
         ' different sizes still passes.
-        If Me.Top + 25 > AppSettings.LastPageNumber Then
+        If Me.Top + 25 > AppSettings.ScreenBottom Then
             Me.Top = 25
             Me.Left = 25
         End If
 
-        If Me.Left + 25 > AppSettings.SelectedPage Then
+        If Me.Left + 25 > AppSettings.ScreenRight Then
             Me.Top = 25
             Me.Left = 25
         End If
 
         'find画面の中
-        If AppSettings.SpareCounterThree < 260 Then
-            AppSettings.SpareCounterThree = 260
+        If AppSettings.FindHeight < 260 Then
+            AppSettings.FindHeight = 260
         End If
-        If AppSettings.SpareCounterFour < 600 Then
-            AppSettings.SpareCounterFour = 600
+        If AppSettings.FindWidth < 600 Then
+            AppSettings.FindWidth = 600
         End If
 
         ' This uses the current Height and Width of My.Forms.SearchForm, not the stored
         ' sizes checked just above.
-        If (AppSettings.SpareCounterOne + My.Forms.SearchForm.Height) - 25 < 0 Then
-            AppSettings.SpareCounterOne = 25
-            AppSettings.SpareCounterTwo = 25
+        If (AppSettings.FindTop + My.Forms.SearchForm.Height) - 25 < 0 Then
+            AppSettings.FindTop = 25
+            AppSettings.FindLeft = 25
         End If
 
-        If (AppSettings.SpareCounterTwo + My.Forms.SearchForm.Width) - 25 < 0 Then
-            AppSettings.SpareCounterOne = 25
-            AppSettings.SpareCounterTwo = 25
+        If (AppSettings.FindLeft + My.Forms.SearchForm.Width) - 25 < 0 Then
+            AppSettings.FindTop = 25
+            AppSettings.FindLeft = 25
         End If
 
-        If AppSettings.SpareCounterOne + 25 > AppSettings.LastPageNumber Then
-            AppSettings.SpareCounterOne = 25
-            AppSettings.SpareCounterTwo = 25
+        If AppSettings.FindTop + 25 > AppSettings.ScreenBottom Then
+            AppSettings.FindTop = 25
+            AppSettings.FindLeft = 25
         End If
 
-        If AppSettings.SpareCounterTwo + 25 > AppSettings.SelectedPage Then
-            AppSettings.SpareCounterOne = 25
-            AppSettings.SpareCounterTwo = 25
+        If AppSettings.FindLeft + 25 > AppSettings.ScreenRight Then
+            AppSettings.FindTop = 25
+            AppSettings.FindLeft = 25
         End If
         '画面範囲の設定-----------------------------------------------------------------------------END
 
@@ -220,29 +220,29 @@ Partial Public Class MainForm
 
         AppSettings.ApplyColorScheme()
 
-        ' A template menu item shows only when its numbered rtf file exists under TemplateText, and
-        ' never while ShowToolbar is on.
-        If File.Exists(AppSettings.TemplateText & "01.rtf") = True And AppSettings.ShowToolbar = False Then
+        ' A template menu item shows only when its numbered rtf file exists under TemplateFolder, and
+        ' never while ReadOnlyMode is on.
+        If File.Exists(AppSettings.TemplateFolder & "01.rtf") = True And AppSettings.ReadOnlyMode = False Then
             Template1MenuItem.Visible = True
         Else
             Template1MenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "02.rtf") = True And AppSettings.ShowToolbar = False Then
+        If File.Exists(AppSettings.TemplateFolder & "02.rtf") = True And AppSettings.ReadOnlyMode = False Then
             Template2MenuItem.Visible = True
         Else
             Template2MenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "03.rtf") = True And AppSettings.ShowToolbar = False Then
+        If File.Exists(AppSettings.TemplateFolder & "03.rtf") = True And AppSettings.ReadOnlyMode = False Then
             Template3MenuItem.Visible = True
         Else
             Template3MenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "04.rtf") = True And AppSettings.ShowToolbar = False Then
+        If File.Exists(AppSettings.TemplateFolder & "04.rtf") = True And AppSettings.ReadOnlyMode = False Then
             Template4MenuItem.Visible = True
         Else
             Template4MenuItem.Visible = False
         End If
-        If File.Exists(AppSettings.TemplateText & "05.rtf") = True And AppSettings.ShowToolbar = False Then
+        If File.Exists(AppSettings.TemplateFolder & "05.rtf") = True And AppSettings.ReadOnlyMode = False Then
             Template5MenuItem.Visible = True
         Else
             Template5MenuItem.Visible = False
@@ -298,7 +298,7 @@ Partial Public Class MainForm
         Me.SetStyle(ControlStyles.AllPaintingInWmPaint, True)   'Windowsの背景消去を行わない
 
         ' Allocates 20 tabs, indexes 0 to 19. The loop at 303 also stops at 19, so
-        ' PageCache.Records needs at least 20 entries.
+        ' PageCache.Bookmarks needs at least 20 entries.
         ReDim IndexButtons(19)                          '初期設定を行う ボタンの個数
 
         Me.SuspendLayout()
@@ -308,7 +308,7 @@ Partial Public Class MainForm
             IndexButtons(i).Name = "IndexButton_" & i.ToString
             IndexButtons(i).Text = i.ToString
             IndexButtons(i).Size = New Size(14, 51)
-            ' The Y value of 10 is replaced by Records(i).Sequence at 304.
+            ' The Y value of 10 is replaced by Bookmarks(i).Top at 304.
             IndexButtons(i).Location = New Point(i * 30, 10)
 
             AddHandler Me.IndexButtons(i).Click, AddressOf IndexButton_Click
@@ -317,7 +317,7 @@ Partial Public Class MainForm
         Next
         ' Tabs are positioned before AddRange, inside the suspended layout.
         For i = 0 To 19
-            Me.IndexButtons(i).Top = PageCache.Records(i).Sequence
+            Me.IndexButtons(i).Top = PageCache.Bookmarks(i).Top
         Next
         'ボタンを一括してFormのコントロールとして登録
         Me.Controls.AddRange(IndexButtons)
@@ -340,7 +340,7 @@ Partial Public Class MainForm
         Tips.SetToolTip(Me.CategoryToggleButton, "分類表示/非表示")
         Tips.SetToolTip(Me.ToggleIndexTabButton, "しおりを付ける又は剥がす")
         Tips.SetToolTip(Me.SearchButton, "検索")
-        If AppSettings.ShowToolbar = True Then
+        If AppSettings.ReadOnlyMode = True Then
             Tips.SetToolTip(Me.SettingsButton, "バージョン")
         Else
             Tips.SetToolTip(Me.SettingsButton, "設定")
@@ -353,7 +353,7 @@ Partial Public Class MainForm
         Tips.SetToolTip(Me.NextPageButton, "次項へ")
         Tips.SetToolTip(Me.LastPageButton, "最終項へ")
 
-        If AppSettings.ShowToolbar = True Then
+        If AppSettings.ReadOnlyMode = True Then
             FormatToolbarPanel.Visible = False
             MyBase.ReadOnlyLabel1.Visible = True
             MyBase.ReadOnlyLabel2.Visible = True
@@ -361,7 +361,7 @@ Partial Public Class MainForm
             MyBase.ReadOnlyLabel4.Visible = True
 
             Me.EditTabMenuItem.Visible = False
-            ' When ShowToolbar is on, these menu items are hidden and MemoBox shortcuts
+            ' When ReadOnlyMode is on, these menu items are hidden and MemoBox shortcuts
             ' are suppressed.
             TabMenuSeparator.Visible = False
             MemoCutMenuItem.Visible = False
@@ -380,7 +380,7 @@ Partial Public Class MainForm
         End If
 
         ' Reads the same settings file as LoadSettings does, for the font keys only.
-        Dim fontIni As IniFile = New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)              '保存フォルダSETTING.INIファイル
+        Dim fontIni As IniFile = New IniFile(AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName)              '保存フォルダSETTING.INIファイル
         PageCache.CurrentFont.FontFamily = fontIni("MAIN", "FONT_NAME", "MS UI Gothic")
         PageCache.CurrentFont.FontSize = fontIni.GetInt("MAIN", "FONT_SIZE", 9)
         PageCache.CurrentFont.IsBold = fontIni.GetInt("MAIN", "FONT_BOLD", 0)
@@ -394,14 +394,14 @@ Partial Public Class MainForm
         '設定したフォントを反映させる
         PageCache.RebuildFont()
         Me.MemoBox.Font = PageCache.CurrentFont.CurrentFontObject
-        Me.MemoBox.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
+        Me.MemoBox.LanguageOption = CType(AppSettings.RtbLanguageOption, RichTextBoxLanguageOptions)
 
-        ' LoadSettings runs after the ShowToolbar block above. Its file checks keep the five
-        ' template items hidden while ShowToolbar is on.
+        ' LoadSettings runs after the ReadOnlyMode block above. Its file checks keep the five
+        ' template items hidden while ReadOnlyMode is on.
         LoadSettings()
 
-        ' MinPageNumber is read inside LoadSettings, so this call must follow it.
-        ShowPage(AppSettings.MinPageNumber)
+        ' CurrentPage is read inside LoadSettings, so this call must follow it.
+        ShowPage(AppSettings.CurrentPage)
     End Sub
 
 
@@ -414,8 +414,8 @@ Partial Public Class MainForm
         Dim index As Integer = CInt(str)
 
         ' Only a value above -1 navigates. A tab holding -1 does nothing on click.
-        If PageCache.Records(index).Number > -1 Then
-            GoToPage(PageCache.Records(index).Number)
+        If PageCache.Bookmarks(index).Number > -1 Then
+            GoToPage(PageCache.Bookmarks(index).Number)
             UpdateIndexButtons()
         End If
     End Sub
@@ -444,7 +444,7 @@ Partial Public Class MainForm
         Dim topLimit As Integer = 56
         Dim bottomLimit As Integer
         '余白を下げる
-        bottomLimit = Me.Height - AppSettings.ItemsPerPage - 44
+        bottomLimit = Me.Height - AppSettings.IndexTabHeight - 44
 
         'マウスの左ボタンが押されているか調べる
         If (e.Button And System.Windows.Forms.MouseButtons.Left) = _
@@ -469,11 +469,11 @@ Partial Public Class MainForm
 
 #Region "透明度"
     ''' <summary>
-    ''' Applies the window opacity chosen in the options window. ZoomPercent holds [MAIN] OPACITY as
+    ''' Applies the window opacity chosen in the options window. OpacityPercent holds [MAIN] OPACITY as
     ''' a percentage, as LoadSettings reads it.
     ''' </summary>
     Public Sub ApplyOpacity()
-        Me.Opacity = AppSettings.ZoomPercent * 0.01
+        Me.Opacity = AppSettings.OpacityPercent * 0.01
     End Sub
 #End Region
 
@@ -492,12 +492,12 @@ Partial Public Class MainForm
         If MemoBox.Modified = True Then
             SavePage(True)              '文字の修正を示す<REPLACE属性なし>
         End If
-        DeleteEmptyPage(AppSettings.MinPageNumber)
+        DeleteEmptyPage(AppSettings.CurrentPage)
     End Sub
 
     Private Sub OnMemoTextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MemoBox.TextChanged
-        ' When EnableSearch is on, every text change saves the page.
-        If AppSettings.EnableSearch Then
+        ' When KeyInputSave is on, every text change saves the page.
+        If AppSettings.KeyInputSave Then
             SavePage(False)             'link有り REPLACE属性無し
         End If
     End Sub
@@ -506,7 +506,7 @@ Partial Public Class MainForm
         Dim pageIndex As Integer = FindContentsNote()
         ' FindContentsNote returns -1 when there is nothing to act on.
         If pageIndex > -1 Then
-            PageCache.OpenPages(pageIndex).RefreshGridRows()
+            PageCache.OpenNotes(pageIndex).RefreshGridRows()
         End If
     End Sub
 

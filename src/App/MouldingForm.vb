@@ -92,7 +92,7 @@ Public Class MouldingForm
     ''' Keeps the point that ContentControl_MouseMove moves the window from.
     ''' </summary>
     Private Sub ContentControl_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If AppSettings.IsDirty = True Then Exit Sub  'FULL VIWMODE
+        If AppSettings.SizeMoveGuard = True Then Exit Sub  'FULL VIWMODE
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             moveOrigin = New Point(e.X, e.Y)
         End If
@@ -103,7 +103,7 @@ Public Class MouldingForm
     ''' and the point the resize is measured from.
     ''' </summary>
     Private Sub MouldingPanel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        If AppSettings.IsDirty = True Then Exit Sub  'FULL VIWMODE
+        If AppSettings.SizeMoveGuard = True Then Exit Sub  'FULL VIWMODE
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             resizeMode = hoverMode
             resizeOrigin = New Point(e.X, e.Y)
@@ -112,8 +112,8 @@ Public Class MouldingForm
 
     Private Sub ContentControl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ContentControl.MouseMove
 
-        ' While AppSettings.IsDirty is True, no cursor change or window move happens.
-        If AppSettings.IsDirty = True Then  'FULL VIWMODE
+        ' While AppSettings.SizeMoveGuard is True, no cursor change or window move happens.
+        If AppSettings.SizeMoveGuard = True Then  'FULL VIWMODE
 
         Else
             'ウィンドウの移動
@@ -128,7 +128,7 @@ Public Class MouldingForm
     End Sub
 
     Private Sub MouldingPanel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MouldingPanel.MouseMove
-        If AppSettings.IsDirty = True Then  'FULL VIWMODE
+        If AppSettings.SizeMoveGuard = True Then  'FULL VIWMODE
 
         Else
             'ウィンドウの移動
@@ -231,10 +231,10 @@ Public Class MouldingForm
     End Sub
 
     ''' <summary>
-    ''' Releasing ends any resize. While IsDirty is True, the held modes are left unchanged.
+    ''' Releasing ends any resize. While SizeMoveGuard is True, the held modes are left unchanged.
     ''' </summary>
     Private Sub MouldingPanel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MouldingPanel.MouseUp
-        If AppSettings.IsDirty = True Then  'FULL VIWMODE
+        If AppSettings.SizeMoveGuard = True Then  'FULL VIWMODE
 
         Else
 
@@ -253,7 +253,7 @@ Public Class MouldingForm
     End Sub
 
     Private Sub ContentControl_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ContentControl.MouseUp
-        If AppSettings.IsDirty = True Then  'FULL VIWMODE
+        If AppSettings.SizeMoveGuard = True Then  'FULL VIWMODE
 
         Else
             Me.Cursor = Cursors.Default

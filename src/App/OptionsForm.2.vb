@@ -129,24 +129,24 @@ Partial Public Class OptionsForm
     ''' </summary>
     Private Sub HandleFormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
         ' In version mode this window shows no editable settings, so nothing is saved.
-        If AppSettings.ShowToolbar Then Return
+        If AppSettings.ReadOnlyMode Then Return
         ' When the main window is hidden, nothing is saved or reloaded here.
         If My.Forms.MainForm.Visible Then
             PageFiles.SaveAppSettings()
             My.Forms.MainForm.LoadSettings()
-            PageCache.LoadCategories(AppSettings.BackupFolder)
+            PageCache.LoadCategories(AppSettings.CategoryFolder)
             With My.Forms.MainForm
-                PageCache.LoadPageCategory(.CategoryComboBox, AppSettings.MinPageNumber)
+                PageCache.LoadPageCategory(.CategoryComboBox, AppSettings.CurrentPage)
             End With
         End If
     End Sub
 
     ''' <summary>
-    ''' ShowToolbar picks the mode. True shows only the version panel, and False shows the settings
+    ''' ReadOnlyMode picks the mode. True shows only the version panel, and False shows the settings
     ''' tabs.
     ''' </summary>
     Private Sub LoadSettings(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        If True = AppSettings.ShowToolbar Then
+        If True = AppSettings.ReadOnlyMode Then
             Me.Text = "バージョン"
             Me.ContentPanel2.Visible = True
             Me.SettingsTabs.Visible = False
@@ -155,40 +155,40 @@ Partial Public Class OptionsForm
             Me.ContentPanel2.Visible = False
             Me.SettingsTabs.Visible = True
         End If
-        ' AutoStartCheck further down shows TitleStyle, the RTB_LO value saved for the next start,
-        ' which may differ from the ColorScheme in use here.
-        Me.NotesBox.LanguageOption = CType(AppSettings.ColorScheme, RichTextBoxLanguageOptions)
+        ' AutoStartCheck further down shows SavedRtbLanguageOption, the RTB_LO value saved for the next start,
+        ' which may differ from the RtbLanguageOption in use here.
+        Me.NotesBox.LanguageOption = CType(AppSettings.RtbLanguageOption, RichTextBoxLanguageOptions)
         Me.NoteLabel3.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
         Me.TotalLabel.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
-        Me.LimitLabel2.Text = AppSettings.SearchText
-        Me.TimeLabel.Text = AppSettings.SearchText
-        Me.PrefixLabel.Text = AppSettings.SearchText & "\" & AppSettings.SettingsFileName
-        Me.StateLabel.Text = AppSettings.SearchText & "\" & AppSettings.SettingsFileName
+        Me.LimitLabel2.Text = AppSettings.BaseFolder
+        Me.TimeLabel.Text = AppSettings.BaseFolder
+        Me.PrefixLabel.Text = AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName
+        Me.StateLabel.Text = AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName
         Me.SettingsTabs.Top = 12
         Me.SettingsTabs.Left = 12
-        ' Both saves run before the WindowState values below are read into the controls.
+        ' Both saves run before the NoteSettings values below are read into the controls.
         PageFiles.SaveWindowSettings()
         PageFiles.SaveFusenList()
         With Me.LanguageCombo
             ' Forcing index 0 makes .Text the first item. Only the texts "01" to "05" are matched,
-            ' mapping to RecentFiles(0) to RecentFiles(4). Any other text leaves SearchBox
+            ' mapping to TemplateNames(0) to TemplateNames(4). Any other text leaves SearchBox
             ' unchanged.
             .SelectedIndex = 0
             Select Case .Text
                 Case "01"
-                    SearchBox.Text = AppSettings.RecentFiles(0)
+                    SearchBox.Text = AppSettings.TemplateNames(0)
                 Case "02"
-                    SearchBox.Text = AppSettings.RecentFiles(1)
+                    SearchBox.Text = AppSettings.TemplateNames(1)
                 Case "03"
-                    SearchBox.Text = AppSettings.RecentFiles(2)
+                    SearchBox.Text = AppSettings.TemplateNames(2)
                 Case "04"
-                    SearchBox.Text = AppSettings.RecentFiles(3)
+                    SearchBox.Text = AppSettings.TemplateNames(3)
                 Case "05"
-                    SearchBox.Text = AppSettings.RecentFiles(4)
+                    SearchBox.Text = AppSettings.TemplateNames(4)
             End Select
         End With
         ' Values other than 2 and 32 leave AutoStartCheck at its designer state.
-        Select Case AppSettings.TitleStyle
+        Select Case AppSettings.SavedRtbLanguageOption
             Case 2
                 Me.AutoStartCheck.Checked = False
             Case 32
@@ -198,15 +198,15 @@ Partial Public Class OptionsForm
         Me.NameLabel3.Text = AppSettings.Version
         Me.ErrorLabel.Text = AppSettings.WindowCaption
         Me.ValueLabel2.Text = AppSettings.WindowCaption
-        Me.ScaleInput.Value = AppSettings.ItemsPerPage
-        Me.AutoSaveCheck.Checked = AppSettings.ShowGrid
-        Me.ShowHiddenCheck.Checked = AppSettings.IsLocked
+        Me.ScaleInput.Value = AppSettings.IndexTabHeight
+        Me.AutoSaveCheck.Checked = AppSettings.AlwaysOnTop
+        Me.ShowHiddenCheck.Checked = AppSettings.IsResident
         ' While loading, ApplyVisibilityOption returns early, so the enabled state that depends on
         ' ShowHiddenCheck must be set here directly.
         Me.AutoCheckBox.Enabled = Me.ShowHiddenCheck.Checked
         Me.LockOptionsGroup.Enabled = Me.ShowHiddenCheck.Checked
-        Me.AutoCheckBox.Checked = AppSettings.AllowResize
-        Me.ScaleCheckBox.Checked = AppSettings.ShowDateStamp
+        Me.AutoCheckBox.Checked = AppSettings.FastOpen
+        Me.ScaleCheckBox.Checked = AppSettings.FindListAllSave
         ' WrapCheck and BlueRadio are read only after this call, so it must come before the
         ' enabling code that follows.
         Me.DecodeDisplayOptions()
@@ -224,24 +224,24 @@ Partial Public Class OptionsForm
         End If
         ' The same refresh follows every EncodeDisplayOptions call in the handlers below.
         Me.WidthLabel.Text = AppSettings.FormatCurrentDate()
-        Me.EnableCheckBox.Checked = AppSettings.IsDirty
-        Me.ThresholdUpDown.Value = PageCache.WindowState.Height
-        Me.NumberInputThree.Value = PageCache.WindowState.Width
-        Me.NumberInputOne.Value = PageCache.WindowState.Opacity
-        Me.NumberInputTwo.Value = PageCache.WindowState.ColumnSpace
-        Me.IntervalNumeric.Value = AppSettings.ZoomPercent
+        Me.EnableCheckBox.Checked = AppSettings.SizeMoveGuard
+        Me.ThresholdUpDown.Value = PageCache.NoteSettings.Height
+        Me.NumberInputThree.Value = PageCache.NoteSettings.Width
+        Me.NumberInputOne.Value = PageCache.NoteSettings.Opacity
+        Me.NumberInputTwo.Value = PageCache.NoteSettings.ColumnSpace
+        Me.IntervalNumeric.Value = AppSettings.OpacityPercent
         Me.EmptyStateLabel.Font = PageCache.CurrentFont.CurrentFontObject
         Me.UpdateFontLabel()
-        Me.PictureOne.BackColor = AppSettings.ParseColor(PageCache.WindowState.Color)
+        Me.PictureOne.BackColor = AppSettings.ParseColor(PageCache.NoteSettings.Color)
         ' In these Select blocks, a stored value that matches no Case leaves every radio in the
         ' group at its designer state.
-        Select Case PageCache.WindowState.ColorMode
+        Select Case PageCache.NoteSettings.ColorMode
             Case 1
                 Me.RadioFour.Checked = True
             Case 2
                 Me.RadioThree.Checked = True
         End Select
-        Select Case PageCache.WindowState.TopMostMode
+        Select Case PageCache.NoteSettings.TopMostMode
             Case 0
                 Me.OffsetZeroRadio.Checked = True
             Case -1
@@ -249,7 +249,7 @@ Partial Public Class OptionsForm
             Case 1
                 Me.OffsetPlusRadio.Checked = True
         End Select
-        If True = PageCache.WindowState.AutoScrollBar Then
+        If True = PageCache.NoteSettings.AutoScrollBar Then
             Me.FlagOnRadio.Checked = True
         Else
             Me.FlagOffRadio.Checked = True
@@ -257,7 +257,7 @@ Partial Public Class OptionsForm
         ' The two check boxes are packed as decimal digits: the ones digit is ShowHiddenCheckBox
         ' and the tens digit is AutoSaveCheckBox. For example, 10 means hidden off and auto-save
         ' on. Any value other than 0, 1, 10 or 11 leaves both boxes at their designer state.
-        Select Case PageCache.WindowState.SortMode
+        Select Case PageCache.NoteSettings.SortMode
             Case 0
                 Me.ShowHiddenCheckBox.Checked = False
                 Me.AutoSaveCheckBox.Checked = False
@@ -271,13 +271,13 @@ Partial Public Class OptionsForm
                 Me.ShowHiddenCheckBox.Checked = True
                 Me.AutoSaveCheckBox.Checked = True
         End Select
-        Select Case PageCache.WindowState.TitleLineView
+        Select Case PageCache.NoteSettings.TitleLineView
             Case 1
                 Me.RadioOne.Checked = True
             Case 2
                 Me.RadioTwo.Checked = True
         End Select
-        Select Case PageCache.WindowState.CornerDesign
+        Select Case PageCache.NoteSettings.CornerDesign
             Case 0
                 Me.ThirteenthOptionRadio.Checked = True
             Case 1
@@ -287,67 +287,67 @@ Partial Public Class OptionsForm
             Case 3
                 Me.TenthOptionRadio.Checked = True
         End Select
-        Me.ShowCheckBox.Checked = AppSettings.EnableSearch
+        Me.ShowCheckBox.Checked = AppSettings.KeyInputSave
         ' Any nonzero value selects the "One" radio for the slot. Slots 0 to 8 are read, so
-        ' ColorValues and ColorNames need at least nine entries.
-        If 0 = AppSettings.ColorValues(0) Then
+        ' HotKeyModes and HotKeyNames need at least nine entries.
+        If 0 = AppSettings.HotKeyModes(0) Then
             Me.Slot0ZeroRadio.Checked = True
         Else
             Me.Slot0OneRadio.Checked = True
         End If
-        Me.Slot0ComboBox.Text = AppSettings.ColorNames(0)
-        If 0 = AppSettings.ColorValues(1) Then
+        Me.Slot0ComboBox.Text = AppSettings.HotKeyNames(0)
+        If 0 = AppSettings.HotKeyModes(1) Then
             Me.Slot1ZeroRadio.Checked = True
         Else
             Me.Slot1OneRadio.Checked = True
         End If
-        Me.Slot1ComboBox.Text = AppSettings.ColorNames(1)
-        If 0 = AppSettings.ColorValues(2) Then
+        Me.Slot1ComboBox.Text = AppSettings.HotKeyNames(1)
+        If 0 = AppSettings.HotKeyModes(2) Then
             Me.Slot2ZeroRadio.Checked = True
         Else
             Me.Slot2OneRadio.Checked = True
         End If
-        Me.Slot2ComboBox.Text = AppSettings.ColorNames(2)
-        If 0 = AppSettings.ColorValues(3) Then
+        Me.Slot2ComboBox.Text = AppSettings.HotKeyNames(2)
+        If 0 = AppSettings.HotKeyModes(3) Then
             Me.Slot3ZeroRadio.Checked = True
         Else
             Me.Slot3OneRadio.Checked = True
         End If
-        Me.Slot3ComboBox.Text = AppSettings.ColorNames(3)
-        If 0 = AppSettings.ColorValues(4) Then
+        Me.Slot3ComboBox.Text = AppSettings.HotKeyNames(3)
+        If 0 = AppSettings.HotKeyModes(4) Then
             Me.Slot4ZeroRadio.Checked = True
         Else
             Me.Slot4OneRadio.Checked = True
         End If
-        Me.Slot4ComboBox.Text = AppSettings.ColorNames(4)
-        If 0 = AppSettings.ColorValues(5) Then
+        Me.Slot4ComboBox.Text = AppSettings.HotKeyNames(4)
+        If 0 = AppSettings.HotKeyModes(5) Then
             Me.Slot5ZeroRadio.Checked = True
         Else
             Me.Slot5OneRadio.Checked = True
         End If
-        Me.Slot5ComboBox.Text = AppSettings.ColorNames(5)
-        If 0 = AppSettings.ColorValues(6) Then
+        Me.Slot5ComboBox.Text = AppSettings.HotKeyNames(5)
+        If 0 = AppSettings.HotKeyModes(6) Then
             Me.Slot6ZeroRadio.Checked = True
         Else
             Me.Slot6OneRadio.Checked = True
         End If
-        Me.Slot6ComboBox.Text = AppSettings.ColorNames(6)
-        If 0 = AppSettings.ColorValues(7) Then
+        Me.Slot6ComboBox.Text = AppSettings.HotKeyNames(6)
+        If 0 = AppSettings.HotKeyModes(7) Then
             Me.Slot7ZeroRadio.Checked = True
         Else
             Me.Slot7OneRadio.Checked = True
         End If
-        Me.Slot7ComboBox.Text = AppSettings.ColorNames(7)
-        If 0 = AppSettings.ColorValues(8) Then
+        Me.Slot7ComboBox.Text = AppSettings.HotKeyNames(7)
+        If 0 = AppSettings.HotKeyModes(8) Then
             Me.Slot8ZeroRadio.Checked = True
         Else
             Me.Slot8OneRadio.Checked = True
         End If
-        Me.Slot8ComboBox.Text = AppSettings.ColorNames(8)
-        Me.LimitNumeric.Value = AppSettings.PageSpacing
+        Me.Slot8ComboBox.Text = AppSettings.HotKeyNames(8)
+        Me.LimitNumeric.Value = AppSettings.ContentsSortCount
         ' Modes 0 and 1 enable ScopeGroup, and mode 2 enables OutputGroup2 instead. Any other
         ' value leaves both groups as designed.
-        Select Case AppSettings.PendingChanges
+        Select Case AppSettings.ContentsSortMode
             Case 0
                 Me.ThirdOptionRadio.Checked = True
                 Me.ScopeGroup.Enabled = True
@@ -361,34 +361,34 @@ Partial Public Class OptionsForm
                 Me.ScopeGroup.Enabled = False
                 Me.OutputGroup2.Enabled = True
         End Select
-        Select Case AppSettings.FontIndex
+        Select Case AppSettings.ContentsStartRange
             Case 0
                 Me.SeventhOptionRadio.Checked = True
             Case 1
                 Me.EighthOptionRadio.Checked = True
         End Select
-        Select Case AppSettings.RetryCount
+        Select Case AppSettings.ContentsTitleMode
             Case 0
                 Me.FifthOptionRadio.Checked = True
             Case 1
                 Me.NinthOptionRadio.Checked = True
         End Select
-        Select Case AppSettings.PrintOffset
+        Select Case AppSettings.FindSortOrder
             Case 0
                 Me.FirstOptionRadio.Checked = True
             Case 1
                 Me.SecondOptionRadio.Checked = True
         End Select
-        ' The path is TemplateText followed by the combo text and ".rtf", for example TemplateText
+        ' The path is TemplateFolder followed by the combo text and ".rtf", for example TemplateFolder
         ' & "01.rtf". The file is read as Shift JIS. When it is missing, the box is cleared rather
         ' than left with older content.
-        If True = System.IO.File.Exists(AppSettings.TemplateText & LanguageCombo.Text & ".rtf") Then
-            Me.NotesBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & LanguageCombo.Text & ".rtf")
+        If True = System.IO.File.Exists(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf") Then
+            Me.NotesBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf")
         Else
             Me.NotesBox.Clear()
         End If
         Me.ReadmeLabel.Text = ""
-        Me.TitleTextBox.Text = PageCache.ReadCategoriesText(AppSettings.BackupFolder)
+        Me.TitleTextBox.Text = PageCache.ReadCategoriesText(AppSettings.CategoryFolder)
         ' _initialized is set only after every control is filled. The CheckedChanged handlers
         ' below return while it is False, so loading values into the controls does not write them
         ' back to AppSettings, save the file or change other windows.
@@ -402,13 +402,13 @@ Partial Public Class OptionsForm
     End Sub
 
     ''' <summary>
-    ''' The check box named AutoSaveCheck drives ShowGrid, which is applied as the main window's
+    ''' The check box named AutoSaveCheck drives AlwaysOnTop, which is applied as the main window's
     ''' TopMost.
     ''' </summary>
     Private Sub ApplyTopMost(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        AppSettings.ShowGrid = Me.AutoSaveCheck.Checked
-        My.Forms.MainForm.TopMost = AppSettings.ShowGrid
+        AppSettings.AlwaysOnTop = Me.AutoSaveCheck.Checked
+        My.Forms.MainForm.TopMost = AppSettings.AlwaysOnTop
     End Sub
 
     ''' <summary>
@@ -417,8 +417,8 @@ Partial Public Class OptionsForm
     ''' </summary>
     Private Sub ApplyVisibilityOption(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHiddenCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        AppSettings.IsLocked = Me.ShowHiddenCheck.Checked
-        If True = AppSettings.IsLocked Then
+        AppSettings.IsResident = Me.ShowHiddenCheck.Checked
+        If True = AppSettings.IsResident Then
             DirectCast(My.Forms.MainForm, MouldingForm).ReadOnlyLabel4.Visible = True
             Me.AutoCheckBox.Enabled = True
             Me.LockOptionsGroup.Enabled = True

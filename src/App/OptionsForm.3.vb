@@ -322,8 +322,8 @@ Partial Public Class OptionsForm
         If _initialized = True Then
 
             If NotesBox.Text = "" Then
-                If File.Exists(AppSettings.TemplateText & LanguageCombo.Text & ".rtf") = True Then
-                    PageFiles.DeleteFile(AppSettings.TemplateText & LanguageCombo.Text & ".rtf")
+                If File.Exists(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf") = True Then
+                    PageFiles.DeleteFile(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf")
                 End If
             End If
         End If
@@ -338,12 +338,12 @@ Partial Public Class OptionsForm
         If _initialized = True Then
 
             '初期化中はイベント処理を行わない
-            If AppSettings.ShowToolbar = True Then
+            If AppSettings.ReadOnlyMode = True Then
                 Exit Sub
             End If
 
             'メモをリッチテキストで保存
-            NotesBox.SaveFile(AppSettings.TemplateText & LanguageCombo.Text & ".rtf", RichTextBoxStreamType.RichText)
+            NotesBox.SaveFile(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf", RichTextBoxStreamType.RichText)
 
 
         End If
@@ -358,8 +358,8 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             '選択されたメモのデータ(RTF)をテキストボックスにセット
-            If File.Exists(AppSettings.TemplateText & LanguageCombo.Text & ".rtf") = True Then
-                NotesBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateText & LanguageCombo.Text & ".rtf")
+            If File.Exists(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf") = True Then
+                NotesBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf")
             Else
                 NotesBox.Clear()
             End If
@@ -368,15 +368,15 @@ Partial Public Class OptionsForm
             key = LanguageCombo.Text
             Select Case key
                 Case "01"
-                    SearchBox.Text = AppSettings.RecentFiles(0)
+                    SearchBox.Text = AppSettings.TemplateNames(0)
                 Case "02"
-                    SearchBox.Text = AppSettings.RecentFiles(1)
+                    SearchBox.Text = AppSettings.TemplateNames(1)
                 Case "03"
-                    SearchBox.Text = AppSettings.RecentFiles(2)
+                    SearchBox.Text = AppSettings.TemplateNames(2)
                 Case "04"
-                    SearchBox.Text = AppSettings.RecentFiles(3)
+                    SearchBox.Text = AppSettings.TemplateNames(3)
                 Case "05"
-                    SearchBox.Text = AppSettings.RecentFiles(4)
+                    SearchBox.Text = AppSettings.TemplateNames(4)
             End Select
 
         End If
@@ -394,15 +394,15 @@ Partial Public Class OptionsForm
             key = LanguageCombo.Text
             Select Case key
                 Case "01"
-                    AppSettings.RecentFiles(0) = SearchBox.Text
+                    AppSettings.TemplateNames(0) = SearchBox.Text
                 Case "02"
-                    AppSettings.RecentFiles(1) = SearchBox.Text
+                    AppSettings.TemplateNames(1) = SearchBox.Text
                 Case "03"
-                    AppSettings.RecentFiles(2) = SearchBox.Text
+                    AppSettings.TemplateNames(2) = SearchBox.Text
                 Case "04"
-                    AppSettings.RecentFiles(3) = SearchBox.Text
+                    AppSettings.TemplateNames(3) = SearchBox.Text
                 Case "05"
-                    AppSettings.RecentFiles(4) = SearchBox.Text
+                    AppSettings.TemplateNames(4) = SearchBox.Text
             End Select
 
         End If
@@ -422,7 +422,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericFChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThresholdUpDown.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.Height = Convert.ToInt32(ThresholdUpDown.Value)
+            PageCache.NoteSettings.Height = Convert.ToInt32(ThresholdUpDown.Value)
         End If
 
     End Sub
@@ -434,7 +434,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericKChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputThree.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.Width = Convert.ToInt32(NumberInputThree.Value)
+            PageCache.NoteSettings.Width = Convert.ToInt32(NumberInputThree.Value)
         End If
 
     End Sub
@@ -448,7 +448,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericGChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputOne.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.Opacity = Convert.ToInt32(NumberInputOne.Value)
+            PageCache.NoteSettings.Opacity = Convert.ToInt32(NumberInputOne.Value)
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
         End If
@@ -463,7 +463,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioFour.Checked = True Then
-                PageCache.WindowState.ColorMode = 1
+                PageCache.NoteSettings.ColorMode = 1
             End If
         End If
 
@@ -473,8 +473,8 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioThree.Checked = True Then
-                PageCache.WindowState.ColorMode = 2
-                PageCache.WindowState.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
+                PageCache.NoteSettings.ColorMode = 2
+                PageCache.NoteSettings.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
             End If
         End If
 
@@ -490,30 +490,30 @@ Partial Public Class OptionsForm
 
         colorDlg.AllowFullOpen = True
         colorDlg.SolidColorOnly = False
-        colorDlg.CustomColors = New Integer() {PageCache.PageCounts(0), _
-                PageCache.PageCounts(1), _
-                PageCache.PageCounts(2), _
-                PageCache.PageCounts(3), _
-                PageCache.PageCounts(4), _
-                PageCache.PageCounts(5), _
-                PageCache.PageCounts(6), _
-                PageCache.PageCounts(7), _
-                PageCache.PageCounts(8), _
-                PageCache.PageCounts(9), _
-                PageCache.PageCounts(10), _
-                PageCache.PageCounts(11), _
-                PageCache.PageCounts(12), _
-                PageCache.PageCounts(13), _
-                PageCache.PageCounts(14), _
-                PageCache.PageCounts(15)}
+        colorDlg.CustomColors = New Integer() {PageCache.CustomColors(0), _
+                PageCache.CustomColors(1), _
+                PageCache.CustomColors(2), _
+                PageCache.CustomColors(3), _
+                PageCache.CustomColors(4), _
+                PageCache.CustomColors(5), _
+                PageCache.CustomColors(6), _
+                PageCache.CustomColors(7), _
+                PageCache.CustomColors(8), _
+                PageCache.CustomColors(9), _
+                PageCache.CustomColors(10), _
+                PageCache.CustomColors(11), _
+                PageCache.CustomColors(12), _
+                PageCache.CustomColors(13), _
+                PageCache.CustomColors(14), _
+                PageCache.CustomColors(15)}
 
         If colorDlg.ShowDialog() = DialogResult.OK Then
             PictureOne.BackColor = colorDlg.Color
-            PageCache.WindowState.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
+            PageCache.NoteSettings.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
 
-            For i2 As Integer = 0 To PageCache.PageCounts.Length - 1
+            For i2 As Integer = 0 To PageCache.CustomColors.Length - 1
 
-                PageCache.PageCounts(i2) = colorDlg.CustomColors(i2)
+                PageCache.CustomColors(i2) = colorDlg.CustomColors(i2)
 
             Next
 
@@ -530,7 +530,7 @@ Partial Public Class OptionsForm
     Private Sub OnNumericDChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputTwo.ValueChanged
 
         If _initialized = True Then
-            PageCache.WindowState.ColumnSpace = Convert.ToInt32(NumberInputTwo.Value)
+            PageCache.NoteSettings.ColumnSpace = Convert.ToInt32(NumberInputTwo.Value)
         End If
 
     End Sub
@@ -543,7 +543,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioOne.Checked = True Then
-                PageCache.WindowState.TitleLineView = 1
+                PageCache.NoteSettings.TitleLineView = 1
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.ApplyStyle()
             End If
@@ -555,7 +555,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If RadioTwo.Checked = True Then
-                PageCache.WindowState.TitleLineView = 2
+                PageCache.NoteSettings.TitleLineView = 2
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.ApplyStyle()
             End If
@@ -571,11 +571,11 @@ Partial Public Class OptionsForm
     Private Sub ApplyHeightToItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScaleInput.ValueChanged
 
         If _initialized = True Then
-            AppSettings.ItemsPerPage = Convert.ToInt32(ScaleInput.Value)
+            AppSettings.IndexTabHeight = Convert.ToInt32(ScaleInput.Value)
 
             For i As Integer = 0 To My.Forms.MainForm.IndexButtons.Length - 1
 
-                My.Forms.MainForm.IndexButtons(i).Height = AppSettings.ItemsPerPage
+                My.Forms.MainForm.IndexButtons(i).Height = AppSettings.IndexTabHeight
 
             Next
 
@@ -608,7 +608,7 @@ Partial Public Class OptionsForm
                 total = total + 0
             End If
 
-            PageCache.WindowState.SortMode = total
+            PageCache.NoteSettings.SortMode = total
 
         End If
     End Sub
@@ -630,7 +630,7 @@ Partial Public Class OptionsForm
                 total = total + 0
             End If
 
-            PageCache.WindowState.SortMode = total
+            PageCache.NoteSettings.SortMode = total
 
         End If
     End Sub
@@ -666,7 +666,7 @@ Partial Public Class OptionsForm
 
     Private Sub BackupData(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
 
-        Dim path1 As String = AppSettings.SearchText
+        Dim path1 As String = AppSettings.BaseFolder
         Dim path2 As String = ""
         Dim path4, path5 As String
 
@@ -718,7 +718,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
 
-            AppSettings.IsDirty = EnableCheckBox.Checked
+            AppSettings.SizeMoveGuard = EnableCheckBox.Checked
             PageFiles.SaveAppSettings()
 
         End If
@@ -730,7 +730,7 @@ Partial Public Class OptionsForm
     Private Sub OnIntervalChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IntervalNumeric.ValueChanged
 
         If _initialized = True Then
-            AppSettings.ZoomPercent = Convert.ToInt32(IntervalNumeric.Value)
+            AppSettings.OpacityPercent = Convert.ToInt32(IntervalNumeric.Value)
 
             PageFiles.SaveAppSettings()
             My.Forms.MainForm.ApplyOpacity()
@@ -745,7 +745,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If FirstOptionRadio.Checked = True Then
-                AppSettings.PrintOffset = 0
+                AppSettings.FindSortOrder = 0
                 PageFiles.SaveAppSettings()
                 My.Forms.MainForm.ApplyOpacity()
 
@@ -759,7 +759,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If SecondOptionRadio.Checked = True Then
-                AppSettings.PrintOffset = 1
+                AppSettings.FindSortOrder = 1
                 PageFiles.SaveAppSettings()
                 My.Forms.MainForm.ApplyOpacity()
 
@@ -848,37 +848,37 @@ Partial Public Class OptionsForm
     Private Sub ApplyLayoutSettings()
 
         If _initialized = True Then
-            AppSettings.PageSpacing = Convert.ToInt32(LimitNumeric.Value)
+            AppSettings.ContentsSortCount = Convert.ToInt32(LimitNumeric.Value)
 
             If ThirdOptionRadio.Checked = True Then
                 ScopeGroup.Enabled = True
                 OutputGroup2.Enabled = False
-                AppSettings.PendingChanges = 0
+                AppSettings.ContentsSortMode = 0
             ElseIf FourthOptionRadio.Checked = True Then
                 ScopeGroup.Enabled = True
                 OutputGroup2.Enabled = False
-                AppSettings.PendingChanges = 1
+                AppSettings.ContentsSortMode = 1
             ElseIf SixthOptionRadio.Checked = True Then
                 ScopeGroup.Enabled = False
                 OutputGroup2.Enabled = True
-                AppSettings.PendingChanges = 2
+                AppSettings.ContentsSortMode = 2
             End If
 
             If SeventhOptionRadio.Checked = True Then
-                AppSettings.FontIndex = 0
+                AppSettings.ContentsStartRange = 0
             Else
-                AppSettings.FontIndex = 1
+                AppSettings.ContentsStartRange = 1
             End If
 
             If FifthOptionRadio.Checked = True Then
-                AppSettings.RetryCount = 0
+                AppSettings.ContentsTitleMode = 0
             Else
-                AppSettings.RetryCount = 1
+                AppSettings.ContentsTitleMode = 1
             End If
 
             PageFiles.SaveAppSettings()
             My.Forms.MainForm.RefreshContentsNote()
-            If AppSettings.MinPageNumber = 0 Then
+            If AppSettings.CurrentPage = 0 Then
                 My.Forms.MainForm.ShowPage(0)
             End If
 
@@ -939,13 +939,13 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If ThirteenthOptionRadio.Checked = True Then
-                PageCache.WindowState.CornerDesign = 0
+                PageCache.NoteSettings.CornerDesign = 0
             ElseIf TwelfthOptionRadio.Checked = True Then
-                PageCache.WindowState.CornerDesign = 1
+                PageCache.NoteSettings.CornerDesign = 1
             ElseIf EleventhOptionRadio.Checked = True Then
-                PageCache.WindowState.CornerDesign = 2
+                PageCache.NoteSettings.CornerDesign = 2
             ElseIf TenthOptionRadio.Checked = True Then
-                PageCache.WindowState.CornerDesign = 3
+                PageCache.NoteSettings.CornerDesign = 3
             End If
 
             PageFiles.SaveAppSettings()
@@ -961,9 +961,9 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If ShowCheckBox.Checked = True Then
-                AppSettings.EnableSearch = True
+                AppSettings.KeyInputSave = True
             Else
-                AppSettings.EnableSearch = False
+                AppSettings.KeyInputSave = False
             End If
             PageFiles.SaveAppSettings()
         End If
@@ -974,7 +974,7 @@ Partial Public Class OptionsForm
     Private Sub OnFlagBgChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoCheckBox.CheckedChanged
 
         If _initialized = True Then
-            AppSettings.AllowResize = AutoCheckBox.Checked
+            AppSettings.FastOpen = AutoCheckBox.Checked
         End If
 
     End Sub
@@ -983,7 +983,7 @@ Partial Public Class OptionsForm
     Private Sub OnFlagBmzChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScaleCheckBox.CheckedChanged
 
         If _initialized = True Then
-            AppSettings.ShowDateStamp = ScaleCheckBox.Checked
+            AppSettings.FindListAllSave = ScaleCheckBox.Checked
         End If
 
     End Sub
@@ -1096,7 +1096,7 @@ Partial Public Class OptionsForm
             If OffsetZeroRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.TopMostMode = 0
+            PageCache.NoteSettings.TopMostMode = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
         End If
@@ -1111,7 +1111,7 @@ Partial Public Class OptionsForm
             If OffsetMinusRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.TopMostMode = -1
+            PageCache.NoteSettings.TopMostMode = -1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
 
@@ -1125,7 +1125,7 @@ Partial Public Class OptionsForm
             If OffsetPlusRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.TopMostMode = 1
+            PageCache.NoteSettings.TopMostMode = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
         End If
@@ -1140,7 +1140,7 @@ Partial Public Class OptionsForm
             If FlagOnRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.AutoScrollBar = True
+            PageCache.NoteSettings.AutoScrollBar = True
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
         End If
@@ -1153,7 +1153,7 @@ Partial Public Class OptionsForm
             If FlagOffRadio.Checked = False Then
                 Return
             End If
-            PageCache.WindowState.AutoScrollBar = False
+            PageCache.NoteSettings.AutoScrollBar = False
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
         End If
@@ -1167,7 +1167,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption0Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(0) = Slot0ComboBox.Text
+            AppSettings.HotKeyNames(0) = Slot0ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1181,7 +1181,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If Slot0ZeroRadio.Checked = True Then
-                AppSettings.ColorValues(0) = 0
+                AppSettings.HotKeyModes(0) = 0
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.RegisterHotKeys()
             End If
@@ -1194,7 +1194,7 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If Slot0OneRadio.Checked = True Then
-                AppSettings.ColorValues(0) = 1
+                AppSettings.HotKeyModes(0) = 1
 
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.RegisterHotKeys()
@@ -1214,7 +1214,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption1Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(1) = Slot1ComboBox.Text
+            AppSettings.HotKeyNames(1) = Slot1ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1226,7 +1226,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption2Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(2) = Slot2ComboBox.Text
+            AppSettings.HotKeyNames(2) = Slot2ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1236,7 +1236,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption3Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(3) = Slot3ComboBox.Text
+            AppSettings.HotKeyNames(3) = Slot3ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1247,7 +1247,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption4Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(4) = Slot4ComboBox.Text
+            AppSettings.HotKeyNames(4) = Slot4ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1257,7 +1257,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption5Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(5) = Slot5ComboBox.Text
+            AppSettings.HotKeyNames(5) = Slot5ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1268,7 +1268,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption6Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(6) = Slot6ComboBox.Text
+            AppSettings.HotKeyNames(6) = Slot6ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1283,7 +1283,7 @@ Partial Public Class OptionsForm
             If Slot1ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(1) = 0
+            AppSettings.HotKeyModes(1) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1298,7 +1298,7 @@ Partial Public Class OptionsForm
             If Slot2ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(2) = 0
+            AppSettings.HotKeyModes(2) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1313,7 +1313,7 @@ Partial Public Class OptionsForm
             If Slot3ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(3) = 0
+            AppSettings.HotKeyModes(3) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1328,7 +1328,7 @@ Partial Public Class OptionsForm
             If Slot4ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(4) = 0
+            AppSettings.HotKeyModes(4) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1343,7 +1343,7 @@ Partial Public Class OptionsForm
             If Slot5ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(5) = 0
+            AppSettings.HotKeyModes(5) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1358,7 +1358,7 @@ Partial Public Class OptionsForm
             If Slot6ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(6) = 0
+            AppSettings.HotKeyModes(6) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1372,7 +1372,7 @@ Partial Public Class OptionsForm
             If Slot1OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(1) = 1
+            AppSettings.HotKeyModes(1) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1386,7 +1386,7 @@ Partial Public Class OptionsForm
             If Slot2OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(2) = 1
+            AppSettings.HotKeyModes(2) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1401,7 +1401,7 @@ Partial Public Class OptionsForm
             If Slot3OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(3) = 1
+            AppSettings.HotKeyModes(3) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1416,7 +1416,7 @@ Partial Public Class OptionsForm
             If Slot4OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(4) = 1
+            AppSettings.HotKeyModes(4) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1431,7 +1431,7 @@ Partial Public Class OptionsForm
             If Slot5OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(5) = 1
+            AppSettings.HotKeyModes(5) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1446,7 +1446,7 @@ Partial Public Class OptionsForm
             If Slot6OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(6) = 1
+            AppSettings.HotKeyModes(6) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1462,7 +1462,7 @@ Partial Public Class OptionsForm
             If Slot7ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(7) = 0
+            AppSettings.HotKeyModes(7) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1476,7 +1476,7 @@ Partial Public Class OptionsForm
             If Slot8ZeroRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(8) = 0
+            AppSettings.HotKeyModes(8) = 0
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1489,7 +1489,7 @@ Partial Public Class OptionsForm
             If Slot7OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(7) = 1
+            AppSettings.HotKeyModes(7) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1502,7 +1502,7 @@ Partial Public Class OptionsForm
             If Slot8OneRadio.Checked = False Then
                 Return
             End If
-            AppSettings.ColorValues(8) = 1
+            AppSettings.HotKeyModes(8) = 1
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1519,7 +1519,7 @@ Partial Public Class OptionsForm
     Private Sub OnCaption7Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7ComboBox.SelectedValueChanged
 
         If _initialized = True Then
-            AppSettings.ColorNames(7) = Slot7ComboBox.Text
+            AppSettings.HotKeyNames(7) = Slot7ComboBox.Text
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1541,7 +1541,7 @@ Partial Public Class OptionsForm
 
 
         If _initialized = True Then
-            AppSettings.ColorNames(8) = Slot8ComboBox.Text    'ソース
+            AppSettings.HotKeyNames(8) = Slot8ComboBox.Text    'ソース
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.RegisterHotKeys()
         End If
@@ -1561,9 +1561,9 @@ Partial Public Class OptionsForm
 
         If _initialized = True Then
             If AutoStartCheck.Checked = True Then
-                AppSettings.TitleStyle = 32
+                AppSettings.SavedRtbLanguageOption = 32
             Else
-                AppSettings.TitleStyle = 2
+                AppSettings.SavedRtbLanguageOption = 2
             End If
 
             PageFiles.SaveAppSettings()
@@ -1606,12 +1606,12 @@ Partial Public Class OptionsForm
         If _initialized = True Then
 
             '初期化中はイベント処理を行わない
-            If AppSettings.ShowToolbar = True Then
+            If AppSettings.ReadOnlyMode = True Then
                 Exit Sub
             End If
 
             '保存先フォルダへ値をコピー
-            PageFiles.SaveBunruiMaster(AppSettings.BackupFolder, TitleTextBox.Text)
+            PageFiles.SaveBunruiMaster(AppSettings.CategoryFolder, TitleTextBox.Text)
 
         End If
 

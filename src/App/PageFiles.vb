@@ -6,11 +6,11 @@ Module PageFiles
 
     ''' <summary>
     ''' Deletes a file and returns False if any step throws. A missing file counts as success. When
-    ''' ShowToolbar is True, nothing is touched and True is returned.
+    ''' ReadOnlyMode is True, nothing is touched and True is returned.
     ''' </summary>
     Public Function DeleteFile(ByVal filePath As String) As Boolean
 
-        If ShowToolbar = True Then Return True
+        If ReadOnlyMode = True Then Return True
         Dim result As Boolean = True
         Try
             If System.IO.File.Exists(filePath) = True Then
@@ -30,13 +30,13 @@ Module PageFiles
     End Function
 
     'テキスト書き込み
-    Public Sub ExportCsv(ByVal grid As AutoWidthGrid, ByVal lastRow As Integer)
+    Public Sub SaveContentsFile(ByVal grid As AutoWidthGrid, ByVal lastRow As Integer)
 
         Dim enc As Text.Encoding
         Dim row As Integer
 
-        If SnapToGrid = True Then Exit Sub
-        Dim filePath As String = LastError
+        If ContentsLocked = True Then Exit Sub
+        Dim filePath As String = ContentsFilePath
         enc = System.Text.Encoding.GetEncoding("Shift_JIS")
         Dim buffer As String = ""
 
@@ -61,45 +61,45 @@ Module PageFiles
     Public Sub SaveWindowSettings()
 
         Dim ini As IniFile
-        ini = New IniFile(SearchText & "\" & SettingsFileName)
+        ini = New IniFile(BaseFolder & "\" & SettingsFileName)
 
         ini.WriteInt("MAIN", "TOP", My.Forms.MainForm.Top)
         ini.WriteInt("MAIN", "LEFT", My.Forms.MainForm.Left)
         ini.WriteInt("MAIN", "HEIGHT", My.Forms.MainForm.Height)
         ini.WriteInt("MAIN", "WIDTH", My.Forms.MainForm.Width)
-        ini.WriteInt("MAIN", "PAGE", MinPageNumber)
+        ini.WriteInt("MAIN", "PAGE", CurrentPage)
         ini.WriteInt("MAIN", "MARKER_COLOR", ColorToArgb(My.Forms.MainForm.MarkerButton.BackColor))
-        ini.WriteInt("MAIN", "BUNRUI_DISP", CInt(UseDefaultColors))
-        ini.WriteInt("FIND", "TOP", SpareCounterOne)
-        ini.WriteInt("FIND", "LEFT", SpareCounterTwo)
-        ini.WriteInt("FIND", "HEIGHT", SpareCounterThree)
-        ini.WriteInt("FIND", "WIDTH", SpareCounterFour)
-        ini.WriteInt("FIND", "OPTION", CInt(ConfirmDelete))
+        ini.WriteInt("MAIN", "BUNRUI_DISP", CInt(ShowCategory))
+        ini.WriteInt("FIND", "TOP", FindTop)
+        ini.WriteInt("FIND", "LEFT", FindLeft)
+        ini.WriteInt("FIND", "HEIGHT", FindHeight)
+        ini.WriteInt("FIND", "WIDTH", FindWidth)
+        ini.WriteInt("FIND", "OPTION", CInt(FindOption))
         Dim index As Integer
-        ' One CUSTOM_COLOR_nn key is written per PageCounts entry. For example, three entries give
+        ' One CUSTOM_COLOR_nn key is written per CustomColors entry. For example, three entries give
         ' CUSTOM_COLOR_00 to CUSTOM_COLOR_02.
-        For index = 0 To PageCache.PageCounts.Length - 1
-            ini.WriteInt("MAIN", "CUSTOM_COLOR_" & index.ToString("00"), PageCache.PageCounts(index))
+        For index = 0 To PageCache.CustomColors.Length - 1
+            ini.WriteInt("MAIN", "CUSTOM_COLOR_" & index.ToString("00"), PageCache.CustomColors(index))
         Next
-        ini.WriteString("MAIN", "READ_MODE_TITLE", LastOpenedPath)
-        ini.WriteInt("MOKUJI", "LOCK", CInt(SnapToGrid))
+        ini.WriteString("MAIN", "READ_MODE_TITLE", ReadModeTitle)
+        ini.WriteInt("MOKUJI", "LOCK", CInt(ContentsLocked))
         ini = Nothing
 
 
     End Sub
     Public Sub SaveAppSettings()
         Dim ini As IniFile
-        ini = New IniFile(SearchText & "\" & SettingsFileName)
+        ini = New IniFile(BaseFolder & "\" & SettingsFileName)
 
         ini.WriteInt("MAIN", "DESIGN_TYPE", ThemeId) 'デザインタイプ
-        ini.WriteInt("MAIN", "TOPMOST", CInt(ShowGrid)) ' 最前面
-        ini.WriteInt("MAIN", "LIVES", CInt(IsLocked))
-        ini.WriteInt("MAIN", "LIVES_FAST_OPEN", CInt(AllowResize))
-        ini.WriteInt("MAIN", "FIND_LIST_ALL_SAVE", CInt(ShowDateStamp))
-        ini.WriteInt("MAIN", "SIZE_MOVE_GUARD", CInt(IsDirty))
-        ini.WriteInt("MAIN", "OPACITY", ZoomPercent)
+        ini.WriteInt("MAIN", "TOPMOST", CInt(AlwaysOnTop)) ' 最前面
+        ini.WriteInt("MAIN", "LIVES", CInt(IsResident))
+        ini.WriteInt("MAIN", "LIVES_FAST_OPEN", CInt(FastOpen))
+        ini.WriteInt("MAIN", "FIND_LIST_ALL_SAVE", CInt(FindListAllSave))
+        ini.WriteInt("MAIN", "SIZE_MOVE_GUARD", CInt(SizeMoveGuard))
+        ini.WriteInt("MAIN", "OPACITY", OpacityPercent)
 
-        ini.WriteInt("MAIN", "KEY_INPUT_SAVE", CInt(EnableSearch))
+        ini.WriteInt("MAIN", "KEY_INPUT_SAVE", CInt(KeyInputSave))
 
         'メイン
         ini.WriteString("MAIN", "FONT_NAME", PageCache.CurrentFont.FontFamily)
@@ -110,42 +110,42 @@ Module PageFiles
         ini.WriteInt("MAIN", "FONT_UNDERLINE", PageCache.CurrentFont.IsUnderline)
         ini.WriteInt("MAIN", "FONT_UNITS", PageCache.CurrentFont.GraphicsUnit)
         ini.WriteInt("MAIN", "FONT_GDICHARSET", PageCache.CurrentFont.Charset)
-        ini.WriteInt("MAIN", "RTB_LO", TitleStyle)
+        ini.WriteInt("MAIN", "RTB_LO", SavedRtbLanguageOption)
         Dim index As Integer
-        ' The loop bound comes from ColorNames, so ColorValues needs at least as many entries.
-        For index = 0 To ColorNames.Length - 1
-            ini.WriteInt("MAIN", "HOT_MODE_" & index.ToString("00"), ColorValues(index))
-            ini.WriteString("MAIN", "HOT_KEY_" & index.ToString("00"), ColorNames(index))
+        ' The loop bound comes from HotKeyNames, so HotKeyModes needs at least as many entries.
+        For index = 0 To HotKeyNames.Length - 1
+            ini.WriteInt("MAIN", "HOT_MODE_" & index.ToString("00"), HotKeyModes(index))
+            ini.WriteString("MAIN", "HOT_KEY_" & index.ToString("00"), HotKeyNames(index))
         Next
 
         '目次
-        ini.WriteInt("MOKUJI", "SORT_MODE", PendingChanges)
-        ini.WriteInt("MOKUJI", "TITLE_MODE", RetryCount)
-        ini.WriteInt("MOKUJI", "SORT_COUNT", PageSpacing)
-        ini.WriteInt("MOKUJI", "START_RANGE", FontIndex)
-        ini.WriteInt("FIND", "FIND_SORT", PrintOffset)
-        ini.WriteInt("INDEX", "HEIGHT", ItemsPerPage)
+        ini.WriteInt("MOKUJI", "SORT_MODE", ContentsSortMode)
+        ini.WriteInt("MOKUJI", "TITLE_MODE", ContentsTitleMode)
+        ini.WriteInt("MOKUJI", "SORT_COUNT", ContentsSortCount)
+        ini.WriteInt("MOKUJI", "START_RANGE", ContentsStartRange)
+        ini.WriteInt("FIND", "FIND_SORT", FindSortOrder)
+        ini.WriteInt("INDEX", "HEIGHT", IndexTabHeight)
 
         ' 定型
         ini.WriteString("TEIKEI", "DATE_MODE", DateFormatCode)
-        ' RecentFiles needs at least five entries, because indexes 0 to 4 are written.
-        ini.WriteString("TEIKEI", "TEIKEI_NAME_00", RecentFiles(0))
-        ini.WriteString("TEIKEI", "TEIKEI_NAME_01", RecentFiles(1))
-        ini.WriteString("TEIKEI", "TEIKEI_NAME_02", RecentFiles(2))
-        ini.WriteString("TEIKEI", "TEIKEI_NAME_03", RecentFiles(3))
-        ini.WriteString("TEIKEI", "TEIKEI_NAME_04", RecentFiles(4))
+        ' TemplateNames needs at least five entries, because indexes 0 to 4 are written.
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_00", TemplateNames(0))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_01", TemplateNames(1))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_02", TemplateNames(2))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_03", TemplateNames(3))
+        ini.WriteString("TEIKEI", "TEIKEI_NAME_04", TemplateNames(4))
 
-        ini.WriteInt("FUSEN", "OPACITY", PageCache.WindowState.Opacity)
-        ini.WriteInt("FUSEN", "HEIGHT", PageCache.WindowState.Height)
-        ini.WriteInt("FUSEN", "WIDTH", PageCache.WindowState.Width)
-        ini.WriteInt("FUSEN", "COLUMN_SPACE", PageCache.WindowState.ColumnSpace)
-        ini.WriteString("FUSEN", "COLOR", CStr(PageCache.WindowState.Color))
-        ini.WriteInt("FUSEN", "COLOR_MODE", PageCache.WindowState.ColorMode)
-        ini.WriteInt("FUSEN", "SORT_MODE", PageCache.WindowState.SortMode)
-        ini.WriteInt("FUSEN", "TITLE_VALUE_LINE", PageCache.WindowState.TitleLineView)
-        ini.WriteInt("FUSEN", "CORNER_DESIGN", PageCache.WindowState.CornerDesign)
-        ini.WriteInt("FUSEN", "TOPMOST", PageCache.WindowState.TopMostMode)
-        ini.WriteInt("FUSEN", "AUTO_SCROLL_BAR", CInt(PageCache.WindowState.AutoScrollBar))
+        ini.WriteInt("FUSEN", "OPACITY", PageCache.NoteSettings.Opacity)
+        ini.WriteInt("FUSEN", "HEIGHT", PageCache.NoteSettings.Height)
+        ini.WriteInt("FUSEN", "WIDTH", PageCache.NoteSettings.Width)
+        ini.WriteInt("FUSEN", "COLUMN_SPACE", PageCache.NoteSettings.ColumnSpace)
+        ini.WriteString("FUSEN", "COLOR", CStr(PageCache.NoteSettings.Color))
+        ini.WriteInt("FUSEN", "COLOR_MODE", PageCache.NoteSettings.ColorMode)
+        ini.WriteInt("FUSEN", "SORT_MODE", PageCache.NoteSettings.SortMode)
+        ini.WriteInt("FUSEN", "TITLE_VALUE_LINE", PageCache.NoteSettings.TitleLineView)
+        ini.WriteInt("FUSEN", "CORNER_DESIGN", PageCache.NoteSettings.CornerDesign)
+        ini.WriteInt("FUSEN", "TOPMOST", PageCache.NoteSettings.TopMostMode)
+        ini.WriteInt("FUSEN", "AUTO_SCROLL_BAR", CInt(PageCache.NoteSettings.AutoScrollBar))
 
         ini = Nothing
 
@@ -155,31 +155,31 @@ Module PageFiles
 
     ''' <summary>
     ''' Writes each record whose PageNumber is not -1 as "page,kind,top,title" to the path held in
-    ''' StatusMessage. Errors inside the Try are swallowed.
+    ''' BookmarkFilePath. Errors inside the Try are swallowed.
     ''' </summary>
-    Public Sub SaveIndexFile()
+    Public Sub SaveBookmarks()
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
 
         Dim index As Integer
-        ' Records and IndexItems need at least 20 entries. This copy runs outside the Try, so an
+        ' Bookmarks and IndexButtons need at least 20 entries. This copy runs outside the Try, so an
         ' error here is not swallowed.
         For index = 0 To 19
-            PageCache.Records(index).Sequence = My.Forms.MainForm.IndexButtons(index).Top
+            PageCache.Bookmarks(index).Top = My.Forms.MainForm.IndexButtons(index).Top
         Next
         Dim buffer As String = ""
         Try
-            For index = 0 To UBound(PageCache.Records)
-                If PageCache.Records(index).Number <> -1 Then
-                    buffer = buffer & PageCache.Records(index).Number & ","
-                    buffer = buffer & PageCache.Records(index).Kind & ","
-                    buffer = buffer & PageCache.Records(index).Sequence & ","
-                    buffer = buffer & QuoteCsvField(PageCache.Records(index).Label)
+            For index = 0 To UBound(PageCache.Bookmarks)
+                If PageCache.Bookmarks(index).Number <> -1 Then
+                    buffer = buffer & PageCache.Bookmarks(index).Number & ","
+                    buffer = buffer & PageCache.Bookmarks(index).Color & ","
+                    buffer = buffer & PageCache.Bookmarks(index).Top & ","
+                    buffer = buffer & QuoteCsvField(PageCache.Bookmarks(index).Label)
                     buffer = buffer & ControlChars.CrLf
                 End If
             Next
             Dim enc As Text.Encoding = Text.Encoding.GetEncoding("Shift_JIS")
-            Using writer As New StreamWriter(StatusMessage, False, enc)
+            Using writer As New StreamWriter(BookmarkFilePath, False, enc)
                 writer.Write(buffer)
             End Using
         Catch ex As Exception
@@ -193,34 +193,34 @@ Module PageFiles
     ''' </summary>
     Public Sub DeletePageFiles(ByVal pageNo As Integer)
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
         Dim pageText As String
         pageText = pageNo.ToString("00000")
 
 
-        If System.IO.Directory.Exists(DataRootFolder & PageCache.FolderPrefix(pageNo)) = True Then
+        If System.IO.Directory.Exists(MemoFolder & PageCache.FolderPrefix(pageNo)) = True Then
 
-            ' The path is DataRootFolder, FolderPrefix(pageNo) and the file name joined, with no
+            ' The path is MemoFolder, FolderPrefix(pageNo) and the file name joined, with no
             ' separator added here.
-            If System.IO.File.Exists(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".rtf") = True Then
-                DeleteFile(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".rtf")
+            If System.IO.File.Exists(MemoFolder & PageCache.FolderPrefix(pageNo) & pageText & ".rtf") = True Then
+                DeleteFile(MemoFolder & PageCache.FolderPrefix(pageNo) & pageText & ".rtf")
             End If
-            If System.IO.File.Exists(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".txt") = True Then
-                DeleteFile(DataRootFolder & PageCache.FolderPrefix(pageNo) & pageText & ".txt")
+            If System.IO.File.Exists(MemoFolder & PageCache.FolderPrefix(pageNo) & pageText & ".txt") = True Then
+                DeleteFile(MemoFolder & PageCache.FolderPrefix(pageNo) & pageText & ".txt")
             End If
-            If PageCache.CountEntries(DataRootFolder & PageCache.FolderPrefix(pageNo)) <= 0 Then
-                System.IO.Directory.Delete(DataRootFolder & PageCache.FolderPrefix(pageNo), True)
+            If PageCache.CountEntries(MemoFolder & PageCache.FolderPrefix(pageNo)) <= 0 Then
+                System.IO.Directory.Delete(MemoFolder & PageCache.FolderPrefix(pageNo), True)
             End If
 
         End If
 
-        If System.IO.Directory.Exists(ArchiveRoot & PageCache.FolderPrefix(pageNo)) = True Then
-            If System.IO.Directory.Exists(ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText) = True Then
-                PageCache.DeleteFolder(ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText)
+        If System.IO.Directory.Exists(AttachmentFolder & PageCache.FolderPrefix(pageNo)) = True Then
+            If System.IO.Directory.Exists(AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText) = True Then
+                PageCache.DeleteFolder(AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText)
             End If
 
-            If PageCache.CountEntries(ArchiveRoot & PageCache.FolderPrefix(pageNo)) <= 0 Then
-                System.IO.Directory.Delete(ArchiveRoot & PageCache.FolderPrefix(pageNo), True)
+            If PageCache.CountEntries(AttachmentFolder & PageCache.FolderPrefix(pageNo)) <= 0 Then
+                System.IO.Directory.Delete(AttachmentFolder & PageCache.FolderPrefix(pageNo), True)
             End If
         End If
         My.Forms.MainForm.RefreshContentsNote()
@@ -234,7 +234,7 @@ Module PageFiles
     ''' </summary>
     Public Sub SavePageRichText(ByRef pageNo As Integer, ByRef folder As String, ByVal box As PrintableRichTextBox, ByVal force As Boolean)
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
         Dim pageText As String = Format(pageNo, "00000")
         If My.Forms.MainForm.MemoBox.Focused = True Or force = True Then
 
@@ -297,9 +297,9 @@ Module PageFiles
                 My.Forms.MainForm.WriteLamp.Visible = False
                 My.Forms.MainForm.WriteLamp.Refresh()
             End Try
-            ' When PendingChanges is 2 and RetryCount is 1, the open note is not refreshed. The
+            ' When ContentsSortMode is 2 and ContentsTitleMode is 1, the open note is not refreshed. The
             ' same check follows attachment import and delete.
-            If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
+            If ContentsSortMode = 2 And ContentsTitleMode = 1 Then Exit Sub
             Dim noteIndex As Integer = My.Forms.MainForm.FindContentsNote()
             Dim firstLine As String = ""
             If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
@@ -308,11 +308,11 @@ Module PageFiles
                 firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
             End If
 
-            ' FindOpenNoteIndex gives -1 when there is no open note. The note is refreshed only
+            ' FindContentsNote gives -1 when there is no open contents note. The note is refreshed only
             ' when it does not already contain pageNo.
             If noteIndex > -1 Then
-                If PageCache.OpenPages(noteIndex).HasGridEntry(pageNo) = False Then
-                    PageCache.OpenPages(noteIndex).RefreshGridRows()
+                If PageCache.OpenNotes(noteIndex).HasGridEntry(pageNo) = False Then
+                    PageCache.OpenNotes(noteIndex).RefreshGridRows()
                 End If
             End If
 
@@ -320,34 +320,31 @@ Module PageFiles
 
     End Sub
     ''' <summary>
-    ''' Copies a file or a whole folder into ArchiveRoot, FolderPrefix(pageNo) and the padded page
+    ''' Copies a file or a whole folder into AttachmentFolder, FolderPrefix(pageNo) and the padded page
     ''' number, e.g. "00042". CreateDirectory does nothing if that folder exists. AllDialogs shows
     ''' the progress and overwrite dialogs, and DoNothing makes a user cancel return without an
     ''' exception.
     ''' </summary>
     Public Sub ImportAttachment(ByVal pageNo As Integer, ByVal sourcePath As String)
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
         Dim pageText As String = pageNo.ToString("00000")
-        IO.Directory.CreateDirectory(ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText)
-        Dim source As String = sourcePath
-        Dim folderPath As String
+        IO.Directory.CreateDirectory(AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText)
         Dim fileName As String
         Dim noteIndex As Integer
         Dim firstLine As Object
         ' GetAttr throws when sourcePath does not exist, after the target folder has already been
         ' created.
         If (GetAttr(sourcePath) And vbDirectory) = vbDirectory Then
-            folderPath = sourcePath
             ' A copied folder keeps its own name, taken from its path as a file's is, inside the
             ' attachment folder.
-            My.Computer.FileSystem.CopyDirectory(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & System.IO.Path.GetFileName(folderPath), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+            My.Computer.FileSystem.CopyDirectory(sourcePath, AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText & "\" & System.IO.Path.GetFileName(sourcePath), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
         Else
             fileName = System.IO.Path.GetFileName(sourcePath)
-            My.Computer.FileSystem.CopyFile(source, ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & fileName, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
+            My.Computer.FileSystem.CopyFile(sourcePath, AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText & "\" & fileName, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
         End If
 
-        If PendingChanges = 2 And RetryCount = 1 Then Exit Sub
+        If ContentsSortMode = 2 And ContentsTitleMode = 1 Then Exit Sub
         noteIndex = My.Forms.MainForm.FindContentsNote()
         firstLine = ""
         If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
@@ -357,8 +354,8 @@ Module PageFiles
         End If
 
         If noteIndex > -1 Then
-            If PageCache.OpenPages(noteIndex).HasGridEntry(pageNo) = False Then
-                PageCache.OpenPages(noteIndex).RefreshGridRows()
+            If PageCache.OpenNotes(noteIndex).HasGridEntry(pageNo) = False Then
+                PageCache.OpenNotes(noteIndex).RefreshGridRows()
             End If
         End If
 
@@ -375,7 +372,7 @@ Module PageFiles
         Select Case name
             Case ""
             Case Else
-                Dim targetPath As String = ArchiveRoot & PageCache.FolderPrefix(pageNo) & pageText & "\" & name
+                Dim targetPath As String = AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText & "\" & name
                 If IO.Directory.Exists(targetPath) = True Then
                     If PageCache.DeleteFolder(targetPath) = False Then
                         DeleteAttachment = False
@@ -389,7 +386,7 @@ Module PageFiles
 
         My.Forms.MainForm.UpdateNoteAttachments()
 
-        If PendingChanges = 2 And RetryCount = 1 Then Exit Function
+        If ContentsSortMode = 2 And ContentsTitleMode = 1 Then Exit Function
 
         Dim noteIndex As Integer = My.Forms.MainForm.FindContentsNote()
         Dim firstLine As String = ""
@@ -400,8 +397,8 @@ Module PageFiles
         End If
 
         If noteIndex > -1 Then
-            If PageCache.OpenPages(noteIndex).HasGridEntry(pageNo) = False Then
-                PageCache.OpenPages(noteIndex).RefreshGridRows()
+            If PageCache.OpenNotes(noteIndex).HasGridEntry(pageNo) = False Then
+                PageCache.OpenNotes(noteIndex).RefreshGridRows()
             End If
         End If
 
@@ -412,7 +409,7 @@ Module PageFiles
     ''' </summary>
     Public Sub SaveFusenList()
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
         Dim index As Integer
         Dim pageIndex As Object
         Dim items As PageCache.LayoutRecord()
@@ -420,10 +417,10 @@ Module PageFiles
         ' times.
         ReDim items(-1)
 
-        PageCache.RemoveClosedPages() '二度手間だが
-        If IsNothing(PageCache.OpenPages) = False Then
+        PageCache.RemoveClosedNotes() '二度手間だが
+        If IsNothing(PageCache.OpenNotes) = False Then
 
-            For pageIndex = 0 To UBound(PageCache.OpenPages)
+            For pageIndex = 0 To UBound(PageCache.OpenNotes)
                 If UBound(items) = -1 Then
                     ReDim items(0)
                 Else
@@ -432,22 +429,22 @@ Module PageFiles
                     ReDim Preserve items(UBound(items) + 1)
                 End If
                 index = UBound(items)
-                items(index).Top = PageCache.OpenPages(pageIndex).CurrentNote.Top
-                items(index).Height = PageCache.OpenPages(pageIndex).Top
-                items(index).Left = PageCache.OpenPages(pageIndex).Left
-                items(index).Width = PageCache.OpenPages(pageIndex).Width
-                items(index).Index = PageCache.OpenPages(pageIndex).Height
-                items(index).Id = ColorToArgb(PageCache.OpenPages(pageIndex).FusenLayout.BackColor)
-                items(index).Title = PageCache.OpenPages(pageIndex).CurrentNote.Title
-                If PageCache.OpenPages(pageIndex).CloseBox.Visible = True Then
-                    items(index).IsVisible = True
+                items(index).PageNumber = PageCache.OpenNotes(pageIndex).CurrentNote.PageNumber
+                items(index).Top = PageCache.OpenNotes(pageIndex).Top
+                items(index).Left = PageCache.OpenNotes(pageIndex).Left
+                items(index).Width = PageCache.OpenNotes(pageIndex).Width
+                items(index).Height = PageCache.OpenNotes(pageIndex).Height
+                items(index).Color = ColorToArgb(PageCache.OpenNotes(pageIndex).FusenLayout.BackColor)
+                items(index).Title = PageCache.OpenNotes(pageIndex).CurrentNote.Title
+                If PageCache.OpenNotes(pageIndex).CloseBox.Visible = True Then
+                    items(index).CloseBoxVisible = True
                 Else
-                    items(index).IsVisible = False
+                    items(index).CloseBoxVisible = False
                 End If
-                If PageCache.OpenPages(pageIndex).MoveBox.Visible = True Then
-                    items(index).IsDefault = True
+                If PageCache.OpenNotes(pageIndex).MoveBox.Visible = True Then
+                    items(index).MoveBoxVisible = True
                 Else
-                    items(index).IsDefault = False
+                    items(index).MoveBoxVisible = False
                 End If
             Next
         End If
@@ -456,15 +453,15 @@ Module PageFiles
         Dim buffer As String = ""
         Try
             For index = 0 To UBound(items)
+                buffer = buffer & items(index).PageNumber & ","
                 buffer = buffer & items(index).Top & ","
-                buffer = buffer & items(index).Height & ","
                 buffer = buffer & items(index).Left & ","
                 buffer = buffer & items(index).Width & ","
-                buffer = buffer & items(index).Index & ","
-                buffer = buffer & items(index).Id & ","
+                buffer = buffer & items(index).Height & ","
+                buffer = buffer & items(index).Color & ","
                 ' Boolean values are written as the text "True" or "False".
-                buffer = buffer & items(index).IsVisible & ","
-                buffer = buffer & items(index).IsDefault & ","
+                buffer = buffer & items(index).CloseBoxVisible & ","
+                buffer = buffer & items(index).MoveBoxVisible & ","
                 buffer = buffer & QuoteCsvField(items(index).Title)
                 buffer = buffer & ControlChars.CrLf
             Next
@@ -478,15 +475,15 @@ Module PageFiles
 
     End Sub
     ''' <summary>
-    ''' Writes content to BackupFolder\FolderPrefix(pageNo)\00042.dat, replacing any earlier file.
+    ''' Writes content to CategoryFolder\FolderPrefix(pageNo)\00042.dat, replacing any earlier file.
     ''' Characters that Shift_JIS cannot encode are replaced by the encoding's fallback character.
     ''' Errors are ignored.
     ''' </summary>
-    Public Sub SavePageData(ByRef pageNo As Integer, ByVal content As String)
+    Public Sub SavePageCategory(ByRef pageNo As Integer, ByVal content As String)
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
 
-        Dim folder As String = BackupFolder & "\" & PageCache.FolderPrefix(pageNo)
+        Dim folder As String = CategoryFolder & "\" & PageCache.FolderPrefix(pageNo)
         Dim pageText As String = pageNo.ToString("00000")
         Try
 
@@ -509,15 +506,14 @@ Module PageFiles
     ''' Removes the page's .dat file, then deletes the prefix folder once CountEntries reports it
     ''' empty.
     ''' </summary>
-    Public Sub DeletePageData(ByVal pageNo As Integer)
+    Public Sub DeletePageCategory(ByVal pageNo As Integer)
 
         Dim pageText As String
         Dim folder As Object
 
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
         pageText = pageNo.ToString("00000")
-        ' CInt turns the padded text back into the same page number, e.g. "00042" becomes 42.
-        folder = BackupFolder & "\" & PageCache.FolderPrefix(CInt(pageText))
+        folder = CategoryFolder & "\" & PageCache.FolderPrefix(pageNo)
 
         If System.IO.Directory.Exists(folder) = True Then
 
@@ -538,7 +534,7 @@ Module PageFiles
 
         Dim filePath As String
         Dim enc As Text.Encoding
-        If ShowToolbar = True Then Exit Sub
+        If ReadOnlyMode = True Then Exit Sub
         filePath = folder & "\BUNRUI.MST"
         enc = System.Text.Encoding.GetEncoding("Shift_JIS")
         Try

@@ -76,11 +76,11 @@ Public Class SearchForm
             Dim fusenData As New ArrayList
             Dim shioriData As New ArrayList
 
-            If Not IsNothing(PageCache.OpenPages) Then
-                If PageCache.OpenPages.Length > 0 Then
-                    For wjj As Integer = 0 To UBound(PageCache.OpenPages)
-                        If PageCache.OpenPages(wjj).Visible = True Then
-                            fusenData.Add(PageCache.OpenPages(wjj).CurrentNote.Top.ToString)
+            If Not IsNothing(PageCache.OpenNotes) Then
+                If PageCache.OpenNotes.Length > 0 Then
+                    For wjj As Integer = 0 To UBound(PageCache.OpenNotes)
+                        If PageCache.OpenNotes(wjj).Visible = True Then
+                            fusenData.Add(PageCache.OpenNotes(wjj).CurrentNote.PageNumber.ToString)
                         End If
 
                     Next
@@ -89,8 +89,8 @@ Public Class SearchForm
 
             'しおりデータ指定があれば追加する
             For wjj As Integer = 0 To 19
-                If PageCache.Records(wjj).Number <> -1 Then
-                    shioriData.Add(PageCache.Records(wjj).Number.ToString)
+                If PageCache.Bookmarks(wjj).Number <> -1 Then
+                    shioriData.Add(PageCache.Bookmarks(wjj).Number.ToString)
                 End If
             Next
 
@@ -117,7 +117,7 @@ Public Class SearchForm
                     ReDim outData2(-1)
                     ReDim datBuf(-1)
 
-                    datBuf = AppSettings.FindDatNumbers(AppSettings.BackupFolder & PageCache.FolderPrefix(CInt(periodData(ii))), srcNaiyou, "*.dat")
+                    datBuf = AppSettings.FindDatNumbers(AppSettings.CategoryFolder & PageCache.FolderPrefix(CInt(periodData(ii))), srcNaiyou, "*.dat")
                     '分類で絞り込む
                     FilterByCategory(datBuf, srcNaiyou)
                     Dim ss As Integer = outData.Length
@@ -158,7 +158,7 @@ Public Class SearchForm
                     'キーワード/分類指定がない
                     If searchWord = String.Empty And srcNaiyou = String.Empty And pDateDiv = 0 Then
 
-                        datBuf = AppSettings.GetNumericSubfolders(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CInt(periodData(ii))), False)
+                        datBuf = AppSettings.GetNumericSubfolders(AppSettings.AttachmentFolder & PageCache.FolderPrefix(CInt(periodData(ii))), False)
 
                         'キャッシュに含まれないディレクトリを抜き出して追加
                         For k As Integer = 0 To datBuf.Length - 1
@@ -170,7 +170,7 @@ Public Class SearchForm
                         Next
 
 
-                        tmpDirList = AppSettings.ListDatNumbers(System.IO.Path.Combine(AppSettings.BackupFolder, periodData(ii)))
+                        tmpDirList = AppSettings.ListDatNumbers(System.IO.Path.Combine(AppSettings.CategoryFolder, periodData(ii)))
 
                         'キャッシュに含まれないディレクトリを抜き出して追加
                         For k As Integer = 0 To tmpDirList.Length - 1
@@ -256,7 +256,7 @@ Public Class SearchForm
 
             Array.Sort(outData)
 
-            If AppSettings.PrintOffset = 1 Then
+            If AppSettings.FindSortOrder = 1 Then
 
                 Array.Reverse(outData)
 
@@ -271,14 +271,14 @@ Public Class SearchForm
                 NameNum = CInt(NameNum).ToString
                 ResultGrid.Item(0, idxSelect).Value = RSet(NameNum, 5)
                 If CategoryComboBox.Text = "" Then
-                    ResultGrid.Item(1, idxSelect).Value = PageCache.ReadPageText(CInt(NameNum))
+                    ResultGrid.Item(1, idxSelect).Value = PageCache.ReadPageCategory(CInt(NameNum))
                 Else
                     ResultGrid.Item(1, idxSelect).Value = srcNaiyou
                 End If
 
                 '内容サンプル取得
                 Dim ss As String
-                ss = AppSettings.DataRootFolder & PageCache.FolderPrefix(CInt(pageName)) & pageName & ".txt"
+                ss = AppSettings.MemoFolder & PageCache.FolderPrefix(CInt(pageName)) & pageName & ".txt"
                 ResultGrid.Item(2, idxSelect).Value = (Mid$(AppSettings.ReadFirstLines(ss, 1), 1, 256))
 
 
@@ -295,7 +295,7 @@ Public Class SearchForm
                     ResultGrid.Item(4, idxSelect).Value = ""
                 End If
 
-                If AppSettings.PageFolderExists(NameNum) Then
+                If AppSettings.AttachmentFolderExists(NameNum) Then
                     ResultGrid.Item(5, idxSelect).Value = "●"
                 Else
                     ResultGrid.Item(5, idxSelect).Value = ""
@@ -540,11 +540,11 @@ Public Class SearchForm
             Dim fusenData As New ArrayList
             Dim shioriData As New ArrayList
 
-            If Not IsNothing(PageCache.OpenPages) Then
-                If PageCache.OpenPages.Length > 0 Then
-                    For wjj As Integer = 0 To UBound(PageCache.OpenPages)
-                        If PageCache.OpenPages(wjj).Visible = True Then
-                            fusenData.Add(PageCache.OpenPages(wjj).CurrentNote.Top.ToString)
+            If Not IsNothing(PageCache.OpenNotes) Then
+                If PageCache.OpenNotes.Length > 0 Then
+                    For wjj As Integer = 0 To UBound(PageCache.OpenNotes)
+                        If PageCache.OpenNotes(wjj).Visible = True Then
+                            fusenData.Add(PageCache.OpenNotes(wjj).CurrentNote.PageNumber.ToString)
                         End If
 
                     Next
@@ -553,8 +553,8 @@ Public Class SearchForm
 
             'しおりデータ指定があれば追加する
             For wjj As Integer = 0 To 19
-                If PageCache.Records(wjj).Number <> -1 Then
-                    shioriData.Add(PageCache.Records(wjj).Number.ToString)
+                If PageCache.Bookmarks(wjj).Number <> -1 Then
+                    shioriData.Add(PageCache.Bookmarks(wjj).Number.ToString)
                 End If
             Next
 
@@ -637,7 +637,7 @@ Public Class SearchForm
                         Application.DoEvents()
                         ReDim datBuf(-1)
                         ReDim inData(-1)
-                        inData = AppSettings.FindDatNumbers(AppSettings.BackupFolder & PageCache.FolderPrefix(CInt(periodData(ii))), srcNaiyou, "*.dat")
+                        inData = AppSettings.FindDatNumbers(AppSettings.CategoryFolder & PageCache.FolderPrefix(CInt(periodData(ii))), srcNaiyou, "*.dat")
                         '分類で絞り込む
                         FilterByCategory(inData, srcNaiyou)
 
@@ -674,7 +674,7 @@ Public Class SearchForm
                         ReDim outData2(-1)
                         ReDim tmpDirList(-1)
 
-                        datBuf = AppSettings.GetNumericSubfolders(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CInt(periodData(ii))), False)
+                        datBuf = AppSettings.GetNumericSubfolders(AppSettings.AttachmentFolder & PageCache.FolderPrefix(CInt(periodData(ii))), False)
                         outData2 = AppSettings.FilterPageNames(PageCache.FolderPrefix(CInt(periodData(ii))), searchWord, pDateDiv, pDateFrom, pSaisyuDateTo, "*.txt", pAttachment, srcNaiyou)
                         'キーワード/分類指定がない
                         If searchWord = String.Empty And srcNaiyou = String.Empty And pDateDiv = 0 Then
@@ -692,7 +692,7 @@ Public Class SearchForm
 
                         If searchWord = String.Empty And srcNaiyou = String.Empty And AttachmentCheck.Checked = False And pDateDiv = 0 Then
 
-                            tmpDirList = AppSettings.ListDatNumbers(System.IO.Path.Combine(AppSettings.BackupFolder, periodData(ii)))
+                            tmpDirList = AppSettings.ListDatNumbers(System.IO.Path.Combine(AppSettings.CategoryFolder, periodData(ii)))
 
                             'キャッシュに含まれないディレクトリを抜き出して追加
                             For k As Integer = 0 To tmpDirList.Length - 1
@@ -777,7 +777,7 @@ Public Class SearchForm
 
             End Select
             Array.Sort(outData)
-            If AppSettings.PrintOffset = 1 Then
+            If AppSettings.FindSortOrder = 1 Then
                 Array.Reverse(outData)
             End If
             If outData.Length > 0 Then ResultGrid.RowCount = outData.Length
@@ -789,7 +789,7 @@ Public Class SearchForm
                 NameNum = CInt(NameNum).ToString
                 ResultGrid.Item(0, idxSelect).Value = RSet(NameNum, 5)
                 If CategoryComboBox.Text = "" Then
-                    ResultGrid.Item(1, idxSelect).Value = PageCache.ReadPageText(CInt(NameNum))
+                    ResultGrid.Item(1, idxSelect).Value = PageCache.ReadPageCategory(CInt(NameNum))
                 Else
                     ResultGrid.Item(1, idxSelect).Value = srcNaiyou
                 End If
@@ -797,7 +797,7 @@ Public Class SearchForm
 
                 '内容サンプル取得
                 Dim ss As String
-                ss = AppSettings.DataRootFolder & PageCache.FolderPrefix(CInt(pageName)) & pageName & ".txt"
+                ss = AppSettings.MemoFolder & PageCache.FolderPrefix(CInt(pageName)) & pageName & ".txt"
                 ResultGrid.Item(2, idxSelect).Value = (Mid$(AppSettings.ReadFirstLines(ss, 1), 1, 256))
 
 
@@ -814,7 +814,7 @@ Public Class SearchForm
                 End If
 
                 If StickyCheck.Checked = False And BookmarkCheck.Checked = False And AttachmentCheck.Checked = False And DateCreatedCheck.Checked = False And DateUpCheck.Checked = False And searchWord = "" Then
-                    If AppSettings.PageFolderExists(NameNum) Then
+                    If AppSettings.AttachmentFolderExists(NameNum) Then
                         ResultGrid.Item(5, idxSelect).Value = "●"
                     Else
                         ResultGrid.Item(5, idxSelect).Value = ""
@@ -828,7 +828,7 @@ Public Class SearchForm
                         End If
                     Else
 
-                        If AppSettings.PageFolderExists(NameNum) Then
+                        If AppSettings.AttachmentFolderExists(NameNum) Then
                             ResultGrid.Item(5, idxSelect).Value = "●"
                         Else
                             ResultGrid.Item(5, idxSelect).Value = ""
@@ -918,7 +918,7 @@ Public Class SearchForm
         End If
 
         putNum = ResultGrid.Rows(idxSelect).Cells(0).Value.ToString
-        If AppSettings.MinPageNumber = CInt(putNum) Then
+        If AppSettings.CurrentPage = CInt(putNum) Then
             Exit Sub
         End If
         My.Forms.MainForm.GoToPage(CInt(putNum))
@@ -1081,7 +1081,7 @@ Public Class SearchForm
 
         putNum = ResultGrid.Rows(selindex).Cells(0).Value.ToString
 
-        If AppSettings.MinPageNumber = CInt(putNum) Then
+        If AppSettings.CurrentPage = CInt(putNum) Then
             My.Forms.MainForm.MemoBox.SelectionStart = 0
             DownButton.PerformClick()
             My.Forms.MainForm.MemoBox.HideSelection = False
@@ -1107,9 +1107,9 @@ Public Class SearchForm
 
         If ResultGrid.CurrentCell.ColumnIndex = 3 Then
             If ResultGrid.Rows(idxSelect).Cells(3).Value = "●" Then
-                For qq As Integer = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(qq).CurrentNote.Top = CDbl(putNum) Then
-                        If PageCache.OpenPages(qq).CloseBox.Visible = True Then
+                For qq As Integer = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(qq).CurrentNote.PageNumber = CDbl(putNum) Then
+                        If PageCache.OpenNotes(qq).CloseBox.Visible = True Then
                             Exit For
                         ElseIf PageCache.ShowMessage(10, "") = MsgBoxResult.No Then
                             Exit Sub
@@ -1119,9 +1119,9 @@ Public Class SearchForm
                 Next
 
                 ResultGrid.Rows(idxSelect).Cells(3).Value = ""
-                For ii As Integer = 0 To UBound(PageCache.OpenPages)
-                    If PageCache.OpenPages(ii).CurrentNote.Top = CDbl(putNum) Then
-                        PageCache.OpenPages(ii).CloseNote()
+                For ii As Integer = 0 To UBound(PageCache.OpenNotes)
+                    If PageCache.OpenNotes(ii).CurrentNote.PageNumber = CDbl(putNum) Then
+                        PageCache.OpenNotes(ii).CloseNote()
 
                     End If
 
@@ -1180,11 +1180,11 @@ Public Class SearchForm
 
     Private Sub frmSearch_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
-        AppSettings.SpareCounterOne = Me.Top
-        AppSettings.SpareCounterTwo = Me.Left
-        AppSettings.SpareCounterThree = Me.Height
-        AppSettings.SpareCounterFour = Me.Width
-        AppSettings.ConfirmDelete = FindOptionCheck.Checked
+        AppSettings.FindTop = Me.Top
+        AppSettings.FindLeft = Me.Left
+        AppSettings.FindHeight = Me.Height
+        AppSettings.FindWidth = Me.Width
+        AppSettings.FindOption = FindOptionCheck.Checked
 
         _stopRequested = True
     End Sub
@@ -1213,7 +1213,7 @@ Public Class SearchForm
 
     Private Sub frmSearch_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'コントロールの初期化時に行う処理
-        FindOptionCheck.Checked = AppSettings.ConfirmDelete
+        FindOptionCheck.Checked = AppSettings.FindOption
         DateGroup.Enabled = False
 
         If FindOptionCheck.Checked = True Then
@@ -1245,7 +1245,7 @@ Public Class SearchForm
 
             Case 0
                 If _pageColumnSorted = 0 Then
-                    If AppSettings.PrintOffset = 1 Then
+                    If AppSettings.FindSortOrder = 1 Then
                         SortType = System.ComponentModel.ListSortDirection.Ascending
                     Else
                         SortType = System.ComponentModel.ListSortDirection.Descending
@@ -1286,10 +1286,10 @@ Public Class SearchForm
                 Try
                     obj.LoadFile(pagePath + ".txt", RichTextBoxStreamType.PlainText)
                 Catch ex As Exception
-                    If AppSettings.ShowToolbar = False Then
+                    If AppSettings.ReadOnlyMode = False Then
                         Try
-                            File.Copy(pagePath + ".txt", AppSettings.ExportFolder & "tmp.txt", True)
-                            obj.LoadFile(AppSettings.ExportFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
+                            File.Copy(pagePath + ".txt", AppSettings.WorkFolder & "tmp.txt", True)
+                            obj.LoadFile(AppSettings.WorkFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
                         Catch exx As Exception
                             Throw exx
                         End Try
@@ -1402,10 +1402,10 @@ Public Class SearchForm
 
                         End If
 
-                        If AppSettings.ShowDateStamp = True Then
+                        If AppSettings.FindListAllSave = True Then
                             Dim inum As String = iPageNo.ToString("00000")
                             Dim pagePath As String
-                            pagePath = AppSettings.DataRootFolder & PageCache.FolderPrefix(iPageNo) & inum
+                            pagePath = AppSettings.MemoFolder & PageCache.FolderPrefix(iPageNo) & inum
                             LoadPageText(tmpObjRichTexting, pagePath)
                             strData = strData + AppSettings.QuoteCsvField(Mid$(tmpObjRichTexting.Text, 1, 30000)) + ","
                         Else
@@ -1528,7 +1528,7 @@ Public Class SearchForm
             ReDim datbuf(-1)
 
             For ii As Integer = 0 To DataList.Length - 1
-                If PageCache.MatchesPageText(Me.CategoryComboBox.Text, CInt(DataList(ii))) Then
+                If PageCache.MatchesPageCategory(Me.CategoryComboBox.Text, CInt(DataList(ii))) Then
                     If UBound(datbuf) = -1 Then
                         ReDim datbuf(0)
                     Else
@@ -1577,7 +1577,7 @@ Public Class SearchForm
 
         End If
 
-        AppSettings.ConfirmDelete = FindOptionCheck.Checked
+        AppSettings.FindOption = FindOptionCheck.Checked
 
 
     End Sub

@@ -6,7 +6,7 @@ Imports System.Drawing.Drawing2D
 Namespace App
 ''' <summary>
 ''' Borderless note window. Moving and resizing are done by hand in the mouse handlers. A note whose
-''' Top is 0 is the table of contents and shows TocGrid; any other note shows ContentBox.
+''' PageNumber is 0 is the table of contents and shows TocGrid; any other note shows ContentBox.
 ''' </summary>
 Public Class StickyNoteForm
 
@@ -60,7 +60,7 @@ Public Class StickyNoteForm
 #Region "ローカルイベント"
   Private Sub TitleLabel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles TitleLabel.DoubleClick
-    My.Forms.MainForm.ShowPage(CurrentNote.Top)
+    My.Forms.MainForm.ShowPage(CurrentNote.PageNumber)
     My.Forms.MainForm.Activate()
   End Sub
   ''' <summary>タイトルでの移動開始</summary>
@@ -84,34 +84,34 @@ Public Class StickyNoteForm
   End Sub
 
   Public Sub RefreshGridRows()
-    If CurrentNote.Top = 0 Then
+    If CurrentNote.PageNumber = 0 Then
       PageCache.RefreshGrid(TocGrid, 1)
     End If
   End Sub
   ''' <summary>
-  ''' The record fields map as they stand: Height supplies Top, Index supplies Height, and Top holds
-  ''' the page number (0 for the table of contents). Keep this mapping when changing either side.
+  ''' The record's Top, Left, Width and Height place the window, and PageNumber holds the page
+  ''' number (0 for the table of contents).
   ''' </summary>
   Public Sub ShowNote(ByVal note As PageCache.LayoutRecord, ByVal colorSource As Integer, Optional ByVal randomColor As Boolean = False)
     Dim textColor As Color
-    ContentBox.LanguageOption = AppSettings.ColorScheme
+    ContentBox.LanguageOption = AppSettings.RtbLanguageOption
     CurrentNote = note
 
-    Name = note.Top
+    Name = note.PageNumber
     ' The page number padded to five digits is the file base name, for example page 42 gives
     ' "00042". LoadContent adds ".rtf" or ".txt".
-    Dim pageName As String = note.Top.ToString("00000")
+    Dim pageName As String = note.PageNumber.ToString("00000")
     Dim textPath As String
-    If CurrentNote.Top = 0 Then
+    If CurrentNote.PageNumber = 0 Then
       PageCache.RefreshGrid(TocGrid, 1)
       _hasAttachments = False
     Else
       ContentBox.Clear()
       ''テキスト内容
-      textPath = AppSettings.DataRootFolder & PageCache.FolderPrefix(note.Top) & pageName
+      textPath = AppSettings.MemoFolder & PageCache.FolderPrefix(note.PageNumber) & pageName
       LoadContent(ContentBox, textPath)
       ''フォルダ存在確認
-      Dim folderPath As String = AppSettings.ArchiveRoot & PageCache.FolderPrefix(note.Top) & pageName
+      Dim folderPath As String = AppSettings.AttachmentFolder & PageCache.FolderPrefix(note.PageNumber) & pageName
       ' Only the folder's existence is checked here. UpdateAttachmentVisibility also requires the
       ' folder to have entries.
       If pf.Directory.Exists(folderPath) Then
@@ -124,7 +124,7 @@ Public Class StickyNoteForm
     If randomColor = True Then
       '' ランダム色生成
       If colorSource = 0 Then
-        ' Only colorSource 0 gets a random colour; every other value uses the colour stored in Id.
+        ' Only colorSource 0 gets a random colour; every other value uses the colour stored in Color.
         VBMath.Randomize()
         ' Rnd is in [0, 1), so each channel is 1 to 255. For example, 0.5 gives Int(127.5) + 1 =
         ' 128.
@@ -135,10 +135,10 @@ Public Class StickyNoteForm
         ' rather than FromArgb.
         FusenLayout.BackColor = ColorTranslator.FromWin32(RGB(red, green, blue))
       Else
-        FusenLayout.BackColor = AppSettings.ParseColor(note.Id)
+        FusenLayout.BackColor = AppSettings.ParseColor(note.Color)
       End If
     Else
-      FusenLayout.BackColor = AppSettings.ParseColor(note.Id)
+      FusenLayout.BackColor = AppSettings.ParseColor(note.Color)
     End If
     ' The form colour is matched too, because the form's 6,3,6,3 padding shows around the layout.
     BackColor = FusenLayout.BackColor
@@ -158,15 +158,15 @@ Public Class StickyNoteForm
     ContentBox.ForeColor = textColor
     LineBox.BackColor = textColor
 
-    CloseBox.Visible = note.IsVisible
+    CloseBox.Visible = note.CloseBoxVisible
     '' ドラッグ操作できるブロック表示
-    MoveBox.Visible = note.IsDefault
+    MoveBox.Visible = note.MoveBoxVisible
     '' 添付フォルダ表示
     AttachBox.Visible = _hasAttachments
 
     ' ZOrder 1 reparents the note under the "Program Manager" window so it stays on the desktop
     ' layer. SetParent returns the previous parent, which SetForcedTopMost later restores.
-    Select Case PageCache.WindowState.TopMostMode
+    Select Case PageCache.NoteSettings.TopMostMode
       Case 0 : TopMost = False : '' 最前面に表示しない
       Case -1 : TopMost = True : '' 常に最前面に表示
       Case 1
@@ -178,7 +178,7 @@ Public Class StickyNoteForm
     End Select
 
     '' スクロールバー
-    If PageCache.WindowState.AutoScrollBar = True Then
+    If PageCache.NoteSettings.AutoScrollBar = True Then
       TocGrid.ScrollBars = ScrollBars.Both
       ContentBox.ScrollBars = RichTextBoxScrollBars.Both
     Else
@@ -187,16 +187,16 @@ Public Class StickyNoteForm
     End If
 
     ' The stored value is a percentage, for example 80 becomes 0.8.
-    Opacity = PageCache.WindowState.Opacity * 0.01
+    Opacity = PageCache.NoteSettings.Opacity * 0.01
     '// 各種設定セット
-    Top = note.Height
+    Top = note.Top
     Left = note.Left
     Width = note.Width
-    Height = note.Index
+    Height = note.Height
     TitleLabel.Text = note.Title
 
     '' テキスト or 見出し
-    If CurrentNote.Top = 0 Then
+    If CurrentNote.PageNumber = 0 Then
       Me.ContentBox.Visible = False
       ContentBox.Dock = DockStyle.None
       TocGrid.Visible = True
@@ -220,7 +220,7 @@ Public Class StickyNoteForm
       End If
       TopMost = True
     Else
-      Select Case PageCache.WindowState.TopMostMode
+      Select Case PageCache.NoteSettings.TopMostMode
         Case 0 : TopMost = False : '' 最前面に表示しない
         Case -1 : TopMost = True : '' 常に最前面に表示
         Case 1
@@ -250,14 +250,14 @@ Public Class StickyNoteForm
     Dim dlg As New ColorDialog
     dlg.AllowFullOpen = True
     dlg.SolidColorOnly = False
-    ' The ColorDialog always holds 16 custom colours. PageCounts must have at least 16 entries for
+    ' The ColorDialog always holds 16 custom colours. CustomColors must have at least 16 entries for
     ' this line and at most 16 for the copy-back loop below.
     dlg.CustomColors = New Integer(15) {
-      PageCache.PageCounts(0), PageCache.PageCounts(1), PageCache.PageCounts(2), PageCache.PageCounts(3), PageCache.PageCounts(4), PageCache.PageCounts(5), PageCache.PageCounts(6), PageCache.PageCounts(7), _
-      PageCache.PageCounts(8), PageCache.PageCounts(9), PageCache.PageCounts(10), PageCache.PageCounts(11), PageCache.PageCounts(12), PageCache.PageCounts(13), PageCache.PageCounts(14), PageCache.PageCounts(15)}
+      PageCache.CustomColors(0), PageCache.CustomColors(1), PageCache.CustomColors(2), PageCache.CustomColors(3), PageCache.CustomColors(4), PageCache.CustomColors(5), PageCache.CustomColors(6), PageCache.CustomColors(7), _
+      PageCache.CustomColors(8), PageCache.CustomColors(9), PageCache.CustomColors(10), PageCache.CustomColors(11), PageCache.CustomColors(12), PageCache.CustomColors(13), PageCache.CustomColors(14), PageCache.CustomColors(15)}
 
     If dlg.ShowDialog() = DialogResult.OK Then
-      If CurrentNote.Top = 0 Then
+      If CurrentNote.PageNumber = 0 Then
         TocGrid.BackgroundColor = dlg.Color
         TocGrid.RowsDefaultCellStyle.BackColor = dlg.Color
       Else
@@ -268,8 +268,8 @@ Public Class StickyNoteForm
 
       ' The custom colours are written back so that the next colour dialog, from any note, starts
       ' with them.
-      For i As Integer = 0 To PageCache.PageCounts.Length - 1
-        PageCache.PageCounts(i) = dlg.CustomColors(i)
+      For i As Integer = 0 To PageCache.CustomColors.Length - 1
+        PageCache.CustomColors(i) = dlg.CustomColors(i)
       Next
     End If
 
@@ -281,7 +281,7 @@ Public Class StickyNoteForm
       Me.TitleLabel.ForeColor = Color.Black
     End If
 
-    If CurrentNote.Top = 0 Then
+    If CurrentNote.PageNumber = 0 Then
       If CInt(TocGrid.BackgroundColor.GetBrightness * 100) <= 48 Then
         TocGrid.ForeColor = Color.White
       Else
@@ -321,16 +321,16 @@ Public Class StickyNoteForm
   End Sub
   Private Sub CloseBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles CloseBox.Click    '' 削除アイコンCLICK
-    ' Top is set to -1 before closing, so it no longer matches page 0 or any page number.
-    CurrentNote.Top = -1
+    ' PageNumber is set to -1 before closing, so it no longer matches page 0 or any page number.
+    CurrentNote.PageNumber = -1
     Me.CloseNote()
   End Sub
   Private Sub AttachBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles AttachBox.Click    '' 添付フォルダアイコンCLICK
     ' The folder is checked again on click because it may have been removed since the icon was
     ' shown.
-    If pf.Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CurrentNote.Top) & CurrentNote.Top.ToString("00000")) Then
-      Process.Start(AppSettings.ArchiveRoot & PageCache.FolderPrefix(CurrentNote.Top) & CurrentNote.Top.ToString("00000"))
+    If pf.Directory.Exists(AppSettings.AttachmentFolder & PageCache.FolderPrefix(CurrentNote.PageNumber) & CurrentNote.PageNumber.ToString("00000")) Then
+      Process.Start(AppSettings.AttachmentFolder & PageCache.FolderPrefix(CurrentNote.PageNumber) & CurrentNote.PageNumber.ToString("00000"))
     End If
   End Sub
   ''' <summary>ブロック移動の開始</summary>
@@ -347,7 +347,7 @@ Public Class StickyNoteForm
       Me.Top = Me.Top + (e.Y - _dragOrigin.Y)
       ' The same offset and this page number go to TopForm.MoveNotes; the tooltip names this
       ' "block move".
-      My.Forms.TopForm.MoveNotes(e.X - _dragOrigin.X, e.Y - _dragOrigin.Y, CurrentNote.Top)
+      My.Forms.TopForm.MoveNotes(e.X - _dragOrigin.X, e.Y - _dragOrigin.Y, CurrentNote.PageNumber)
     End If
     Me.Cursor = Cursors.Default
   End Sub
@@ -361,7 +361,7 @@ Public Class StickyNoteForm
   End Sub
   Private Sub MoveBox_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) _
     Handles MoveBox.DoubleClick
-    My.Forms.TopForm.ArrangeNotes(CurrentNote.Top)
+    My.Forms.TopForm.ArrangeNotes(CurrentNote.PageNumber)
   End Sub
   Private Sub StickyNoteForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) _
     Handles Me.FormClosed
@@ -373,8 +373,8 @@ Public Class StickyNoteForm
     Handles Me.Load
     ' Keeps TocGrid_CurrentCellChanged from jumping to a page while the grid is being set up.
     _isLoading = True
-    ContentBox.LanguageOption = AppSettings.ColorScheme
-    If CurrentNote.Top = 0 Then
+    ContentBox.LanguageOption = AppSettings.RtbLanguageOption
+    If CurrentNote.PageNumber = 0 Then
       TocGrid.ReadOnly = True
       TocGrid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
       TocGrid.CellBorderStyle = DataGridViewCellBorderStyle.None
@@ -394,11 +394,11 @@ Public Class StickyNoteForm
     TocGrid.ContextMenuStrip = NoteMenu
     ' When the toolbar is on, the context menu is hidden and heading editing is removed. The
     ' table-of-contents note also loses the text items, since it has no visible ContentBox.
-    If AppSettings.ShowToolbar = True Then
+    If AppSettings.ReadOnlyMode = True Then
       Me.NoteMenu.Visible = False
       Me.ThirdSeparator.Visible = False
       Me.HeadingEditItem.Visible = False
-      If CurrentNote.Top = 0 Then
+      If CurrentNote.PageNumber = 0 Then
         SelectAllItem.Visible = False
         CopyItem.Visible = False
         FirstSeparator.Visible = False
@@ -409,7 +409,7 @@ Public Class StickyNoteForm
       End If
     Else
       ' For the table-of-contents note only the lock items and heading edit remain.
-      If CurrentNote.Top = 0 Then
+      If CurrentNote.PageNumber = 0 Then
         SelectAllItem.Visible = False
         CopyItem.Visible = False
         FirstSeparator.Visible = False
@@ -587,13 +587,13 @@ Public Class StickyNoteForm
       If pf.File.Exists(basePath & ".rtf") Then
         Try
           ' The RTF file is read as Shift-JIS text. If the read fails, the file is copied over a
-          ' fixed temporary file in ExportFolder and read once more, and a second failure is
+          ' fixed temporary file in WorkFolder and read once more, and a second failure is
           ' rethrown.
           box.Rtf = AppSettings.ReadFileShiftJis(basePath & ".rtf")
         Catch ex As Exception
           Try
-            pf.File.Copy(basePath & ".rtf", AppSettings.ExportFolder & "tmp.rtf", True)
-            box.Rtf = AppSettings.ReadFileShiftJis(AppSettings.ExportFolder & "\tmp.rtf")
+            pf.File.Copy(basePath & ".rtf", AppSettings.WorkFolder & "tmp.rtf", True)
+            box.Rtf = AppSettings.ReadFileShiftJis(AppSettings.WorkFolder & "\tmp.rtf")
           Catch ex2 As Exception
             Throw ex2
           End Try
@@ -605,8 +605,8 @@ Public Class StickyNoteForm
           box.LoadFile(basePath & ".txt", RichTextBoxStreamType.PlainText)
         Catch ex As Exception
           Try
-            pf.File.Copy(basePath & ".txt", AppSettings.ExportFolder & "tmp.txt", True)
-            box.LoadFile(AppSettings.ExportFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
+            pf.File.Copy(basePath & ".txt", AppSettings.WorkFolder & "tmp.txt", True)
+            box.LoadFile(AppSettings.WorkFolder & "tmp.txt", RichTextBoxStreamType.PlainText)
           Catch ex2 As Exception
             Throw ex2
           End Try
@@ -629,12 +629,12 @@ Public Class StickyNoteForm
     End If
   End Sub
   Public Sub UpdateAttachmentVisibility()
-    Dim pageName As String = CurrentNote.Top.ToString("00000")
-    Dim folderPath As String = AppSettings.ArchiveRoot & PageCache.FolderPrefix(CurrentNote.Top) & pageName
+    Dim pageName As String = CurrentNote.PageNumber.ToString("00000")
+    Dim folderPath As String = AppSettings.AttachmentFolder & PageCache.FolderPrefix(CurrentNote.PageNumber) & pageName
     ' Reset first so the icon disappears once the folder is empty or gone. The table-of-contents
     ' note never shows it.
     _hasAttachments = False
-    If CurrentNote.Top = 0 Then
+    If CurrentNote.PageNumber = 0 Then
       _hasAttachments = False
     ElseIf PageCache.CountEntries(folderPath) > 0 Then
       _hasAttachments = True
@@ -821,7 +821,7 @@ Public Class StickyNoteForm
     Dim diameter As Integer
     ' Style 0, or any unknown value, leaves the current Region as it is. Side is the corner radius
     ' and diameter is twice that; style 3 gives 8 px corners.
-    Select Case PageCache.WindowState.CornerDesign
+    Select Case PageCache.NoteSettings.CornerDesign
       Case 0 : Return
       Case 1 : side = 1 : diameter = 1
       Case 2 : side = 4 : diameter = 8

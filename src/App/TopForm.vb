@@ -66,7 +66,7 @@ Partial Public Class TopForm
     End Sub
 
     ''' <summary>
-    ''' Every early exit at startup sets AutoSaveEnabled to True before calling Application.Exit.
+    ''' Every early exit at startup sets ExitWithoutSaving to True before calling Application.Exit.
     ''' That makes this handler skip SaveFusenList, so a failed or duplicate start never writes the
     ''' note list.
     ''' </summary>
@@ -75,7 +75,7 @@ Partial Public Class TopForm
         My.Forms.MainForm.Close()
 
         '処理中でない場合、付箋リストを保存する
-        If AppSettings.AutoSaveEnabled = False Then
+        If AppSettings.ExitWithoutSaving = False Then
             PageFiles.SaveFusenList()
         End If
     End Sub
@@ -97,15 +97,15 @@ Partial Public Class TopForm
             TrayIcon.Icon = Properties.ImageResources.MemoNavi
 
             '常駐するか否か？
-            If AppSettings.IsLocked = True Then
+            If AppSettings.IsResident = True Then
                 ' The tray icon is shown only in resident mode. RegisterHotKeys likewise registers
-                ' nothing unless IsLocked is True.
+                ' nothing unless IsResident is True.
                 TrayIcon.Visible = True
             Else
                 TrayIcon.Visible = False
             End If
         Else
-            AppSettings.AutoSaveEnabled = True
+            AppSettings.ExitWithoutSaving = True
             Application.Exit()
         End If
     End Sub
@@ -150,25 +150,25 @@ Partial Public Class TopForm
             UnregisterHotKey(Me.Handle, HotKeyIds(ac))
         Next ac
 
-        If AppSettings.IsLocked = False Then
+        If AppSettings.IsResident = False Then
             Exit Sub
         End If
 
-        If AppSettings.IsLocked = True Then
+        If AppSettings.IsResident = True Then
             Dim errorText As String = ""
             Dim registered As Boolean
 
-            ' ColorNames, ColorValues, HotKeyIds and HotKeyLParams are parallel arrays indexed by
-            ' the same slot. ColorNames must have no more than nine entries.
-            For ac As Integer = 0 To AppSettings.ColorNames.Length - 1
+            ' HotKeyNames, HotKeyModes, HotKeyIds and HotKeyLParams are parallel arrays indexed by
+            ' the same slot. HotKeyNames must have no more than nine entries.
+            For ac As Integer = 0 To AppSettings.HotKeyNames.Length - 1
                 ' A blank or unrecognised key name gives -99999, and that slot is skipped without
                 ' any error.
-                Dim keyCode As Integer = GetKeyNum(AppSettings.ColorNames(ac))
+                Dim keyCode As Integer = GetKeyNum(AppSettings.HotKeyNames(ac))
 
 
                 If keyCode <> -99999 Then
                     ' HOT_MODE_nn = 0 selects Ctrl+Shift. Any other value selects Ctrl+Alt.
-                    If AppSettings.ColorValues(ac) = 0 Then
+                    If AppSettings.HotKeyModes(ac) = 0 Then
                         'Ctrl + Shift
 
                         registered = RegisterHotKey(Me.Handle, keyCode, _
@@ -176,7 +176,7 @@ Partial Public Class TopForm
                         ' Failures are collected so the user sees one message listing every key
                         ' that could not be registered, instead of one dialog per key.
                         If registered = False Then
-                            errorText &= "[Ctrl+Shift+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
+                            errorText &= "[Ctrl+Shift+" & AppSettings.HotKeyNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
                         End If
                     Else
                         'Ctrl + Alt
@@ -184,7 +184,7 @@ Partial Public Class TopForm
                         registered = RegisterHotKey(Me.Handle, keyCode, _
                                             HotKeyModifiers.Alt Or HotKeyModifiers.Control, HotKeyIds(ac), HotKeyLParams(ac))
                         If registered = False Then
-                            errorText &= "[Ctrl+Alt+" & AppSettings.ColorNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
+                            errorText &= "[Ctrl+Alt+" & AppSettings.HotKeyNames(ac) & "]ホットキーの設定に失敗しました。" & vbCrLf
                         End If
                     End If
                 End If
@@ -206,7 +206,7 @@ Partial Public Class TopForm
         ' already running.
         If Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).GetUpperBound(0) > 0 Then
             '既に起動されている場合
-            AppSettings.AutoSaveEnabled = True
+            AppSettings.ExitWithoutSaving = True
             Application.Exit()
             Exit Sub
         End If
@@ -223,19 +223,19 @@ Partial Public Class TopForm
             ' If the INI file sits next to the executable, the program uses portable mode and
             ' keeps its data in the executable's folder. Otherwise it uses "MemoNavi" under the
             ' user's Application Data folder.
-            AppSettings.SearchText = s_BaseLoc
+            AppSettings.BaseFolder = s_BaseLoc
         Else
             'Application Data
-            AppSettings.SearchText = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MemoNavi"
+            AppSettings.BaseFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MemoNavi"
         End If
 
         'ＩＮＩファイル
-        Dim Ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
+        Dim Ini As New IniFile(AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName)
 
-        ' RTB_LO defaults to 2 when the key is absent. TitleStyle always starts with the same
+        ' RTB_LO defaults to 2 when the key is absent. SavedRtbLanguageOption always starts with the same
         ' value.
-        AppSettings.ColorScheme = Ini.GetInt("MAIN", "RTB_LO", 2)
-        AppSettings.TitleStyle = AppSettings.ColorScheme
+        AppSettings.RtbLanguageOption = Ini.GetInt("MAIN", "RTB_LO", 2)
+        AppSettings.SavedRtbLanguageOption = AppSettings.RtbLanguageOption
 
         Ini = Nothing
 
@@ -246,25 +246,25 @@ Partial Public Class TopForm
         RegisterHotKeys()
 
         'フォルダの設定を行う
-        If AppSettings.ShowToolbar = True Then
-            ' ShowToolbar is True only when the INI file is read-only. In that mode nothing is
+        If AppSettings.ReadOnlyMode = True Then
+            ' ReadOnlyMode is True only when the INI file is read-only. In that mode nothing is
             ' created, so any missing data folder stops startup.
             Dim d_Check As Boolean = True
 
             'フォルダが存在するか確認する
-            If Not Directory.Exists(AppSettings.SearchText) Then
+            If Not Directory.Exists(AppSettings.BaseFolder) Then
                 d_Check = False
             End If
-            If Not Directory.Exists(AppSettings.ArchiveRoot) Then
+            If Not Directory.Exists(AppSettings.AttachmentFolder) Then
                 d_Check = False
             End If
-            If Not Directory.Exists(AppSettings.DataRootFolder) Then
+            If Not Directory.Exists(AppSettings.MemoFolder) Then
                 d_Check = False
             End If
-            If Not Directory.Exists(AppSettings.TemplateText) Then
+            If Not Directory.Exists(AppSettings.TemplateFolder) Then
                 d_Check = False
             End If
-            If Not Directory.Exists(AppSettings.ExportFolder) Then
+            If Not Directory.Exists(AppSettings.WorkFolder) Then
                 d_Check = False
             End If
 
@@ -274,35 +274,35 @@ Partial Public Class TopForm
                 str &= "MemoNaviのデータフォルダの構成が正しくありません。"
                 str &= vbCrLf & "起動に失敗しました。"
                 PageCache.ShowMessage(1, str)
-                AppSettings.AutoSaveEnabled = True
+                AppSettings.ExitWithoutSaving = True
                 Application.Exit()     'フォームだけ終了すると、タスクトレイに残るので、プロセスを終了
             End If
         Else
             'データ系のフォルダが存在しない場合作成する
 
-            If Not Directory.Exists(AppSettings.SearchText) Then
+            If Not Directory.Exists(AppSettings.BaseFolder) Then
                 ' In normal mode each missing folder is created on its own, so a partly deleted
                 ' tree is rebuilt rather than rejected.
-                Call Directory.CreateDirectory(AppSettings.SearchText)
+                Call Directory.CreateDirectory(AppSettings.BaseFolder)
             End If
-            If Not Directory.Exists(AppSettings.ArchiveRoot) Then
-                Call Directory.CreateDirectory(AppSettings.ArchiveRoot)
+            If Not Directory.Exists(AppSettings.AttachmentFolder) Then
+                Call Directory.CreateDirectory(AppSettings.AttachmentFolder)
             End If
-            If Not Directory.Exists(AppSettings.DataRootFolder) Then
-                Call Directory.CreateDirectory(AppSettings.DataRootFolder)
+            If Not Directory.Exists(AppSettings.MemoFolder) Then
+                Call Directory.CreateDirectory(AppSettings.MemoFolder)
             End If
-            If Not Directory.Exists(AppSettings.TemplateText) Then
-                Call Directory.CreateDirectory(AppSettings.TemplateText)
+            If Not Directory.Exists(AppSettings.TemplateFolder) Then
+                Call Directory.CreateDirectory(AppSettings.TemplateFolder)
             End If
-            If Not Directory.Exists(AppSettings.ExportFolder) Then
-                Call Directory.CreateDirectory(AppSettings.ExportFolder)
+            If Not Directory.Exists(AppSettings.WorkFolder) Then
+                Call Directory.CreateDirectory(AppSettings.WorkFolder)
             End If
 
             '分類データのフォルダが存在しない場合
-            If Not Directory.Exists(AppSettings.BackupFolder) Then
+            If Not Directory.Exists(AppSettings.CategoryFolder) Then
                 ' The category master file is written only when the BUNRUI folder did not exist.
                 ' If the folder exists but the file is missing, no defaults are written.
-                Call Directory.CreateDirectory(AppSettings.BackupFolder)
+                Call Directory.CreateDirectory(AppSettings.CategoryFolder)
                 ' There are six default categories, separated by CRLF, with no newline after the
                 ' last one.
                 Dim strWk As String = ""
@@ -313,12 +313,12 @@ Partial Public Class TopForm
                 strWk &= "重要" & vbCrLf
                 strWk &= "アイデア"
 
-                Call PageFiles.SaveBunruiMaster(AppSettings.BackupFolder, strWk)
+                Call PageFiles.SaveBunruiMaster(AppSettings.CategoryFolder, strWk)
             End If
         End If
 
         '分類をリストに読込
-        PageCache.LoadCategories(AppSettings.BackupFolder)
+        PageCache.LoadCategories(AppSettings.CategoryFolder)
     End Sub
 #End Region
 
@@ -336,125 +336,125 @@ Partial Public Class TopForm
         '（ＩＮＩファイルがある＝持ち運びモード）
         '（ＩＮＩファイルがない＝普通にインストール）
         If File.Exists(s_BaseLoc & "\" & AppSettings.SettingsFileName) = True Then
-            AppSettings.SearchText = s_BaseLoc
+            AppSettings.BaseFolder = s_BaseLoc
         Else
             'Application Data
-            AppSettings.SearchText = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MemoNavi"
+            AppSettings.BaseFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\MemoNavi"
         End If
 
         'データフォルダを設定する
-        AppSettings.DataRootFolder = AppSettings.SearchText & "\DATA\MEMO\"
+        AppSettings.MemoFolder = AppSettings.BaseFolder & "\DATA\MEMO\"
         ' Every folder path ends with a backslash, so callers append names directly, for example
-        ' ArchiveRoot & prefix & "00042".
-        AppSettings.ArchiveRoot = AppSettings.SearchText & "\DATA\TENPU\"
-        AppSettings.TemplateText = AppSettings.SearchText & "\DATA\TEIKEI\"
-        AppSettings.ExportFolder = AppSettings.SearchText & "\DATA\WORK\"
-        AppSettings.BackupFolder = AppSettings.SearchText & "\DATA\BUNRUI\"
+        ' AttachmentFolder & prefix & "00042".
+        AppSettings.AttachmentFolder = AppSettings.BaseFolder & "\DATA\TENPU\"
+        AppSettings.TemplateFolder = AppSettings.BaseFolder & "\DATA\TEIKEI\"
+        AppSettings.WorkFolder = AppSettings.BaseFolder & "\DATA\WORK\"
+        AppSettings.CategoryFolder = AppSettings.BaseFolder & "\DATA\BUNRUI\"
 
         '付箋データ
-        AppSettings.LayoutFilePath = AppSettings.SearchText & "\DATA\FUSEN.DAT"
+        AppSettings.LayoutFilePath = AppSettings.BaseFolder & "\DATA\FUSEN.DAT"
         'しおりデータ
-        AppSettings.StatusMessage = AppSettings.SearchText & "\DATA\SHIORI.DAT"
+        AppSettings.BookmarkFilePath = AppSettings.BaseFolder & "\DATA\SHIORI.DAT"
         'Indexデータ
-        AppSettings.LastError = AppSettings.SearchText & "\DATA\MOKUJI.DAT"
+        AppSettings.ContentsFilePath = AppSettings.BaseFolder & "\DATA\MOKUJI.DAT"
 
         '----- Ｉniファイルの読込-----
         '読み込み専用データファイル設定
-        AppSettings.ShowToolbar = False
+        AppSettings.ReadOnlyMode = False
         ' Read-only mode is detected purely from the INI file's ReadOnly attribute.
-        If File.Exists(AppSettings.SearchText & "\" & AppSettings.SettingsFileName) Then
-            If (File.GetAttributes(AppSettings.SearchText & "\" & AppSettings.SettingsFileName) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
-                AppSettings.ShowToolbar = True
+        If File.Exists(AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName) Then
+            If (File.GetAttributes(AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName) And FileAttributes.ReadOnly) = FileAttributes.ReadOnly Then
+                AppSettings.ReadOnlyMode = True
             End If
         End If
 
-        Dim Ini As New IniFile(AppSettings.SearchText & "\" & AppSettings.SettingsFileName)
+        Dim Ini As New IniFile(AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName)
 
         '常駐設定
-        AppSettings.IsLocked = (Ini.GetInt("MAIN", "LIVES", -1) <> 0)
+        AppSettings.IsResident = (Ini.GetInt("MAIN", "LIVES", -1) <> 0)
         ' A missing LIVES or LIVES_FAST_OPEN key reads as -1, which counts as enabled.
-        AppSettings.AllowResize = (Ini.GetInt("MAIN", "LIVES_FAST_OPEN", -1) <> 0)
+        AppSettings.FastOpen = (Ini.GetInt("MAIN", "LIVES_FAST_OPEN", -1) <> 0)
 
         '検索リストの検索結果を保存する
-        AppSettings.ShowDateStamp = (Ini.GetInt("MAIN", "FIND_LIST_ALL_SAVE", 0) <> 0)
+        AppSettings.FindListAllSave = (Ini.GetInt("MAIN", "FIND_LIST_ALL_SAVE", 0) <> 0)
 
         '付箋の背景色
         Dim colorTotal As Integer = 0
         ' A missing CUSTOM_COLOR_nn key reads as -1.
-        For ac As Integer = 0 To PageCache.PageCounts.Length - 1
-            PageCache.PageCounts(ac) = Ini.GetInt("MAIN", "CUSTOM_COLOR_" & ac.ToString("00"), -1)
-            colorTotal += PageCache.PageCounts(ac)
+        For ac As Integer = 0 To PageCache.CustomColors.Length - 1
+            PageCache.CustomColors(ac) = Ini.GetInt("MAIN", "CUSTOM_COLOR_" & ac.ToString("00"), -1)
+            colorTotal += PageCache.CustomColors(ac)
         Next
 
         ' The total is 16 × -1 = -16 only when all sixteen keys are missing. In that case all
         ' sixteen default colours are filled in. If only some keys are missing, those entries stay
         ' at -1.
         If colorTotal = ((-1) * 16) Then
-            PageCache.PageCounts(0) = &H6987FC
-            PageCache.PageCounts(1) = &HE7DD30
-            PageCache.PageCounts(2) = &HF5C889
-            PageCache.PageCounts(3) = &H1C077C
-            PageCache.PageCounts(4) = &H395A86
-            PageCache.PageCounts(5) = &HBFBFBF
-            PageCache.PageCounts(6) = &H72D6BF
-            PageCache.PageCounts(7) = &H7100E1
-            PageCache.PageCounts(8) = &H69FCB6
-            PageCache.PageCounts(9) = &H3AF5E
-            PageCache.PageCounts(10) = &H230A9C
-            PageCache.PageCounts(11) = &H4E4836
-            PageCache.PageCounts(12) = &H2F5541
-            PageCache.PageCounts(13) = &H6FC1D9
-            PageCache.PageCounts(14) = &HE4C863
-            PageCache.PageCounts(15) = &HB30000
+            PageCache.CustomColors(0) = &H6987FC
+            PageCache.CustomColors(1) = &HE7DD30
+            PageCache.CustomColors(2) = &HF5C889
+            PageCache.CustomColors(3) = &H1C077C
+            PageCache.CustomColors(4) = &H395A86
+            PageCache.CustomColors(5) = &HBFBFBF
+            PageCache.CustomColors(6) = &H72D6BF
+            PageCache.CustomColors(7) = &H7100E1
+            PageCache.CustomColors(8) = &H69FCB6
+            PageCache.CustomColors(9) = &H3AF5E
+            PageCache.CustomColors(10) = &H230A9C
+            PageCache.CustomColors(11) = &H4E4836
+            PageCache.CustomColors(12) = &H2F5541
+            PageCache.CustomColors(13) = &H6FC1D9
+            PageCache.CustomColors(14) = &HE4C863
+            PageCache.CustomColors(15) = &HB30000
         End If
 
         '入力が途中であれば保存する
-        AppSettings.EnableSearch = (Ini.GetInt("MAIN", "KEY_INPUT_SAVE", -1) <> 0)
+        AppSettings.KeyInputSave = (Ini.GetInt("MAIN", "KEY_INPUT_SAVE", -1) <> 0)
 
         'ホットキーの設定
-        For ac As Integer = 0 To AppSettings.ColorNames.Length - 1
+        For ac As Integer = 0 To AppSettings.HotKeyNames.Length - 1
             ' For example, HOT_MODE_03 and HOT_KEY_03 configure slot 3, which is the action
             ' handled under HotKeyLParams(3) in WndProc.
-            AppSettings.ColorValues(ac) = Ini.GetInt("MAIN", "HOT_MODE_" & ac.ToString("00"), 0)
-            AppSettings.ColorNames(ac) = Ini("MAIN", "HOT_KEY_" & ac.ToString("00"), "")
+            AppSettings.HotKeyModes(ac) = Ini.GetInt("MAIN", "HOT_MODE_" & ac.ToString("00"), 0)
+            AppSettings.HotKeyNames(ac) = Ini("MAIN", "HOT_KEY_" & ac.ToString("00"), "")
         Next
 
         'チケット関連
-        PageCache.WindowState.Opacity = Ini.GetInt("FUSEN", "OPACITY", 100)    '透過率
-        PageCache.WindowState.Height = Ini.GetInt("FUSEN", "HEIGHT", 90)        '高さ
-        PageCache.WindowState.Width = Ini.GetInt("FUSEN", "WIDTH", 215)         '幅
-        PageCache.WindowState.ColumnSpace = Ini.GetInt("FUSEN", "COLUMN_SPACE", 2)    '付箋の間隔
-        PageCache.WindowState.Color = Ini("FUSEN", "COLOR", -256)               '付箋の色
-        PageCache.WindowState.ColorMode = Ini.GetInt("FUSEN", "COLOR_MODE", 1)  '付箋の色の付け方
-        PageCache.WindowState.SortMode = Ini.GetInt("FUSEN", "SORT_MODE", 0)    '付箋の並び方
-        PageCache.WindowState.TitleLineView = Ini.GetInt("FUSEN", "TITLE_VALUE_LINE", 1)    'タイトル＋値表示行
-        PageCache.WindowState.CornerDesign = Ini.GetInt("FUSEN", "CORNER_DESIGN", 1)        'コーナーデザイン
-        PageCache.WindowState.TopMostMode = Ini.GetInt("FUSEN", "TOPMOST", 0)               '付箋を常に手前に表示する
-        PageCache.WindowState.AutoScrollBar = (Ini.GetInt("FUSEN", "AUTO_SCROLL_BAR", -1) <> 0)     '自動スクロールバー
+        PageCache.NoteSettings.Opacity = Ini.GetInt("FUSEN", "OPACITY", 100)    '透過率
+        PageCache.NoteSettings.Height = Ini.GetInt("FUSEN", "HEIGHT", 90)        '高さ
+        PageCache.NoteSettings.Width = Ini.GetInt("FUSEN", "WIDTH", 215)         '幅
+        PageCache.NoteSettings.ColumnSpace = Ini.GetInt("FUSEN", "COLUMN_SPACE", 2)    '付箋の間隔
+        PageCache.NoteSettings.Color = Ini("FUSEN", "COLOR", -256)               '付箋の色
+        PageCache.NoteSettings.ColorMode = Ini.GetInt("FUSEN", "COLOR_MODE", 1)  '付箋の色の付け方
+        PageCache.NoteSettings.SortMode = Ini.GetInt("FUSEN", "SORT_MODE", 0)    '付箋の並び方
+        PageCache.NoteSettings.TitleLineView = Ini.GetInt("FUSEN", "TITLE_VALUE_LINE", 1)    'タイトル＋値表示行
+        PageCache.NoteSettings.CornerDesign = Ini.GetInt("FUSEN", "CORNER_DESIGN", 1)        'コーナーデザイン
+        PageCache.NoteSettings.TopMostMode = Ini.GetInt("FUSEN", "TOPMOST", 0)               '付箋を常に手前に表示する
+        PageCache.NoteSettings.AutoScrollBar = (Ini.GetInt("FUSEN", "AUTO_SCROLL_BAR", -1) <> 0)     '自動スクロールバー
 
         'Index設定を読込む
-        AppSettings.PendingChanges = Ini.GetInt("MOKUJI", "SORT_MODE", 0)
-        AppSettings.RetryCount = Ini.GetInt("MOKUJI", "TITLE_MODE", 0)
-        AppSettings.PageSpacing = Ini.GetInt("MOKUJI", "SORT_COUNT", 50)
-        AppSettings.FontIndex = Ini.GetInt("MOKUJI", "START_RANGE", 0)
+        AppSettings.ContentsSortMode = Ini.GetInt("MOKUJI", "SORT_MODE", 0)
+        AppSettings.ContentsTitleMode = Ini.GetInt("MOKUJI", "TITLE_MODE", 0)
+        AppSettings.ContentsSortCount = Ini.GetInt("MOKUJI", "SORT_COUNT", 50)
+        AppSettings.ContentsStartRange = Ini.GetInt("MOKUJI", "START_RANGE", 0)
 
         Ini = Nothing
 
         '既存の付箋を破棄する
-        If Directory.Exists(AppSettings.SearchText) Then
+        If Directory.Exists(AppSettings.BaseFolder) Then
             ' Note windows already open are closed before reloading, so calling this again does
             ' not leave duplicate windows behind.
-            If IsNothing(PageCache.OpenPages) = False Then
-                For ac As Integer = 0 To UBound(PageCache.OpenPages)
-                    If IsNothing(PageCache.OpenPages(ac)) = False Then
-                        PageCache.OpenPages(ac).Close()
+            If IsNothing(PageCache.OpenNotes) = False Then
+                For ac As Integer = 0 To UBound(PageCache.OpenNotes)
+                    If IsNothing(PageCache.OpenNotes(ac)) = False Then
+                        PageCache.OpenNotes(ac).Close()
                     End If
                 Next
             End If
 
-            ' OpenPages is cleared so the rebuild loop below starts at index 0. That keeps
-            ' OpenPages(ac) aligned with LayoutRecords(ac).
-            PageCache.OpenPages = Nothing
+            ' OpenNotes is cleared so the rebuild loop below starts at index 0. That keeps
+            ' OpenNotes(ac) aligned with LayoutRecords(ac).
+            PageCache.OpenNotes = Nothing
 
             'データ設定
             Dim b_NotesLoaded As Boolean = AppSettings.LoadLayoutItems(PageCache.LayoutRecords)
@@ -476,7 +476,7 @@ Partial Public Class TopForm
                 str &= "" & vbCrLf
                 str &= "付箋データの読込に失敗しました。" & vbCrLf
                 str &= AppSettings.LayoutFilePath & "は壊れている可能性があります。" & vbCrLf
-                If AppSettings.ShowToolbar = True Then
+                If AppSettings.ReadOnlyMode = True Then
                     '読み込み専用モード
                     str &= "付箋データを無視して処理を続行しますか？" & vbCrLf
                 Else
@@ -502,38 +502,38 @@ Partial Public Class TopForm
             ' Each iteration appends exactly one window, so the window index always equals the
             ' record index.
             For ac As Integer = 0 To UBound(PageCache.LayoutRecords)
-                If IsNothing(PageCache.OpenPages) Then
-                    ReDim PageCache.OpenPages(0)
-                    PageCache.OpenPages(0) = New StickyNoteForm
-                    PageCache.OpenPages(0).Visible = False
+                If IsNothing(PageCache.OpenNotes) Then
+                    ReDim PageCache.OpenNotes(0)
+                    PageCache.OpenNotes(0) = New StickyNoteForm
+                    PageCache.OpenNotes(0).Visible = False
                     ' Opacity is stored as a percentage. For example, 100 becomes 1.0 and 80
                     ' becomes 0.8.
-                    PageCache.OpenPages(0).Opacity = PageCache.WindowState.Opacity * 0.01
+                    PageCache.OpenNotes(0).Opacity = PageCache.NoteSettings.Opacity * 0.01
                 Else
-                    ReDim Preserve PageCache.OpenPages(UBound(PageCache.OpenPages) + 1)
-                    PageCache.OpenPages(UBound(PageCache.OpenPages)) = New StickyNoteForm
-                    PageCache.OpenPages(UBound(PageCache.OpenPages)).Visible = False
-                    PageCache.OpenPages(UBound(PageCache.OpenPages)).Opacity = PageCache.WindowState.Opacity * 0.01
+                    ReDim Preserve PageCache.OpenNotes(UBound(PageCache.OpenNotes) + 1)
+                    PageCache.OpenNotes(UBound(PageCache.OpenNotes)) = New StickyNoteForm
+                    PageCache.OpenNotes(UBound(PageCache.OpenNotes)).Visible = False
+                    PageCache.OpenNotes(UBound(PageCache.OpenNotes)).Opacity = PageCache.NoteSettings.Opacity * 0.01
                 End If
 
                 Dim str_PageName As String
-                ' The attachment folder name is FolderPrefix(Top) followed by Top padded to five
-                ' digits. For example, Top = 42 gives "00042".
-                str_PageName = PageCache.LayoutRecords(ac).Top.ToString("00000")
+                ' The attachment folder name is FolderPrefix(PageNumber) followed by PageNumber padded to five
+                ' digits. For example, PageNumber = 42 gives "00042".
+                str_PageName = PageCache.LayoutRecords(ac).PageNumber.ToString("00000")
 
-                If Directory.Exists(AppSettings.ArchiveRoot & PageCache.FolderPrefix(PageCache.LayoutRecords(ac).Top) & str_PageName) Then
-                    PageCache.OpenPages(ac)._hasAttachments = True
+                If Directory.Exists(AppSettings.AttachmentFolder & PageCache.FolderPrefix(PageCache.LayoutRecords(ac).PageNumber) & str_PageName) Then
+                    PageCache.OpenNotes(ac)._hasAttachments = True
                 Else
-                    PageCache.OpenPages(ac)._hasAttachments = False
+                    PageCache.OpenNotes(ac)._hasAttachments = False
                 End If
 
-                If PageCache.WindowState.TitleLineView = 1 Then
-                    PageCache.OpenPages(ac).LineBox.Visible = True
+                If PageCache.NoteSettings.TitleLineView = 1 Then
+                    PageCache.OpenNotes(ac).LineBox.Visible = True
                 Else
-                    PageCache.OpenPages(ac).LineBox.Visible = False
+                    PageCache.OpenNotes(ac).LineBox.Visible = False
                 End If
 
-                PageCache.OpenPages(ac).ShowNote(PageCache.LayoutRecords(ac), 1, False)
+                PageCache.OpenNotes(ac).ShowNote(PageCache.LayoutRecords(ac), 1, False)
 
             Next
 
@@ -541,7 +541,7 @@ Partial Public Class TopForm
             For ac As Integer = 0 To UBound(PageCache.LayoutRecords)
                 ' Windows stay hidden until every note has been filled in, and only then are shown
                 ' one by one. DoEvents lets each window paint before the next is shown.
-                PageCache.OpenPages(ac).Show()
+                PageCache.OpenNotes(ac).Show()
                 My.Application.DoEvents()
             Next
         End If
@@ -564,8 +564,8 @@ Partial Public Class TopForm
             Dim str As String = ""
             str &= "" & vbCrLf
             str &= "しおりデータの読込に失敗しました。" & vbCrLf
-            str &= AppSettings.StatusMessage & "は壊れている可能性があります。" & vbCrLf
-            If AppSettings.ShowToolbar = True Then
+            str &= AppSettings.BookmarkFilePath & "は壊れている可能性があります。" & vbCrLf
+            If AppSettings.ReadOnlyMode = True Then
                 '読み込み専用モード
                 str &= "しおりデータを無視して処理を続行しますか？" & vbCrLf
             Else
@@ -580,10 +580,10 @@ Partial Public Class TopForm
                 '再構築を行わない場合、データをクリア
                 For ac As Integer = 0 To 19
                     ' All twenty bookmark slots are reset. Number -1 marks a slot as empty.
-                    PageCache.Records(ac).Number = -1
-                    PageCache.Records(ac).Label = ""
-                    PageCache.Records(ac).Kind = 0
-                    PageCache.Records(ac).Sequence = 56
+                    PageCache.Bookmarks(ac).Number = -1
+                    PageCache.Bookmarks(ac).Label = ""
+                    PageCache.Bookmarks(ac).Color = 0
+                    PageCache.Bookmarks(ac).Top = 56
                 Next
             Else
                 '再構築しない場合、処理を中断
@@ -613,7 +613,7 @@ Partial Public Class TopForm
             If My.Forms.MainForm.Visible = False Then
                 My.Forms.MainForm.Visible = True
 
-                If AppSettings.AutoSaveEnabled = False Then
+                If AppSettings.ExitWithoutSaving = False Then
                     My.Forms.MainForm.Activate()
                 End If
 
@@ -627,7 +627,7 @@ Partial Public Class TopForm
         My.Forms.MainForm.BuildIndexButtons()
         ' The memo window is shown at startup unless the app is resident and LIVES_FAST_OPEN is
         ' off.
-        If (AppSettings.IsLocked = True) And (AppSettings.AllowResize = False) Then
+        If (AppSettings.IsResident = True) And (AppSettings.FastOpen = False) Then
         Else
             My.Forms.MainForm.Visible = True
             My.Forms.MainForm.Activate()
@@ -637,12 +637,12 @@ Partial Public Class TopForm
 
 #Region "付箋をまとめて移動する"
     ''' <summary>
-    ''' This shifts every visible note by the same offset, except the note whose CurrentNote.Top
+    ''' This shifts every visible note by the same offset, except the note whose CurrentNote.PageNumber
     ''' equals fu_Page. That note is left where it is.
     ''' </summary>
     Public Sub MoveNotes(ByVal fu_AddLeft As Integer, ByVal fu_AddTop As Integer, ByVal fu_Page As Integer)
         '閉じた付箋を整理する
-        PageCache.RemoveClosedPages()
+        PageCache.RemoveClosedNotes()
 
         ' The result is an empty array, never Nothing, so with no visible notes the loop does not
         ' run.
@@ -651,7 +651,7 @@ Partial Public Class TopForm
         '基点以外の付箋を移動する
         For ac As Integer = 0 To UBound(vec)
             If IsNothing(vec(ac)) = False Then
-                If fu_Page <> vec(ac).CurrentNote.Top Then
+                If fu_Page <> vec(ac).CurrentNote.PageNumber Then
                     vec(ac).Top += fu_AddTop
                     vec(ac).Left += fu_AddLeft
                 End If
@@ -664,7 +664,7 @@ Partial Public Class TopForm
 
 #Region "ソート表示する"
     ''' <summary>
-    ''' basePage identifies the base note by CurrentNote.Top. If no visible note matches, note 0 is used.
+    ''' basePage identifies the base note by CurrentNote.PageNumber. If no visible note matches, note 0 is used.
     ''' At least one visible note must exist, or vec(f_No) fails.
     ''' </summary>
     Public Sub ArrangeNotes(ByVal basePage As Integer)
@@ -680,7 +680,7 @@ Partial Public Class TopForm
         Dim g_EmptyPageIndex(-1) As Integer
 
         'まず、閉じた付箋を整理して表示中の付箋を集める
-        PageCache.RemoveClosedPages()
+        PageCache.RemoveClosedNotes()
         vec = GetMovableNotes()
 
         '基点付箋index検索
@@ -693,7 +693,7 @@ Partial Public Class TopForm
 
         '基点付箋を見つける
         For ac As Integer = 0 To UBound(vec)
-            If vec(ac).CurrentNote.Top = basePage Then
+            If vec(ac).CurrentNote.PageNumber = basePage Then
                 f_No = ac
                 Exit For
             End If
@@ -710,7 +710,7 @@ Partial Public Class TopForm
         tmpVal = Screen.GetWorkingArea(Me).Width
 
         '表示されている付箋の内、空じゃない付箋を取り出す
-        If PageCache.WindowState.SortMode = 1 Or PageCache.WindowState.SortMode = 11 Then
+        If PageCache.NoteSettings.SortMode = 1 Or PageCache.NoteSettings.SortMode = 11 Then
             ' In SortMode 1 and 11, notes with a non-blank title are sorted by title, and blank
             ' notes follow in Top order. In all other modes every note is sorted by Top.
             ReDim g_BasePage(-1)
@@ -750,7 +750,7 @@ Partial Public Class TopForm
             Array.Sort(Tmp_String, g_BasePageIndex)
         End If
 
-        If PageCache.WindowState.SortMode = 1 Or PageCache.WindowState.SortMode = 11 Then
+        If PageCache.NoteSettings.SortMode = 1 Or PageCache.NoteSettings.SortMode = 11 Then
             '空の付箋を取り出す
             ReDim g_BasePage(-1)
 
@@ -815,7 +815,7 @@ Partial Public Class TopForm
         'その後、表示する
         'レイアウト計算
         c_View = 0
-        i_FusenHeight = ht_MaxHeight / PageCache.WindowState.Height
+        i_FusenHeight = ht_MaxHeight / PageCache.NoteSettings.Height
 
         ' Titled notes come first, then the rest, so ra_Fusen is the final top-to-bottom order.
         For ac As Integer = 0 To UBound(ra_Fusen)
@@ -827,29 +827,29 @@ Partial Public Class TopForm
             If c_View = 1 Then
                 ' Modes 0 and 1 keep each note's own size. Other modes force every note to the
                 ' configured WIDTH and HEIGHT.
-                If PageCache.WindowState.SortMode = 0 Or PageCache.WindowState.SortMode = 1 Then
+                If PageCache.NoteSettings.SortMode = 0 Or PageCache.NoteSettings.SortMode = 1 Then
                     '高さ調整なし
                     vec(ra_Fusen(ac)).Top = top_Basye
                 Else
-                    vec(ra_Fusen(ac)).Width = PageCache.WindowState.Width
-                    vec(ra_Fusen(ac)).Height = PageCache.WindowState.Height
+                    vec(ra_Fusen(ac)).Width = PageCache.NoteSettings.Width
+                    vec(ra_Fusen(ac)).Height = PageCache.NoteSettings.Height
                     vec(ra_Fusen(ac)).Top = top_Basye
                 End If
             Else
-                If PageCache.WindowState.SortMode = 0 Or PageCache.WindowState.SortMode = 1 Then
-                    If (i_NowTop + vec(ra_Fusen(ac)).Height + PageCache.WindowState.ColumnSpace) < ht_MaxHeight Then
+                If PageCache.NoteSettings.SortMode = 0 Or PageCache.NoteSettings.SortMode = 1 Then
+                    If (i_NowTop + vec(ra_Fusen(ac)).Height + PageCache.NoteSettings.ColumnSpace) < ht_MaxHeight Then
                         ' Each note goes below the previous one, leaving a Space-pixel gap. For
                         ' example, with top 100, height 90 and Space 2, the tops are 100, 192 and
                         ' 284. Once the next position would reach the working-area height,
                         ' i_NowTop stops advancing and later notes stack at the last top.
-                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.ColumnSpace
+                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.NoteSettings.ColumnSpace
                     End If
                 Else
-                    vec(ra_Fusen(ac)).Width = PageCache.WindowState.Width
-                    vec(ra_Fusen(ac)).Height = PageCache.WindowState.Height
+                    vec(ra_Fusen(ac)).Width = PageCache.NoteSettings.Width
+                    vec(ra_Fusen(ac)).Height = PageCache.NoteSettings.Height
 
                     If (i_NowTop + vec(ra_Fusen(ac)).Height) < ht_MaxHeight Then
-                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.WindowState.ColumnSpace
+                        i_NowTop = vec(ra_Fusen(ac - 1)).Top + vec(ra_Fusen(ac - 1)).Height + PageCache.NoteSettings.ColumnSpace
                     End If
                 End If
                 vec(ra_Fusen(ac)).Top = i_NowTop
@@ -873,35 +873,35 @@ Partial Public Class TopForm
         Dim f_No As Integer
         f_No = -1
 
-        PageCache.RemoveClosedPages()
+        PageCache.RemoveClosedNotes()
 
         '最も基点(y)に近い値を取得
         fu_BaseTop = Screen.GetWorkingArea(Me).Height
         fu_BaseLeft = Screen.GetWorkingArea(Me).Width
 
-        ' OpenPages must be an array here, because UBound fails on Nothing. When several notes
+        ' OpenNotes must be an array here, because UBound fails on Nothing. When several notes
         ' share the greatest Top, the last one wins.
-        For ac As Integer = 0 To UBound(PageCache.OpenPages)
+        For ac As Integer = 0 To UBound(PageCache.OpenNotes)
             If f_No = -1 Then
                 f_No = ac
             End If
 
-            If PageCache.OpenPages(f_No).Top <= PageCache.OpenPages(ac).Top Then
+            If PageCache.OpenNotes(f_No).Top <= PageCache.OpenNotes(ac).Top Then
                 f_No = ac
             End If
         Next
 
-        ' f_No stays -1 only when OpenPages is an empty array, which gives the fixed (50, 50)
+        ' f_No stays -1 only when OpenNotes is an empty array, which gives the fixed (50, 50)
         ' position.
         If f_No = -1 Then
             fu_BaseTop = 50
             fu_BaseLeft = 50
-        ElseIf (PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.ColumnSpace) <= fu_BaseTop Then
-            fu_BaseTop = PageCache.OpenPages(f_No).Bottom + PageCache.WindowState.ColumnSpace
-            fu_BaseLeft = PageCache.OpenPages(f_No).Left
+        ElseIf (PageCache.OpenNotes(f_No).Bottom + PageCache.NoteSettings.ColumnSpace) <= fu_BaseTop Then
+            fu_BaseTop = PageCache.OpenNotes(f_No).Bottom + PageCache.NoteSettings.ColumnSpace
+            fu_BaseLeft = PageCache.OpenNotes(f_No).Left
         Else
-            fu_BaseTop = PageCache.OpenPages(f_No).Top
-            fu_BaseLeft = PageCache.OpenPages(f_No).Left
+            fu_BaseTop = PageCache.OpenNotes(f_No).Top
+            fu_BaseLeft = PageCache.OpenNotes(f_No).Left
         End If
     End Sub
 #End Region
@@ -913,14 +913,14 @@ Partial Public Class TopForm
     ''' note's SizeChanged handler draws, so the width is nudged to raise it.
     ''' </summary>
     Public Sub ApplyStyle()
-        PageCache.RemoveClosedPages()
-        If IsNothing(PageCache.OpenPages) Then Exit Sub
+        PageCache.RemoveClosedNotes()
+        If IsNothing(PageCache.OpenNotes) Then Exit Sub
 
-        For Each note As StickyNoteForm In PageCache.OpenPages
-            note.Opacity = PageCache.WindowState.Opacity * 0.01
-            note.LineBox.Visible = (PageCache.WindowState.TitleLineView = 1)
-            note.SetForcedTopMost(AppSettings.SelectedColorIndex)
-            If PageCache.WindowState.AutoScrollBar = True Then
+        For Each note As StickyNoteForm In PageCache.OpenNotes
+            note.Opacity = PageCache.NoteSettings.Opacity * 0.01
+            note.LineBox.Visible = (PageCache.NoteSettings.TitleLineView = 1)
+            note.SetForcedTopMost(AppSettings.NotesTopMost)
+            If PageCache.NoteSettings.AutoScrollBar = True Then
                 note.TocGrid.ScrollBars = ScrollBars.Both
                 note.ContentBox.ScrollBars = RichTextBoxScrollBars.Both
             Else
@@ -937,17 +937,17 @@ Partial Public Class TopForm
     Public Function GetMovableNotes() As StickyNoteForm()
         Dim vec(-1) As StickyNoteForm
 
-        If IsNothing(PageCache.OpenPages) = False Then
-            For ac As Integer = 0 To UBound(PageCache.OpenPages)
+        If IsNothing(PageCache.OpenNotes) = False Then
+            For ac As Integer = 0 To UBound(PageCache.OpenNotes)
                 ' A note counts as visible only when both the window and its MoveBox are visible.
-                If PageCache.OpenPages(ac).Visible = True AndAlso PageCache.OpenPages(ac).MoveBox.Visible = True Then
+                If PageCache.OpenNotes(ac).Visible = True AndAlso PageCache.OpenNotes(ac).MoveBox.Visible = True Then
                     If UBound(vec) = -1 Then
                         ReDim vec(0)
                     Else
                         ReDim Preserve vec(UBound(vec) + 1)
                     End If
 
-                    vec(UBound(vec)) = PageCache.OpenPages(ac)
+                    vec(UBound(vec)) = PageCache.OpenNotes(ac)
                 End If
             Next
         End If
@@ -958,7 +958,7 @@ Partial Public Class TopForm
 #Region "しおりデータを読込"
     ''' <summary>
     ''' This fills twenty bookmark slots from a Shift-JIS (code page 932) CSV file. Each line holds
-    ''' Number, Kind, Sequence and Label in that order. If the file is missing, the slots are reset
+    ''' Number, Color, Top and Label in that order. If the file is missing, the slots are reset
     ''' and the result is True.
     ''' </summary>
     Public Function LoadBookmarks() As Boolean
@@ -966,21 +966,21 @@ Partial Public Class TopForm
         Dim ac As Integer
 
         Try
-            If System.IO.File.Exists(AppSettings.StatusMessage) Then
+            If System.IO.File.Exists(AppSettings.BookmarkFilePath) Then
                 'ファイルがある場合
                 '----- しおりファイル -----
-                ReDim PageCache.Records(19)
+                ReDim PageCache.Bookmarks(19)
 
                 ' The file's lines overwrite slots from index 0. Slots beyond the last line stay
                 ' empty.
                 For ac = 0 To 19
-                    PageCache.Records(ac).Number = -1
-                    PageCache.Records(ac).Label = ""
-                    PageCache.Records(ac).Kind = 0
+                    PageCache.Bookmarks(ac).Number = -1
+                    PageCache.Bookmarks(ac).Label = ""
+                    PageCache.Bookmarks(ac).Color = 0
                 Next
 
                 Dim r As Object
-                Dim filePath As String = AppSettings.StatusMessage
+                Dim filePath As String = AppSettings.BookmarkFilePath
 
                 'テキストファイルを読み込む 
                 Using sr As New Microsoft.VisualBasic.FileIO.TextFieldParser(filePath, System.Text.Encoding.GetEncoding(932))
@@ -1006,10 +1006,10 @@ Partial Public Class TopForm
                         r = tb.NewRow()
                         r.ItemArray = sr.ReadFields
 
-                        PageCache.Records(ac).Number = r(0)
-                        PageCache.Records(ac).Kind = r(1)
-                        PageCache.Records(ac).Sequence = r(2)
-                        PageCache.Records(ac).Label = r(3)
+                        PageCache.Bookmarks(ac).Number = r(0)
+                        PageCache.Bookmarks(ac).Color = r(1)
+                        PageCache.Bookmarks(ac).Top = r(2)
+                        PageCache.Bookmarks(ac).Label = r(3)
 
                         ac += 1
                     End While
@@ -1017,13 +1017,13 @@ Partial Public Class TopForm
             Else
                 'ファイルが存在しない場合（TAGの初期化）
                 For ac = 0 To 19
-                    PageCache.Records(ac).Number = -1
-                    PageCache.Records(ac).Label = ""
-                    PageCache.Records(ac).Kind = 0
+                    PageCache.Bookmarks(ac).Number = -1
+                    PageCache.Bookmarks(ac).Label = ""
+                    PageCache.Bookmarks(ac).Color = 0
                 Next
             End If
 
-            ' A missing file counts as success. The else branch writes into the existing Records
+            ' A missing file counts as success. The else branch writes into the existing Bookmarks
             ' array without resizing it, so it needs twenty slots to be present already.
             Return True
         Catch ex As Exception
@@ -1072,7 +1072,7 @@ Partial Public Class TopForm
                 If My.Forms.MainForm.Visible = False Then
                     My.Forms.MainForm.Visible = True
 
-                    If AppSettings.AutoSaveEnabled = False Then
+                    If AppSettings.ExitWithoutSaving = False Then
                         My.Forms.MainForm.Activate()
                     End If
                 Else
@@ -1140,11 +1140,11 @@ Partial Public Class TopForm
                     GoTo EndProc
                 End If
 
-                My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
-                My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
-                My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
-                My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
-                My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
+                My.Forms.SearchForm.Top = AppSettings.FindTop
+                My.Forms.SearchForm.Left = AppSettings.FindLeft
+                My.Forms.SearchForm.Height = AppSettings.FindHeight
+                My.Forms.SearchForm.Width = AppSettings.FindWidth
+                My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.FindOption
                 ' Setting TopMost only while Show runs brings the window to the front without
                 ' leaving it always on top.
                 My.Forms.SearchForm.TopMost = True
@@ -1188,20 +1188,20 @@ Partial Public Class TopForm
                 End If
 
                 'ソートモード逆転
-                PageCache.RemoveClosedPages()
+                PageCache.RemoveClosedNotes()
 
-                If IsNothing(PageCache.OpenPages) = False Then
-                    If PageCache.OpenPages.Length > 0 Then
-                        ' SelectedColorIndex flips between 0 and -1, and the new value is applied
+                If IsNothing(PageCache.OpenNotes) = False Then
+                    If PageCache.OpenNotes.Length > 0 Then
+                        ' NotesTopMost flips between 0 and -1, and the new value is applied
                         ' to every open note.
-                        If AppSettings.SelectedColorIndex = 0 Then
-                            AppSettings.SelectedColorIndex = -1
+                        If AppSettings.NotesTopMost = 0 Then
+                            AppSettings.NotesTopMost = -1
                         Else
-                            AppSettings.SelectedColorIndex = 0
+                            AppSettings.NotesTopMost = 0
                         End If
 
-                        For ac As Integer = 0 To UBound(PageCache.OpenPages)
-                            PageCache.OpenPages(ac).SetForcedTopMost(AppSettings.SelectedColorIndex)
+                        For ac As Integer = 0 To UBound(PageCache.OpenNotes)
+                            PageCache.OpenNotes(ac).SetForcedTopMost(AppSettings.NotesTopMost)
                         Next
                         GoTo EndProc
                     Else
@@ -1381,11 +1381,11 @@ EndProc:
         ' its current position. It is activated either way.
         If My.Forms.SearchForm.Visible = True Then
         Else
-            My.Forms.SearchForm.Top = AppSettings.SpareCounterOne
-            My.Forms.SearchForm.Left = AppSettings.SpareCounterTwo
-            My.Forms.SearchForm.Height = AppSettings.SpareCounterThree
-            My.Forms.SearchForm.Width = AppSettings.SpareCounterFour
-            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.ConfirmDelete
+            My.Forms.SearchForm.Top = AppSettings.FindTop
+            My.Forms.SearchForm.Left = AppSettings.FindLeft
+            My.Forms.SearchForm.Height = AppSettings.FindHeight
+            My.Forms.SearchForm.Width = AppSettings.FindWidth
+            My.Forms.SearchForm.FindOptionCheck.Checked = AppSettings.FindOption
             My.Forms.SearchForm.TopMost = True
             My.Forms.SearchForm.Show()
             My.Forms.SearchForm.TopMost = False

@@ -24,15 +24,15 @@ Public Module PageCache
     End Structure '///
 
     Public Structure LayoutRecord
+        Dim PageNumber As Integer
         Dim Top As Integer
-        Dim Height As Integer
         Dim Left As Integer
         Dim Width As Integer
-        Dim Index As Integer
-        Dim Id As Integer
-        Dim IsVisible As Boolean
+        Dim Height As Integer
+        Dim Color As Integer
+        Dim CloseBoxVisible As Boolean
         Dim IsLocked As Boolean
-        Dim IsDefault As Boolean
+        Dim MoveBoxVisible As Boolean
         ''' <summary>
         ''' VBFixedString takes effect only in VB file I/O such as FilePut and FileGet, where Title
         ''' occupies 102 characters. In memory the string is neither padded nor cut.
@@ -57,8 +57,8 @@ Public Module PageCache
     Public Structure RecordInfo
         Dim Number As Integer
         Dim Label As String
-        Dim Kind As Integer
-        Dim Sequence As Integer
+        Dim Color As Integer
+        Dim Top As Integer
     End Structure '///
 
     Public Structure CategoryItem
@@ -70,19 +70,19 @@ Public Module PageCache
 
     Public CurrentFont As FontSettings
 
-    Public WindowState As WindowPlacement
+    Public NoteSettings As WindowPlacement
 
-    Public OpenPages() As StickyNoteForm
+    Public OpenNotes() As StickyNoteForm
 
     ''' <summary>
     ''' Holds 16 entries, indexes 0 to 15.
     ''' </summary>
-    Public PageCounts(15) As Integer
+    Public CustomColors(15) As Integer
 
     ''' <summary>
     ''' Holds 20 entries, indexes 0 to 19.
     ''' </summary>
-    Public Records(19) As RecordInfo
+    Public Bookmarks(19) As RecordInfo
 
     '/// 分類マスタ
     Public Categories(-1) As CategoryItem
@@ -130,7 +130,6 @@ Public Module PageCache
     End Function
 
     Public Function ReadTextFile(ByRef aFILEPATH As String) As String
-        Dim oDR As Object
         Dim RET_FILEDR As String
         Dim B_STREAM As IO.StreamReader = Nothing
         ' Shift-JIS(932)で読み込む
@@ -139,8 +138,7 @@ Public Module PageCache
         Try
             '読み取り
             B_STREAM = New IO.StreamReader(aFILEPATH, System.Text.Encoding.GetEncoding("shift_jis"))
-            oDR = B_STREAM.ReadToEnd
-            RET_FILEDR = oDR
+            RET_FILEDR = B_STREAM.ReadToEnd
         Catch oEX As Exception
             Throw oEX
         Finally
@@ -153,11 +151,11 @@ Public Module PageCache
     '▲フォルダを削除する
     '-----------------------------------------------------------------
     Public Function DeleteFolder(ByVal ADIR As String) As Boolean
-        ' While ShowToolbar is on, nothing is deleted, but the caller is still told the delete
+        ' While ReadOnlyMode is on, nothing is deleted, but the caller is still told the delete
         ' succeeded.
-        If AppSettings.ShowToolbar = True Then Return True    ' デバッグモード時のフォルダー削除禁止
+        If AppSettings.ReadOnlyMode = True Then Return True    ' デバッグモード時のフォルダー削除禁止
         '読み取り専用を解除
-        Dim ANS_CHAR As Boolean = True
+        Dim ANS_RESULT As Boolean = True
         Try
             If IO.Directory.Exists(ADIR) Then
                 Dim DI As IO.DirectoryInfo = New IO.DirectoryInfo(ADIR)
@@ -168,13 +166,13 @@ Public Module PageCache
                 My.Computer.FileSystem.DeleteDirectory(ADIR, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.DoNothing)
             End If
         Catch AS_EX As Exception
-            ANS_CHAR = False
+            ANS_RESULT = False
         End Try
-        Return ANS_CHAR
+        Return ANS_RESULT
     End Function
     Public Sub ClearReadOnly(ByVal uDir As IO.DirectoryInfo)
 
-        If AppSettings.ShowToolbar = True Then Exit Sub    ' デバッグモード時のフォルダー削除禁止
+        If AppSettings.ReadOnlyMode = True Then Exit Sub    ' デバッグモード時のフォルダー削除禁止
 
         If (uDir.Attributes And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
             ' Setting Normal clears every attribute, not just read-only, so hidden and system
@@ -209,22 +207,22 @@ Public Module PageCache
         Dim wLIST() As String = {}
         Call AppSettings.MergePageLists(wLIST)
 
-        ' Categories are read in sorted order, descending when FontIndex is 0, which decides which
-        ' folders fill the PageSpacing cap first.
+        ' Categories are read in sorted order, descending when ContentsStartRange is 0, which decides which
+        ' folders fill the ContentsSortCount cap first.
         Array.Sort(wLIST)
-        If AppSettings.FontIndex = 0 Then Array.Reverse(wLIST)
+        If AppSettings.ContentsStartRange = 0 Then Array.Reverse(wLIST)
 
         'ロード
         ReDim wFile(-1)
         For C_BUNRUI = 0 To (wLIST.Length - 1)
             ReDim wFlBu(-1)
-            wFlBu = AppSettings.GetNumericSubfolders(AppSettings.ArchiveRoot + FolderPrefix(wLIST(C_BUNRUI)), False)
-            Dim wDT_PLT As String = AppSettings.DataRootFolder + FolderPrefix(wLIST(C_BUNRUI))
+            wFlBu = AppSettings.GetNumericSubfolders(AppSettings.AttachmentFolder + FolderPrefix(wLIST(C_BUNRUI)), False)
+            Dim wDT_PLT As String = AppSettings.MemoFolder + FolderPrefix(wLIST(C_BUNRUI))
             Dim wFILE_WT() As String = AppSettings.ListTextFilePaths(wDT_PLT, "*.txt")
             Dim w_Flnm As String
             Dim w_Flon As Object
             For C_FILE = 0 To (wFlBu.Length - 1)
-                w_Flnm = AppSettings.DataRootFolder + FolderPrefix(wFlBu(C_FILE)) & wFlBu(C_FILE) & ".txt"
+                w_Flnm = AppSettings.MemoFolder + FolderPrefix(wFlBu(C_FILE)) & wFlBu(C_FILE) & ".txt"
                 ' Filter matches substrings and ignores case, so any listed path containing this
                 ' page's file name counts as present. A path is appended only for an archive folder
                 ' with no matching text file.
@@ -239,17 +237,17 @@ Public Module PageCache
             For C_FILE = 0 To (wFILE_WT.Length - 1)
                 wFile(w_BUF + C_FILE) = wFILE_WT(C_FILE)
             Next
-            ' Reading stops at the first category that brings the count to PageSpacing, so later
+            ' Reading stops at the first category that brings the count to ContentsSortCount, so later
             ' categories in the sorted order are never read. The list is then cut to exactly
-            ' PageSpacing entries below.
-            If wFile.Length >= AppSettings.PageSpacing Then Exit For
+            ' ContentsSortCount entries below.
+            If wFile.Length >= AppSettings.ContentsSortCount Then Exit For
         Next
 
         Array.Sort(wFile)
-        If AppSettings.FontIndex = 0 Then Array.Reverse(wFile)
+        If AppSettings.ContentsStartRange = 0 Then Array.Reverse(wFile)
 
-        If wFile.Length >= AppSettings.PageSpacing Then
-            ReDim wMEMO_LST(AppSettings.PageSpacing - 1)
+        If wFile.Length >= AppSettings.ContentsSortCount Then
+            ReDim wMEMO_LST(AppSettings.ContentsSortCount - 1)
         Else
             ReDim wMEMO_LST(wFile.Length - 1)
         End If
@@ -259,15 +257,15 @@ Public Module PageCache
             wMEMO_LST(wCNT) = wFile(wCNT)
         Next
 
-        ' FontIndex has already chosen which block is kept (the highest-sorting paths when 0, the
-        ' lowest otherwise). This step only sets display order: PendingChanges 1 with FontIndex 0,
-        ' or 0 with FontIndex nonzero, flips that block.
-        If AppSettings.FontIndex = 0 Then
-            If AppSettings.PendingChanges = 1 Then
+        ' ContentsStartRange has already chosen which block is kept (the highest-sorting paths when 0, the
+        ' lowest otherwise). This step only sets display order: ContentsSortMode 1 with ContentsStartRange 0,
+        ' or 0 with ContentsStartRange nonzero, flips that block.
+        If AppSettings.ContentsStartRange = 0 Then
+            If AppSettings.ContentsSortMode = 1 Then
                 Array.Reverse(wMEMO_LST)
             End If
         Else
-            If AppSettings.PendingChanges = 0 Then
+            If AppSettings.ContentsSortMode = 0 Then
                 Array.Reverse(wMEMO_LST)
             End If
         End If
@@ -308,8 +306,8 @@ Public Module PageCache
         Dim wNO As Integer = 1
         Dim wDR As Object
 
-        wFILE = AppSettings.LastError
-        If System.IO.File.Exists(AppSettings.LastError) = False Then Exit Sub
+        wFILE = AppSettings.ContentsFilePath
+        If System.IO.File.Exists(AppSettings.ContentsFilePath) = False Then Exit Sub
 
         Dim wSTR_A As String
         Dim wFILE_A As String
@@ -335,9 +333,9 @@ Public Module PageCache
                     wSTR_A = wDR(1)
                     If wSTR_A.Equals(String.Empty) = False Then
                         ' A non-empty second field is a page number, padded to five digits to find
-                        ' its note: 42 gives "00000\00042.txt" under DataRootFolder. Otherwise the
+                        ' its note: 42 gives "00000\00042.txt" under MemoFolder. Otherwise the
                         ' first field is shown on its own.
-                        wFILE_A = AppSettings.DataRootFolder & FolderPrefix(wDR(1)) & CInt(wDR(1)).ToString("00000") & ".txt"
+                        wFILE_A = AppSettings.MemoFolder & FolderPrefix(wDR(1)) & CInt(wDR(1)).ToString("00000") & ".txt"
                         aG1.Item(0, wNO - 1).Value = Mid(AppSettings.ReadFirstLines(wFILE_A, 1), 1, 256)
                         aG1.Item(1, wNO - 1).Value = wDR(1)
                     Else
@@ -365,8 +363,8 @@ Public Module PageCache
         Dim wNO As Integer = 1
         Dim wDR As Object
 
-        wFILE = AppSettings.LastError
-        If System.IO.File.Exists(AppSettings.LastError) = False Then Exit Sub
+        wFILE = AppSettings.ContentsFilePath
+        If System.IO.File.Exists(AppSettings.ContentsFilePath) = False Then Exit Sub
 
         Try
 
@@ -412,7 +410,7 @@ Public Module PageCache
     '-----------------------------------------------------------------
     Public Sub RefreshGrid(ByRef GV1 As System.Windows.Forms.DataGridView, ByVal aMODE As Integer)
 
-        If AppSettings.SnapToGrid = False And aMODE = 0 Then
+        If AppSettings.ContentsLocked = False And aMODE = 0 Then
             GV1.RowCount = 0
             Call LoadPlainList(GV1)
             ' After the list file is read, the grid is forced to 300 rows. This adds blank rows
@@ -420,7 +418,7 @@ Public Module PageCache
             GV1.RowCount = 300
         Else
             ' Values other than 0, 1 and 2 load nothing and leave the grid as it was.
-            Select Case AppSettings.PendingChanges
+            Select Case AppSettings.ContentsSortMode
                 Case 0, 1
                     Call LoadSortedPages(GV1)
                 Case 2
@@ -433,7 +431,7 @@ Public Module PageCache
     ' 分離記号に従いリスト取込
     '-----------------------------------------------------------------
     Private Sub LoadListBySeparator(ByRef GV1 As System.Windows.Forms.DataGridView)
-        Select Case AppSettings.RetryCount
+        Select Case AppSettings.ContentsTitleMode
             Case 0
                 Call LoadIndexedList(GV1)
             Case 1
@@ -460,32 +458,32 @@ Public Module PageCache
     '-----------------------------------------------------------------
     '▲閉じたメモ画面をリストから除く
     '-----------------------------------------------------------------
-    Public Sub RemoveClosedPages()
+    Public Sub RemoveClosedNotes()
 
-        If IsNothing(OpenPages) = True Then Exit Sub
+        If IsNothing(OpenNotes) = True Then Exit Sub
 
         Dim wnCNT As Object
         Dim fWINDL(-1) As StickyNoteForm
 
         ' リスト入れ直し
-        For wnCNT = 0 To UBound(OpenPages)
+        For wnCNT = 0 To UBound(OpenNotes)
             ' Every slot must hold a form. Visible forms keep their order, hidden ones are closed
-            ' and dropped. When none is visible, OpenPages ends as an empty array rather than
+            ' and dropped. When none is visible, OpenNotes ends as an empty array rather than
             ' Nothing.
-            If OpenPages(wnCNT).Visible = True Then
+            If OpenNotes(wnCNT).Visible = True Then
                 If UBound(fWINDL) = -1 Then
                     ReDim fWINDL(0)
                 Else
                     ReDim Preserve fWINDL(UBound(fWINDL) + 1)
                 End If
-                fWINDL(UBound(fWINDL)) = OpenPages(wnCNT)
+                fWINDL(UBound(fWINDL)) = OpenNotes(wnCNT)
             Else
-                Call OpenPages(wnCNT).Close()
-                OpenPages(wnCNT) = Nothing
+                Call OpenNotes(wnCNT).Close()
+                OpenNotes(wnCNT) = Nothing
             End If
         Next
-        OpenPages = Nothing
-        OpenPages = fWINDL
+        OpenNotes = Nothing
+        OpenNotes = fWINDL
         fWINDL = Nothing
 
 
@@ -597,7 +595,7 @@ Public Module PageCache
         Dim wOP_NO As String
         Dim wFILE As String
         wOP_NO = aOP_NO.ToString("00000")                   '表示用メモ番号
-        wFILE = AppSettings.BackupFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
+        wFILE = AppSettings.CategoryFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
 
         Dim wSAVE_VAR1 As String = ""
 
@@ -624,11 +622,11 @@ Public Module PageCache
     '-----------------------------------------------------------------
     '▲誤遷移防止のためのチェック
     '-----------------------------------------------------------------
-    Public Function MatchesPageText(aVALUE As String, ByVal aOP_NO As Integer) As Boolean
+    Public Function MatchesPageCategory(aVALUE As String, ByVal aOP_NO As Integer) As Boolean
         Dim wOP_NO As String
         Dim wFILE As String
         wOP_NO = aOP_NO.ToString("00000")                   '表示用メモ番号
-        wFILE = AppSettings.BackupFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
+        wFILE = AppSettings.CategoryFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
 
         Dim wSAVE_VAR1 As String = ""
         Dim w_ANS As Boolean = False
@@ -659,11 +657,11 @@ Public Module PageCache
     '-----------------------------------------------------------------
     '▲メモの表示把握
     '-----------------------------------------------------------------
-    Public Function ReadPageText(ByVal aOP_NO As Integer) As String
+    Public Function ReadPageCategory(ByVal aOP_NO As Integer) As String
         Dim wOP_NO As String
         Dim wFILE As String
         wOP_NO = aOP_NO.ToString("00000")                   '表示用メモ番号
-        wFILE = AppSettings.BackupFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
+        wFILE = AppSettings.CategoryFolder & FolderPrefix(aOP_NO) & wOP_NO & ".dat"
 
         Dim wSAVE_VAR1 As String = ""
 
@@ -693,8 +691,8 @@ Public Module PageCache
 
         Dim wOP_NO As String
         wOP_NO = aOP_NO.ToString("00000")                   '表示用メモ番号
-        BFILE2 = AppSettings.DataRootFolder & FolderPrefix(aOP_NO) & wOP_NO & ".rtf"
-        BFILE3 = AppSettings.DataRootFolder & FolderPrefix(aOP_NO) & wOP_NO & ".txt"
+        BFILE2 = AppSettings.MemoFolder & FolderPrefix(aOP_NO) & wOP_NO & ".rtf"
+        BFILE3 = AppSettings.MemoFolder & FolderPrefix(aOP_NO) & wOP_NO & ".txt"
 
         Dim BRET_CRD As String = ""
         Dim BPASS_CRD1 As DateTime
@@ -724,8 +722,8 @@ Public Module PageCache
 
         Dim wOP_NO As String
         wOP_NO = aOP_NO.ToString("00000")                   '表示用メモ番号
-        BFILE2 = AppSettings.DataRootFolder & FolderPrefix(aOP_NO) & wOP_NO & ".rtf"
-        BFILE3 = AppSettings.DataRootFolder & FolderPrefix(aOP_NO) & wOP_NO & ".txt"
+        BFILE2 = AppSettings.MemoFolder & FolderPrefix(aOP_NO) & wOP_NO & ".rtf"
+        BFILE3 = AppSettings.MemoFolder & FolderPrefix(aOP_NO) & wOP_NO & ".txt"
 
 
         Dim BRET_CRD As String = ""
@@ -784,15 +782,15 @@ Public Class IniFile
         Get
             ' Values longer than 1023 characters come back cut, since the API keeps one buffer
             ' slot for the terminating null.
-            Dim address As New System.Text.StringBuilder(1024)
+            Dim buffer As New System.Text.StringBuilder(1024)
             GetPrivateProfileString( _
             sectionName, _
             keyName, _
             noDataValue, _
-            address, _
-            address.Capacity, _
+            buffer, _
+            buffer.Capacity, _
             _filePath)
-            Return address.ToString
+            Return buffer.ToString
         End Get
     End Property
     ' 定義済みINIファイル整数型読込
@@ -812,15 +810,15 @@ Public Class IniFile
     Public Sub WriteString(ByVal sectionName As String, _
     ByVal keyName As String, _
     ByVal val As String)
-        ' While ShowToolbar is on, settings are never written; reads still work.
-        If AppSettings.ShowToolbar = True Then Exit Sub
+        ' While ReadOnlyMode is on, settings are never written; reads still work.
+        If AppSettings.ReadOnlyMode = True Then Exit Sub
         Call WritePrivateProfileString(sectionName, keyName, val, _filePath)
     End Sub
     ' 定義済みINIファイル整数型書込
     Public Sub WriteInt(ByVal sectionName As String, _
     ByVal keyName As String, _
     ByVal val As Integer)
-        If AppSettings.ShowToolbar = True Then Exit Sub
+        If AppSettings.ReadOnlyMode = True Then Exit Sub
         ' Str puts a leading space before non-negative numbers, so 5 is written as " 5" and -5 as
         ' "-5".
         Dim wVAL As String = Str(val)
