@@ -20,8 +20,8 @@ Public Class OptionsTests
                    Dim top As TopForm = StartTests.StartProgram()
                    WithOptions(My.MyProject.Forms.MainForm,
                                Sub(options)
-                                   options.IntervalNumeric.Value = 80
-                                   options.TitleTextBox.Text = "仕事" & vbCrLf & "旅行"
+                                   options.MemoOpacityInput.Value = 80
+                                   options.CategoryTextBox.Text = "仕事" & vbCrLf & "旅行"
                                End Sub)
                    Assert.Equal(0.8, My.MyProject.Forms.MainForm.Opacity, 2)
                    Assert.Equal({"仕事", "旅行"}, File.ReadAllLines(Path.Combine(base, "DATA", "BUNRUI", "BUNRUI.MST"), Text.Encoding.GetEncoding(932)))
@@ -32,7 +32,7 @@ Public Class OptionsTests
                    Assert.Equal(80, AppSettings.OpacityPercent)
                    Assert.Equal(0.8, My.MyProject.Forms.MainForm.Opacity, 2)
                    Assert.Equal({"", "仕事", "旅行"}, PageCache.Categories.Select(Function(c) c.Name).ToArray())
-                   WithOptions(My.MyProject.Forms.MainForm, Sub(options) Assert.Equal(80D, options.IntervalNumeric.Value))
+                   WithOptions(My.MyProject.Forms.MainForm, Sub(options) Assert.Equal(80D, options.MemoOpacityInput.Value))
                    top.ExitMenuItem.PerformClick()
                    Ui.Pump()
                End Sub)
@@ -48,14 +48,14 @@ Public Class OptionsTests
                    Dim result As String = ""
                    WithOptions(My.MyProject.Forms.MainForm,
                                Sub(options)
-                                   Dim page As Control = options.InputTextBox
+                                   Dim page As Control = options.BackupFolderBox
                                    Do Until TypeOf page Is TabPage
                                        page = page.Parent
                                    Loop
                                    options.SettingsTabs.SelectedTab = CType(page, TabPage)
-                                   options.InputTextBox.Text = target
-                                   options.CancelButton.PerformClick()
-                                   result = options.ReadmeLabel.Text
+                                   options.BackupFolderBox.Text = target
+                                   options.BackupButton.PerformClick()
+                                   result = options.BackupStatusLabel.Text
                                End Sub)
                    Assert.Equal("バックアップが完了しました。", result)
                End Sub)

@@ -2,28 +2,28 @@ Namespace App
 Partial Class OptionsForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents RadioOne As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioTwo As System.Windows.Forms.RadioButton
-    Friend WithEvents GroupBoxOne As System.Windows.Forms.GroupBox
-    Friend WithEvents NumberInputOne As System.Windows.Forms.NumericUpDown
-    Friend WithEvents LabelOne As System.Windows.Forms.Label
+    Friend WithEvents TitleLineOnRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents TitleLineOffRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents NoteOpacityGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents NoteOpacityInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NoteOpacityLabel As System.Windows.Forms.Label
     Friend WithEvents GroupBoxTwo As System.Windows.Forms.GroupBox
-    Friend WithEvents NumberInputTwo As System.Windows.Forms.NumericUpDown
-    Friend WithEvents LabelTwo As System.Windows.Forms.Label
-    Friend WithEvents GroupBoxThree As System.Windows.Forms.GroupBox
-    Friend WithEvents RadioThree As System.Windows.Forms.RadioButton
-    Friend WithEvents RadioFour As System.Windows.Forms.RadioButton
-    Friend WithEvents ButtonOne As System.Windows.Forms.Button
-    Friend WithEvents PictureOne As System.Windows.Forms.PictureBox
-    Friend WithEvents GroupBoxFour As System.Windows.Forms.GroupBox
-    Friend WithEvents NumberInputThree As System.Windows.Forms.NumericUpDown
-    Friend WithEvents LabelThree As System.Windows.Forms.Label
-    Friend WithEvents LabelFour As System.Windows.Forms.Label
-    Friend WithEvents TabPageOne As System.Windows.Forms.TabPage
-    Friend WithEvents GroupBoxFive As System.Windows.Forms.GroupBox
+    Friend WithEvents ColumnSpaceInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ColumnSpaceLabel As System.Windows.Forms.Label
+    Friend WithEvents NoteColorGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents FixedColorRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents RandomColorRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents NoteColorButton As System.Windows.Forms.Button
+    Friend WithEvents NoteColorBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ArrangeGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents NoteWidthInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NoteWidthLabel As System.Windows.Forms.Label
+    Friend WithEvents NoteHeightLabel As System.Windows.Forms.Label
+    Friend WithEvents TemplateTab As System.Windows.Forms.TabPage
+    Friend WithEvents NoteTopMostGroup As System.Windows.Forms.GroupBox
     Friend WithEvents NumberInputFour As System.Windows.Forms.NumericUpDown
     Friend WithEvents LabelFive As System.Windows.Forms.Label
-    Friend WithEvents GroupBoxSix As System.Windows.Forms.GroupBox
+    Friend WithEvents ScrollBarGroup As System.Windows.Forms.GroupBox
     Friend WithEvents CheckBoxOne As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxTwo As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBoxThree As System.Windows.Forms.CheckBox
@@ -64,7 +64,7 @@ Partial Class OptionsForm
     Friend WithEvents RadioTen As System.Windows.Forms.RadioButton
     Friend WithEvents ButtonFive As System.Windows.Forms.Button
     Friend WithEvents TextBoxFive As System.Windows.Forms.TextBox
-    Friend WithEvents TabPageTwo As System.Windows.Forms.TabPage
+    Friend WithEvents DateFormatTab As System.Windows.Forms.TabPage
     Friend WithEvents GroupBoxFourteen As System.Windows.Forms.GroupBox
     Friend WithEvents RadioEleven As System.Windows.Forms.RadioButton
     Friend WithEvents RadioTwelve As System.Windows.Forms.RadioButton

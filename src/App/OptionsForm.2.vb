@@ -2,40 +2,40 @@ Namespace App
 Partial Public Class OptionsForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Slot1ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents OptionsPanel As System.Windows.Forms.Panel
-    Friend WithEvents HeaderLabel As System.Windows.Forms.Label
+    Friend WithEvents Slot1CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot7Panel As System.Windows.Forms.Panel
+    Friend WithEvents Slot7Label As System.Windows.Forms.Label
     Friend WithEvents VersionLabel As System.Windows.Forms.Label
     Friend WithEvents Slot7ComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents PathLabel As System.Windows.Forms.Label
     Friend WithEvents FolderLabel As System.Windows.Forms.Label
     Friend WithEvents FileLabel As System.Windows.Forms.Label
-    Friend WithEvents Slot7OneRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot7ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents ButtonPanel As System.Windows.Forms.Panel
-    Friend WithEvents ThemeLabel As System.Windows.Forms.Label
+    Friend WithEvents Slot7CtrlAltRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot7CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot8Panel As System.Windows.Forms.Panel
+    Friend WithEvents Slot8Label As System.Windows.Forms.Label
     Friend WithEvents FontLabel As System.Windows.Forms.Label
     Friend WithEvents Slot8ComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ShortcutLabel As System.Windows.Forms.Label
     Friend WithEvents DelayLabel As System.Windows.Forms.Label
     Friend WithEvents TimeoutLabel As System.Windows.Forms.Label
-    Friend WithEvents Slot8OneRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot8ZeroRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot8CtrlAltRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot8CtrlShiftRadio As System.Windows.Forms.RadioButton
     Friend WithEvents PlaybackGroup As System.Windows.Forms.GroupBox
     Friend WithEvents SpeedLabel As System.Windows.Forms.Label
-    Friend WithEvents AutoStartCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents NoAutoFontCheck As System.Windows.Forms.CheckBox
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents CountLabel As System.Windows.Forms.Label
-    Friend WithEvents HelpLink As System.Windows.Forms.LinkLabel
-    Friend WithEvents AboutLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents PanelHomepageLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents InfoHomepageLink As System.Windows.Forms.LinkLabel
     Friend WithEvents NameLabel2 As System.Windows.Forms.Label
     Friend WithEvents PriorityLabel As System.Windows.Forms.Label
     Friend WithEvents LanguageLabel As System.Windows.Forms.Label
     Friend WithEvents FormatLabel As System.Windows.Forms.Label
-    Friend WithEvents GeneralTab3 As System.Windows.Forms.TabPage
-    Friend WithEvents TitleTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FontGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents ColorLabel As System.Windows.Forms.Label
+    Friend WithEvents CategoryTab As System.Windows.Forms.TabPage
+    Friend WithEvents CategoryTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CategoryGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents CategoryHintLabel As System.Windows.Forms.Label
     Friend WithEvents PreviewPanel As System.Windows.Forms.Panel
     Friend WithEvents SizeLabel As System.Windows.Forms.Label
     Friend WithEvents WeightLabel As System.Windows.Forms.Label
@@ -52,72 +52,72 @@ Partial Public Class OptionsForm
     Friend WithEvents ScaleLabel As System.Windows.Forms.Label
     Friend WithEvents RotationLabel As System.Windows.Forms.Label
     Friend WithEvents Slot0ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot0ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot0OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot0CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot0CtrlAltRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Slot1ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot1OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot1CtrlAltRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Slot2ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot2ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot2OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot2CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot2CtrlAltRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Slot3ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot3ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot3OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot3CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot3CtrlAltRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Slot4ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot4ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot4OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot4CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot4CtrlAltRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Slot5ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot5ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot5OneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot5CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot5CtrlAltRadio As System.Windows.Forms.RadioButton
     Friend WithEvents Slot6ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents Slot6ZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents Slot6OneRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents LockOptionsGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents OffsetZeroRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents OffsetMinusRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents OffsetPlusRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents FlagOnRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents FlagOffRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot6CtrlShiftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents Slot6CtrlAltRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents HotKeyGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents TopMostOffRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents TopMostOnRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents DesktopRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ScrollBarOnRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ScrollBarOffRadio As System.Windows.Forms.RadioButton
 
     ''' <summary>
     ''' Each swatch stores its theme number, 1 to 8, and applies the scheme at once. A click comes
     ''' only from the user, so these handlers need no _initialized guard.
     ''' </summary>
-    Private Sub SetModeOne(ByVal sender As Object, ByVal e As EventArgs) Handles ScreenshotBox.Click
+    Private Sub SetDesignOne(ByVal sender As Object, ByVal e As EventArgs) Handles Design1Box.Click
         AppSettings.ThemeId = 1
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeTwo(ByVal sender As Object, ByVal e As EventArgs) Handles HeaderBox.Click
+    Private Sub SetDesignTwo(ByVal sender As Object, ByVal e As EventArgs) Handles Design2Box.Click
         AppSettings.ThemeId = 2
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeThree(ByVal sender As Object, ByVal e As EventArgs) Handles FooterBox.Click
+    Private Sub SetDesignThree(ByVal sender As Object, ByVal e As EventArgs) Handles Design3Box.Click
         AppSettings.ThemeId = 3
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeFour(ByVal sender As Object, ByVal e As EventArgs) Handles BannerBox.Click
+    Private Sub SetDesignFour(ByVal sender As Object, ByVal e As EventArgs) Handles Design4Box.Click
         AppSettings.ThemeId = 4
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeFive(ByVal sender As Object, ByVal e As EventArgs) Handles ThumbnailBox.Click
+    Private Sub SetDesignFive(ByVal sender As Object, ByVal e As EventArgs) Handles Design5Box.Click
         AppSettings.ThemeId = 5
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeSix(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewBox.Click
+    Private Sub SetDesignSix(ByVal sender As Object, ByVal e As EventArgs) Handles Design6Box.Click
         AppSettings.ThemeId = 6
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeSeven(ByVal sender As Object, ByVal e As EventArgs) Handles IconBox.Click
+    Private Sub SetDesignSeven(ByVal sender As Object, ByVal e As EventArgs) Handles Design7Box.Click
         AppSettings.ThemeId = 7
         AppSettings.ApplyColorScheme()
     End Sub
 
-    Private Sub SetModeEight(ByVal sender As Object, ByVal e As EventArgs) Handles LogoBox.Click
+    Private Sub SetDesignEight(ByVal sender As Object, ByVal e As EventArgs) Handles Design8Box.Click
         AppSettings.ThemeId = 8
         AppSettings.ApplyColorScheme()
     End Sub
@@ -148,247 +148,247 @@ Partial Public Class OptionsForm
     Private Sub LoadSettings(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         If True = AppSettings.ReadOnlyMode Then
             Me.Text = "バージョン"
-            Me.ContentPanel2.Visible = True
+            Me.VersionPanel.Visible = True
             Me.SettingsTabs.Visible = False
         Else
             Me.Text = "設定"
-            Me.ContentPanel2.Visible = False
+            Me.VersionPanel.Visible = False
             Me.SettingsTabs.Visible = True
         End If
-        ' AutoStartCheck further down shows SavedRtbLanguageOption, the RTB_LO value saved for the next start,
+        ' NoAutoFontCheck further down shows SavedRtbLanguageOption, the RTB_LO value saved for the next start,
         ' which may differ from the RtbLanguageOption in use here.
-        Me.NotesBox.LanguageOption = CType(AppSettings.RtbLanguageOption, RichTextBoxLanguageOptions)
-        Me.NoteLabel3.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
-        Me.TotalLabel.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
-        Me.LimitLabel2.Text = AppSettings.BaseFolder
-        Me.TimeLabel.Text = AppSettings.BaseFolder
-        Me.PrefixLabel.Text = AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName
-        Me.StateLabel.Text = AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName
+        Me.TemplateTextBox.LanguageOption = CType(AppSettings.RtbLanguageOption, RichTextBoxLanguageOptions)
+        Me.PanelExeLabel.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
+        Me.InfoExeLabel.Text = System.Reflection.Assembly.GetExecutingAssembly.Location
+        Me.PanelDataFolderLabel.Text = AppSettings.BaseFolder
+        Me.InfoDataFolderLabel.Text = AppSettings.BaseFolder
+        Me.PanelSettingsFileLabel.Text = AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName
+        Me.InfoSettingsFileLabel.Text = AppSettings.BaseFolder & "\" & AppSettings.SettingsFileName
         Me.SettingsTabs.Top = 12
         Me.SettingsTabs.Left = 12
         ' Both saves run before the NoteSettings values below are read into the controls.
         PageFiles.SaveWindowSettings()
         PageFiles.SaveFusenList()
-        With Me.LanguageCombo
+        With Me.TemplateNumberCombo
             ' Forcing index 0 makes .Text the first item. Only the texts "01" to "05" are matched,
-            ' mapping to TemplateNames(0) to TemplateNames(4). Any other text leaves SearchBox
+            ' mapping to TemplateNames(0) to TemplateNames(4). Any other text leaves TemplateNameBox
             ' unchanged.
             .SelectedIndex = 0
             Select Case .Text
                 Case "01"
-                    SearchBox.Text = AppSettings.TemplateNames(0)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(0)
                 Case "02"
-                    SearchBox.Text = AppSettings.TemplateNames(1)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(1)
                 Case "03"
-                    SearchBox.Text = AppSettings.TemplateNames(2)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(2)
                 Case "04"
-                    SearchBox.Text = AppSettings.TemplateNames(3)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(3)
                 Case "05"
-                    SearchBox.Text = AppSettings.TemplateNames(4)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(4)
             End Select
         End With
-        ' Values other than 2 and 32 leave AutoStartCheck at its designer state.
+        ' Values other than AutoFont and UIFonts leave NoAutoFontCheck at its designer state.
         Select Case AppSettings.SavedRtbLanguageOption
-            Case 2
-                Me.AutoStartCheck.Checked = False
-            Case 32
-                Me.AutoStartCheck.Checked = True
+            Case RichTextBoxLanguageOptions.AutoFont
+                Me.NoAutoFontCheck.Checked = False
+            Case RichTextBoxLanguageOptions.UIFonts
+                Me.NoAutoFontCheck.Checked = True
         End Select
-        Me.HintLabel.Text = AppSettings.Version
-        Me.NameLabel3.Text = AppSettings.Version
-        Me.ErrorLabel.Text = AppSettings.WindowCaption
-        Me.ValueLabel2.Text = AppSettings.WindowCaption
-        Me.ScaleInput.Value = AppSettings.IndexTabHeight
-        Me.AutoSaveCheck.Checked = AppSettings.AlwaysOnTop
-        Me.ShowHiddenCheck.Checked = AppSettings.IsResident
-        ' While loading, ApplyVisibilityOption returns early, so the enabled state that depends on
-        ' ShowHiddenCheck must be set here directly.
-        Me.AutoCheckBox.Enabled = Me.ShowHiddenCheck.Checked
-        Me.LockOptionsGroup.Enabled = Me.ShowHiddenCheck.Checked
-        Me.AutoCheckBox.Checked = AppSettings.FastOpen
-        Me.ScaleCheckBox.Checked = AppSettings.FindListAllSave
-        ' WrapCheck and BlueRadio are read only after this call, so it must come before the
+        Me.InfoVersionLabel.Text = AppSettings.Version
+        Me.PanelVersionLabel.Text = AppSettings.Version
+        Me.InfoNameLabel.Text = AppSettings.WindowCaption
+        Me.PanelNameLabel.Text = AppSettings.WindowCaption
+        Me.IndexHeightInput.Value = AppSettings.IndexTabHeight
+        Me.TopMostCheck.Checked = AppSettings.AlwaysOnTop
+        Me.ResidentCheck.Checked = AppSettings.IsResident
+        ' While loading, ApplyResidentOption returns early, so the enabled state that depends on
+        ' ResidentCheck must be set here directly.
+        Me.FastOpenCheck.Enabled = Me.ResidentCheck.Checked
+        Me.HotKeyGroup.Enabled = Me.ResidentCheck.Checked
+        Me.FastOpenCheck.Checked = AppSettings.FastOpen
+        Me.FindListAllSaveCheck.Checked = AppSettings.FindListAllSave
+        ' AddTimeCheck and Clock12Radio are read only after this call, so it must come before the
         ' enabling code that follows.
-        Me.DecodeDisplayOptions()
-        If Me.WrapCheck.Checked Then
-            Me.PaddingGroup.Enabled = True
-            Me.MarginGroup.Enabled = True
+        Me.DecodeDateFormat()
+        If Me.AddTimeCheck.Checked Then
+            Me.TimeSeparatorGroup.Enabled = True
+            Me.ClockGroup.Enabled = True
         Else
-            Me.PaddingGroup.Enabled = False
-            Me.MarginGroup.Enabled = False
+            Me.TimeSeparatorGroup.Enabled = False
+            Me.ClockGroup.Enabled = False
         End If
-        If Me.BlueRadio.Checked Then
-            Me.BorderGroup.Enabled = True
+        If Me.Clock12Radio.Checked Then
+            Me.AmPmGroup.Enabled = True
         Else
-            Me.BorderGroup.Enabled = False
+            Me.AmPmGroup.Enabled = False
         End If
-        ' The same refresh follows every EncodeDisplayOptions call in the handlers below.
-        Me.WidthLabel.Text = AppSettings.FormatCurrentDate()
-        Me.EnableCheckBox.Checked = AppSettings.SizeMoveGuard
-        Me.ThresholdUpDown.Value = PageCache.NoteSettings.Height
-        Me.NumberInputThree.Value = PageCache.NoteSettings.Width
-        Me.NumberInputOne.Value = PageCache.NoteSettings.Opacity
-        Me.NumberInputTwo.Value = PageCache.NoteSettings.ColumnSpace
-        Me.IntervalNumeric.Value = AppSettings.OpacityPercent
-        Me.EmptyStateLabel.Font = PageCache.CurrentFont.CurrentFontObject
+        ' The same refresh follows every EncodeDateFormat call in the handlers below.
+        Me.DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
+        Me.SizeMoveGuardCheck.Checked = AppSettings.SizeMoveGuard
+        Me.NoteHeightInput.Value = PageCache.NoteSettings.Height
+        Me.NoteWidthInput.Value = PageCache.NoteSettings.Width
+        Me.NoteOpacityInput.Value = PageCache.NoteSettings.Opacity
+        Me.ColumnSpaceInput.Value = PageCache.NoteSettings.ColumnSpace
+        Me.MemoOpacityInput.Value = AppSettings.OpacityPercent
+        Me.FontSampleLabel.Font = PageCache.CurrentFont.CurrentFontObject
         Me.UpdateFontLabel()
-        Me.PictureOne.BackColor = AppSettings.ParseColor(PageCache.NoteSettings.Color)
+        Me.NoteColorBox.BackColor = AppSettings.ParseColor(PageCache.NoteSettings.Color)
         ' In these Select blocks, a stored value that matches no Case leaves every radio in the
         ' group at its designer state.
         Select Case PageCache.NoteSettings.ColorMode
             Case 1
-                Me.RadioFour.Checked = True
+                Me.RandomColorRadio.Checked = True
             Case 2
-                Me.RadioThree.Checked = True
+                Me.FixedColorRadio.Checked = True
         End Select
         Select Case PageCache.NoteSettings.TopMostMode
             Case 0
-                Me.OffsetZeroRadio.Checked = True
+                Me.TopMostOffRadio.Checked = True
             Case -1
-                Me.OffsetMinusRadio.Checked = True
+                Me.TopMostOnRadio.Checked = True
             Case 1
-                Me.OffsetPlusRadio.Checked = True
+                Me.DesktopRadio.Checked = True
         End Select
         If True = PageCache.NoteSettings.AutoScrollBar Then
-            Me.FlagOnRadio.Checked = True
+            Me.ScrollBarOnRadio.Checked = True
         Else
-            Me.FlagOffRadio.Checked = True
+            Me.ScrollBarOffRadio.Checked = True
         End If
-        ' The two check boxes are packed as decimal digits: the ones digit is ShowHiddenCheckBox
-        ' and the tens digit is AutoSaveCheckBox. For example, 10 means hidden off and auto-save
+        ' The two check boxes are packed as decimal digits: the ones digit is SortByTitleCheck
+        ' and the tens digit is SameSizeCheck. For example, 10 means sort by title off and same size
         ' on. Any value other than 0, 1, 10 or 11 leaves both boxes at their designer state.
         Select Case PageCache.NoteSettings.SortMode
             Case 0
-                Me.ShowHiddenCheckBox.Checked = False
-                Me.AutoSaveCheckBox.Checked = False
+                Me.SortByTitleCheck.Checked = False
+                Me.SameSizeCheck.Checked = False
             Case 1
-                Me.ShowHiddenCheckBox.Checked = True
-                Me.AutoSaveCheckBox.Checked = False
+                Me.SortByTitleCheck.Checked = True
+                Me.SameSizeCheck.Checked = False
             Case 10
-                Me.ShowHiddenCheckBox.Checked = False
-                Me.AutoSaveCheckBox.Checked = True
+                Me.SortByTitleCheck.Checked = False
+                Me.SameSizeCheck.Checked = True
             Case 11
-                Me.ShowHiddenCheckBox.Checked = True
-                Me.AutoSaveCheckBox.Checked = True
+                Me.SortByTitleCheck.Checked = True
+                Me.SameSizeCheck.Checked = True
         End Select
         Select Case PageCache.NoteSettings.TitleLineView
             Case 1
-                Me.RadioOne.Checked = True
+                Me.TitleLineOnRadio.Checked = True
             Case 2
-                Me.RadioTwo.Checked = True
+                Me.TitleLineOffRadio.Checked = True
         End Select
         Select Case PageCache.NoteSettings.CornerDesign
             Case 0
-                Me.ThirteenthOptionRadio.Checked = True
+                Me.CornerNormalRadio.Checked = True
             Case 1
-                Me.TwelfthOptionRadio.Checked = True
+                Me.CornerSquareRadio.Checked = True
             Case 2
-                Me.EleventhOptionRadio.Checked = True
+                Me.CornerSmallRoundRadio.Checked = True
             Case 3
-                Me.TenthOptionRadio.Checked = True
+                Me.CornerLargeRoundRadio.Checked = True
         End Select
-        Me.ShowCheckBox.Checked = AppSettings.KeyInputSave
+        Me.KeyInputSaveCheck.Checked = AppSettings.KeyInputSave
         ' Any nonzero value selects the "One" radio for the slot. Slots 0 to 8 are read, so
         ' HotKeyModes and HotKeyNames need at least nine entries.
         If 0 = AppSettings.HotKeyModes(0) Then
-            Me.Slot0ZeroRadio.Checked = True
+            Me.Slot0CtrlShiftRadio.Checked = True
         Else
-            Me.Slot0OneRadio.Checked = True
+            Me.Slot0CtrlAltRadio.Checked = True
         End If
         Me.Slot0ComboBox.Text = AppSettings.HotKeyNames(0)
         If 0 = AppSettings.HotKeyModes(1) Then
-            Me.Slot1ZeroRadio.Checked = True
+            Me.Slot1CtrlShiftRadio.Checked = True
         Else
-            Me.Slot1OneRadio.Checked = True
+            Me.Slot1CtrlAltRadio.Checked = True
         End If
         Me.Slot1ComboBox.Text = AppSettings.HotKeyNames(1)
         If 0 = AppSettings.HotKeyModes(2) Then
-            Me.Slot2ZeroRadio.Checked = True
+            Me.Slot2CtrlShiftRadio.Checked = True
         Else
-            Me.Slot2OneRadio.Checked = True
+            Me.Slot2CtrlAltRadio.Checked = True
         End If
         Me.Slot2ComboBox.Text = AppSettings.HotKeyNames(2)
         If 0 = AppSettings.HotKeyModes(3) Then
-            Me.Slot3ZeroRadio.Checked = True
+            Me.Slot3CtrlShiftRadio.Checked = True
         Else
-            Me.Slot3OneRadio.Checked = True
+            Me.Slot3CtrlAltRadio.Checked = True
         End If
         Me.Slot3ComboBox.Text = AppSettings.HotKeyNames(3)
         If 0 = AppSettings.HotKeyModes(4) Then
-            Me.Slot4ZeroRadio.Checked = True
+            Me.Slot4CtrlShiftRadio.Checked = True
         Else
-            Me.Slot4OneRadio.Checked = True
+            Me.Slot4CtrlAltRadio.Checked = True
         End If
         Me.Slot4ComboBox.Text = AppSettings.HotKeyNames(4)
         If 0 = AppSettings.HotKeyModes(5) Then
-            Me.Slot5ZeroRadio.Checked = True
+            Me.Slot5CtrlShiftRadio.Checked = True
         Else
-            Me.Slot5OneRadio.Checked = True
+            Me.Slot5CtrlAltRadio.Checked = True
         End If
         Me.Slot5ComboBox.Text = AppSettings.HotKeyNames(5)
         If 0 = AppSettings.HotKeyModes(6) Then
-            Me.Slot6ZeroRadio.Checked = True
+            Me.Slot6CtrlShiftRadio.Checked = True
         Else
-            Me.Slot6OneRadio.Checked = True
+            Me.Slot6CtrlAltRadio.Checked = True
         End If
         Me.Slot6ComboBox.Text = AppSettings.HotKeyNames(6)
         If 0 = AppSettings.HotKeyModes(7) Then
-            Me.Slot7ZeroRadio.Checked = True
+            Me.Slot7CtrlShiftRadio.Checked = True
         Else
-            Me.Slot7OneRadio.Checked = True
+            Me.Slot7CtrlAltRadio.Checked = True
         End If
         Me.Slot7ComboBox.Text = AppSettings.HotKeyNames(7)
         If 0 = AppSettings.HotKeyModes(8) Then
-            Me.Slot8ZeroRadio.Checked = True
+            Me.Slot8CtrlShiftRadio.Checked = True
         Else
-            Me.Slot8OneRadio.Checked = True
+            Me.Slot8CtrlAltRadio.Checked = True
         End If
         Me.Slot8ComboBox.Text = AppSettings.HotKeyNames(8)
-        Me.LimitNumeric.Value = AppSettings.ContentsSortCount
-        ' Modes 0 and 1 enable ScopeGroup, and mode 2 enables OutputGroup2 instead. Any other
+        Me.SortCountInput.Value = AppSettings.ContentsSortCount
+        ' Modes 0 and 1 enable NumberOrderGroup, and mode 2 enables ContentsFileGroup instead. Any other
         ' value leaves both groups as designed.
         Select Case AppSettings.ContentsSortMode
             Case 0
-                Me.ThirdOptionRadio.Checked = True
-                Me.ScopeGroup.Enabled = True
-                Me.OutputGroup2.Enabled = False
+                Me.ContentsDescendingRadio.Checked = True
+                Me.NumberOrderGroup.Enabled = True
+                Me.ContentsFileGroup.Enabled = False
             Case 1
-                Me.FourthOptionRadio.Checked = True
-                Me.ScopeGroup.Enabled = True
-                Me.OutputGroup2.Enabled = False
+                Me.ContentsAscendingRadio.Checked = True
+                Me.NumberOrderGroup.Enabled = True
+                Me.ContentsFileGroup.Enabled = False
             Case 2
-                Me.SixthOptionRadio.Checked = True
-                Me.ScopeGroup.Enabled = False
-                Me.OutputGroup2.Enabled = True
+                Me.ContentsFileRadio.Checked = True
+                Me.NumberOrderGroup.Enabled = False
+                Me.ContentsFileGroup.Enabled = True
         End Select
         Select Case AppSettings.ContentsStartRange
             Case 0
-                Me.SeventhOptionRadio.Checked = True
+                Me.FromLargestRadio.Checked = True
             Case 1
-                Me.EighthOptionRadio.Checked = True
+                Me.FromSmallestRadio.Checked = True
         End Select
         Select Case AppSettings.ContentsTitleMode
             Case 0
-                Me.FifthOptionRadio.Checked = True
+                Me.IndexedListRadio.Checked = True
             Case 1
-                Me.NinthOptionRadio.Checked = True
+                Me.PlainListRadio.Checked = True
         End Select
         Select Case AppSettings.FindSortOrder
             Case 0
-                Me.FirstOptionRadio.Checked = True
+                Me.FindAscendingRadio.Checked = True
             Case 1
-                Me.SecondOptionRadio.Checked = True
+                Me.FindDescendingRadio.Checked = True
         End Select
         ' The path is TemplateFolder followed by the combo text and ".rtf", for example TemplateFolder
         ' & "01.rtf". The file is read as Shift JIS. When it is missing, the box is cleared rather
         ' than left with older content.
-        If True = System.IO.File.Exists(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf") Then
-            Me.NotesBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf")
+        If True = System.IO.File.Exists(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf") Then
+            Me.TemplateTextBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf")
         Else
-            Me.NotesBox.Clear()
+            Me.TemplateTextBox.Clear()
         End If
-        Me.ReadmeLabel.Text = ""
-        Me.TitleTextBox.Text = PageCache.ReadCategoriesText(AppSettings.CategoryFolder)
+        Me.BackupStatusLabel.Text = ""
+        Me.CategoryTextBox.Text = PageCache.ReadCategoriesText(AppSettings.CategoryFolder)
         ' _initialized is set only after every control is filled. The CheckedChanged handlers
         ' below return while it is False, so loading values into the controls does not write them
         ' back to AppSettings, save the file or change other windows.
@@ -402,12 +402,12 @@ Partial Public Class OptionsForm
     End Sub
 
     ''' <summary>
-    ''' The check box named AutoSaveCheck drives AlwaysOnTop, which is applied as the main window's
+    ''' The check box named TopMostCheck drives AlwaysOnTop, which is applied as the main window's
     ''' TopMost.
     ''' </summary>
-    Private Sub ApplyTopMost(ByVal sender As Object, ByVal e As EventArgs) Handles AutoSaveCheck.CheckedChanged
+    Private Sub ApplyTopMost(ByVal sender As Object, ByVal e As EventArgs) Handles TopMostCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        AppSettings.AlwaysOnTop = Me.AutoSaveCheck.Checked
+        AppSettings.AlwaysOnTop = Me.TopMostCheck.Checked
         My.Forms.MainForm.TopMost = AppSettings.AlwaysOnTop
     End Sub
 
@@ -415,73 +415,73 @@ Partial Public Class OptionsForm
     ''' Unlike most options, this one is saved at once and pushed to MouldingForm without waiting
     ''' for the window to close.
     ''' </summary>
-    Private Sub ApplyVisibilityOption(ByVal sender As Object, ByVal e As EventArgs) Handles ShowHiddenCheck.CheckedChanged
+    Private Sub ApplyResidentOption(ByVal sender As Object, ByVal e As EventArgs) Handles ResidentCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        AppSettings.IsResident = Me.ShowHiddenCheck.Checked
+        AppSettings.IsResident = Me.ResidentCheck.Checked
         If True = AppSettings.IsResident Then
-            DirectCast(My.Forms.MainForm, MouldingForm).ReadOnlyLabel4.Visible = True
-            Me.AutoCheckBox.Enabled = True
-            Me.LockOptionsGroup.Enabled = True
+            My.Forms.MainForm.ReadOnlyLabel4.Visible = True
+            Me.FastOpenCheck.Enabled = True
+            Me.HotKeyGroup.Enabled = True
         Else
-            DirectCast(My.Forms.MainForm, MouldingForm).ReadOnlyLabel4.Visible = False
-            Me.AutoCheckBox.Enabled = False
-            Me.LockOptionsGroup.Enabled = False
+            My.Forms.MainForm.ReadOnlyLabel4.Visible = False
+            Me.FastOpenCheck.Enabled = False
+            Me.HotKeyGroup.Enabled = False
         End If
         PageFiles.SaveAppSettings()
         My.Forms.MainForm.Refresh()
     End Sub
 
-    Private Sub ApplyEditMode(ByVal sender As Object, ByVal e As EventArgs) Handles LargeRadio.CheckedChanged
+    Private Sub OnWesternYearChecked(ByVal sender As Object, ByVal e As EventArgs) Handles WesternYearRadio.CheckedChanged
         ' CheckedChanged fires on the radio that loses the check and on the one that gains it.
-        ' Returning for the unchecked one makes EncodeDisplayOptions run once per switch.
-        If True <> Me._initialized OrElse False = Me.LargeRadio.Checked Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+        ' Returning for the unchecked one makes EncodeDateFormat run once per switch.
+        If True <> Me._initialized OrElse False = Me.WesternYearRadio.Checked Then Return
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
-    Private Sub ApplyCaptureMode(ByVal sender As Object, ByVal e As EventArgs) Handles LeftRadio.CheckedChanged
-        If True <> Me._initialized OrElse False = Me.LeftRadio.Checked Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+    Private Sub OnJapaneseEraChecked(ByVal sender As Object, ByVal e As EventArgs) Handles JapaneseEraRadio.CheckedChanged
+        If True <> Me._initialized OrElse False = Me.JapaneseEraRadio.Checked Then Return
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
-    Private Sub ApplyNoticeMode(ByVal sender As Object, ByVal e As EventArgs) Handles MediumRadio.CheckedChanged
-        If True <> Me._initialized OrElse False = Me.MediumRadio.Checked Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+    Private Sub OnSlashChecked(ByVal sender As Object, ByVal e As EventArgs) Handles SlashRadio.CheckedChanged
+        If True <> Me._initialized OrElse False = Me.SlashRadio.Checked Then Return
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
-    Private Sub ApplyRepeatMode(ByVal sender As Object, ByVal e As EventArgs) Handles SmallRadio.CheckedChanged
-        If True <> Me._initialized OrElse False = Me.SmallRadio.Checked Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+    Private Sub OnHyphenChecked(ByVal sender As Object, ByVal e As EventArgs) Handles HyphenRadio.CheckedChanged
+        If True <> Me._initialized OrElse False = Me.HyphenRadio.Checked Then Return
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
-    Private Sub ApplyAutoMode(ByVal sender As Object, ByVal e As EventArgs) Handles RightRadio.CheckedChanged
-        If True <> Me._initialized OrElse False = Me.RightRadio.Checked Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+    Private Sub OnKanjiDateChecked(ByVal sender As Object, ByVal e As EventArgs) Handles KanjiDateRadio.CheckedChanged
+        If True <> Me._initialized OrElse False = Me.KanjiDateRadio.Checked Then Return
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
     ''' <summary>
     ''' Unlike the radio handlers, the check boxes re-encode on both checking and unchecking.
     ''' </summary>
-    Private Sub SyncPreview(ByVal sender As Object, ByVal e As EventArgs) Handles CompactCheck.CheckedChanged
+    Private Sub OnZeroPadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ZeroPadCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
-    Private Sub SyncStyle(ByVal sender As Object, ByVal e As EventArgs) Handles ExpandCheck.CheckedChanged
+    Private Sub OnFullWidthChanged(ByVal sender As Object, ByVal e As EventArgs) Handles FullWidthCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
-    Private Sub SyncFormat(ByVal sender As Object, ByVal e As EventArgs) Handles CollapseCheck.CheckedChanged
+    Private Sub OnWeekdayChanged(ByVal sender As Object, ByVal e As EventArgs) Handles WeekdayCheck.CheckedChanged
         If True <> Me._initialized Then Return
-        Me.EncodeDisplayOptions()
-        WidthLabel.Text = AppSettings.FormatCurrentDate()
+        Me.EncodeDateFormat()
+        DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
     End Sub
 
 End Class

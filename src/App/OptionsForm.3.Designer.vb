@@ -13,7 +13,7 @@ Partial Class OptionsForm
     Friend WithEvents WidthLabel2 As System.Windows.Forms.Label
     Friend WithEvents HeightLabel2 As System.Windows.Forms.Label
     Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
-    Friend WithEvents GeneralTab4 As System.Windows.Forms.TabPage
+    Friend WithEvents BackupTab As System.Windows.Forms.TabPage
     Friend WithEvents CancelButton3 As System.Windows.Forms.Button
     Friend WithEvents ApplyButton2 As System.Windows.Forms.Button
     Friend WithEvents ItemsGrid As System.Windows.Forms.DataGridView
@@ -80,10 +80,10 @@ Partial Class OptionsForm
     Friend WithEvents TimeoutLabel2 As System.Windows.Forms.Label
     Friend WithEvents RetryLabel As System.Windows.Forms.Label
     Friend WithEvents NoteLabel2 As System.Windows.Forms.Label
-    Private WithEvents ThresholdUpDown As System.Windows.Forms.NumericUpDown
-    Friend WithEvents AutoSaveCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents ShowHiddenCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents ShortcutsTab As System.Windows.Forms.TabPage
-    Friend WithEvents ShortcutsGroup As System.Windows.Forms.GroupBox
+    Private WithEvents NoteHeightInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SameSizeCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents SortByTitleCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents ResidentTab As System.Windows.Forms.TabPage
+    Friend WithEvents BackupGroup As System.Windows.Forms.GroupBox
 End Class
 End Namespace

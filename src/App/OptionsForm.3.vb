@@ -16,28 +16,28 @@ Partial Public Class OptionsForm
     '==================================================
     '「人物の印象」の設定値を更新する処理
     '==================================================
-    Private Sub EncodeDisplayOptions()
+    Private Sub EncodeDateFormat()
 
         Dim code As String = ""
 
         '名前を隠す
-        If LargeRadio.Checked Then
+        If WesternYearRadio.Checked Then
             code = "0"
         Else
             code = "1"
         End If
 
         '性格表示の設定
-        If MediumRadio.Checked Then
+        If SlashRadio.Checked Then
             code += "0"
-        ElseIf SmallRadio.Checked Then
+        ElseIf HyphenRadio.Checked Then
             code += "1"
         Else
             code += "2"
         End If
 
         '長所1の設定
-        If WrapCheck.Checked Then
+        If AddTimeCheck.Checked Then
             code += "0"
         Else
             code += "1"
@@ -45,14 +45,14 @@ Partial Public Class OptionsForm
 
 
         '短所1の設定
-        If CenterRadio.Checked Then
+        If ColonTimeRadio.Checked Then
             code += "0"
         Else
             code += "1"
         End If
 
         '写真を表示する
-        If TopRadio.Checked Then
+        If Clock24Radio.Checked Then
             code += "0"
         Else
             code += "1"
@@ -60,28 +60,28 @@ Partial Public Class OptionsForm
 
 
         '顔写真をコピーする
-        If LightRadio.Checked Then
+        If EnglishAmPmRadio.Checked Then
             code += "0"
         Else
             code += "1"
         End If
 
         '長所2の設定
-        If CompactCheck.Checked Then
+        If ZeroPadCheck.Checked Then
             code += "0"
         Else
             code += "1"
         End If
 
         '長所3の設定
-        If ExpandCheck.Checked Then
+        If FullWidthCheck.Checked Then
             code += "0"
         Else
             code += "1"
         End If
 
         '短所2の設定
-        If CollapseCheck.Checked Then
+        If WeekdayCheck.Checked Then
             code += "0"
         Else
             code += "1"
@@ -89,83 +89,81 @@ Partial Public Class OptionsForm
 
         AppSettings.DateFormatCode = code
 
-    End Sub 'EncodeDisplayOptions
+    End Sub 'EncodeDateFormat
     '==================================================
 
 
     '各種変数を読み込む処理
     '==================================================
-    Private Sub DecodeDisplayOptions()
-
-        Dim code As String = ""
+    Private Sub DecodeDateFormat()
 
         '名前を隠す
         If Mid(AppSettings.DateFormatCode, 1, 1) = "0" Then
-            LargeRadio.Checked = True
+            WesternYearRadio.Checked = True
         Else
-            LeftRadio.Checked = True
+            JapaneseEraRadio.Checked = True
 
         End If
 
         '性格表示の設定
         If Mid(AppSettings.DateFormatCode, 2, 1) = "0" Then
-            MediumRadio.Checked = True
+            SlashRadio.Checked = True
         ElseIf Mid(AppSettings.DateFormatCode, 2, 1) = "1" Then
-            SmallRadio.Checked = True
+            HyphenRadio.Checked = True
         Else
-            RightRadio.Checked = True
+            KanjiDateRadio.Checked = True
         End If
 
         '長所1の設定
         If Mid(AppSettings.DateFormatCode, 3, 1) = "0" Then
-            WrapCheck.Checked = True
+            AddTimeCheck.Checked = True
         Else
-            WrapCheck.Checked = False
+            AddTimeCheck.Checked = False
         End If
 
         '短所1の設定
         If Mid(AppSettings.DateFormatCode, 4, 1) = "0" Then
-            CenterRadio.Checked = True
+            ColonTimeRadio.Checked = True
         Else
-            BottomRadio.Checked = True
+            KanjiTimeRadio.Checked = True
         End If
 
         '写真を表示する（デフォルトはチェックがはずれている）
         If Mid(AppSettings.DateFormatCode, 5, 1) = "0" Then
-            TopRadio.Checked = True
+            Clock24Radio.Checked = True
         Else
-            BlueRadio.Checked = True
+            Clock12Radio.Checked = True
         End If
 
         '顔写真をコピーする（デフォルトはチェックがはずれている）
         If Mid(AppSettings.DateFormatCode, 6, 1) = "0" Then
-            LightRadio.Checked = True
+            EnglishAmPmRadio.Checked = True
         Else
-            DarkRadio.Checked = True
+            JapaneseAmPmRadio.Checked = True
         End If
 
         '長所1の設定
         If Mid(AppSettings.DateFormatCode, 7, 1) = "0" Then
-            CompactCheck.Checked = True
+            ZeroPadCheck.Checked = True
         Else
-            CompactCheck.Checked = False
+            ZeroPadCheck.Checked = False
         End If
 
         '長所2の設定
         If Mid(AppSettings.DateFormatCode, 8, 1) = "0" Then
-            ExpandCheck.Checked = True
+            FullWidthCheck.Checked = True
         Else
-            ExpandCheck.Checked = False
+            FullWidthCheck.Checked = False
         End If
 
         '短所1の設定
         If Mid(AppSettings.DateFormatCode, 9, 1) = "0" Then
-            CollapseCheck.Checked = True
+            WeekdayCheck.Checked = True
         Else
-            CollapseCheck.Checked = False
+            WeekdayCheck.Checked = False
         End If
 
-    End Sub 'DecodeDisplayOptions
+    End Sub 'DecodeDateFormat
     '==================================================
 
 #End Region
@@ -181,20 +179,20 @@ Partial Public Class OptionsForm
 
 #Region "        ○「名前を隠す」のクリック処理"
 
-    Private Sub OnDisplayOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles WrapCheck.CheckedChanged
+    Private Sub OnAddTimeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddTimeCheck.CheckedChanged
 
         If _initialized = True Then
 
-            If WrapCheck.Checked = True Then
-                PaddingGroup.Enabled = True
-                MarginGroup.Enabled = True
+            If AddTimeCheck.Checked = True Then
+                TimeSeparatorGroup.Enabled = True
+                ClockGroup.Enabled = True
             Else
-                PaddingGroup.Enabled = False
-                MarginGroup.Enabled = False
+                TimeSeparatorGroup.Enabled = False
+                ClockGroup.Enabled = False
             End If
 
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
     End Sub
@@ -203,24 +201,24 @@ Partial Public Class OptionsForm
 
 #Region "        ○「写真を別フォルダにコピーする」のクリック処理"
 
-    Private Sub OnBorderModeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BlueRadio.CheckedChanged
+    Private Sub OnClock12Checked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Clock12Radio.CheckedChanged
 
 
         If _initialized = True Then
 
-            If BlueRadio.Checked = False Then
+            If Clock12Radio.Checked = False Then
                 Return
             End If
 
 
-            If BlueRadio.Checked = True Then
-                BorderGroup.Enabled = True
+            If Clock12Radio.Checked = True Then
+                AmPmGroup.Enabled = True
             Else
-                BorderGroup.Enabled = False
+                AmPmGroup.Enabled = False
             End If
 
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
 
@@ -230,24 +228,24 @@ Partial Public Class OptionsForm
 
 #Region "        ○「写真を表示する」のクリック処理"
 
-    Private Sub OnShadowModeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopRadio.CheckedChanged
+    Private Sub OnClock24Checked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Clock24Radio.CheckedChanged
 
 
         If _initialized = True Then
 
-            If TopRadio.Checked = False Then
+            If Clock24Radio.Checked = False Then
                 Return
             End If
 
-            If BlueRadio.Checked = True Then
-                BorderGroup.Enabled = True
+            If Clock12Radio.Checked = True Then
+                AmPmGroup.Enabled = True
             Else
-                BorderGroup.Enabled = False
+                AmPmGroup.Enabled = False
             End If
 
 
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
     End Sub
@@ -256,16 +254,16 @@ Partial Public Class OptionsForm
 
 #Region "          ☆「短所１」のクリック処理"
 
-    Private Sub OnTitleOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CenterRadio.CheckedChanged
+    Private Sub OnColonTimeChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColonTimeRadio.CheckedChanged
 
         If _initialized = True Then
 
-            If CenterRadio.Checked = False Then
+            If ColonTimeRadio.Checked = False Then
                 Return
             End If
 
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
 
@@ -275,17 +273,17 @@ Partial Public Class OptionsForm
 
 #Region "          ☆「短所１を表示する」のクリック処理"
 
-    Private Sub OnMarginOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles BottomRadio.CheckedChanged
+    Private Sub OnKanjiTimeChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles KanjiTimeRadio.CheckedChanged
 
         If _initialized = True Then
 
-            If BottomRadio.Checked = False Then
+            If KanjiTimeRadio.Checked = False Then
                 Return
             End If
 
 
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
 
@@ -296,16 +294,16 @@ Partial Public Class OptionsForm
 
 #Region "          ☆「とげの目を別フォルダにコピーする」のクリック処理"
 
-    Private Sub OnGridOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DarkRadio.CheckedChanged
+    Private Sub OnJapaneseAmPmChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles JapaneseAmPmRadio.CheckedChanged
 
         If _initialized = True Then
 
-            If DarkRadio.Checked = False Then
+            If JapaneseAmPmRadio.Checked = False Then
                 Return
             End If
 
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
 
@@ -317,13 +315,13 @@ Partial Public Class OptionsForm
 #Region "      【２−１−３】「メモ」表示設定"
 #Region "        ○リッチテキストボックスのフォーカスが外れたら実行する処理"
 
-    Private Sub OpenRtfFileIfPresent(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotesBox.LostFocus
+    Private Sub DeleteEmptyTemplate(ByVal sender As Object, ByVal e As System.EventArgs) Handles TemplateTextBox.LostFocus
 
         If _initialized = True Then
 
-            If NotesBox.Text = "" Then
-                If File.Exists(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf") = True Then
-                    PageFiles.DeleteFile(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf")
+            If TemplateTextBox.Text = "" Then
+                If File.Exists(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf") = True Then
+                    PageFiles.DeleteFile(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf")
                 End If
             End If
         End If
@@ -333,7 +331,7 @@ Partial Public Class OptionsForm
 
 #Region "        ○リッチテキストボックスのテキストに変更があった場合の処理"
 
-    Private Sub SaveRtfDocument(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotesBox.TextChanged
+    Private Sub SaveRtfDocument(ByVal sender As Object, ByVal e As System.EventArgs) Handles TemplateTextBox.TextChanged
 
         If _initialized = True Then
 
@@ -343,7 +341,7 @@ Partial Public Class OptionsForm
             End If
 
             'メモをリッチテキストで保存
-            NotesBox.SaveFile(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf", RichTextBoxStreamType.RichText)
+            TemplateTextBox.SaveFile(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf", RichTextBoxStreamType.RichText)
 
 
         End If
@@ -352,31 +350,29 @@ Partial Public Class OptionsForm
 #End Region
 #Region "        ○メモタイトルの変更の処理"
 
-    Private Sub LoadPageRtf(ByVal sender As Object, ByVal e As System.EventArgs) Handles LanguageCombo.SelectedIndexChanged
+    Private Sub LoadTemplate(ByVal sender As Object, ByVal e As System.EventArgs) Handles TemplateNumberCombo.SelectedIndexChanged
 
-        Dim key As String = ""
 
         If _initialized = True Then
             '選択されたメモのデータ(RTF)をテキストボックスにセット
-            If File.Exists(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf") = True Then
-                NotesBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & LanguageCombo.Text & ".rtf")
+            If File.Exists(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf") = True Then
+                TemplateTextBox.Rtf = AppSettings.ReadFileShiftJis(AppSettings.TemplateFolder & TemplateNumberCombo.Text & ".rtf")
             Else
-                NotesBox.Clear()
+                TemplateTextBox.Clear()
             End If
 
             'ラベルにメモの名前をセット
-            key = LanguageCombo.Text
-            Select Case key
+            Select Case TemplateNumberCombo.Text
                 Case "01"
-                    SearchBox.Text = AppSettings.TemplateNames(0)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(0)
                 Case "02"
-                    SearchBox.Text = AppSettings.TemplateNames(1)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(1)
                 Case "03"
-                    SearchBox.Text = AppSettings.TemplateNames(2)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(2)
                 Case "04"
-                    SearchBox.Text = AppSettings.TemplateNames(3)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(3)
                 Case "05"
-                    SearchBox.Text = AppSettings.TemplateNames(4)
+                    TemplateNameBox.Text = AppSettings.TemplateNames(4)
             End Select
 
         End If
@@ -385,24 +381,22 @@ Partial Public Class OptionsForm
 #End Region
 #Region "        ○メモタイトルの読み込み"
 
-    Private Sub StorePageTitle(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchBox.TextChanged
+    Private Sub StoreTemplateName(ByVal sender As Object, ByVal e As System.EventArgs) Handles TemplateNameBox.TextChanged
 
-        Dim key As String = ""
 
         If _initialized = True Then
             'クライアントデータエリアに設定する
-            key = LanguageCombo.Text
-            Select Case key
+            Select Case TemplateNumberCombo.Text
                 Case "01"
-                    AppSettings.TemplateNames(0) = SearchBox.Text
+                    AppSettings.TemplateNames(0) = TemplateNameBox.Text
                 Case "02"
-                    AppSettings.TemplateNames(1) = SearchBox.Text
+                    AppSettings.TemplateNames(1) = TemplateNameBox.Text
                 Case "03"
-                    AppSettings.TemplateNames(2) = SearchBox.Text
+                    AppSettings.TemplateNames(2) = TemplateNameBox.Text
                 Case "04"
-                    AppSettings.TemplateNames(3) = SearchBox.Text
+                    AppSettings.TemplateNames(3) = TemplateNameBox.Text
                 Case "05"
-                    AppSettings.TemplateNames(4) = SearchBox.Text
+                    AppSettings.TemplateNames(4) = TemplateNameBox.Text
             End Select
 
         End If
@@ -419,10 +413,10 @@ Partial Public Class OptionsForm
 
 #Region "        ○行頭要素の行数"
 
-    Private Sub OnNumericFChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThresholdUpDown.ValueChanged
+    Private Sub OnNoteHeightChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoteHeightInput.ValueChanged
 
         If _initialized = True Then
-            PageCache.NoteSettings.Height = Convert.ToInt32(ThresholdUpDown.Value)
+            PageCache.NoteSettings.Height = Convert.ToInt32(NoteHeightInput.Value)
         End If
 
     End Sub
@@ -431,10 +425,10 @@ Partial Public Class OptionsForm
 
 #Region "        ○配置の設定１"
 
-    Private Sub OnNumericKChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputThree.ValueChanged
+    Private Sub OnNoteWidthChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoteWidthInput.ValueChanged
 
         If _initialized = True Then
-            PageCache.NoteSettings.Width = Convert.ToInt32(NumberInputThree.Value)
+            PageCache.NoteSettings.Width = Convert.ToInt32(NoteWidthInput.Value)
         End If
 
     End Sub
@@ -445,10 +439,10 @@ Partial Public Class OptionsForm
 
 #Region "        ○行間の設定"
 
-    Private Sub OnNumericGChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputOne.ValueChanged
+    Private Sub OnNoteOpacityChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoteOpacityInput.ValueChanged
 
         If _initialized = True Then
-            PageCache.NoteSettings.Opacity = Convert.ToInt32(NumberInputOne.Value)
+            PageCache.NoteSettings.Opacity = Convert.ToInt32(NoteOpacityInput.Value)
             PageFiles.SaveAppSettings()
             My.Forms.TopForm.ApplyStyle()
         End If
@@ -459,22 +453,22 @@ Partial Public Class OptionsForm
 
 #Region "        ○背景色の設定"
 
-    Private Sub OnPrimaryModeOneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioFour.CheckedChanged
+    Private Sub OnRandomColorChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles RandomColorRadio.CheckedChanged
 
         If _initialized = True Then
-            If RadioFour.Checked = True Then
+            If RandomColorRadio.Checked = True Then
                 PageCache.NoteSettings.ColorMode = 1
             End If
         End If
 
     End Sub
 
-    Private Sub OnPrimaryModeTwoChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioThree.CheckedChanged
+    Private Sub OnFixedColorChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles FixedColorRadio.CheckedChanged
 
         If _initialized = True Then
-            If RadioThree.Checked = True Then
+            If FixedColorRadio.Checked = True Then
                 PageCache.NoteSettings.ColorMode = 2
-                PageCache.NoteSettings.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
+                PageCache.NoteSettings.Color = AppSettings.ColorToArgb(NoteColorBox.BackColor)
             End If
         End If
 
@@ -484,7 +478,7 @@ Partial Public Class OptionsForm
 
 #Region "        ○背景色の設定2"
 
-    Private Sub ChooseBackColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonOne.Click
+    Private Sub ChooseBackColor(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoteColorButton.Click
 
         Dim colorDlg As New ColorDialog()
 
@@ -508,8 +502,8 @@ Partial Public Class OptionsForm
                 PageCache.CustomColors(15)}
 
         If colorDlg.ShowDialog() = DialogResult.OK Then
-            PictureOne.BackColor = colorDlg.Color
-            PageCache.NoteSettings.Color = AppSettings.ColorToArgb(PictureOne.BackColor)
+            NoteColorBox.BackColor = colorDlg.Color
+            PageCache.NoteSettings.Color = AppSettings.ColorToArgb(NoteColorBox.BackColor)
 
             For i2 As Integer = 0 To PageCache.CustomColors.Length - 1
 
@@ -527,10 +521,10 @@ Partial Public Class OptionsForm
 #Region "        ○配置の設定２"
 
 
-    Private Sub OnNumericDChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumberInputTwo.ValueChanged
+    Private Sub OnColumnSpaceChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColumnSpaceInput.ValueChanged
 
         If _initialized = True Then
-            PageCache.NoteSettings.ColumnSpace = Convert.ToInt32(NumberInputTwo.Value)
+            PageCache.NoteSettings.ColumnSpace = Convert.ToInt32(ColumnSpaceInput.Value)
         End If
 
     End Sub
@@ -539,10 +533,10 @@ Partial Public Class OptionsForm
 
 #Region "        ○見出しの名前"
 
-    Private Sub OnUnitOneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioOne.CheckedChanged
+    Private Sub OnTitleLineOnChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLineOnRadio.CheckedChanged
 
         If _initialized = True Then
-            If RadioOne.Checked = True Then
+            If TitleLineOnRadio.Checked = True Then
                 PageCache.NoteSettings.TitleLineView = 1
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.ApplyStyle()
@@ -551,10 +545,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnUnitTwoChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioTwo.CheckedChanged
+    Private Sub OnTitleLineOffChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleLineOffRadio.CheckedChanged
 
         If _initialized = True Then
-            If RadioTwo.Checked = True Then
+            If TitleLineOffRadio.Checked = True Then
                 PageCache.NoteSettings.TitleLineView = 2
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.ApplyStyle()
@@ -568,10 +562,10 @@ Partial Public Class OptionsForm
 
 #Region "        ○起動時バージョン表示"
 
-    Private Sub ApplyHeightToItems(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScaleInput.ValueChanged
+    Private Sub ApplyIndexHeight(ByVal sender As Object, ByVal e As System.EventArgs) Handles IndexHeightInput.ValueChanged
 
         If _initialized = True Then
-            AppSettings.IndexTabHeight = Convert.ToInt32(ScaleInput.Value)
+            AppSettings.IndexTabHeight = Convert.ToInt32(IndexHeightInput.Value)
 
             For i As Integer = 0 To My.Forms.MainForm.IndexButtons.Length - 1
 
@@ -591,18 +585,18 @@ Partial Public Class OptionsForm
 
 #Region "        ○HTML出力"
 
-    Private Sub OnFlagBoxChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowHiddenCheckBox.CheckedChanged
+    Private Sub OnSortByTitleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SortByTitleCheck.CheckedChanged
 
         If _initialized = True Then
             Dim total As Integer = 0
 
-            If ShowHiddenCheckBox.Checked = True Then
+            If SortByTitleCheck.Checked = True Then
                 total = total + 1
             Else
                 total = total + 0
             End If
 
-            If AutoSaveCheckBox.Checked = True Then
+            If SameSizeCheck.Checked = True Then
                 total = total + 10
             Else
                 total = total + 0
@@ -613,18 +607,18 @@ Partial Public Class OptionsForm
         End If
     End Sub
 
-    Private Sub OnFlagBoxTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoSaveCheckBox.CheckedChanged
+    Private Sub OnSameSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SameSizeCheck.CheckedChanged
 
         If _initialized = True Then
             Dim total As Integer = 0
 
-            If ShowHiddenCheckBox.Checked = True Then
+            If SortByTitleCheck.Checked = True Then
                 total = total + 1
             Else
                 total = total + 0
             End If
 
-            If AutoSaveCheckBox.Checked = True Then
+            If SameSizeCheck.Checked = True Then
                 total = total + 10
             Else
                 total = total + 0
@@ -643,7 +637,7 @@ Partial Public Class OptionsForm
 
 #Region "        〇「バックアップフォルダを選択してください」"
 
-    Private Sub BrowseBackupFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplyButton.Click
+    Private Sub BrowseBackupFolder(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupBrowseButton.Click
 
         Dim folderDlg As New FolderBrowserDialog()
 
@@ -652,7 +646,7 @@ Partial Public Class OptionsForm
         folderDlg.ShowNewFolderButton = True
 
         If folderDlg.ShowDialog(Me) = DialogResult.OK Then
-            InputTextBox.Text = folderDlg.SelectedPath
+            BackupFolderBox.Text = folderDlg.SelectedPath
         Else
             Exit Sub
         End If
@@ -664,44 +658,44 @@ Partial Public Class OptionsForm
 
 #Region "        ○「バックアップを実行する」"
 
-    Private Sub BackupData(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub BackupData(ByVal sender As Object, ByVal e As System.EventArgs) Handles BackupButton.Click
 
-        Dim path1 As String = AppSettings.BaseFolder
-        Dim path2 As String = ""
-        Dim path4, path5 As String
+        Dim dataFolder As String = AppSettings.BaseFolder
+        Dim backupFolder As String = ""
+        Dim exePath, exeName As String
 
 
-        path2 = InputTextBox.Text & "\" & "MemoNavi"
+        backupFolder = BackupFolderBox.Text & "\" & "MemoNavi"
 
-        If Directory.Exists(InputTextBox.Text) = False Then
+        If Directory.Exists(BackupFolderBox.Text) = False Then
             PageCache.ShowMessage(1, "")
             Exit Sub
         End If
 
-        If Directory.Exists(path2) = True Then
+        If Directory.Exists(backupFolder) = True Then
             PageCache.ShowMessage(1, "")
             Exit Sub
         End If
 
-        ReadmeLabel.Text = "バックアップ中です･･･"
+        BackupStatusLabel.Text = "バックアップ中です･･･"
         Enabled = False
 
-        path4 = System.Reflection.Assembly.GetExecutingAssembly().Location
-        path5 = System.IO.Path.GetFileName(path4)
-        Dim exeDir As String = System.IO.Path.GetDirectoryName(path4)
+        exePath = System.Reflection.Assembly.GetExecutingAssembly().Location
+        exeName = System.IO.Path.GetFileName(exePath)
+        Dim exeDir As String = System.IO.Path.GetDirectoryName(exePath)
 
         Try
 
-            My.Computer.FileSystem.CopyDirectory(path1, path2, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
-            My.Computer.FileSystem.CopyFile(path4, path2 & "\" & path5, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+            My.Computer.FileSystem.CopyDirectory(dataFolder, backupFolder, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+            My.Computer.FileSystem.CopyFile(exePath, backupFolder & "\" & exeName, Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
             If File.Exists(exeDir & "\MemoNavi.chm") = True Then
-                My.Computer.FileSystem.CopyFile(exeDir & "\MemoNavi.chm", path2 & "\MemoNavi.chm", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                My.Computer.FileSystem.CopyFile(exeDir & "\MemoNavi.chm", backupFolder & "\MemoNavi.chm", Microsoft.VisualBasic.FileIO.UIOption.AllDialogs, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
             End If
             Enabled = True
-            ReadmeLabel.Text = "バックアップが完了しました。"
+            BackupStatusLabel.Text = "バックアップが完了しました。"
         Catch ex As Exception
             Enabled = True
-            ReadmeLabel.Text = "バックアップが中断されました。"
+            BackupStatusLabel.Text = "バックアップが中断されました。"
         End Try
 
     End Sub
@@ -714,11 +708,11 @@ Partial Public Class OptionsForm
 
 #Region "        ○メモタイトルラベルの表示/非表示"
 
-    Private Sub OnFlagCcChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnableCheckBox.CheckedChanged
+    Private Sub OnSizeMoveGuardChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeMoveGuardCheck.CheckedChanged
 
         If _initialized = True Then
 
-            AppSettings.SizeMoveGuard = EnableCheckBox.Checked
+            AppSettings.SizeMoveGuard = SizeMoveGuardCheck.Checked
             PageFiles.SaveAppSettings()
 
         End If
@@ -727,10 +721,10 @@ Partial Public Class OptionsForm
 
 #Region "        ○メモタイトルの幅を設定する"
 
-    Private Sub OnIntervalChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IntervalNumeric.ValueChanged
+    Private Sub OnMemoOpacityChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MemoOpacityInput.ValueChanged
 
         If _initialized = True Then
-            AppSettings.OpacityPercent = Convert.ToInt32(IntervalNumeric.Value)
+            AppSettings.OpacityPercent = Convert.ToInt32(MemoOpacityInput.Value)
 
             PageFiles.SaveAppSettings()
             My.Forms.MainForm.ApplyOpacity()
@@ -740,11 +734,11 @@ Partial Public Class OptionsForm
 #End Region
 
 #Region "        ○リストビューのスタイル"
-    Private Sub OnModeZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstOptionRadio.CheckedChanged
+    Private Sub OnFindAscendingChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles FindAscendingRadio.CheckedChanged
 
 
         If _initialized = True Then
-            If FirstOptionRadio.Checked = True Then
+            If FindAscendingRadio.Checked = True Then
                 AppSettings.FindSortOrder = 0
                 PageFiles.SaveAppSettings()
                 My.Forms.MainForm.ApplyOpacity()
@@ -754,11 +748,11 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnModeOneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondOptionRadio.CheckedChanged
+    Private Sub OnFindDescendingChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles FindDescendingRadio.CheckedChanged
 
 
         If _initialized = True Then
-            If SecondOptionRadio.Checked = True Then
+            If FindDescendingRadio.Checked = True Then
                 AppSettings.FindSortOrder = 1
                 PageFiles.SaveAppSettings()
                 My.Forms.MainForm.ApplyOpacity()
@@ -770,107 +764,107 @@ Partial Public Class OptionsForm
 #End Region
 
 #Region "        ○メモの表示/非表示(メモエリア内)"
-    Private Sub OnLayoutOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdOptionRadio.CheckedChanged
+    Private Sub OnContentsDescendingChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentsDescendingRadio.CheckedChanged
 
         If _initialized = True Then
-            If ThirdOptionRadio.Checked = False Then
+            If ContentsDescendingRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
 
     End Sub
-    Private Sub OnLayoutOdChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthOptionRadio.CheckedChanged
+    Private Sub OnContentsAscendingChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentsAscendingRadio.CheckedChanged
         If _initialized = True Then
-            If FourthOptionRadio.Checked = False Then
+            If ContentsAscendingRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
     End Sub
 
-    Private Sub OnLayoutObChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthOptionRadio.CheckedChanged
+    Private Sub OnContentsFileChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ContentsFileRadio.CheckedChanged
         If _initialized = True Then
-            If SixthOptionRadio.Checked = False Then
+            If ContentsFileRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
     End Sub
-    Private Sub OnLayoutRefresh(ByVal sender As Object, ByVal e As System.EventArgs) Handles LimitNumeric.ValueChanged
+    Private Sub OnSortCountChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SortCountInput.ValueChanged
 
         If _initialized = True Then
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
 
     End Sub
 
 
-    Private Sub OnLayoutOiChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeventhOptionRadio.CheckedChanged
+    Private Sub OnFromLargestChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles FromLargestRadio.CheckedChanged
 
         If _initialized = True Then
-            If SeventhOptionRadio.Checked = False Then
+            If FromLargestRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
 
     End Sub
 
-    Private Sub OnLayoutOhChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EighthOptionRadio.CheckedChanged
+    Private Sub OnFromSmallestChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles FromSmallestRadio.CheckedChanged
         If _initialized = True Then
-            If EighthOptionRadio.Checked = False Then
+            If FromSmallestRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
     End Sub
 
-    Private Sub OnLayoutOcChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FifthOptionRadio.CheckedChanged
+    Private Sub OnIndexedListChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles IndexedListRadio.CheckedChanged
         If _initialized = True Then
-            If FifthOptionRadio.Checked = False Then
+            If IndexedListRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
     End Sub
 
-    Private Sub OnLayoutNyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NinthOptionRadio.CheckedChanged
+    Private Sub OnPlainListChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlainListRadio.CheckedChanged
         If _initialized = True Then
-            If NinthOptionRadio.Checked = False Then
+            If PlainListRadio.Checked = False Then
                 Return
             End If
-            ApplyLayoutSettings()
+            ApplyContentsSettings()
         End If
     End Sub
 
 
-    Private Sub ApplyLayoutSettings()
+    Private Sub ApplyContentsSettings()
 
         If _initialized = True Then
-            AppSettings.ContentsSortCount = Convert.ToInt32(LimitNumeric.Value)
+            AppSettings.ContentsSortCount = Convert.ToInt32(SortCountInput.Value)
 
-            If ThirdOptionRadio.Checked = True Then
-                ScopeGroup.Enabled = True
-                OutputGroup2.Enabled = False
+            If ContentsDescendingRadio.Checked = True Then
+                NumberOrderGroup.Enabled = True
+                ContentsFileGroup.Enabled = False
                 AppSettings.ContentsSortMode = 0
-            ElseIf FourthOptionRadio.Checked = True Then
-                ScopeGroup.Enabled = True
-                OutputGroup2.Enabled = False
+            ElseIf ContentsAscendingRadio.Checked = True Then
+                NumberOrderGroup.Enabled = True
+                ContentsFileGroup.Enabled = False
                 AppSettings.ContentsSortMode = 1
-            ElseIf SixthOptionRadio.Checked = True Then
-                ScopeGroup.Enabled = False
-                OutputGroup2.Enabled = True
+            ElseIf ContentsFileRadio.Checked = True Then
+                NumberOrderGroup.Enabled = False
+                ContentsFileGroup.Enabled = True
                 AppSettings.ContentsSortMode = 2
             End If
 
-            If SeventhOptionRadio.Checked = True Then
+            If FromLargestRadio.Checked = True Then
                 AppSettings.ContentsStartRange = 0
             Else
                 AppSettings.ContentsStartRange = 1
             End If
 
-            If FifthOptionRadio.Checked = True Then
+            If IndexedListRadio.Checked = True Then
                 AppSettings.ContentsTitleMode = 0
             Else
                 AppSettings.ContentsTitleMode = 1
@@ -897,54 +891,54 @@ Partial Public Class OptionsForm
 #Region "      【２−２−４】リンク"
 
 #Region "        ○リンク（その他の系統を開く）"
-    Private Sub OnPriorityZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirteenthOptionRadio.CheckedChanged
+    Private Sub OnCornerNormalChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles CornerNormalRadio.CheckedChanged
 
-        If ThirteenthOptionRadio.Checked = False Then
+        If CornerNormalRadio.Checked = False Then
             Return
         End If
 
-        ApplyPriority()
+        ApplyCornerDesign()
 
     End Sub
 
 
-    Private Sub OnPriorityOneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles TwelfthOptionRadio.CheckedChanged
-        If TwelfthOptionRadio.Checked = False Then
+    Private Sub OnCornerSquareChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles CornerSquareRadio.CheckedChanged
+        If CornerSquareRadio.Checked = False Then
             Return
         End If
 
-        ApplyPriority()
+        ApplyCornerDesign()
 
     End Sub
 
-    Private Sub OnPriorityTwoChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles EleventhOptionRadio.CheckedChanged
-        If EleventhOptionRadio.Checked = False Then
+    Private Sub OnCornerSmallRoundChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles CornerSmallRoundRadio.CheckedChanged
+        If CornerSmallRoundRadio.Checked = False Then
             Return
         End If
 
-        ApplyPriority()
+        ApplyCornerDesign()
 
     End Sub
 
-    Private Sub OnPriorityThreeChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles TenthOptionRadio.CheckedChanged
-        If TenthOptionRadio.Checked = False Then
+    Private Sub OnCornerLargeRoundChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles CornerLargeRoundRadio.CheckedChanged
+        If CornerLargeRoundRadio.Checked = False Then
             Return
         End If
 
-        ApplyPriority()
+        ApplyCornerDesign()
 
     End Sub
 
-    Private Sub ApplyPriority()
+    Private Sub ApplyCornerDesign()
 
         If _initialized = True Then
-            If ThirteenthOptionRadio.Checked = True Then
+            If CornerNormalRadio.Checked = True Then
                 PageCache.NoteSettings.CornerDesign = 0
-            ElseIf TwelfthOptionRadio.Checked = True Then
+            ElseIf CornerSquareRadio.Checked = True Then
                 PageCache.NoteSettings.CornerDesign = 1
-            ElseIf EleventhOptionRadio.Checked = True Then
+            ElseIf CornerSmallRoundRadio.Checked = True Then
                 PageCache.NoteSettings.CornerDesign = 2
-            ElseIf TenthOptionRadio.Checked = True Then
+            ElseIf CornerLargeRoundRadio.Checked = True Then
                 PageCache.NoteSettings.CornerDesign = 3
             End If
 
@@ -957,10 +951,10 @@ Partial Public Class OptionsForm
 #End Region
 
 #Region "        ○メニュー選択時にメニューを実行する"
-    Private Sub OnFlagBcChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowCheckBox.CheckedChanged
+    Private Sub OnKeyInputSaveChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles KeyInputSaveCheck.CheckedChanged
 
         If _initialized = True Then
-            If ShowCheckBox.Checked = True Then
+            If KeyInputSaveCheck.Checked = True Then
                 AppSettings.KeyInputSave = True
             Else
                 AppSettings.KeyInputSave = False
@@ -971,19 +965,19 @@ Partial Public Class OptionsForm
     End Sub
 #End Region
 #Region "        ○メニューの２クリック操作を可にする"
-    Private Sub OnFlagBgChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoCheckBox.CheckedChanged
+    Private Sub OnFastOpenChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FastOpenCheck.CheckedChanged
 
         If _initialized = True Then
-            AppSettings.FastOpen = AutoCheckBox.Checked
+            AppSettings.FastOpen = FastOpenCheck.Checked
         End If
 
     End Sub
 #End Region
 #Region "        ○キーイベントでメニュー操作する"
-    Private Sub OnFlagBmzChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScaleCheckBox.CheckedChanged
+    Private Sub OnFindListAllSaveChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FindListAllSaveCheck.CheckedChanged
 
         If _initialized = True Then
-            AppSettings.FindListAllSave = ScaleCheckBox.Checked
+            AppSettings.FindListAllSave = FindListAllSaveCheck.Checked
         End If
 
     End Sub
@@ -997,24 +991,24 @@ Partial Public Class OptionsForm
 
 #Region "      【２−２−５】フォント    "
 
-    Private Sub OnOptionMlChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles LightRadio.CheckedChanged
+    Private Sub OnEnglishAmPmChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnglishAmPmRadio.CheckedChanged
 
         If _initialized = True Then
-            If LightRadio.Checked = False Then
+            If EnglishAmPmRadio.Checked = False Then
                 Return
             End If
-            EncodeDisplayOptions()
-            WidthLabel.Text = AppSettings.FormatCurrentDate()
+            EncodeDateFormat()
+            DatePreviewLabel.Text = AppSettings.FormatCurrentDate()
 
         End If
 
     End Sub
 
-    Private Sub ChooseFont(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseButton.Click
+    Private Sub ChooseFont(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontButton.Click
 
         Dim fontDlg As New FontDialog()
 
-        fontDlg.Font = EmptyStateLabel.Font
+        fontDlg.Font = FontSampleLabel.Font
         fontDlg.MaxSize = 72
         fontDlg.MinSize = 6
         fontDlg.FontMustExist = True
@@ -1026,7 +1020,7 @@ Partial Public Class OptionsForm
 
         'フォントの変更を適用する
         If Not fontDlg.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
-            Dim newFont As New System.Drawing.Font(fontDlg.Font.FontFamily, CSng(fontDlg.Font.Size), fontDlg.Font.Style)
+            Dim newFont As New System.Drawing.Font(fontDlg.Font.FontFamily, fontDlg.Font.Size, fontDlg.Font.Style)
 
             'フォント情報をセット
             PageCache.CurrentFont.FontFamily = newFont.Name
@@ -1040,7 +1034,7 @@ Partial Public Class OptionsForm
             newFont.Dispose()
 
             PageCache.RebuildFont()
-            EmptyStateLabel.Font = PageCache.CurrentFont.CurrentFontObject
+            FontSampleLabel.Font = PageCache.CurrentFont.CurrentFontObject
             UpdateFontLabel()
 
         End If
@@ -1053,33 +1047,33 @@ Partial Public Class OptionsForm
 
         Dim info As String = ""
 
-        info = info & EmptyStateLabel.Font.Name & " "
+        info = info & FontSampleLabel.Font.Name & " "
 
         '    項目にフォントの特徴を表示(文字サイズ)
-        info = info & "ｻｲｽﾞ " & EmptyStateLabel.Font.Size & " "
+        info = info & "ｻｲｽﾞ " & FontSampleLabel.Font.Size & " "
 
         '    項目にフォントの特徴を表示(太字)
-        If EmptyStateLabel.Font.Bold = True Then
+        If FontSampleLabel.Font.Bold = True Then
             info = info & "太字 "
         End If
 
         '    項目にフォントの特徴を表示(斜体)
-        If EmptyStateLabel.Font.Italic = True Then
+        If FontSampleLabel.Font.Italic = True Then
             info = info & "斜体 "
         End If
 
         '    項目にフォントの特徴を表示(取り消し線)
-        If EmptyStateLabel.Font.Strikeout = True Then
+        If FontSampleLabel.Font.Strikeout = True Then
             info = info & "取消線 "
         End If
 
         '    項目にフォントの特徴を表示(下線)
-        If EmptyStateLabel.Font.Underline = True Then
+        If FontSampleLabel.Font.Underline = True Then
             info = info & "下線"
         End If
 
         '選択されているフォントの基本情報を表示
-        WarningLabel.Text = info
+        FontInfoLabel.Text = info
     End Sub
 
 #End Region
@@ -1090,10 +1084,10 @@ Partial Public Class OptionsForm
 
 #Region "      【２−２−６】ブック    "
 
-    Private Sub OnAlignCenter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OffsetZeroRadio.CheckedChanged
+    Private Sub OnTopMostOffChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopMostOffRadio.CheckedChanged
 
         If _initialized = True Then
-            If OffsetZeroRadio.Checked = False Then
+            If TopMostOffRadio.Checked = False Then
                 Return
             End If
             PageCache.NoteSettings.TopMostMode = 0
@@ -1104,11 +1098,11 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnAlignLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles OffsetMinusRadio.CheckedChanged
+    Private Sub OnTopMostOnChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles TopMostOnRadio.CheckedChanged
 
         If _initialized = True Then
 
-            If OffsetMinusRadio.Checked = False Then
+            If TopMostOnRadio.Checked = False Then
                 Return
             End If
             PageCache.NoteSettings.TopMostMode = -1
@@ -1119,10 +1113,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnAlignRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles OffsetPlusRadio.CheckedChanged
+    Private Sub OnDesktopChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles DesktopRadio.CheckedChanged
 
         If _initialized = True Then
-            If OffsetPlusRadio.Checked = False Then
+            If DesktopRadio.Checked = False Then
                 Return
             End If
             PageCache.NoteSettings.TopMostMode = 1
@@ -1133,11 +1127,11 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnEnableATrue(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlagOnRadio.CheckedChanged
+    Private Sub OnScrollBarOnChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScrollBarOnRadio.CheckedChanged
 
 
         If _initialized = True Then
-            If FlagOnRadio.Checked = False Then
+            If ScrollBarOnRadio.Checked = False Then
                 Return
             End If
             PageCache.NoteSettings.AutoScrollBar = True
@@ -1147,10 +1141,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnEnableAFalse(ByVal sender As Object, ByVal e As System.EventArgs) Handles FlagOffRadio.CheckedChanged
+    Private Sub OnScrollBarOffChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScrollBarOffRadio.CheckedChanged
 
         If _initialized = True Then
-            If FlagOffRadio.Checked = False Then
+            If ScrollBarOffRadio.Checked = False Then
                 Return
             End If
             PageCache.NoteSettings.AutoScrollBar = False
@@ -1164,7 +1158,7 @@ Partial Public Class OptionsForm
 
 #Region "        ○プロジェクト名の変更"
 
-    Private Sub OnCaption0Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0ComboBox.SelectedValueChanged
+    Private Sub OnSlot0KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(0) = Slot0ComboBox.Text
@@ -1177,10 +1171,10 @@ Partial Public Class OptionsForm
 
 #Region "     配置位置"
 
-    Private Sub OnStyle0ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0ZeroRadio.CheckedChanged
+    Private Sub OnSlot0CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot0ZeroRadio.Checked = True Then
+            If Slot0CtrlShiftRadio.Checked = True Then
                 AppSettings.HotKeyModes(0) = 0
                 PageFiles.SaveAppSettings()
                 My.Forms.TopForm.RegisterHotKeys()
@@ -1190,10 +1184,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle0OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0OneRadio.CheckedChanged
+    Private Sub OnSlot0CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot0CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot0OneRadio.Checked = True Then
+            If Slot0CtrlAltRadio.Checked = True Then
                 AppSettings.HotKeyModes(0) = 1
 
                 PageFiles.SaveAppSettings()
@@ -1211,7 +1205,7 @@ Partial Public Class OptionsForm
 
 
 #Region "        ○ブックタイトルの変更"
-    Private Sub OnCaption1Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1ComboBox.SelectedValueChanged
+    Private Sub OnSlot1KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(1) = Slot1ComboBox.Text
@@ -1223,7 +1217,7 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnCaption2Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2ComboBox.SelectedValueChanged
+    Private Sub OnSlot2KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(2) = Slot2ComboBox.Text
@@ -1233,7 +1227,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption3Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3ComboBox.SelectedValueChanged
+    Private Sub OnSlot3KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(3) = Slot3ComboBox.Text
@@ -1244,7 +1238,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption4Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4ComboBox.SelectedValueChanged
+    Private Sub OnSlot4KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(4) = Slot4ComboBox.Text
@@ -1254,7 +1248,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption5Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5ComboBox.SelectedValueChanged
+    Private Sub OnSlot5KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(5) = Slot5ComboBox.Text
@@ -1265,7 +1259,7 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnCaption6Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6ComboBox.SelectedValueChanged
+    Private Sub OnSlot6KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(6) = Slot6ComboBox.Text
@@ -1277,10 +1271,10 @@ Partial Public Class OptionsForm
 
 #Region "     見出し"
 #Region "      見出し２"
-    Private Sub OnStyle1ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1ZeroRadio.CheckedChanged
+    Private Sub OnSlot1CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot1ZeroRadio.Checked = False Then
+            If Slot1CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(1) = 0
@@ -1292,10 +1286,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle2ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2ZeroRadio.CheckedChanged
+    Private Sub OnSlot2CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot2ZeroRadio.Checked = False Then
+            If Slot2CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(2) = 0
@@ -1307,10 +1301,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle3ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3ZeroRadio.CheckedChanged
+    Private Sub OnSlot3CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot3ZeroRadio.Checked = False Then
+            If Slot3CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(3) = 0
@@ -1322,10 +1316,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle4ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4ZeroRadio.CheckedChanged
+    Private Sub OnSlot4CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot4ZeroRadio.Checked = False Then
+            If Slot4CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(4) = 0
@@ -1337,10 +1331,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle5ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5ZeroRadio.CheckedChanged
+    Private Sub OnSlot5CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot5ZeroRadio.Checked = False Then
+            If Slot5CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(5) = 0
@@ -1352,10 +1346,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle6ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6ZeroRadio.CheckedChanged
+    Private Sub OnSlot6CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot6ZeroRadio.Checked = False Then
+            If Slot6CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(6) = 0
@@ -1366,10 +1360,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle1OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1OneRadio.CheckedChanged
+    Private Sub OnSlot1CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot1CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot1OneRadio.Checked = False Then
+            If Slot1CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(1) = 1
@@ -1380,10 +1374,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle2OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2OneRadio.CheckedChanged
+    Private Sub OnSlot2CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot2CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot2OneRadio.Checked = False Then
+            If Slot2CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(2) = 1
@@ -1395,10 +1389,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle3OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3OneRadio.CheckedChanged
+    Private Sub OnSlot3CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot3CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot3OneRadio.Checked = False Then
+            If Slot3CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(3) = 1
@@ -1410,10 +1404,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle4OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4OneRadio.CheckedChanged
+    Private Sub OnSlot4CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot4CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot4OneRadio.Checked = False Then
+            If Slot4CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(4) = 1
@@ -1425,10 +1419,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle5OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5OneRadio.CheckedChanged
+    Private Sub OnSlot5CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot5CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot5OneRadio.Checked = False Then
+            If Slot5CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(5) = 1
@@ -1440,10 +1434,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle6OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6OneRadio.CheckedChanged
+    Private Sub OnSlot6CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot6CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot6OneRadio.Checked = False Then
+            If Slot6CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(6) = 1
@@ -1456,10 +1450,10 @@ Partial Public Class OptionsForm
 #End Region
 
 #Region "　名前②"
-    Private Sub OnStyle7ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7ZeroRadio.CheckedChanged
+    Private Sub OnSlot7CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot7ZeroRadio.Checked = False Then
+            If Slot7CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(7) = 0
@@ -1470,10 +1464,10 @@ Partial Public Class OptionsForm
     End Sub
 
 
-    Private Sub OnStyle8ZeroChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8ZeroRadio.CheckedChanged
+    Private Sub OnSlot8CtrlShiftChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8CtrlShiftRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot8ZeroRadio.Checked = False Then
+            If Slot8CtrlShiftRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(8) = 0
@@ -1483,10 +1477,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle7OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7OneRadio.CheckedChanged
+    Private Sub OnSlot7CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot7OneRadio.Checked = False Then
+            If Slot7CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(7) = 1
@@ -1496,10 +1490,10 @@ Partial Public Class OptionsForm
 
     End Sub
 
-    Private Sub OnStyle8OneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8OneRadio.CheckedChanged
+    Private Sub OnSlot8CtrlAltChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8CtrlAltRadio.CheckedChanged
 
         If _initialized = True Then
-            If Slot8OneRadio.Checked = False Then
+            If Slot8CtrlAltRadio.Checked = False Then
                 Return
             End If
             AppSettings.HotKeyModes(8) = 1
@@ -1516,7 +1510,7 @@ Partial Public Class OptionsForm
 
 
 #Region "     保存先"
-    Private Sub OnCaption7Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7ComboBox.SelectedValueChanged
+    Private Sub OnSlot7KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot7ComboBox.SelectedValueChanged
 
         If _initialized = True Then
             AppSettings.HotKeyNames(7) = Slot7ComboBox.Text
@@ -1537,7 +1531,7 @@ Partial Public Class OptionsForm
 
 #Region "      【２−２−７】ソース"
 
-    Private Sub OnCaption8Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8ComboBox.SelectedValueChanged
+    Private Sub OnSlot8KeyChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slot8ComboBox.SelectedValueChanged
 
 
         If _initialized = True Then
@@ -1557,13 +1551,13 @@ Partial Public Class OptionsForm
 
 #Region "      【２−２−８】番号    "
 
-    Private Sub OnSizeModeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoStartCheck.CheckedChanged
+    Private Sub OnNoAutoFontChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NoAutoFontCheck.CheckedChanged
 
         If _initialized = True Then
-            If AutoStartCheck.Checked = True Then
-                AppSettings.SavedRtbLanguageOption = 32
+            If NoAutoFontCheck.Checked = True Then
+                AppSettings.SavedRtbLanguageOption = RichTextBoxLanguageOptions.UIFonts
             Else
-                AppSettings.SavedRtbLanguageOption = 2
+                AppSettings.SavedRtbLanguageOption = RichTextBoxLanguageOptions.AutoFont
             End If
 
             PageFiles.SaveAppSettings()
@@ -1582,18 +1576,18 @@ Partial Public Class OptionsForm
 #Region "  リンクラベル"
 
 #Region "    link1LinkClicked"
-    Private Sub OnHomepageLinkOneClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles AboutLink.LinkClicked
+    Private Sub OnHomepageLinkOneClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles InfoHomepageLink.LinkClicked
 
-        AboutLink.LinkVisited = True
+        InfoHomepageLink.LinkVisited = True
         System.Diagnostics.Process.Start("http://www.vendor-site.example/")
 
     End Sub
 #End Region
 
 #Region "     link2LinkClicked"
-    Private Sub OnHomepageLinkTwoClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles HelpLink.LinkClicked
+    Private Sub OnHomepageLinkTwoClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles PanelHomepageLink.LinkClicked
 
-        HelpLink.LinkVisited = True
+        PanelHomepageLink.LinkVisited = True
         System.Diagnostics.Process.Start("http://www.vendor-site.example/")
 
     End Sub
@@ -1601,7 +1595,7 @@ Partial Public Class OptionsForm
 
 #End Region
 
-    Private Sub ExportMemoText(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleTextBox.TextChanged
+    Private Sub SaveCategories(ByVal sender As Object, ByVal e As System.EventArgs) Handles CategoryTextBox.TextChanged
 
         If _initialized = True Then
 
@@ -1611,7 +1605,7 @@ Partial Public Class OptionsForm
             End If
 
             '保存先フォルダへ値をコピー
-            PageFiles.SaveBunruiMaster(AppSettings.CategoryFolder, TitleTextBox.Text)
+            PageFiles.SaveBunruiMaster(AppSettings.CategoryFolder, CategoryTextBox.Text)
 
         End If
 

@@ -2,79 +2,79 @@ Namespace App
 Partial Class OptionsForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ApplyButton As System.Windows.Forms.Button
-    Friend WithEvents InputTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
-    Friend WithEvents StatusLabel3 As System.Windows.Forms.Label
-    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents BackupBrowseButton As System.Windows.Forms.Button
+    Friend WithEvents BackupFolderBox As System.Windows.Forms.TextBox
+    Friend WithEvents BackupButton As System.Windows.Forms.Button
+    Friend WithEvents BackupHintLabel As System.Windows.Forms.Label
+    Friend WithEvents BackupFolderLabel As System.Windows.Forms.Label
     Friend WithEvents HintLabel2 As System.Windows.Forms.Label
-    Friend WithEvents EnableCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents SourceGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents SourceLabel As System.Windows.Forms.Label
-    Friend WithEvents IntervalNumeric As System.Windows.Forms.NumericUpDown
-    Friend WithEvents ContentPanel2 As System.Windows.Forms.Panel
-    Friend WithEvents NameLabel3 As System.Windows.Forms.Label
-    Friend WithEvents ValueLabel2 As System.Windows.Forms.Label
-    Friend WithEvents DetailLabel As System.Windows.Forms.Label
-    Friend WithEvents ErrorLabel2 As System.Windows.Forms.Label
-    Friend WithEvents PathLabel2 As System.Windows.Forms.Label
-    Friend WithEvents SizeLabel2 As System.Windows.Forms.Label
-    Friend WithEvents GeneralTab2 As System.Windows.Forms.TabPage
-    Friend WithEvents FirstOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents ModeGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents SecondOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents ChoiceGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents ThirdOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents FourthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents FifthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents SixthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents SeventhOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents EighthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents NinthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents LimitNumeric As System.Windows.Forms.NumericUpDown
-    Friend WithEvents CaptionLabel2 As System.Windows.Forms.Label
-    Friend WithEvents OutputGroup2 As System.Windows.Forms.GroupBox
-    Friend WithEvents ScopeGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents FilterGroup2 As System.Windows.Forms.GroupBox
-    Friend WithEvents TenthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents EleventhOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents TwelfthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents ThirteenthOptionRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents ShowCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SizeMoveGuardCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents MemoOpacityGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents MemoOpacityLabel As System.Windows.Forms.Label
+    Friend WithEvents MemoOpacityInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents VersionPanel As System.Windows.Forms.Panel
+    Friend WithEvents PanelVersionLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelNameLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelNameCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelVersionCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelExeCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelDataFolderCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents ContentsSearchTab As System.Windows.Forms.TabPage
+    Friend WithEvents FindAscendingRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FindSortGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents FindDescendingRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ContentsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ContentsDescendingRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ContentsAscendingRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents IndexedListRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ContentsFileRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FromLargestRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FromSmallestRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents PlainListRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents SortCountInput As System.Windows.Forms.NumericUpDown
+    Friend WithEvents SortCountLabel As System.Windows.Forms.Label
+    Friend WithEvents ContentsFileGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents NumberOrderGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents CornerGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents CornerLargeRoundRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents CornerSmallRoundRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents CornerSquareRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents CornerNormalRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FindListGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents KeyInputSaveCheck As System.Windows.Forms.CheckBox
     Friend WithEvents FooterLabel As System.Windows.Forms.Label
     Friend WithEvents FieldLabel As System.Windows.Forms.Label
-    Friend WithEvents AutoCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FastOpenCheck As System.Windows.Forms.CheckBox
     Friend WithEvents ThemeGroup As System.Windows.Forms.GroupBox
     Friend WithEvents SizeGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents ScaleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents FindListAllSaveCheck As System.Windows.Forms.CheckBox
     Friend WithEvents LayoutGroup2 As System.Windows.Forms.GroupBox
-    Friend WithEvents NoteLabel3 As System.Windows.Forms.Label
+    Friend WithEvents PanelExeLabel As System.Windows.Forms.Label
     Friend WithEvents HeaderLabel2 As System.Windows.Forms.Label
-    Friend WithEvents UnitLabel As System.Windows.Forms.Label
-    Friend WithEvents PrefixLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelSettingsFileCaptionLabel As System.Windows.Forms.Label
+    Friend WithEvents PanelSettingsFileLabel As System.Windows.Forms.Label
     Friend WithEvents SuffixLabel As System.Windows.Forms.Label
     Friend WithEvents TipLabel As System.Windows.Forms.Label
-    Friend WithEvents LimitLabel2 As System.Windows.Forms.Label
+    Friend WithEvents PanelDataFolderLabel As System.Windows.Forms.Label
     Friend WithEvents RangeLabel As System.Windows.Forms.Label
     Friend WithEvents OwnerLabel2 As System.Windows.Forms.Label
     Friend WithEvents IconLabel As System.Windows.Forms.Label
-    Friend WithEvents StateLabel As System.Windows.Forms.Label
-    Friend WithEvents SubtitleLabel As System.Windows.Forms.Label
+    Friend WithEvents InfoSettingsFileLabel As System.Windows.Forms.Label
+    Friend WithEvents DesignHintLabel As System.Windows.Forms.Label
     Friend WithEvents MessageLabel As System.Windows.Forms.Label
-    Friend WithEvents TimeLabel As System.Windows.Forms.Label
+    Friend WithEvents InfoDataFolderLabel As System.Windows.Forms.Label
     Friend WithEvents DateLabel2 As System.Windows.Forms.Label
     Friend WithEvents CountLabel2 As System.Windows.Forms.Label
-    Friend WithEvents TotalLabel As System.Windows.Forms.Label
+    Friend WithEvents InfoExeLabel As System.Windows.Forms.Label
     Friend WithEvents RatioLabel As System.Windows.Forms.Label
     Friend WithEvents LegendLabel As System.Windows.Forms.Label
     Friend WithEvents InfoLabel As System.Windows.Forms.Label
     Friend WithEvents FooterPanel As System.Windows.Forms.Panel
-    Friend WithEvents ReadmeLabel As System.Windows.Forms.Label
-    Friend WithEvents ExtraGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents CloseButton As System.Windows.Forms.Button
-    Friend WithEvents WarningLabel As System.Windows.Forms.Label
+    Friend WithEvents BackupStatusLabel As System.Windows.Forms.Label
+    Friend WithEvents MemoFontGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents FontButton As System.Windows.Forms.Button
+    Friend WithEvents FontInfoLabel As System.Windows.Forms.Label
     Friend WithEvents HelpLabel As System.Windows.Forms.Label
-    Friend WithEvents EmptyStateLabel As System.Windows.Forms.Label
+    Friend WithEvents FontSampleLabel As System.Windows.Forms.Label
 End Class
 End Namespace
