@@ -16,7 +16,7 @@ Public Class DimmableImageButton
     ''' Code of the last tinted state built: 1 for hover, 2 for pressed, 0 after a normal paint.
     ''' Copies are rebuilt only when this differs.
     ''' </summary>
-    Private clk As Integer
+    Private _paintedState As Integer
 
     Public OriginalImage As System.Drawing.Image
     Public TintedImage As System.Drawing.Image
@@ -38,7 +38,7 @@ Public Class DimmableImageButton
         Dim lg As New System.Drawing.Drawing2D.LinearGradientBrush(Me.ClientRectangle, System.Drawing.Color.Blue, System.Drawing.Color.White, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
 
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
-        drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
+        MakeShape(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
         Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
         lg.Dispose()
@@ -51,35 +51,35 @@ Public Class DimmableImageButton
         End If
         Select Case CurrentMouse
             Case DimmableButtonState.Hover
-                If clk <> 1 Then
+                If _paintedState <> DimmableButtonState.Hover Then
                     If OriginalImage IsNot Nothing Then
                         ' Both hover and press darken: a black overlay at alpha 60 here, and 100
                         ' when pressed.
-                        sadd(OriginalImage, -60)
+                        ApplyOverlay(OriginalImage, -60)
                         MyBase.BackgroundImage = TintedImage
 
                     End If
-                    clk = 1
+                    _paintedState = DimmableButtonState.Hover
                 End If
 
 
             Case DimmableButtonState.Pressed
-                If clk <> 2 Then
+                If _paintedState <> DimmableButtonState.Pressed Then
                     If OriginalImage IsNot Nothing Then
-                        sadd(OriginalImage, -100)
+                        ApplyOverlay(OriginalImage, -100)
                         MyBase.BackgroundImage = TintedImage
                     End If
-                    clk = 2
+                    _paintedState = DimmableButtonState.Pressed
                 End If
 
             Case Else
                 If OriginalImage IsNot Nothing Then
-                    sadd(OriginalImage, 0)
+                    ApplyOverlay(OriginalImage, 0)
                     MyBase.BackgroundImage = OriginalImage
 
                 End If
 
-                clk = 0
+                _paintedState = DimmableButtonState.Normal
         End Select
 
     End Sub
@@ -88,7 +88,7 @@ Public Class DimmableImageButton
     ''' <summary>
     ''' This is our drawing procedure
     ''' </summary>
-    Private Sub drawround(ByVal Width As Integer, ByVal Height As Integer, ByRef form As System.Drawing.Drawing2D.GraphicsPath)
+    Private Sub MakeShape(ByVal Width As Integer, ByVal Height As Integer, ByRef path As System.Drawing.Drawing2D.GraphicsPath)
         ' The path covers the full client rectangle, so nothing is clipped.
         Dim poligon(3) As System.Drawing.Point
         poligon(0) = New System.Drawing.Point(0, 0)
@@ -96,7 +96,7 @@ Public Class DimmableImageButton
         poligon(2) = New System.Drawing.Point(Me.ClientRectangle.Width, Me.ClientRectangle.Height)
         poligon(3) = New System.Drawing.Point(0, Me.ClientRectangle.Height)
 
-        form.AddPolygon(poligon)
+        path.AddPolygon(poligon)
     End Sub
 
 
@@ -150,21 +150,21 @@ Public Class DimmableImageButton
     ''' <summary>
     ''' Brightens (positive) or darkens (negative) a copy of the image.
     ''' </summary>
-    Private Sub sadd(ByVal i As System.Drawing.Image, ByVal modifier As Integer)
+    Private Sub ApplyOverlay(ByVal source As System.Drawing.Image, ByVal modifier As Integer)
 
-        Dim bm_dest As System.Drawing.Bitmap = New System.Drawing.Bitmap(i.Width, i.Height)
+        Dim bm_dest As System.Drawing.Bitmap = New System.Drawing.Bitmap(source.Width, source.Height)
         Dim gr_dest As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bm_dest)
         ' The copy is drawn unshifted at the origin.
-        gr_dest.DrawImage(i, New System.Drawing.Point(0, 0))
+        gr_dest.DrawImage(source, New System.Drawing.Point(0, 0))
 
         If modifier > 0 Then
-            Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
-            gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
-            greencover.Dispose()
+            Dim cover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
+            gr_dest.FillRectangle(cover, source.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            cover.Dispose()
         Else
-            Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
-            gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
-            greencover.Dispose()
+            Dim cover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
+            gr_dest.FillRectangle(cover, source.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            cover.Dispose()
         End If
         gr_dest.Dispose()
         ' The copy made before is released; OnPaint puts the new one in its place.

@@ -42,8 +42,7 @@ Public Class ShapedHoverButton : Inherits Button
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         'Imageに対してのみ機能
         If Me._originalBackground Is Nothing Then Me._originalBackground = MyBase.BackgroundImage
-        Dim w As Drawing2D.LinearGradientMode = Drawing2D.LinearGradientMode.Horizontal
-        Dim ao As New Drawing2D.LinearGradientBrush(MyBase.ClientRectangle, Color.Blue, Color.White, w)
+        Dim ao As New Drawing2D.LinearGradientBrush(MyBase.ClientRectangle, Color.Blue, Color.White, Drawing2D.LinearGradientMode.Horizontal)
         Dim path As New Drawing2D.GraphicsPath
         Me.MakeShape(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
         ' The outline is rebuilt from the current client size on every paint. A resized button is
@@ -60,20 +59,20 @@ Public Class ShapedHoverButton : Inherits Button
                 ' The shaded bitmap is rebuilt only when the drawn state changes. Assigning a
                 ' different image to BackgroundImage repaints the control, so without this guard
                 ' every repaint would build a fresh bitmap.
-                If Me._paintedState <> 1 Then
+                If Me._paintedState <> HoverState.Hover Then
                     If Not (Me._originalBackground Is Nothing) Then : Me.ApplyOverlay(Me._originalBackground, 70) : MyBase.BackgroundImage = Me._shadedImage : End If
-                    Me._paintedState = 1
+                    Me._paintedState = HoverState.Hover
                 End If
             Case HoverState.Pressed
-                If Me._paintedState <> 2 Then
+                If Me._paintedState <> HoverState.Pressed Then
                     If Not (Me._originalBackground Is Nothing) Then : Me.ApplyOverlay(Me._originalBackground, -80) : MyBase.BackgroundImage = Me._shadedImage : End If
-                    Me._paintedState = 2
+                    Me._paintedState = HoverState.Pressed
                 End If
             Case Else
                 ' A strength of 0 adds nothing to the picture. The unshaded original is put back
                 ' as the background.
                 If Not (Me._originalBackground Is Nothing) Then : Me.ApplyOverlay(Me._originalBackground, 0) : MyBase.BackgroundImage = Me._originalBackground : End If
-                Me._paintedState = 0
+                Me._paintedState = HoverState.Normal
         End Select
 
     End Sub
@@ -244,15 +243,15 @@ Public Class TabShapedButton : Inherits Button
                 Using bru As New SolidBrush(Color.FromArgb(50, 255, 255, 255))
                     e.Graphics.FillPath(bru, Path)
                 End Using
-                Me._paintedState = 1
+                Me._paintedState = TabState.Hover
             Case TabState.Pressed
                 ' Black at alpha 30 darkens the tab outline while the button is held down.
                 Using bru As New SolidBrush(Color.FromArgb(30, 0, 0, 0))
                     e.Graphics.FillPath(bru, Path)
                 End Using
-                Me._paintedState = 2
+                Me._paintedState = TabState.Pressed
             Case Else
-                Me._paintedState = 0
+                Me._paintedState = TabState.Normal
         End Select
         Path.Dispose()
         ' The text is drawn after the overlay, so hover and press tint only the face and never the

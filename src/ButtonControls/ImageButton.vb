@@ -16,7 +16,7 @@ Public Class ImageButton
     ''' Code of the last tinted state built: 1 for hover, 2 for pressed, 0 after a normal paint. The
     ''' hover and press copies are rebuilt only when this differs.
     ''' </summary>
-    Private clk As Integer
+    Private _paintedState As Integer
 
     Public OriginalImage As System.Drawing.Image
     Public TintedImage As System.Drawing.Image
@@ -43,7 +43,7 @@ Public Class ImageButton
         Dim lg As New System.Drawing.Drawing2D.LinearGradientBrush(Me.ClientRectangle, System.Drawing.Color.Blue, System.Drawing.Color.White, System.Drawing.Drawing2D.LinearGradientMode.Horizontal)
 
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
-        drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
+        MakeShape(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
         Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
         lg.Dispose()
@@ -56,35 +56,35 @@ Public Class ImageButton
         End If
         Select Case CurrentMouse
             Case ImageButtonStateEnum.Hover
-                If clk <> 1 Then
+                If _paintedState <> ImageButtonStateEnum.Hover Then
                     If OriginalImage IsNot Nothing Then
                         ' A white overlay at alpha 70 out of 255.
-                        sadd(OriginalImage, 70)
+                        ApplyOverlay(OriginalImage, 70)
                         MyBase.BackgroundImage = TintedImage
 
                     End If
-                    clk = 1
+                    _paintedState = ImageButtonStateEnum.Hover
                 End If
 
 
             Case ImageButtonStateEnum.Pressed
-                If clk <> 2 Then
+                If _paintedState <> ImageButtonStateEnum.Pressed Then
                     If OriginalImage IsNot Nothing Then
                         ' A black overlay at alpha 80.
-                        sadd(OriginalImage, -80)
+                        ApplyOverlay(OriginalImage, -80)
                         MyBase.BackgroundImage = TintedImage
                     End If
-                    clk = 2
+                    _paintedState = ImageButtonStateEnum.Pressed
                 End If
 
             Case Else
                 If OriginalImage IsNot Nothing Then
-                    sadd(OriginalImage, 0)
+                    ApplyOverlay(OriginalImage, 0)
                     MyBase.BackgroundImage = OriginalImage
 
                 End If
 
-                clk = 0
+                _paintedState = ImageButtonStateEnum.Normal
         End Select
 
     End Sub
@@ -93,7 +93,7 @@ Public Class ImageButton
     ''' <summary>
     ''' This is our drawing procedure
     ''' </summary>
-    Private Sub drawround(ByVal Width As Integer, ByVal Height As Integer, ByRef form As System.Drawing.Drawing2D.GraphicsPath)
+    Private Sub MakeShape(ByVal Width As Integer, ByVal Height As Integer, ByRef path As System.Drawing.Drawing2D.GraphicsPath)
         ' Insets the outline by a 2-pixel margin and cuts 2-pixel corners. At a height of 40, the
         ' left edge runs from y 4 to 35.
         Const curve As Integer = 2
@@ -109,7 +109,7 @@ Public Class ImageButton
         poligon(6) = New System.Drawing.Point(0 + margin + curve + 1, Me.ClientRectangle.Height - margin)
         poligon(7) = New System.Drawing.Point(0 + margin, Me.ClientRectangle.Height - margin - curve - 1)
 
-        form.AddPolygon(poligon)
+        path.AddPolygon(poligon)
     End Sub
 
 
@@ -163,22 +163,22 @@ Public Class ImageButton
     ''' <summary>
     ''' Brightens (positive) or darkens (negative) a copy of the image.
     ''' </summary>
-    Private Sub sadd(ByVal i As System.Drawing.Image, ByVal modifier As Integer)
+    Private Sub ApplyOverlay(ByVal source As System.Drawing.Image, ByVal modifier As Integer)
 
-        Dim bm_dest As System.Drawing.Bitmap = New System.Drawing.Bitmap(i.Width, i.Height)
+        Dim bm_dest As System.Drawing.Bitmap = New System.Drawing.Bitmap(source.Width, source.Height)
         Dim gr_dest As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(bm_dest)
         ' Drawing at (-3,-3) shifts the copy three pixels up and left, cropping that strip off the
         ' top and left edges.
-        gr_dest.DrawImage(i, New System.Drawing.Point(-3, -3))
+        gr_dest.DrawImage(source, New System.Drawing.Point(-3, -3))
 
         If modifier > 0 Then
-            Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
-            gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
-            greencover.Dispose()
+            Dim cover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(modifier, 255, 255, 255))
+            gr_dest.FillRectangle(cover, source.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            cover.Dispose()
         Else
-            Dim greencover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
-            gr_dest.FillRectangle(greencover, i.GetBounds(System.Drawing.GraphicsUnit.Pixel))
-            greencover.Dispose()
+            Dim cover As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(0 - modifier, 0, 0, 0))
+            gr_dest.FillRectangle(cover, source.GetBounds(System.Drawing.GraphicsUnit.Pixel))
+            cover.Dispose()
         End If
         gr_dest.Dispose()
         ' The copy made before is released; OnPaint puts the new one in its place.

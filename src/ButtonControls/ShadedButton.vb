@@ -22,7 +22,7 @@ Public Class ShadedButton
     ''' Holds the code of the last shade painted: 1 for hover, 2 for pressed, 0 for none. The shade
     ''' is painted on every paint of its state, because each paint starts again from the background.
     ''' </summary>
-    Dim clk As Integer
+    Dim _paintedState As Integer
     Public NormalImage As System.Drawing.Image
     Public HoverImage As System.Drawing.Image
     ''' <summary>
@@ -34,7 +34,7 @@ Public Class ShadedButton
 
     Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim path As New System.Drawing.Drawing2D.GraphicsPath()
-        drawround(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
+        MakeShape(Me.ClientRectangle.Width, Me.ClientRectangle.Height, path)
         ' The region is rebuilt on every paint, so it follows the current size.
         Dim oldRegion As Region = Me.Region
         Me.Region = New Region(path)
@@ -48,17 +48,17 @@ Public Class ShadedButton
             Case ShadedButtonState.Hover
                 ' An alpha of 100 out of 255 keeps the face visible under the grey hover
                 ' shade.
-                Using bBackground As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 100, 100, 100))
-                    e.Graphics.FillPath(bBackground, path)
+                Using mouse_over As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(100, 100, 100, 100))
+                    e.Graphics.FillPath(mouse_over, path)
                 End Using
-                clk = 1
+                _paintedState = ShadedButtonState.Hover
             Case ShadedButtonState.Pressed
                 Using mouse_down As New System.Drawing.SolidBrush(System.Drawing.Color.FromArgb(70, 0, 0, 0))
                     e.Graphics.FillPath(mouse_down, path)
                 End Using
-                clk = 2
+                _paintedState = ShadedButtonState.Pressed
             Case Else
-                clk = 0
+                _paintedState = ShadedButtonState.Normal
         End Select
         path.Dispose()
         Dim sf As New StringFormat()
@@ -77,14 +77,14 @@ Public Class ShadedButton
     ''' <summary>
     ''' This is our drawing procedure
     ''' </summary>
-    Private Sub drawround(ByVal Width As Integer, ByVal Height As Integer, ByRef form As System.Drawing.Drawing2D.GraphicsPath)
+    Private Sub MakeShape(ByVal Width As Integer, ByVal Height As Integer, ByRef path As System.Drawing.Drawing2D.GraphicsPath)
         ' The path covers the full client rectangle, so the region clips nothing.
         Dim poligon(3) As System.Drawing.Point
         poligon(0) = New System.Drawing.Point(0, 0)
         poligon(1) = New System.Drawing.Point(Me.ClientRectangle.Width, 0)
         poligon(2) = New System.Drawing.Point(Me.ClientRectangle.Width, Me.ClientRectangle.Height)
         poligon(3) = New System.Drawing.Point(0, Me.ClientRectangle.Height)
-        form.AddPolygon(poligon)
+        path.AddPolygon(poligon)
     End Sub
 
 
