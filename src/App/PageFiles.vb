@@ -301,12 +301,6 @@ Module PageFiles
             ' same check follows attachment import and delete.
             If ContentsSortMode = 2 And ContentsTitleMode = 1 Then Exit Sub
             Dim noteIndex As Integer = My.Forms.MainForm.FindContentsNote()
-            Dim firstLine As String = ""
-            If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
-                firstLine = ""
-            Else
-                firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
-            End If
 
             ' FindContentsNote gives -1 when there is no open contents note. The note is refreshed only
             ' when it does not already contain pageNo.
@@ -332,7 +326,6 @@ Module PageFiles
         IO.Directory.CreateDirectory(AttachmentFolder & PageCache.FolderPrefix(pageNo) & pageText)
         Dim fileName As String
         Dim noteIndex As Integer
-        Dim firstLine As Object
         ' GetAttr throws when sourcePath does not exist, after the target folder has already been
         ' created.
         If (GetAttr(sourcePath) And vbDirectory) = vbDirectory Then
@@ -346,12 +339,6 @@ Module PageFiles
 
         If ContentsSortMode = 2 And ContentsTitleMode = 1 Then Exit Sub
         noteIndex = My.Forms.MainForm.FindContentsNote()
-        firstLine = ""
-        If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
-            firstLine = ""
-        Else
-            firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
-        End If
 
         If noteIndex > -1 Then
             If PageCache.OpenNotes(noteIndex).HasGridEntry(pageNo) = False Then
@@ -389,12 +376,6 @@ Module PageFiles
         If ContentsSortMode = 2 And ContentsTitleMode = 1 Then Exit Function
 
         Dim noteIndex As Integer = My.Forms.MainForm.FindContentsNote()
-        Dim firstLine As String = ""
-        If My.Forms.MainForm.MemoBox.Lines.Length = 0 Then
-            firstLine = ""
-        Else
-            firstLine = My.Forms.MainForm.MemoBox.Lines(0).ToString
-        End If
 
         If noteIndex > -1 Then
             If PageCache.OpenNotes(noteIndex).HasGridEntry(pageNo) = False Then
